@@ -1,0 +1,111 @@
+Imports System.Math
+Imports System.ComponentModel
+
+Partial Public Class frmSelectBar
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Used as an upper bound, not a count: arrays declared with it get MAX_KEI+1 = 9 slots,
+    ''' matching lblKei0 through lblKei8.
+    ''' </summary>
+    Private Const MAX_KEI As Integer = 8            '系の数+1(0から始まる)  ※X方向6、 Y方向3
+    ''' <summary>
+    ''' Same rule as MAX_KEI: 11 slots, matching lblPitch0 through lblPitch10. Changing either
+    ''' constant means the designer labels must change with it.
+    ''' </summary>
+    Private Const MAX_PITCH As Integer = 10         'ピッチの数+1(0から始まる)  ※X方向80、 Y方向113
+    Private Const RESF_WIDTH As Integer = 40        'X方向 スパン幅
+    Private Const RESF_HEIGHT As Integer = 20       'Y方向幅
+    Private Const MAX_POS As Integer = 3            'スラブの枚数(0から始まる)
+
+    ''' <summary>
+    ''' VB array bounds are upper indices, so this grid holds (MAX_KEI+1) x (MAX_PITCH+1) = 9 x 11 =
+    ''' 99 labels, indexed from 0.
+    ''' </summary>
+    Private lblResf(MAX_KEI, MAX_PITCH) As Label    'メンバーラベル配列
+    ''' <summary>
+    ''' Slots 0 to MAX_PITCH, one for each designer field lblPitch0 to lblPitch10.
+    ''' </summary>
+    Private lblPitch(MAX_PITCH) As Label
+    ''' <summary>
+    ''' Slots 0 to MAX_KEI, one for each designer field lblKei0 to lblKei8.
+    ''' </summary>
+    Private lblKei(MAX_KEI) As Label
+
+    Private id As Integer
+    Private sel_row As Integer
+    Private sel_col As Integer
+    ''' <summary>
+    ''' 24 slots, indices 0 to 23.
+    ''' </summary>
+    Private temp(23) As Integer         '一時保存用配列
+    ''' <summary>
+    ''' 8 slots, indices 0 to 7.
+    ''' </summary>
+    Private ft(7) As Double              '押され剛性一時保存用配列
+
+    ''' <summary>
+    ''' Public, so code outside the form can read and write these values. Holds 5 slots, indices 0
+    ''' to 4, as do svf2 and svf3.
+    ''' </summary>
+    Public svf1(4) As Double             'スラブ剛性用配列
+    Public svf2(4) As Double             'スラブ剛性用配列
+    Public svf3(4) As Double             'スラブ剛性用配列
+    ''' <summary>
+    ''' 15 slots, indices 0 to 14.
+    ''' </summary>
+    Public svi1(14) As Integer
+    Public load_case As Integer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' components stays Nothing when the designer adds nothing that needs disposal, so this
+        ' check avoids a NullReferenceException.
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        ' Runs whether or not disposing is set, so the base form always releases its window handle
+        ' and child controls.
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' WithEvents lets Handles clauses bind to these controls. Renaming a field breaks any Handles
+    ''' clause that names it.
+    ''' </summary>
+    Friend WithEvents lblID As System.Windows.Forms.Label
+    Friend WithEvents cboID As System.Windows.Forms.ComboBox
+    Friend WithEvents lblPitch0 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch1 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch2 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch3 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch4 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch5 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch6 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch7 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch8 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch9 As System.Windows.Forms.Label
+    Friend WithEvents lblPitch10 As System.Windows.Forms.Label
+    Friend WithEvents lblKei0 As System.Windows.Forms.Label
+    Friend WithEvents lblKei1 As System.Windows.Forms.Label
+    Friend WithEvents lblKei2 As System.Windows.Forms.Label
+    Friend WithEvents lblKei3 As System.Windows.Forms.Label
+    Friend WithEvents lblKei4 As System.Windows.Forms.Label
+    Friend WithEvents lblKei5 As System.Windows.Forms.Label
+    Friend WithEvents lblKei6 As System.Windows.Forms.Label
+    Friend WithEvents lblKei7 As System.Windows.Forms.Label
+    Friend WithEvents lblKei8 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+
+End Class

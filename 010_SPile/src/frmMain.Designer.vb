@@ -1,0 +1,1290 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNew = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuOpen = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuName = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSave = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuImport = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuPrnStyle = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPrint = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPreview = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPrintData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuEdit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuBeforeData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNextData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNewData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuDuplicate = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCopyData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDeleteData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSortData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuRun = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCalc = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPutData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.btnOpen = New System.Windows.Forms.ToolStripButton()
+        Me.btnSave = New System.Windows.Forms.ToolStripButton()
+        Me.btnPrint = New System.Windows.Forms.ToolStripButton()
+        Me.btnPreview = New System.Windows.Forms.ToolStripButton()
+        Me.btnDuplicate = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.lblThisData = New System.Windows.Forms.ToolStripLabel()
+        Me.cboTitle = New System.Windows.Forms.ToolStripComboBox()
+        Me.lblDataNum = New System.Windows.Forms.ToolStripLabel()
+        Me.btnBefore = New System.Windows.Forms.ToolStripButton()
+        Me.btnNext = New System.Windows.Forms.ToolStripButton()
+        Me.btnNewData = New System.Windows.Forms.ToolStripButton()
+        Me.btnPutData = New System.Windows.Forms.ToolStripButton()
+        Me.btnCalc = New System.Windows.Forms.ToolStripButton()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.lblWarning = New System.Windows.Forms.Label()
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.PanelResult = New System.Windows.Forms.Panel()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.Label33 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.Label35 = New System.Windows.Forms.Label()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.lblResf0 = New System.Windows.Forms.Label()
+        Me.lblResf11 = New System.Windows.Forms.Label()
+        Me.lblResf10 = New System.Windows.Forms.Label()
+        Me.lblResf12 = New System.Windows.Forms.Label()
+        Me.lblResf8 = New System.Windows.Forms.Label()
+        Me.lblResf9 = New System.Windows.Forms.Label()
+        Me.lblResf7 = New System.Windows.Forms.Label()
+        Me.lblResf6 = New System.Windows.Forms.Label()
+        Me.lblResf5 = New System.Windows.Forms.Label()
+        Me.lblResf4 = New System.Windows.Forms.Label()
+        Me.lblResf3 = New System.Windows.Forms.Label()
+        Me.lblResf2 = New System.Windows.Forms.Label()
+        Me.lblResf1 = New System.Windows.Forms.Label()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.radMat1 = New System.Windows.Forms.RadioButton()
+        Me.radMat0 = New System.Windows.Forms.RadioButton()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.lblDatf6 = New System.Windows.Forms.Label()
+        Me.lblDatf5 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.lblDatf3 = New System.Windows.Forms.Label()
+        Me.lblDatf4 = New System.Windows.Forms.Label()
+        Me.txtDatf6 = New System.Windows.Forms.TextBox()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.txtDatf3 = New System.Windows.Forms.TextBox()
+        Me.txtDatf2 = New System.Windows.Forms.TextBox()
+        Me.txtDatf4 = New System.Windows.Forms.TextBox()
+        Me.txtDatf5 = New System.Windows.Forms.TextBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.lblDatf1 = New System.Windows.Forms.Label()
+        Me.lblDatf0 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.txtDatf0 = New System.Windows.Forms.TextBox()
+        Me.txtDatf1 = New System.Windows.Forms.TextBox()
+        Me.txtTitle = New System.Windows.Forms.TextBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.picGraph = New System.Windows.Forms.PictureBox()
+        Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog()
+        Me.MenuStrip1.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.PanelResult.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        CType(Me.picGraph, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.BackColor = System.Drawing.SystemColors.Control
+        Me.MenuStrip1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.MenuStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuEdit, Me.mnuRun})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(732, 24)
+        Me.MenuStrip1.TabIndex = 6
+        Me.MenuStrip1.Text = "MenuStrip1"
+        '
+        'mnuFile
+        '
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNew, Me.mnuOpen, Me.mnuName, Me.mnuSave, Me.ToolStripMenuItem1, Me.mnuImport, Me.ToolStripSeparator4, Me.mnuPrnStyle, Me.mnuPrint, Me.mnuPreview, Me.mnuPrintData, Me.ToolStripSeparator1, Me.mnuExit})
+        Me.mnuFile.Name = "mnuFile"
+        Me.mnuFile.Size = New System.Drawing.Size(66, 20)
+        Me.mnuFile.Text = "ファイル(&F)"
+        '
+        'mnuNew
+        '
+        Me.mnuNew.Name = "mnuNew"
+        Me.mnuNew.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.mnuNew.Size = New System.Drawing.Size(246, 26)
+        Me.mnuNew.Text = "新規作成(&N)"
+        '
+        'mnuOpen
+        '
+        Me.mnuOpen.Image = CType(resources.GetObject("mnuOpen.Image"), System.Drawing.Image)
+        Me.mnuOpen.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuOpen.Name = "mnuOpen"
+        Me.mnuOpen.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.mnuOpen.Size = New System.Drawing.Size(246, 26)
+        Me.mnuOpen.Text = "開く(&O)..."
+        '
+        'mnuName
+        '
+        Me.mnuName.Name = "mnuName"
+        Me.mnuName.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
+        Me.mnuName.Size = New System.Drawing.Size(246, 26)
+        Me.mnuName.Text = "名前をつけて保存(&A)..."
+        '
+        'mnuSave
+        '
+        Me.mnuSave.Image = CType(resources.GetObject("mnuSave.Image"), System.Drawing.Image)
+        Me.mnuSave.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuSave.Name = "mnuSave"
+        Me.mnuSave.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.mnuSave.Size = New System.Drawing.Size(246, 26)
+        Me.mnuSave.Text = "上書き保存(&S)"
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(243, 6)
+        '
+        'mnuImport
+        '
+        Me.mnuImport.Name = "mnuImport"
+        Me.mnuImport.Size = New System.Drawing.Size(246, 26)
+        Me.mnuImport.Text = "「杭の地震時応力」のインポート(&R)..."
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        Me.ToolStripSeparator4.Size = New System.Drawing.Size(243, 6)
+        '
+        'mnuPrnStyle
+        '
+        Me.mnuPrnStyle.Name = "mnuPrnStyle"
+        Me.mnuPrnStyle.Size = New System.Drawing.Size(246, 26)
+        Me.mnuPrnStyle.Text = "印刷書式の設定(&U)..."
+        '
+        'mnuPrint
+        '
+        Me.mnuPrint.Image = CType(resources.GetObject("mnuPrint.Image"), System.Drawing.Image)
+        Me.mnuPrint.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuPrint.Name = "mnuPrint"
+        Me.mnuPrint.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.mnuPrint.Size = New System.Drawing.Size(246, 26)
+        Me.mnuPrint.Tag = "0"
+        Me.mnuPrint.Text = "印刷(&P)..."
+        '
+        'mnuPreview
+        '
+        Me.mnuPreview.Image = CType(resources.GetObject("mnuPreview.Image"), System.Drawing.Image)
+        Me.mnuPreview.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuPreview.Name = "mnuPreview"
+        Me.mnuPreview.Size = New System.Drawing.Size(246, 26)
+        Me.mnuPreview.Text = "印刷プレビュー(&V)..."
+        '
+        'mnuPrintData
+        '
+        Me.mnuPrintData.Name = "mnuPrintData"
+        Me.mnuPrintData.Size = New System.Drawing.Size(246, 26)
+        Me.mnuPrintData.Tag = "1"
+        Me.mnuPrintData.Text = "データを選択して印刷(&D)..."
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(243, 6)
+        '
+        'mnuExit
+        '
+        Me.mnuExit.Name = "mnuExit"
+        Me.mnuExit.Size = New System.Drawing.Size(246, 26)
+        Me.mnuExit.Text = "終了(&X)"
+        '
+        'mnuEdit
+        '
+        Me.mnuEdit.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuBeforeData, Me.mnuNextData, Me.mnuNewData, Me.ToolStripSeparator2, Me.mnuDuplicate, Me.mnuCopyData, Me.mnuDeleteData, Me.mnuSortData})
+        Me.mnuEdit.Name = "mnuEdit"
+        Me.mnuEdit.Size = New System.Drawing.Size(56, 20)
+        Me.mnuEdit.Text = "編集(&E)"
+        '
+        'mnuBeforeData
+        '
+        Me.mnuBeforeData.Image = CType(resources.GetObject("mnuBeforeData.Image"), System.Drawing.Image)
+        Me.mnuBeforeData.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuBeforeData.Name = "mnuBeforeData"
+        Me.mnuBeforeData.ShortcutKeys = System.Windows.Forms.Keys.F8
+        Me.mnuBeforeData.Size = New System.Drawing.Size(212, 26)
+        Me.mnuBeforeData.Text = "前のデータを編集(&B)"
+        '
+        'mnuNextData
+        '
+        Me.mnuNextData.Image = CType(resources.GetObject("mnuNextData.Image"), System.Drawing.Image)
+        Me.mnuNextData.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuNextData.Name = "mnuNextData"
+        Me.mnuNextData.ShortcutKeys = System.Windows.Forms.Keys.F9
+        Me.mnuNextData.Size = New System.Drawing.Size(212, 26)
+        Me.mnuNextData.Text = "次のデータを編集(&N)"
+        '
+        'mnuNewData
+        '
+        Me.mnuNewData.Image = CType(resources.GetObject("mnuNewData.Image"), System.Drawing.Image)
+        Me.mnuNewData.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuNewData.Name = "mnuNewData"
+        Me.mnuNewData.ShortcutKeys = System.Windows.Forms.Keys.F10
+        Me.mnuNewData.Size = New System.Drawing.Size(212, 26)
+        Me.mnuNewData.Text = "新しいデータを編集(&A)"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(209, 6)
+        '
+        'mnuDuplicate
+        '
+        Me.mnuDuplicate.Name = "mnuDuplicate"
+        Me.mnuDuplicate.ShortcutKeys = System.Windows.Forms.Keys.F12
+        Me.mnuDuplicate.Size = New System.Drawing.Size(212, 26)
+        Me.mnuDuplicate.Text = "直前のデータをコピー(&R)"
+        '
+        'mnuCopyData
+        '
+        Me.mnuCopyData.Name = "mnuCopyData"
+        Me.mnuCopyData.Size = New System.Drawing.Size(212, 26)
+        Me.mnuCopyData.Text = "データを選択してコピー(&C)..."
+        '
+        'mnuDeleteData
+        '
+        Me.mnuDeleteData.Name = "mnuDeleteData"
+        Me.mnuDeleteData.Size = New System.Drawing.Size(212, 26)
+        Me.mnuDeleteData.Text = "データを選択して削除(&D)..."
+        '
+        'mnuSortData
+        '
+        Me.mnuSortData.Name = "mnuSortData"
+        Me.mnuSortData.Size = New System.Drawing.Size(212, 26)
+        Me.mnuSortData.Text = "データの並べ替え(&S)..."
+        '
+        'mnuRun
+        '
+        Me.mnuRun.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCalc, Me.mnuPutData})
+        Me.mnuRun.Name = "mnuRun"
+        Me.mnuRun.Size = New System.Drawing.Size(57, 20)
+        Me.mnuRun.Text = "実行(&R)"
+        '
+        'mnuCalc
+        '
+        Me.mnuCalc.Image = CType(resources.GetObject("mnuCalc.Image"), System.Drawing.Image)
+        Me.mnuCalc.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuCalc.Name = "mnuCalc"
+        Me.mnuCalc.ShortcutKeys = System.Windows.Forms.Keys.F5
+        Me.mnuCalc.Size = New System.Drawing.Size(132, 26)
+        Me.mnuCalc.Tag = ""
+        Me.mnuCalc.Text = "計算(&C)"
+        '
+        'mnuPutData
+        '
+        Me.mnuPutData.Image = CType(resources.GetObject("mnuPutData.Image"), System.Drawing.Image)
+        Me.mnuPutData.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.mnuPutData.Name = "mnuPutData"
+        Me.mnuPutData.ShortcutKeys = System.Windows.Forms.Keys.F7
+        Me.mnuPutData.Size = New System.Drawing.Size(132, 26)
+        Me.mnuPutData.Text = "確定(&P)"
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.BackColor = System.Drawing.SystemColors.Control
+        Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnOpen, Me.btnSave, Me.btnPrint, Me.btnPreview, Me.btnDuplicate, Me.ToolStripSeparator3, Me.lblThisData, Me.cboTitle, Me.lblDataNum, Me.btnBefore, Me.btnNext, Me.btnNewData, Me.btnPutData, Me.btnCalc})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(732, 27)
+        Me.ToolStrip1.TabIndex = 5
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'btnOpen
+        '
+        Me.btnOpen.AutoSize = False
+        Me.btnOpen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnOpen.Image = CType(resources.GetObject("btnOpen.Image"), System.Drawing.Image)
+        Me.btnOpen.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnOpen.Name = "btnOpen"
+        Me.btnOpen.Size = New System.Drawing.Size(30, 24)
+        Me.btnOpen.ToolTipText = "開く"
+        '
+        'btnSave
+        '
+        Me.btnSave.AutoSize = False
+        Me.btnSave.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnSave.Image = CType(resources.GetObject("btnSave.Image"), System.Drawing.Image)
+        Me.btnSave.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(30, 24)
+        Me.btnSave.ToolTipText = "上書き保存"
+        '
+        'btnPrint
+        '
+        Me.btnPrint.AutoSize = False
+        Me.btnPrint.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnPrint.Image = CType(resources.GetObject("btnPrint.Image"), System.Drawing.Image)
+        Me.btnPrint.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(30, 24)
+        Me.btnPrint.ToolTipText = "印刷"
+        '
+        'btnPreview
+        '
+        Me.btnPreview.AutoSize = False
+        Me.btnPreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnPreview.Image = CType(resources.GetObject("btnPreview.Image"), System.Drawing.Image)
+        Me.btnPreview.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnPreview.Name = "btnPreview"
+        Me.btnPreview.Size = New System.Drawing.Size(30, 24)
+        Me.btnPreview.ToolTipText = "印刷プレビュー"
+        '
+        'btnDuplicate
+        '
+        Me.btnDuplicate.AutoSize = False
+        Me.btnDuplicate.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnDuplicate.Image = CType(resources.GetObject("btnDuplicate.Image"), System.Drawing.Image)
+        Me.btnDuplicate.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnDuplicate.Name = "btnDuplicate"
+        Me.btnDuplicate.Size = New System.Drawing.Size(30, 24)
+        Me.btnDuplicate.ToolTipText = "直前のデータをコピー"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 27)
+        '
+        'lblThisData
+        '
+        Me.lblThisData.AutoSize = False
+        Me.lblThisData.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.lblThisData.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblThisData.Name = "lblThisData"
+        Me.lblThisData.Size = New System.Drawing.Size(66, 24)
+        Me.lblThisData.Text = "このデータ"
+        '
+        'cboTitle
+        '
+        Me.cboTitle.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboTitle.FlatStyle = System.Windows.Forms.FlatStyle.Standard
+        Me.cboTitle.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboTitle.Name = "cboTitle"
+        Me.cboTitle.Size = New System.Drawing.Size(220, 27)
+        Me.cboTitle.ToolTipText = "現在表示しているデータ"
+        '
+        'lblDataNum
+        '
+        Me.lblDataNum.AutoSize = False
+        Me.lblDataNum.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.lblDataNum.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDataNum.Name = "lblDataNum"
+        Me.lblDataNum.Size = New System.Drawing.Size(72, 24)
+        Me.lblDataNum.Text = "1 / 0"
+        '
+        'btnBefore
+        '
+        Me.btnBefore.AutoSize = False
+        Me.btnBefore.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnBefore.Image = CType(resources.GetObject("btnBefore.Image"), System.Drawing.Image)
+        Me.btnBefore.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnBefore.Name = "btnBefore"
+        Me.btnBefore.Size = New System.Drawing.Size(30, 24)
+        Me.btnBefore.ToolTipText = "前のデータ"
+        '
+        'btnNext
+        '
+        Me.btnNext.AutoSize = False
+        Me.btnNext.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnNext.Image = CType(resources.GetObject("btnNext.Image"), System.Drawing.Image)
+        Me.btnNext.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnNext.Name = "btnNext"
+        Me.btnNext.Size = New System.Drawing.Size(30, 24)
+        Me.btnNext.ToolTipText = "次のデータ"
+        '
+        'btnNewData
+        '
+        Me.btnNewData.AutoSize = False
+        Me.btnNewData.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnNewData.Image = CType(resources.GetObject("btnNewData.Image"), System.Drawing.Image)
+        Me.btnNewData.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnNewData.Name = "btnNewData"
+        Me.btnNewData.Size = New System.Drawing.Size(30, 24)
+        Me.btnNewData.ToolTipText = TITLE_NEW
+        '
+        'btnPutData
+        '
+        Me.btnPutData.Image = CType(resources.GetObject("btnPutData.Image"), System.Drawing.Image)
+        Me.btnPutData.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnPutData.Name = "btnPutData"
+        Me.btnPutData.Size = New System.Drawing.Size(53, 24)
+        Me.btnPutData.Text = "確定"
+        '
+        'btnCalc
+        '
+        Me.btnCalc.Image = CType(resources.GetObject("btnCalc.Image"), System.Drawing.Image)
+        Me.btnCalc.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnCalc.Name = "btnCalc"
+        Me.btnCalc.Size = New System.Drawing.Size(53, 24)
+        Me.btnCalc.Text = "計算"
+        '
+        'lblWarning
+        '
+        Me.lblWarning.BackColor = System.Drawing.Color.Transparent
+        Me.lblWarning.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblWarning.ForeColor = System.Drawing.Color.OrangeRed
+        Me.lblWarning.Location = New System.Drawing.Point(64, 268)
+        Me.lblWarning.Name = "lblWarning"
+        Me.lblWarning.Size = New System.Drawing.Size(296, 20)
+        Me.lblWarning.TabIndex = 4
+        Me.lblWarning.Text = "Warning"
+        '
+        'Label36
+        '
+        Me.Label36.AutoSize = True
+        Me.Label36.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label36.Location = New System.Drawing.Point(28, 268)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(33, 14)
+        Me.Label36.TabIndex = 3
+        Me.Label36.Text = "情報"
+        '
+        'PanelResult
+        '
+        Me.PanelResult.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PanelResult.Controls.Add(Me.Label23)
+        Me.PanelResult.Controls.Add(Me.Label33)
+        Me.PanelResult.Controls.Add(Me.Label6)
+        Me.PanelResult.Controls.Add(Me.Label32)
+        Me.PanelResult.Controls.Add(Me.Label37)
+        Me.PanelResult.Controls.Add(Me.Label34)
+        Me.PanelResult.Controls.Add(Me.Label13)
+        Me.PanelResult.Controls.Add(Me.Label18)
+        Me.PanelResult.Controls.Add(Me.Label21)
+        Me.PanelResult.Controls.Add(Me.Label24)
+        Me.PanelResult.Controls.Add(Me.Label31)
+        Me.PanelResult.Controls.Add(Me.Label30)
+        Me.PanelResult.Controls.Add(Me.Label7)
+        Me.PanelResult.Controls.Add(Me.Label29)
+        Me.PanelResult.Controls.Add(Me.Label28)
+        Me.PanelResult.Controls.Add(Me.Label35)
+        Me.PanelResult.Controls.Add(Me.Label22)
+        Me.PanelResult.Controls.Add(Me.Label17)
+        Me.PanelResult.Controls.Add(Me.Label10)
+        Me.PanelResult.Controls.Add(Me.Label25)
+        Me.PanelResult.Controls.Add(Me.Label1)
+        Me.PanelResult.Controls.Add(Me.Label16)
+        Me.PanelResult.Controls.Add(Me.lblResf0)
+        Me.PanelResult.Controls.Add(Me.lblResf11)
+        Me.PanelResult.Controls.Add(Me.lblResf10)
+        Me.PanelResult.Controls.Add(Me.lblResf12)
+        Me.PanelResult.Controls.Add(Me.lblResf8)
+        Me.PanelResult.Controls.Add(Me.lblResf9)
+        Me.PanelResult.Controls.Add(Me.lblResf7)
+        Me.PanelResult.Controls.Add(Me.lblResf6)
+        Me.PanelResult.Controls.Add(Me.lblResf5)
+        Me.PanelResult.Controls.Add(Me.lblResf4)
+        Me.PanelResult.Controls.Add(Me.lblResf3)
+        Me.PanelResult.Controls.Add(Me.lblResf2)
+        Me.PanelResult.Controls.Add(Me.lblResf1)
+        Me.PanelResult.Location = New System.Drawing.Point(20, 80)
+        Me.PanelResult.Name = "PanelResult"
+        Me.PanelResult.Size = New System.Drawing.Size(332, 176)
+        Me.PanelResult.TabIndex = 2
+        '
+        'Label23
+        '
+        Me.Label23.AutoSize = True
+        Me.Label23.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label23.Location = New System.Drawing.Point(140, 108)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(13, 14)
+        Me.Label23.TabIndex = 59
+        Me.Label23.Text = "τ"
+        '
+        'Label33
+        '
+        Me.Label33.AutoSize = True
+        Me.Label33.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label33.Location = New System.Drawing.Point(140, 84)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(14, 14)
+        Me.Label33.TabIndex = 61
+        Me.Label33.Text = "σ"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.Location = New System.Drawing.Point(140, 36)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(14, 14)
+        Me.Label6.TabIndex = 61
+        Me.Label6.Text = "σ"
+        '
+        'Label32
+        '
+        Me.Label32.AutoSize = True
+        Me.Label32.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label32.Location = New System.Drawing.Point(140, 60)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(14, 14)
+        Me.Label32.TabIndex = 61
+        Me.Label32.Text = "σ"
+        '
+        'Label37
+        '
+        Me.Label37.AutoSize = True
+        Me.Label37.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label37.Location = New System.Drawing.Point(200, 152)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(16, 14)
+        Me.Label37.TabIndex = 61
+        Me.Label37.Text = "fs"
+        '
+        'Label34
+        '
+        Me.Label34.AutoSize = True
+        Me.Label34.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label34.Location = New System.Drawing.Point(92, 152)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(50, 14)
+        Me.Label34.TabIndex = 61
+        Me.Label34.Text = "fb ( fc )"
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label13.Location = New System.Drawing.Point(16, 152)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(16, 14)
+        Me.Label13.TabIndex = 61
+        Me.Label13.Text = "ft"
+        '
+        'Label18
+        '
+        Me.Label18.AutoSize = True
+        Me.Label18.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label18.Location = New System.Drawing.Point(140, 12)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(14, 14)
+        Me.Label18.TabIndex = 61
+        Me.Label18.Text = "σ"
+        '
+        'Label21
+        '
+        Me.Label21.AutoSize = True
+        Me.Label21.ForeColor = System.Drawing.Color.Gray
+        Me.Label21.Location = New System.Drawing.Point(80, 132)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(43, 12)
+        Me.Label21.TabIndex = 57
+        Me.Label21.Text = "N/mm2"
+        '
+        'Label24
+        '
+        Me.Label24.AutoSize = True
+        Me.Label24.ForeColor = System.Drawing.Color.Gray
+        Me.Label24.Location = New System.Drawing.Point(160, 110)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(43, 12)
+        Me.Label24.TabIndex = 57
+        Me.Label24.Text = "N/mm2"
+        '
+        'Label31
+        '
+        Me.Label31.AutoSize = True
+        Me.Label31.ForeColor = System.Drawing.Color.Gray
+        Me.Label31.Location = New System.Drawing.Point(160, 86)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(43, 12)
+        Me.Label31.TabIndex = 58
+        Me.Label31.Text = "N/mm2"
+        '
+        'Label30
+        '
+        Me.Label30.AutoSize = True
+        Me.Label30.ForeColor = System.Drawing.Color.Gray
+        Me.Label30.Location = New System.Drawing.Point(160, 62)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(43, 12)
+        Me.Label30.TabIndex = 58
+        Me.Label30.Text = "N/mm2"
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.ForeColor = System.Drawing.Color.Gray
+        Me.Label7.Location = New System.Drawing.Point(160, 38)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(43, 12)
+        Me.Label7.TabIndex = 58
+        Me.Label7.Text = "N/mm2"
+        '
+        'Label29
+        '
+        Me.Label29.AutoSize = True
+        Me.Label29.ForeColor = System.Drawing.Color.Gray
+        Me.Label29.Location = New System.Drawing.Point(160, 14)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(43, 12)
+        Me.Label29.TabIndex = 58
+        Me.Label29.Text = "N/mm2"
+        '
+        'Label28
+        '
+        Me.Label28.AutoSize = True
+        Me.Label28.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label28.Location = New System.Drawing.Point(88, 84)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(43, 13)
+        Me.Label28.TabIndex = 55
+        Me.Label28.Text = "引張側"
+        '
+        'Label35
+        '
+        Me.Label35.AutoSize = True
+        Me.Label35.Location = New System.Drawing.Point(8, 132)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(65, 12)
+        Me.Label35.TabIndex = 55
+        Me.Label35.Text = "許容応力度"
+        '
+        'Label22
+        '
+        Me.Label22.AutoSize = True
+        Me.Label22.Location = New System.Drawing.Point(8, 108)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(83, 12)
+        Me.Label22.TabIndex = 55
+        Me.Label22.Text = "せん断力の検定"
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label17.Location = New System.Drawing.Point(88, 36)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(43, 13)
+        Me.Label17.TabIndex = 55
+        Me.Label17.Text = "引張側"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.Location = New System.Drawing.Point(8, 60)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(69, 13)
+        Me.Label10.TabIndex = 55
+        Me.Label10.Text = "Nmin 作用時"
+        '
+        'Label25
+        '
+        Me.Label25.AutoSize = True
+        Me.Label25.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label25.Location = New System.Drawing.Point(88, 60)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(43, 13)
+        Me.Label25.TabIndex = 55
+        Me.Label25.Text = "圧縮側"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(8, 12)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(73, 13)
+        Me.Label1.TabIndex = 55
+        Me.Label1.Text = "Nmax 作用時"
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label16.Location = New System.Drawing.Point(88, 12)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(43, 13)
+        Me.Label16.TabIndex = 55
+        Me.Label16.Text = "圧縮側"
+        '
+        'lblResf0
+        '
+        Me.lblResf0.BackColor = System.Drawing.Color.White
+        Me.lblResf0.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf0.Location = New System.Drawing.Point(212, 12)
+        Me.lblResf0.Name = "lblResf0"
+        Me.lblResf0.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf0.TabIndex = 13
+        Me.lblResf0.Text = "0"
+        Me.lblResf0.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lblResf11
+        '
+        Me.lblResf11.BackColor = System.Drawing.Color.Transparent
+        Me.lblResf11.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf11.Location = New System.Drawing.Point(148, 152)
+        Me.lblResf11.Name = "lblResf11"
+        Me.lblResf11.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf11.TabIndex = 21
+        Me.lblResf11.Text = "11"
+        '
+        'lblResf10
+        '
+        Me.lblResf10.BackColor = System.Drawing.Color.Transparent
+        Me.lblResf10.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf10.Location = New System.Drawing.Point(40, 152)
+        Me.lblResf10.Name = "lblResf10"
+        Me.lblResf10.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf10.TabIndex = 20
+        Me.lblResf10.Text = "10"
+        '
+        'lblResf12
+        '
+        Me.lblResf12.BackColor = System.Drawing.Color.Transparent
+        Me.lblResf12.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf12.Location = New System.Drawing.Point(224, 152)
+        Me.lblResf12.Name = "lblResf12"
+        Me.lblResf12.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf12.TabIndex = 19
+        Me.lblResf12.Text = "12"
+        '
+        'lblResf8
+        '
+        Me.lblResf8.BackColor = System.Drawing.Color.White
+        Me.lblResf8.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf8.Location = New System.Drawing.Point(212, 108)
+        Me.lblResf8.Name = "lblResf8"
+        Me.lblResf8.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf8.TabIndex = 21
+        Me.lblResf8.Text = "8"
+        Me.lblResf8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lblResf9
+        '
+        Me.lblResf9.BackColor = System.Drawing.Color.Transparent
+        Me.lblResf9.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf9.Location = New System.Drawing.Point(268, 108)
+        Me.lblResf9.Name = "lblResf9"
+        Me.lblResf9.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf9.TabIndex = 19
+        Me.lblResf9.Text = "9"
+        Me.lblResf9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblResf7
+        '
+        Me.lblResf7.BackColor = System.Drawing.Color.Transparent
+        Me.lblResf7.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf7.Location = New System.Drawing.Point(268, 84)
+        Me.lblResf7.Name = "lblResf7"
+        Me.lblResf7.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf7.TabIndex = 20
+        Me.lblResf7.Text = "7"
+        Me.lblResf7.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblResf6
+        '
+        Me.lblResf6.BackColor = System.Drawing.Color.White
+        Me.lblResf6.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf6.Location = New System.Drawing.Point(212, 84)
+        Me.lblResf6.Name = "lblResf6"
+        Me.lblResf6.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf6.TabIndex = 19
+        Me.lblResf6.Text = "6"
+        Me.lblResf6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lblResf5
+        '
+        Me.lblResf5.BackColor = System.Drawing.Color.Transparent
+        Me.lblResf5.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf5.Location = New System.Drawing.Point(268, 60)
+        Me.lblResf5.Name = "lblResf5"
+        Me.lblResf5.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf5.TabIndex = 18
+        Me.lblResf5.Text = "5"
+        Me.lblResf5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblResf4
+        '
+        Me.lblResf4.BackColor = System.Drawing.Color.White
+        Me.lblResf4.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf4.Location = New System.Drawing.Point(212, 60)
+        Me.lblResf4.Name = "lblResf4"
+        Me.lblResf4.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf4.TabIndex = 17
+        Me.lblResf4.Text = "4"
+        Me.lblResf4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lblResf3
+        '
+        Me.lblResf3.BackColor = System.Drawing.Color.Transparent
+        Me.lblResf3.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf3.Location = New System.Drawing.Point(268, 36)
+        Me.lblResf3.Name = "lblResf3"
+        Me.lblResf3.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf3.TabIndex = 16
+        Me.lblResf3.Text = "3"
+        Me.lblResf3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblResf2
+        '
+        Me.lblResf2.BackColor = System.Drawing.Color.White
+        Me.lblResf2.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf2.Location = New System.Drawing.Point(212, 36)
+        Me.lblResf2.Name = "lblResf2"
+        Me.lblResf2.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf2.TabIndex = 15
+        Me.lblResf2.Text = "2"
+        Me.lblResf2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lblResf1
+        '
+        Me.lblResf1.BackColor = System.Drawing.Color.Transparent
+        Me.lblResf1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblResf1.Location = New System.Drawing.Point(268, 12)
+        Me.lblResf1.Name = "lblResf1"
+        Me.lblResf1.Size = New System.Drawing.Size(48, 16)
+        Me.lblResf1.TabIndex = 14
+        Me.lblResf1.Text = "1"
+        Me.lblResf1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.Panel3)
+        Me.Panel2.Controls.Add(Me.Label9)
+        Me.Panel2.Controls.Add(Me.lblDatf6)
+        Me.Panel2.Controls.Add(Me.lblDatf5)
+        Me.Panel2.Controls.Add(Me.Label12)
+        Me.Panel2.Controls.Add(Me.Label19)
+        Me.Panel2.Controls.Add(Me.lblDatf3)
+        Me.Panel2.Controls.Add(Me.lblDatf4)
+        Me.Panel2.Controls.Add(Me.txtDatf6)
+        Me.Panel2.Controls.Add(Me.Label14)
+        Me.Panel2.Controls.Add(Me.txtDatf3)
+        Me.Panel2.Controls.Add(Me.txtDatf2)
+        Me.Panel2.Controls.Add(Me.txtDatf4)
+        Me.Panel2.Controls.Add(Me.txtDatf5)
+        Me.Panel2.Controls.Add(Me.Label11)
+        Me.Panel2.Controls.Add(Me.lblDatf1)
+        Me.Panel2.Controls.Add(Me.lblDatf0)
+        Me.Panel2.Controls.Add(Me.Label4)
+        Me.Panel2.Controls.Add(Me.Label27)
+        Me.Panel2.Controls.Add(Me.Label5)
+        Me.Panel2.Controls.Add(Me.txtDatf0)
+        Me.Panel2.Controls.Add(Me.txtDatf1)
+        Me.Panel2.Controls.Add(Me.txtTitle)
+        Me.Panel2.Controls.Add(Me.Label15)
+        Me.Panel2.Controls.Add(Me.Label8)
+        Me.Panel2.Controls.Add(Me.Label3)
+        Me.Panel2.Controls.Add(Me.Label20)
+        Me.Panel2.Location = New System.Drawing.Point(376, 56)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(340, 212)
+        Me.Panel2.TabIndex = 0
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.radMat1)
+        Me.Panel3.Controls.Add(Me.radMat0)
+        Me.Panel3.Location = New System.Drawing.Point(72, 92)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(180, 28)
+        Me.Panel3.TabIndex = 13
+        '
+        'radMat1
+        '
+        Me.radMat1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.radMat1.Location = New System.Drawing.Point(84, 4)
+        Me.radMat1.Name = "radMat1"
+        Me.radMat1.Size = New System.Drawing.Size(76, 20)
+        Me.radMat1.TabIndex = 1
+        Me.radMat1.TabStop = True
+        Me.radMat1.Text = "SKK490"
+        Me.radMat1.UseVisualStyleBackColor = True
+        '
+        'radMat0
+        '
+        Me.radMat0.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.radMat0.Location = New System.Drawing.Point(8, 4)
+        Me.radMat0.Name = "radMat0"
+        Me.radMat0.Size = New System.Drawing.Size(72, 20)
+        Me.radMat0.TabIndex = 0
+        Me.radMat0.TabStop = True
+        Me.radMat0.Text = "SKK400"
+        Me.radMat0.UseVisualStyleBackColor = True
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.ForeColor = System.Drawing.Color.Gray
+        Me.Label9.Location = New System.Drawing.Point(276, 164)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(19, 12)
+        Me.Label9.TabIndex = 26
+        Me.Label9.Text = "kN"
+        '
+        'lblDatf6
+        '
+        Me.lblDatf6.AutoSize = True
+        Me.lblDatf6.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDatf6.Location = New System.Drawing.Point(204, 164)
+        Me.lblDatf6.Name = "lblDatf6"
+        Me.lblDatf6.Size = New System.Drawing.Size(16, 14)
+        Me.lblDatf6.TabIndex = 24
+        Me.lblDatf6.Text = "Q"
+        '
+        'lblDatf5
+        '
+        Me.lblDatf5.AutoSize = True
+        Me.lblDatf5.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDatf5.Location = New System.Drawing.Point(204, 136)
+        Me.lblDatf5.Name = "lblDatf5"
+        Me.lblDatf5.Size = New System.Drawing.Size(16, 14)
+        Me.lblDatf5.TabIndex = 21
+        Me.lblDatf5.Text = "M"
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.ForeColor = System.Drawing.Color.Gray
+        Me.Label12.Location = New System.Drawing.Point(276, 136)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(34, 12)
+        Me.Label12.TabIndex = 23
+        Me.Label12.Text = "kN・m"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.ForeColor = System.Drawing.Color.Gray
+        Me.Label19.Location = New System.Drawing.Point(172, 136)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(19, 12)
+        Me.Label19.TabIndex = 17
+        Me.Label19.Text = "kN"
+        '
+        'lblDatf3
+        '
+        Me.lblDatf3.AutoSize = True
+        Me.lblDatf3.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDatf3.Location = New System.Drawing.Point(76, 136)
+        Me.lblDatf3.Name = "lblDatf3"
+        Me.lblDatf3.Size = New System.Drawing.Size(37, 14)
+        Me.lblDatf3.TabIndex = 15
+        Me.lblDatf3.Text = "Nmax"
+        '
+        'lblDatf4
+        '
+        Me.lblDatf4.AutoSize = True
+        Me.lblDatf4.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDatf4.Location = New System.Drawing.Point(76, 164)
+        Me.lblDatf4.Name = "lblDatf4"
+        Me.lblDatf4.Size = New System.Drawing.Size(34, 14)
+        Me.lblDatf4.TabIndex = 18
+        Me.lblDatf4.Text = "Nmin"
+        '
+        'txtDatf6
+        '
+        Me.txtDatf6.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDatf6.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtDatf6.Location = New System.Drawing.Point(224, 160)
+        Me.txtDatf6.Name = "txtDatf6"
+        Me.txtDatf6.Size = New System.Drawing.Size(48, 22)
+        Me.txtDatf6.TabIndex = 25
+        Me.txtDatf6.Text = "Datf6"
+        Me.txtDatf6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.ForeColor = System.Drawing.Color.Gray
+        Me.Label14.Location = New System.Drawing.Point(172, 164)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(19, 12)
+        Me.Label14.TabIndex = 20
+        Me.Label14.Text = "kN"
+        '
+        'txtDatf3
+        '
+        Me.txtDatf3.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDatf3.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtDatf3.Location = New System.Drawing.Point(120, 132)
+        Me.txtDatf3.Name = "txtDatf3"
+        Me.txtDatf3.Size = New System.Drawing.Size(48, 22)
+        Me.txtDatf3.TabIndex = 16
+        Me.txtDatf3.Text = "Datf3"
+        Me.txtDatf3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtDatf2
+        '
+        Me.txtDatf2.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDatf2.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtDatf2.Location = New System.Drawing.Point(252, 64)
+        Me.txtDatf2.Name = "txtDatf2"
+        Me.txtDatf2.Size = New System.Drawing.Size(48, 22)
+        Me.txtDatf2.TabIndex = 10
+        Me.txtDatf2.Text = "Datf2"
+        Me.txtDatf2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtDatf4
+        '
+        Me.txtDatf4.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDatf4.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtDatf4.Location = New System.Drawing.Point(120, 160)
+        Me.txtDatf4.Name = "txtDatf4"
+        Me.txtDatf4.Size = New System.Drawing.Size(48, 22)
+        Me.txtDatf4.TabIndex = 19
+        Me.txtDatf4.Text = "Datf4"
+        Me.txtDatf4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtDatf5
+        '
+        Me.txtDatf5.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDatf5.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtDatf5.Location = New System.Drawing.Point(224, 132)
+        Me.txtDatf5.Name = "txtDatf5"
+        Me.txtDatf5.Size = New System.Drawing.Size(48, 22)
+        Me.txtDatf5.TabIndex = 22
+        Me.txtDatf5.Text = "Datf5"
+        Me.txtDatf5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(200, 68)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(47, 12)
+        Me.Label11.TabIndex = 9
+        Me.Label11.Text = "腐食しろ"
+        '
+        'lblDatf1
+        '
+        Me.lblDatf1.AutoSize = True
+        Me.lblDatf1.Location = New System.Drawing.Point(76, 68)
+        Me.lblDatf1.Name = "lblDatf1"
+        Me.lblDatf1.Size = New System.Drawing.Size(29, 12)
+        Me.lblDatf1.TabIndex = 6
+        Me.lblDatf1.Text = "肉厚"
+        '
+        'lblDatf0
+        '
+        Me.lblDatf0.AutoSize = True
+        Me.lblDatf0.Location = New System.Drawing.Point(76, 40)
+        Me.lblDatf0.Name = "lblDatf0"
+        Me.lblDatf0.Size = New System.Drawing.Size(29, 12)
+        Me.lblDatf0.TabIndex = 3
+        Me.lblDatf0.Text = "外径"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.ForeColor = System.Drawing.Color.Gray
+        Me.Label4.Location = New System.Drawing.Point(168, 40)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(23, 12)
+        Me.Label4.TabIndex = 5
+        Me.Label4.Text = "mm"
+        '
+        'Label27
+        '
+        Me.Label27.AutoSize = True
+        Me.Label27.ForeColor = System.Drawing.Color.Gray
+        Me.Label27.Location = New System.Drawing.Point(304, 68)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(23, 12)
+        Me.Label27.TabIndex = 11
+        Me.Label27.Text = "mm"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.ForeColor = System.Drawing.Color.Gray
+        Me.Label5.Location = New System.Drawing.Point(168, 68)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(23, 12)
+        Me.Label5.TabIndex = 8
+        Me.Label5.Text = "mm"
+        '
+        'txtDatf0
+        '
+        Me.txtDatf0.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDatf0.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtDatf0.Location = New System.Drawing.Point(116, 36)
+        Me.txtDatf0.Name = "txtDatf0"
+        Me.txtDatf0.Size = New System.Drawing.Size(48, 22)
+        Me.txtDatf0.TabIndex = 4
+        Me.txtDatf0.Text = "Datf0"
+        Me.txtDatf0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtDatf1
+        '
+        Me.txtDatf1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDatf1.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtDatf1.Location = New System.Drawing.Point(116, 64)
+        Me.txtDatf1.Name = "txtDatf1"
+        Me.txtDatf1.Size = New System.Drawing.Size(48, 22)
+        Me.txtDatf1.TabIndex = 7
+        Me.txtDatf1.Text = "Datf1"
+        Me.txtDatf1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtTitle
+        '
+        Me.txtTitle.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtTitle.Location = New System.Drawing.Point(48, 8)
+        Me.txtTitle.Name = "txtTitle"
+        Me.txtTitle.Size = New System.Drawing.Size(252, 22)
+        Me.txtTitle.TabIndex = 1
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label15.Location = New System.Drawing.Point(12, 136)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(57, 12)
+        Me.Label15.TabIndex = 14
+        Me.Label15.Text = "設計応力"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label8.Location = New System.Drawing.Point(12, 40)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(55, 12)
+        Me.Label8.TabIndex = 2
+        Me.Label8.Text = "杭の断面"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label3.Location = New System.Drawing.Point(12, 100)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(55, 12)
+        Me.Label3.TabIndex = 12
+        Me.Label3.Text = "杭の材料"
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Location = New System.Drawing.Point(12, 12)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(29, 12)
+        Me.Label20.TabIndex = 0
+        Me.Label20.Text = "表題"
+        '
+        'Label26
+        '
+        Me.Label26.AutoSize = True
+        Me.Label26.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label26.Location = New System.Drawing.Point(28, 60)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(57, 12)
+        Me.Label26.TabIndex = 1
+        Me.Label26.Text = "計算結果"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(28, 296)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(71, 13)
+        Me.Label2.TabIndex = 11
+        Me.Label2.Text = "M-N 耐力線"
+        '
+        'picGraph
+        '
+        Me.picGraph.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.picGraph.Location = New System.Drawing.Point(112, 296)
+        Me.picGraph.Name = "picGraph"
+        Me.picGraph.Size = New System.Drawing.Size(212, 124)
+        Me.picGraph.TabIndex = 10
+        Me.picGraph.TabStop = False
+        '
+        'OpenFileDialog2
+        '
+        Me.OpenFileDialog2.FileName = "OpenFileDialog2"
+        '
+        'frmMain
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.ClientSize = New System.Drawing.Size(732, 437)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.picGraph)
+        Me.Controls.Add(Me.lblWarning)
+        Me.Controls.Add(Me.Label26)
+        Me.Controls.Add(Me.Label36)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.PanelResult)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmMain"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = XML_ROOT
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.PanelResult.ResumeLayout(False)
+        Me.PanelResult.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.Panel3.ResumeLayout(False)
+        CType(Me.picGraph, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class

@@ -1,0 +1,9 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " ïœDim * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * * *"
+
+#End Region
+
+
+End Class

@@ -1,0 +1,7 @@
+Imports System
+Imports System.Drawing.Printing
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+End Class
