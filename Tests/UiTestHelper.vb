@@ -1,29 +1,60 @@
 Option Strict Off
 
+Imports System.Reflection
+
 ' Answers the modal dialogs and message boxes that a job opens while a test drives a form.
 Public Module UiTestHelper
 
-    ' Runs answer on the first open form of type T (a dialog shown with ShowDialog, or a message
-    ' box when T is Form) as soon as the modal loop has shown it.
+    ' The texts of the message boxes answered, newest last; each is answered with MessageAnswer.
+    Public Messages As New List(Of String)
+    Public MessageAnswer As DialogResult = DialogResult.OK
+
+    <ThreadStatic> Private timer As Timer
+    <ThreadStatic> Private pending As List(Of KeyValuePair(Of Type, Action(Of Form)))
+
+    ' Runs answer on the next modal form of type T once its modal loop shows it.
     Public Sub WhenShown(Of T As Form)(ByVal answer As Action(Of T))
-        Dim timer As New Timer()
+        Start()
+        pending.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) answer(CType(f, T))))
+    End Sub
+
+    ' Starts answering message boxes on this thread; clears the texts seen so far.
+    Public Sub Start()
+        Messages.Clear()
+        If timer IsNot Nothing Then Exit Sub
+        pending = New List(Of KeyValuePair(Of Type, Action(Of Form)))
+        timer = New Timer()
         timer.Interval = 50
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If TypeOf f Is T AndAlso f.Visible AndAlso f.Modal Then
-                                           timer.Stop()
-                                           timer.Dispose()
-                                           answer(CType(f, T))
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
+        AddHandler timer.Tick, AddressOf Tick
         timer.Start()
     End Sub
 
-    ' Lets the form's pending events run.
-    Public Sub Pump()
-        Application.DoEvents()
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim forms As New List(Of Form)
+        For Each f As Form In Application.OpenForms
+            forms.Add(f)
+        Next
+        forms.Reverse()
+        For Each f As Form In forms
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = MessageAnswer
+                Exit Sub
+            End If
+            For i As Integer = 0 To pending.Count - 1
+                If pending(i).Key.IsInstanceOfType(f) Then
+                    Dim answer As Action(Of Form) = pending(i).Value
+                    pending.RemoveAt(i)
+                    ' Xvfb has no window manager to activate the dialog.
+                    GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+                    ' Answered from the message loop, so that the boxes it opens are answered too.
+                    f.BeginInvoke(New MethodInvoker(Sub() answer(f)))
+                    Exit Sub
+                End If
+            Next
+            Exit Sub
+        Next
     End Sub
 
 End Module
