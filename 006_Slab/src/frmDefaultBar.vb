@@ -3,6 +3,9 @@ Public Class frmDefaultBar
     Private cboBarKei(3) As ComboBox
     Private cboBarPitch(3) As ComboBox
     Private nPos As Integer = 3
+    Public def_bar() As Integer         '初期配筋（呼出側で設定）
+    Public kei() As String
+    Public at_n() As String
 
     Private Sub frmDefaultBar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -38,7 +38,7 @@ Partial Public Class frmMain
     Friend WithEvents mnuNameOld As System.Windows.Forms.ToolStripMenuItem
 #Region "Windows フォーム デザイナで生成されたコード "
 #End Region 
-	Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Indices 0 to 8 are written below, so PITCH_AUTO must be at least 9 for this array to
         ' hold them.
         Dim w(PITCH_AUTO - 1) As Double

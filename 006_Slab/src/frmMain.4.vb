@@ -41,9 +41,27 @@ Partial Public Class frmMain
     Private Const TITLE_NONE As String = "無題"
     Private Const XML_ROOT As String = "スラブの設計"
 
-    Private cboBarKei() As System.Windows.Forms.ComboBox
-    Private cboBarPitch() As System.Windows.Forms.ComboBox
+    Private cboBarKei(3) As System.Windows.Forms.ComboBox
+    Private cboBarPitch(5) As System.Windows.Forms.ComboBox
     Private pr_flag() As Integer
+    Private Const PITCH_AUTO As Integer = 11        '自動設定（ピッチ選択の最後）
+    Private Const A_LBL_RESF As Integer = 37        '結果ラベルの最後
+    Private lblResf(A_LBL_RESF) As Label
+    Private m_dsp(A_LBL_RESF) As String
+    Private dsp_flag(A_LBL_RESF) As Integer
+    Private RecentFile As String
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 
 #End Region
     Private Sub LinkSelectBar_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkSelectBar.LinkClicked
@@ -72,6 +90,7 @@ Partial Public Class frmMain
             frmSelect.svf3(i) = resf(16 + i)
         Next i
         frmSelect.load_case = opt(14)
+        frmSelect.atf = atf : frmSelect.atp = atp
         If frmSelect.ShowDialog = Windows.Forms.DialogResult.OK Then
             For i = 0 To 3
                 ' Only slots 1 and 2 of each triple come back into the combos; the calculation is
@@ -171,7 +190,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         '強制終了前の処理
         If Counter > 0 And DataChanged > 0 Then
             ' 0 saves and then closes, -1 cancels the close, and any other answer closes without
@@ -538,6 +557,7 @@ Partial Public Class frmMain
         Dim frmDef As frmDefaultBar
 
         frmDef = New frmDefaultBar
+        frmDef.def_bar = def_bar : frmDef.kei = kei : frmDef.at_n = at_n
         If frmDef.ShowDialog = Windows.Forms.DialogResult.OK Then
             '既定鉄筋の変更を登録
             PutBarDef(1, 7, def_bar)

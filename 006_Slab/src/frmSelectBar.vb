@@ -56,6 +56,70 @@ Partial Public Class frmSelectBar
     ''' </summary>
     Public svi1(14) As Integer
     Public load_case As Integer
+    Public atf(,) As Double              '鉄筋断面積（系,ピッチ）呼出側で設定
+    Public atp(,) As Double              '鉄筋周長（系,ピッチ）呼出側で設定
+
+    Private Sub frmSelectBar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim k, p As Integer
+
+        For k = 0 To MAX_KEI
+            lblKei(k) = Me.Controls("lblKei" & k)
+            For p = 0 To MAX_PITCH
+                lblPitch(p) = Me.Controls("lblPitch" & p)
+                lblResf(k, p) = PanelResf.Controls("Label" & ((MAX_PITCH + 1) * k + p + 1))
+                lblResf(k, p).SetBounds(RESF_WIDTH * p, RESF_HEIGHT * k, RESF_WIDTH, RESF_HEIGHT)
+                AddHandler lblResf(k, p).Click, AddressOf lblResf_Click
+            Next p
+        Next k
+        cboID.SelectedIndex = id
+    End Sub
+
+    Private Sub cboID_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboID.SelectedIndexChanged
+        '検定比一覧の表示（断面積と周長の大きい方）
+        Dim k, p As Integer
+        Dim r As Double
+
+        id = cboID.SelectedIndex
+        For k = 0 To MAX_KEI
+            For p = 0 To MAX_PITCH
+                r = Max(svf1(id) / atf(k, p), svf2(id) / atp(k, p))
+                lblResf(k, p).Text = r.ToString("0.00")
+                If r > 1.0 Then
+                    lblResf(k, p).ForeColor = Color.OrangeRed
+                Else
+                    lblResf(k, p).ForeColor = Color.Black
+                End If
+                If k = svi1(3 * id + 1) And p = svi1(3 * id + 2) Then
+                    lblResf(k, p).BackColor = Color.LightBlue
+                Else
+                    lblResf(k, p).BackColor = PanelResf.BackColor
+                End If
+            Next p
+        Next k
+    End Sub
+
+    Private Sub lblResf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        '配筋の選択 Label(11k+p+1) = (系k, ピッチp)
+        Dim n As Integer = CInt(sender.Name.Substring(5)) - 1
+
+        svi1(3 * id) = 1
+        svi1(3 * id + 1) = n \ (MAX_PITCH + 1)
+        svi1(3 * id + 2) = n Mod (MAX_PITCH + 1)
+        cboID_SelectedIndexChanged(sender, e)
+    End Sub
+
+    Private Sub LinkBefore_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkBefore.LinkClicked
+        If id > 0 Then cboID.SelectedIndex = id - 1
+    End Sub
+
+    Private Sub LinkNext_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkNext.LinkClicked
+        If id < MAX_POS Then cboID.SelectedIndex = id + 1
+    End Sub
+
+    Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
+    End Sub
 
     Public Sub New()
         InitializeComponent()
