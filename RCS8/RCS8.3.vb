@@ -712,6 +712,7 @@ Partial Module RCS8
 		Dim head, nDelimit As Integer
 		Dim buf, temp As String
 		
+        UseCallerFiles(System.Reflection.Assembly.GetCallingAssembly())
 		temp = ""
         buf = "1"
         head = Seek(fn)
@@ -730,6 +731,7 @@ Partial Module RCS8
         ReadOldString = temp
     End Function
 	Public Sub WriteOldString(ByVal fn As Integer, ByVal nLen As Integer, ByVal buf As String, ByVal head As Integer)
+        UseCallerFiles(System.Reflection.Assembly.GetCallingAssembly())
 		If head < 0 Then head = Seek(fn)
 		' The "\" after the text is where ReadOldString stops. Bytes between it and the field end
 		' are not written and keep what the file held. Trimmed text longer than nLen - 1

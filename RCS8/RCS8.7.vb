@@ -176,4 +176,15 @@ Partial Public Module RCS8
         Return 33500 * (gamma / 24) ^ 2 * (fc / 60) ^ (1 / 3)
     End Function
 
+    ' The VB runtime keeps file numbers per assembly: the old-format string routines use the
+    ' numbers that the calling part opened.
+    Private Sub UseCallerFiles(ByVal caller As Reflection.Assembly)
+        Const NS As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static
+        Const NI As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim pd As Type = GetType(CompilerServices.ProjectData)
+        Dim p As Object = pd.GetMethod("GetProjectData", NS).Invoke(Nothing, Nothing)
+        Dim t As Collections.Hashtable = pd.GetField("m_AssemblyData", NI).GetValue(p)
+        t(GetType(RCS8).Assembly) = pd.GetMethod("GetAssemblyData", NI).Invoke(p, New Object() {caller})
+    End Sub
+
 End Module
