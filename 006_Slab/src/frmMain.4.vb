@@ -27,7 +27,7 @@ Partial Public Class frmMain
     ''' One-based: CurData = cboTitle.SelectedIndex + 1, and CurData = Counter + 1 selects the
     ''' new-entry slot.
     ''' </summary>
-    Private CurData As Integer
+    Private CurData As Integer = 1
     Private CurMode As Integer
     ''' <summary>
     ''' Data(0 .. Counter-1) holds the stored cases and Data(Counter) is the new-entry slot shown as
