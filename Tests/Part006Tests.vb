@@ -1,0 +1,334 @@
+Option Strict Off
+
+Imports System.IO
+Imports System.Reflection
+Imports Slab
+
+' 006_Slab: the jobs of issue 12, run from the program's start.
+Public Class Part006Tests
+
+    Private Const NA As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
+    ' Sub Main's setup, then the real main window.
+    Private Function Start() As frmMain
+        UiTestHelper.Start()
+        MessageAnswer = DialogResult.OK
+        SetUserInfo(modMain.JOB_ID1, modMain.JOB_ID2)
+        Dim f As New frmMain
+        f.Show()
+        Return f
+    End Function
+
+    ' Lx 4 m, Ly 6 m, t 150 mm, w 8 kN/m2, 四辺固定（略算）, long term, Fc21.
+    Private Sub Fill(ByVal f As frmMain, ByVal title As String, Optional ByVal lx As String = "4", Optional ByVal ly As String = "6")
+        f.txtTitle.Text = title : f.txtDatf0.Text = lx : f.txtDatf1.Text = ly
+        f.txtDatf2.Text = "150" : f.txtDatf4.Text = "8"
+    End Sub
+
+    Private Function StartWithCases(ByVal ParamArray titles() As String) As frmMain
+        Dim f As frmMain = Start()
+        For i As Integer = 0 To titles.Length - 1
+            Fill(f, titles(i), CStr(4 + i))
+            f.btnPutData.PerformClick()
+        Next
+        Messages.Clear()
+        Return f
+    End Function
+
+    Private Sub Finish(ByVal f As frmMain)
+        MessageAnswer = DialogResult.Yes
+        f.Close()
+    End Sub
+
+    Private Sub Click(ByVal l As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", NA).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
+    End Sub
+
+    ' Answers the next file dialog with a path, as a user typing it and pressing its button.
+    Private Sub AnswerFile(ByVal dlg As FileDialog, ByVal path As String)
+        WhenShown(Of Form)(Sub(d)
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", NA).GetValue(dlg), ComboBox).Text = path
+                               CType(GetType(FileDialog).GetField("openSaveButton", NA).GetValue(dlg), Button).PerformClick()
+                           End Sub)
+    End Sub
+
+    Private Function Titles(ByVal f As frmMain) As String()
+        Return f.cboTitle.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub StartBuildsTablesAndListsAndRefusesANonDataCommandLineFile()
+        Dim f As frmMain = Start()
+        Assert.Equal("無題 - スラブの設計", f.Text)
+        Assert.Equal(15, f.cboBound.Items.Count)
+        Assert.Equal("自動設定", f.cboBarPitch3.Items(11))
+        Assert.Equal(11, f.cboBarPitch5.Items.Count)
+        Assert.Equal({1420.0, 600.0}, {modMain.atf(0, 0), modMain.atp(0, 0)})
+        ' The runner's first argument (Tests.dll) reaches FileToData and is refused.
+        Assert.Equal({"ファイルの読み込み時にエラーが発生しました"}, Messages.ToArray())
+        Assert.Equal({"新しいデータ"}, Titles(f))
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub SupportConditionEnablesLyAndTipLoad()
+        Dim f As frmMain = Start()
+        For Each b As Integer In {2, 3, 0}
+            f.cboBound.SelectedIndex = b
+            Assert.Equal({b = 0, b = 2}, {f.txtDatf1.Enabled, f.txtDatf5.Enabled})
+        Next
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub CalculateShowsResultsAndErrors()
+        Dim f As frmMain = Start()
+        Fill(f, "A")
+        f.cboBarPitch0.SelectedIndex = 10            ' short end D10@300
+        f.btnCalc.PerformClick()
+        ' M = w ly^4/(lx^4+ly^4) lx^2/12, at = M/(0.875 ft d) with ft 195, d 110.
+        Assert.Equal("8.9", f.lblResf0.Text.Trim())
+        Assert.Equal("475", f.lblResf4.Text.Trim())
+        Assert.Equal("2.01", f.lblResf28.Text.Trim())
+        Assert.Equal({Color.OrangeRed, Color.Black}, {f.lblResf28.ForeColor, f.lblResf29.ForeColor})
+        Assert.Equal("", f.lblWarning.Text)
+        Fill(f, "A", "")
+        f.mnuCalc.PerformClick()
+        Assert.Equal({"Lxの値に誤りがある", ""}, {f.lblWarning.Text, f.lblResf0.Text})
+        Fill(f, "A", "4", "3")
+        f.btnCalc.PerformClick()
+        Assert.Equal("LyがLxよりも大きい", f.lblWarning.Text)
+        Fill(f, "A", "4", "")
+        f.btnCalc.PerformClick()
+        Assert.Equal("Lyの値に誤りがある", f.lblWarning.Text)
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub DataCasesPutMoveDuplicateCopySortAndDelete()
+        Dim f As frmMain = StartWithCases("A", "B")
+        Assert.Equal({"A", "B", "新しいデータ"}, Titles(f))
+        f.btnBefore.PerformClick() : f.mnuBeforeData.PerformClick()
+        Assert.Equal({"A", "4"}, {f.txtTitle.Text, f.txtDatf0.Text})
+        f.btnNext.PerformClick()
+        Assert.Equal("5", f.txtDatf0.Text)
+        f.btnNewData.PerformClick()
+        Assert.Equal("", f.txtDatf0.Text)
+        f.btnDuplicate.PerformClick()
+        Assert.Equal("5", f.txtDatf0.Text)
+        WhenShown(Of Base3.frmCopyData)(Sub(d)
+                                      d.lstTitle.SelectedIndex = 0
+                                      d.btnOk.PerformClick()
+                                  End Sub)
+        f.mnuCopyData.PerformClick()
+        Assert.Equal("4", f.txtDatf0.Text)
+        WhenShown(Of frmSortData)(Sub(d)
+                                      d.lstTitle.SelectedIndex = 1
+                                      d.btnUp.PerformClick()
+                                      d.btnOK.PerformClick()
+                                  End Sub)
+        f.mnuSortData.PerformClick()
+        Assert.Equal({"B", "A", "新しいデータ"}, Titles(f))
+        MessageAnswer = DialogResult.Yes
+        WhenShown(Of frmSelectData)(Sub(d)
+                                        d.lstTitle.SetItemChecked(0, True)
+                                        d.btnOk.PerformClick()
+                                    End Sub)
+        f.mnuDeleteData.PerformClick()
+        Assert.Equal({"A", "新しいデータ"}, Titles(f))
+        Finish(f)
+    End Sub
+
+    ' Saves through the dialog, starts anew and opens the file again.
+    Private Sub SaveNewOpen(ByVal f As frmMain, ByVal fn As String)
+        File.Delete(fn)
+        AnswerFile(f.SaveFileDialog1, fn)
+        f.mnuName.PerformClick()
+        f.mnuNew.PerformClick()
+        AnswerFile(f.OpenFileDialog1, fn)
+        f.btnOpen.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub FilesSaveAndOpenBinaryAndXml()
+        Dim f As frmMain = StartWithCases("A", "B")
+        MessageAnswer = DialogResult.Yes
+        SaveNewOpen(f, Path.Combine(Path.GetTempPath(), "slab006.R01"))
+        Assert.Equal({"A", "B", "新しいデータ"}, Titles(f))
+        Assert.Equal("8.9", f.lblResf0.Text.Trim())
+        Assert.Equal("slab006 - スラブの設計", f.Text)
+        f.txtTitle.Text = "A2"
+        f.btnSave.PerformClick()
+        f.mnuNew.PerformClick()
+        AnswerFile(f.OpenFileDialog1, Path.Combine(Path.GetTempPath(), "slab006.R01"))
+        f.mnuOpen.PerformClick()
+        Assert.Equal({"A2", "B", "新しいデータ"}, Titles(f))
+        ' XML keeps the input only: the results come from a new calculation.
+        SaveNewOpen(f, Path.Combine(Path.GetTempPath(), "slab006.xml"))
+        Assert.Equal({"A2", "B", "新しいデータ"}, Titles(f))
+        Assert.Equal("", f.lblResf0.Text)
+        f.btnCalc.PerformClick()
+        Assert.Equal("8.9", f.lblResf0.Text.Trim())
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub SaveInTheOldFormatAndOpenAgain()
+        Dim f As frmMain = StartWithCases("A")
+        Dim fn As String = Path.Combine(Path.GetTempPath(), "slab006old.R01")
+        File.Delete(fn)
+        AnswerFile(f.SaveFileDialog1, fn)
+        f.mnuNameOld.PerformClick()
+        Assert.Equal(1901, BitConverter.ToInt16(File.ReadAllBytes(fn), 2))
+        MessageAnswer = DialogResult.Yes
+        f.mnuNew.PerformClick()
+        AnswerFile(f.OpenFileDialog1, fn)
+        f.mnuOpen.PerformClick()
+        Assert.Equal({"A", "新しいデータ"}, Titles(f))
+        Assert.Equal("8.9", f.lblResf0.Text.Trim())
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub OpenReadsTheDotNetBinaryFormat()
+        Dim fn As String = Path.Combine(Path.GetTempPath(), "slab006net.R01")
+        Using w As New BinaryWriter(File.Create(fn))
+            For Each v As Short In {1, 5101, 0, 0} : w.Write(v) : Next
+            For k As Integer = 0 To 46 : w.Write(If(k = 0, 3.5, 0.0)) : Next
+            For k As Integer = 0 To 44 : w.Write(0) : Next
+            w.Write(-1) : w.Write(4) : w.Write(System.Text.Encoding.GetEncoding(932).GetBytes("床S1"))
+        End Using
+        Dim f As frmMain = Start()
+        AnswerFile(f.OpenFileDialog1, fn)
+        f.mnuOpen.PerformClick()
+        Assert.Equal({"床S1", "新しいデータ"}, Titles(f))
+        Assert.Equal("3.5", f.txtDatf0.Text)
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub PrintStyleIsStored()
+        Dim f As frmMain = Start()
+        Dim v(14) As Integer
+        WhenShown(Of frmPrnStyle)(Sub(d)
+                                      d.txtDati0.Value = 19
+                                      d.btnOK.PerformClick()
+                                  End Sub)
+        f.mnuPrnStyle.PerformClick()
+        GetPrnStyle(v(0), v(1), v(2), v(3), v(4), v(5), v(6), v(7), v(8), v(9), v(10), v(11), v(12), v(13), v(14))
+        Assert.Equal(19, v(3))
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub PreviewPrintsTheCalculatedCases()
+        Dim f As frmMain = StartWithCases("A", "B")
+        Dim pages As Integer = 0
+        AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pages += 1
+        WhenShown(Of frmPreview)(Sub(d)
+                                     Application.DoEvents()
+                                     d.Close()
+                                 End Sub)
+        f.btnPreview.PerformClick()
+        ' Two cases fit one page; PrintControl then reports nothing left.
+        Assert.Equal({1, 0, 0}, {pages, pr_data_count, Messages.Count})
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub PrintIsRefusedInTheTrialVersion()
+        Dim f As frmMain = StartWithCases("A")
+        WhenShown(Of frmPreview)(Sub(d) d.btnPrint.PerformClick())
+        f.mnuPrint.PerformClick()
+        f.mnuPrintData.PerformClick()
+        f.btnPrint.PerformClick()
+        f.mnuPreview.PerformClick()
+        Assert.Equal(Enumerable.Repeat("体験版では印刷は行えません", 4), Messages)
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub CheckRatioListChoosesTheBars()
+        Dim f As frmMain = Start()
+        Fill(f, "A")
+        WhenShown(Of frmSelectBar)(Sub(d)
+                                       ' D10 needs 475 mm2: @125 is the auto choice, @300 fails.
+                                       Assert.Equal("0.33", d.Label1.Text)
+                                       Assert.Equal(Color.LightBlue, d.Label4.BackColor)
+                                       Assert.Equal(Color.OrangeRed, d.Label11.ForeColor)
+                                       GetType(Control).GetMethod("OnClick", NA).Invoke(d.Label27, New Object() {EventArgs.Empty})
+                                       Assert.Equal({Color.LightBlue, Color.White}, {d.Label27.BackColor, d.Label4.BackColor})
+                                       Click(d.LinkNext)
+                                       Assert.Equal(1, d.cboID.SelectedIndex)
+                                       Click(d.LinkBefore)
+                                       Assert.Equal("0.33", d.Label1.Text)
+                                       d.btnOk.PerformClick()
+                                   End Sub)
+        Click(f.LinkSelectBar)
+        Assert.Equal({"   D13", "@150", " 0.56"}, {f.cboBarKei0.Text, f.cboBarPitch0.Text, f.lblResf28.Text})
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub CheckRatioIsTheLargerOfAreaAndPerimeterAndPlacesStayInRange()
+        Dim f As frmMain = Start()
+        Dim d As New frmSelectBar
+        d.atf = modMain.atf : d.atp = modMain.atp
+        d.svf1(3) = 100 : d.svf2(3) = 500
+        WhenShown(Of frmSelectBar)(Sub(x)
+                                       Click(x.LinkBefore)
+                                       Assert.Equal(0, x.cboID.SelectedIndex)
+                                       x.cboID.SelectedIndex = 3
+                                       Click(x.LinkNext)
+                                       Assert.Equal({"3", "0.83"}, {CStr(x.cboID.SelectedIndex), x.Label1.Text})
+                                       x.btnCancel.PerformClick()
+                                   End Sub)
+        Assert.Equal(DialogResult.Cancel, d.ShowDialog())
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub DefaultBarsAreStoredAndStartNewCases()
+        Dim f As frmMain = Start()
+        Dim def(7) As Integer
+        WhenShown(Of frmDefaultBar)(Sub(d)
+                                        d.cboBarKei0.SelectedIndex = 4
+                                        d.cboBarPitch0.SelectedIndex = 6
+                                        d.btnOk.PerformClick()
+                                    End Sub)
+        Click(f.LinkDefBar)
+        GetBarDef(1, 7, def)
+        Assert.Equal({4, 6}, def.Take(2))
+        f.mnuNew.PerformClick()
+        Assert.Equal({"   D16", "@200"}, {f.cboBarKei0.Text, f.cboBarPitch0.Text})
+        PutBarDef(1, 7, {0, 11, 0, 11, 0, 11, 0, 11})
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub BarMaterialsComeBackOnOk()
+        Dim f As frmMain = Start()
+        Dim old(10) As Integer
+        GetBarMat(old)
+        WhenShown(Of frmBarMat)(Sub(d)
+                                    d.cboMat(0).SelectedIndex = 1
+                                    d.btnOK.PerformClick()
+                                End Sub)
+        Click(f.LinkBarMat)
+        Assert.Equal(1, modMain.kei_mat(0))
+        PutBarMat(old)
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub ExitAsksWhenThereAreChanges()
+        Dim f As frmMain = StartWithCases("A")
+        MessageAnswer = DialogResult.Cancel
+        f.mnuExit.PerformClick()
+        Assert.False(f.IsDisposed)
+        Assert.Equal({"データの保存を行わずに終了してもよろしいですか？"}, Messages)
+        MessageAnswer = DialogResult.Yes
+        f.mnuExit.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+End Class
