@@ -76,7 +76,7 @@ Partial Public Class frmMain
     ' イベント用のサブルーチン等
     ' --------------------------------------------------------
     ' メインフォームのイベント(Load)
-    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' ラベル類の添字更新
         lblResf(0) = lblResf0
         lblResf(1) = lblResf1
