@@ -18,6 +18,13 @@ Public Module UiTestHelper
         pending.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) answer(CType(f, T))))
     End Sub
 
+    ' The main form a part's My.Application start creates (OnCreateMainForm).
+    Public Function StartMainForm(ByVal app As Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase) As Form
+        Const flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
+        Return CType(GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", flags).GetValue(app), Form)
+    End Function
+
     ' Starts answering message boxes on this thread; clears the texts seen so far.
     Public Sub Start()
         Messages.Clear()
