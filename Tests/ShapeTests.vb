@@ -48,19 +48,16 @@ Public Class ShapeTests
 
     <Fact>
     Public Sub UserSectionFollowsTheStandardRowsOfItsKind()
-        ' RCS8.tbl as 003_UserShape writes it: signature, 16 x (position, count), then the channel
-        ' block of 10 rows in SaveData's codes: [-120x60x5x8, A 15.84, Ix 348, Iy 55.6, Zx 58, Zy 13.2, Cy 1.9
-        Dim row() As Integer = {120, 60, 50, 80, 1584, 348, -5560, -5800, -1320, 190}
-        RCS8.UserFileName = TempTable()
-        FileOpen(1, RCS8.UserFileName, OpenMode.Binary, OpenAccess.Write)
-        FilePut(1, &H32A)
-        For i As Integer = 0 To 31
-            FilePut(1, If(i = 2, 133, If(i = 3, 1, 0)))
-        Next
-        For i As Integer = 0 To 99
-            FilePut(1, If(i < 10, row(i), 0))
-        Next
-        FileClose(1)
+        ' RCS8.tbl written by 003_UserShape's own 完了: [-120x60x5x8, A 15.84, Ix 348, Iy 55.6, Zx 58, Zy 13.2, Cy 1.9
+        Dim row() As Single = {120, 60, 5, 8, 15.84, 348, 55.6, 58, 13.2, 1.9}
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey(KEY_STARTUP).SetValue("UserFolder", IO.Path.GetDirectoryName(TempTable()))
+        Dim f As New UserShape.frmMain
+        f.Show()
+        For j As Integer = 0 To 9 : UserShape.ListW(0, j) = row(j) : Next
+        UserShape.NumW = 1
+        UserShape.ChangedW = 1
+        f.btnOK.PerformClick()
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey(KEY_STARTUP).DeleteValue("UserFolder")
 
         RCS8.SetShapeData(shape_index, shape_list, user_shape_list)
 
