@@ -78,18 +78,18 @@ Partial Public Class frmMain
         PrintPageNum(g, pr_page_count)
         PrintCaption(g)
         PrintTitle(g, txtTitle.Text, 0)
-        Print_2(g, f, 1, 2, LabelShape.Text, 16, cboShape.Text & " " & cboMemb.Text)
-        Print_1(g, f, 2, 16, LabelSize.Text & " " & txtDatf0.Text & " x " & txtDatf1.Text & " x " _
+        Print_2(g, f, 1, 2, LabelShape.Text, 22, cboShape.Text & " " & cboMemb.Text)
+        Print_1(g, f, 2, 22, LabelSize.Text & " " & txtDatf0.Text & " x " & txtDatf1.Text & " x " _
             & txtDatf2.Text & " x " & txtDatf3.Text & mm)
         Print_1(g, f, 3, 2, Label1.Text)
-        Print_3(g, f, 4, 4, Label8.Text, 16, cboFlange.Text, 30, lblDati0.Text & " " & txtDati0.Value & mm)
-        Print_3(g, f, 5, 4, Label2.Text, 16, cboWeb.Text, 30, lblDati1.Text & " " & txtDati1.Value & mm)
-        Print_2(g, f, 6, 4, lblDati2.Text, 16, txtDati2.Value & mm)
-        Print_2(g, f, 7, 2, Label5.Text, 16, If(radMp0.Checked, radMp0.Text, radMp1.Text))
-        Print_2(g, f, 8, 2, lblDatf4.Text, 16, txtDatf4.Text & " " & Label7.Text)
-        Print_4(g, f, 9, 2, lblSvf11.Text, 16, txtDatf5.Text, 24, Label9.Text, 32, txtDatf6.Text)
-        If chkAlpha.Checked Then Print_1(g, f, 10, 16, chkAlpha.Text)
-        Print_2(g, f, 11, 2, Label11.Text, 16, cboSteelMat.Text)
+        Print_3(g, f, 4, 4, Label8.Text, 22, cboFlange.Text, 36, lblDati0.Text & " " & txtDati0.Value & mm)
+        Print_3(g, f, 5, 4, Label2.Text, 22, cboWeb.Text, 36, lblDati1.Text & " " & txtDati1.Value & mm)
+        Print_2(g, f, 6, 4, lblDati2.Text, 22, txtDati2.Value & mm)
+        Print_2(g, f, 7, 2, Label5.Text, 22, If(radMp0.Checked, radMp0.Text, radMp1.Text))
+        Print_2(g, f, 8, 2, lblDatf4.Text, 22, txtDatf4.Text & " " & Label7.Text)
+        Print_4(g, f, 9, 2, lblSvf11.Text, 22, txtDatf5.Text, 30, Label9.Text, 38, txtDatf6.Text)
+        If chkAlpha.Checked Then Print_1(g, f, 10, 22, chkAlpha.Text)
+        Print_2(g, f, 11, 2, Label11.Text, 22, cboSteelMat.Text)
 
         '印刷終了
         pr_page_count = 0
