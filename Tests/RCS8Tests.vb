@@ -34,10 +34,15 @@ Public Class RCS8Tests
         Assert.True(NUM_W_LIST1 < NUM_C_LIST1 AndAlso NUM_C_LIST1 < NUM_L_LIST1)
         Assert.NotEqual(Color.Black.ToArgb(), GetBackColor().ToArgb())
 
-        Registry.CurrentUser.CreateSubKey(KEY_STARTUP).SetValue("CybebexView", 1)
+        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey(KEY_STARTUP)
+        key.SetValue("CybebexView", 1)
+        key.SetValue("UserFolder", "/tmp/folder")
         Assert.True(SetUserInfo(1, 12))
         Assert.Equal(1, cybebex_view)
-        Assert.EndsWith("RC-S-Chart\RCS8.tbl", UserFileName)
+        Assert.Equal("/tmp/folder\RCS8.tbl", UserFileName)
+        key.DeleteValue("UserFolder")
+        SetUserInfo(1, 12)
+        Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\RC-S-Chart\RCS8.tbl", UserFileName)
         cybebex_view = 0
         PutCybebexView()
         SetUserInfo(1, 12)
