@@ -425,6 +425,8 @@ Partial Public Class frmMain
         Array.Clear(datf2, 0, datf2.Length)
         Array.Clear(dati1, 0, dati1.Length)
         Array.Clear(dati2, 0, dati2.Length)
+        ' The defaults of InitControl; HOOP is written to XML for side columns only.
+        datf1(JOB_ID2) = 21 : dati1(3) = 235 : dati1(4) = 100 : dati1(7) = 1
         title = ""
         err_num = -1
     End Sub
