@@ -18,12 +18,12 @@ Public Class Part003Tests
 
     Public Sub New()
         IO.Directory.CreateDirectory(dir)
-        Registry.CurrentUser.CreateSubKey(KEY_STARTUP).SetValue("UserFolder", dir)
+        Using key As Microsoft.Win32.RegistryKey = Registry.CurrentUser.CreateSubKey(KEY_STARTUP) : key.SetValue("UserFolder", dir) : End Using
         UiTestHelper.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Registry.CurrentUser.CreateSubKey(KEY_STARTUP).DeleteValue("UserFolder", False)
+        Using key As Microsoft.Win32.RegistryKey = Registry.CurrentUser.CreateSubKey(KEY_STARTUP) : key.DeleteValue("UserFolder", False) : End Using
         MessageAnswer = DialogResult.OK
         If f IsNot Nothing Then f.Dispose()
     End Sub
@@ -73,7 +73,7 @@ Public Class Part003Tests
         Assert.Equal(dir & "\RCS8.tbl", UserFileName)
 
         ' No folder in the registry: My Documents\RC-S-Chart, made if missing.
-        Registry.CurrentUser.CreateSubKey(KEY_STARTUP).DeleteValue("UserFolder")
+        Using key As Microsoft.Win32.RegistryKey = Registry.CurrentUser.CreateSubKey(KEY_STARTUP) : key.DeleteValue("UserFolder") : End Using
         Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\RC-S-Chart"
         Dim had As Boolean = IO.Directory.Exists(home)
         Start()

@@ -34,13 +34,18 @@ Public Class RCS8Tests
         Assert.True(NUM_W_LIST1 < NUM_C_LIST1 AndAlso NUM_C_LIST1 < NUM_L_LIST1)
         Assert.NotEqual(Color.Black.ToArgb(), GetBackColor().ToArgb())
 
-        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey(KEY_STARTUP)
-        key.SetValue("CybebexView", 1)
-        key.SetValue("UserFolder", "/tmp/folder")
+        ' Mono drops a change made through a key that another user of the same key has closed,
+        ' so each change goes through a key of its own.
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(KEY_STARTUP)
+            key.SetValue("CybebexView", 1)
+            key.SetValue("UserFolder", "/tmp/folder")
+        End Using
         Assert.True(SetUserInfo(1, 12))
         Assert.Equal(1, cybebex_view)
         Assert.Equal("/tmp/folder\RCS8.tbl", UserFileName)
-        key.DeleteValue("UserFolder")
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(KEY_STARTUP)
+            key.DeleteValue("UserFolder")
+        End Using
         SetUserInfo(1, 12)
         Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\RC-S-Chart\RCS8.tbl", UserFileName)
         cybebex_view = 0

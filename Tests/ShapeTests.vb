@@ -50,14 +50,14 @@ Public Class ShapeTests
     Public Sub UserSectionFollowsTheStandardRowsOfItsKind()
         ' RCS8.tbl written by 003_UserShape's own 完了: [-120x60x5x8, A 15.84, Ix 348, Iy 55.6, Zx 58, Zy 13.2, Cy 1.9
         Dim row() As Single = {120, 60, 5, 8, 15.84, 348, 55.6, 58, 13.2, 1.9}
-        Microsoft.Win32.Registry.CurrentUser.CreateSubKey(KEY_STARTUP).SetValue("UserFolder", IO.Path.GetDirectoryName(TempTable()))
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(KEY_STARTUP) : key.SetValue("UserFolder", IO.Path.GetDirectoryName(TempTable())) : End Using
         Dim f As New UserShape.frmMain
         f.Show()
         For j As Integer = 0 To 9 : UserShape.ListW(0, j) = row(j) : Next
         UserShape.NumW = 1
         UserShape.ChangedW = 1
         f.btnOK.PerformClick()
-        Microsoft.Win32.Registry.CurrentUser.CreateSubKey(KEY_STARTUP).DeleteValue("UserFolder")
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(KEY_STARTUP) : key.DeleteValue("UserFolder") : End Using
 
         RCS8.SetShapeData(shape_index, shape_list, user_shape_list)
 
