@@ -17,6 +17,9 @@ Public Class frmInputLoad
     Public Param(4) As Double
     Public aName As String
     Public fSpan As Double
+    Public load_def(,) As Integer
+    Public dis_inp1() As String
+    Public dis_inp2() As String
 
     Dim chrxg As Single  '英数文字x方向幅
     Dim chryg As Single   '英数文字高さ
@@ -128,6 +131,34 @@ Public Class frmInputLoad
 
     Private Sub lstLoad_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstLoad.DoubleClick
         SetParam(1)
+    End Sub
+
+    Private Sub SetParam(ByVal nFlag As Integer)
+        Dim i, n As Integer
+        Dim ofs As Integer = IIf(nType = 0, 1, 17)
+        If nFlag = 0 Then
+            If nLoad > 0 Then lstLoad.Items(nLoad - ofs).Selected = True
+            For i = 0 To 4
+                txtParam(i).Text = FloatToStr(Param(i), 0)
+            Next i
+            chkBoth.Checked = IntToBool(nBoth)
+            txtName.Text = aName
+        Else
+            nLoad = lstLoad.SelectedIndices(0) + ofs
+        End If
+        If nLoad > 0 Then
+            n = load_def(nLoad, 0)
+            picParam.Image = My.Resources.ResourceManager.GetObject("Cybebex" & (10 * ((nLoad + 3) \ 4) + (nLoad + 3) Mod 4 + 1))
+        End If
+        For i = 0 To 4
+            txtParam(i).Enabled = i < n
+            If i < n Then
+                lblParam(i).Text = dis_inp1(load_def(nLoad, i + 1))
+                lblUnit(i).Text = dis_inp2(load_def(nLoad, i + 1))
+            Else
+                lblParam(i).Text = "" : txtParam(i).Text = "" : lblUnit(i).Text = ""
+            End If
+        Next i
     End Sub
 
     Private Sub ClearShape()

@@ -116,7 +116,7 @@ Partial Class frmShowAllMemb
     End Sub
     Friend WithEvents btnSelect As System.Windows.Forms.Button
     Friend WithEvents btnClose As System.Windows.Forms.Button
-    Friend WithEvents lvResult As System.Windows.Forms.ListView
+    Public WithEvents lvResult As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
