@@ -708,8 +708,10 @@ Partial Module RCS8
         GetTempFile = S
     End Function
 	
+	<Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
 	Public Function ReadOldString(ByVal fn As Integer, ByVal nLen As Integer, Optional ByVal NoBlank As Integer = 0) As String
 		Dim head, nDelimit As Integer
+        LendFile(Reflection.Assembly.GetCallingAssembly(), fn)
 		Dim buf, temp As String
 		
 		temp = ""
@@ -729,7 +731,9 @@ Partial Module RCS8
 		If temp = "" And NoBlank = 1 Then temp = "-"
         ReadOldString = temp
     End Function
+	<Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
 	Public Sub WriteOldString(ByVal fn As Integer, ByVal nLen As Integer, ByVal buf As String, ByVal head As Integer)
+        LendFile(Reflection.Assembly.GetCallingAssembly(), fn)
 		If head < 0 Then head = Seek(fn)
 		' The "\" after the text is where ReadOldString stops. Bytes between it and the field end
 		' are not written and keep what the file held. Trimmed text longer than nLen - 1

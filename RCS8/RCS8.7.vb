@@ -176,4 +176,14 @@ Partial Public Module RCS8
         Return 33500 * (gamma / 24) ^ 2 * (fc / 60) ^ (1 / 3)
     End Function
 
+    ' VB file numbers belong to the assembly that opened the file. ReadOldString and WriteOldString
+    ' work on a part's open file fn, so the part's channel is lent to this library under that number.
+    Private Sub LendFile(ByVal caller As Reflection.Assembly, ByVal fn As Integer)
+        Dim bf As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
+        Dim pd As Object = GetType(CompilerServices.ProjectData).GetMethod("GetProjectData", bf).Invoke(Nothing, Nothing)
+        Dim data As Reflection.MethodInfo = pd.GetType().GetMethod("GetAssemblyData", bf)
+        Dim files As Reflection.FieldInfo = data.ReturnType.GetField("m_Files")
+        CType(files.GetValue(data.Invoke(pd, {GetType(RCS8).Assembly})), ArrayList)(fn) = CType(files.GetValue(data.Invoke(pd, {caller})), ArrayList)(fn)
+    End Sub
+
 End Module
