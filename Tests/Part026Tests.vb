@@ -105,9 +105,9 @@ Public Class Part026Tests
         Dim seen As String = EditLoad(f, 0, 0, New String() {"2", "4"}, Function(d)
                                                                              d.chkBoth.Checked = True
                                                                              Click(d.LinkDraw)
-                                                                             Return String.Join(" ", d.lstLoad.Items.Count, d.lblParam0.Text, d.lblUnit0.Text, d.lblParam1.Text, d.lblUnit1.Text, d.lblParam2.Text, d.txtParam2.Enabled)
+                                                                             Return String.Join(" ", d.lstLoad.Items.Count, d.lblParam0.Text, d.lblUnit0.Text, d.lblParam1.Text, d.lblUnit1.Text, d.lblParam2.Text, d.txtParam2.Enabled, d.picParam.Image IsNot Nothing)
                                                                          End Function)
-        Assert.Equal("4 A m w kN/m2  False", seen)
+        Assert.Equal("4 A m w kN/m2  False True", seen)
         Assert.Equal({"部材長の入力がないために描画できません"}, Messages.ToArray())
         Assert.Equal("荷重0 両側 A 2 m w 4 kN/m2 True", String.Join(" ", f.lblName0.Text, f.lblBoth0.Text, f.lblInp10_0.Text, f.lblInp20_0.Text, f.lblInp10_1.Text, f.lblInp20_1.Text, f.LinkDelete0.Visible))
         ' With a span the sketch is drawn; a second load goes to slot 1.

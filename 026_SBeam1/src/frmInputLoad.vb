@@ -148,7 +148,7 @@ Public Class frmInputLoad
         End If
         If nLoad > 0 Then
             n = load_def(nLoad, 0)
-            picParam.Image = My.Resources.ResourceManager.GetObject("Cybebex" & (10 * ((nLoad + 3) \ 4) + (nLoad + 3) Mod 4 + 1))
+            picParam.Image = My.Resources.ResourceManager.GetObject("Cybebex" & ((nLoad - 1) \ 4 + 1) & ((nLoad - 1) Mod 4 + 1))
         End If
         For i = 0 To 4
             txtParam(i).Enabled = i < n
