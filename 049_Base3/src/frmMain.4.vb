@@ -56,6 +56,7 @@ Partial Public Class frmMain
         UpdateDataNum()
         DataChanged = 0
         pr_caption = XML_ROOT
+        pr_page_num = 1
         err_num = -1
     End Sub
 
