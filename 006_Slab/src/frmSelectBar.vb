@@ -67,7 +67,9 @@ Partial Public Class frmSelectBar
             For p = 0 To MAX_PITCH
                 lblPitch(p) = Me.Controls("lblPitch" & p)
                 lblResf(k, p) = PanelResf.Controls("Label" & ((MAX_PITCH + 1) * k + p + 1))
-                lblResf(k, p).SetBounds(RESF_WIDTH * p, RESF_HEIGHT * k, RESF_WIDTH, RESF_HEIGHT)
+                ' 見出しの位置に合わせる（設計時は RESF_WIDTH * p, RESF_HEIGHT * k）
+                lblResf(k, p).SetBounds(lblPitch(p).Left - PanelResf.Left, lblKei(k).Top - PanelResf.Top, lblPitch(p).Width, lblKei(k).Height)
+                lblResf(k, p).TextAlign = ContentAlignment.MiddleRight
                 AddHandler lblResf(k, p).Click, AddressOf lblResf_Click
             Next p
         Next k
