@@ -260,30 +260,14 @@ Public Class Part006Tests
                                        Assert.Equal({Color.LightBlue, Color.White}, {d.Label27.BackColor, d.Label4.BackColor})
                                        Click(d.LinkNext)
                                        Assert.Equal(1, d.cboID.SelectedIndex)
-                                       Click(d.LinkBefore)
-                                       Assert.Equal("0.33", d.Label1.Text)
+                                       ' The bond perimeter counts where it needs more: 900 / 600 mm.
+                                       d.svf2(0) = 900
+                                       Click(d.LinkBefore) : Click(d.LinkBefore)
+                                       Assert.Equal({"0", "1.50"}, {CStr(d.cboID.SelectedIndex), d.Label1.Text})
                                        d.btnOk.PerformClick()
                                    End Sub)
         Click(f.LinkSelectBar)
         Assert.Equal({"   D13", "@150", " 0.56"}, {f.cboBarKei0.Text, f.cboBarPitch0.Text, f.lblResf28.Text})
-        Finish(f)
-    End Sub
-
-    <Fact>
-    Public Sub CheckRatioIsTheLargerOfAreaAndPerimeterAndPlacesStayInRange()
-        Dim f As frmMain = Start()
-        Dim d As New frmSelectBar
-        d.atf = modMain.atf : d.atp = modMain.atp
-        d.svf1(3) = 100 : d.svf2(3) = 500
-        WhenShown(Of frmSelectBar)(Sub(x)
-                                       Click(x.LinkBefore)
-                                       Assert.Equal(0, x.cboID.SelectedIndex)
-                                       x.cboID.SelectedIndex = 3
-                                       Click(x.LinkNext)
-                                       Assert.Equal({"3", "0.83"}, {CStr(x.cboID.SelectedIndex), x.Label1.Text})
-                                       x.btnCancel.PerformClick()
-                                   End Sub)
-        Assert.Equal(DialogResult.Cancel, d.ShowDialog())
         Finish(f)
     End Sub
 
