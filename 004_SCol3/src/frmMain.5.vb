@@ -126,7 +126,7 @@ Partial Public Class frmMain
 
         ' Conversion to Short limits the count the legacy header can hold to 32767.
         ri1 = Counter
-        ri_vsn = &HA7E
+        ri_vsn = &HA9E
         rb1 = &H6F
 
         For j = 0 To 14

@@ -434,8 +434,8 @@ Module modMain
                     Rs = 1 / Rs
                     'cumulative deformation capacity
                     resf(22) = (Rs - 1) / (2 * (1 - Ryq) * (Rs - Ryq)) * (kah * (Rs - 1) + 2 * kcg)
-                    resf(18) = kaa
-                    resf(19) = kab
+                    resf(23) = kaa
+                    resf(24) = kab
                     resf(20) = kck
                     resf(21) = Rs
                 ElseIf j = 13 Then
@@ -454,7 +454,7 @@ Module modMain
                         mdn = (Rs - 1) / (Rs - 0.3)
                         resf(22) = 51.35 * (2 * Rs + 0.1) * mdn * mdn
                     End If
-                    resf(18) = sb
+                    resf(23) = sb
                     resf(21) = Rs
                 Else
                     ' Example: F = 235 and D/t = 40 give sb ≈ 21.8 and Rs ≈ 1/0.831 ≈ 1.203.
@@ -464,7 +464,7 @@ Module modMain
                     Rs = 1 / Rs
                     mdn = (Rs - 1) / (Rs - 0.3)
                     resf(22) = 44.07 * (2 * Rs + 0.1) * mdn * mdn
-                    resf(18) = sb
+                    resf(23) = sb
                     resf(21) = Rs
                 End If
             End If
