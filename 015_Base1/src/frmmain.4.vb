@@ -26,6 +26,11 @@ Partial Public Class frmMain
     Private Const TITLE_NONE As String = "無題"
     Private Const XML_ROOT As String = "独立基礎の設計"  'XMLのRootElement
     Private pr_flag() As Integer
+    Private RecentFile As String     '最近使ったファイル
+    Private Const A_LBL_RESF As Integer = 52   '結果ラベルの最大番号
+    Private lblResf(A_LBL_RESF) As Label
+    Private m_dsp(A_LBL_RESF) As String         '表示・印刷チェック
+    Private dsp_flag(A_LBL_RESF) As Integer     '違反マーク表示・印刷フラグ
 
     Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
 
