@@ -567,6 +567,9 @@ Partial Public Class frmMain
 						' do not inherit values from the previous one.
 						SetDefault()
 						If ReadXml(reader) > 0 Then
+							' 設計配筋が "-" のときは鉄筋径が読めない(SetBarData1は11を返す)ので既定の径とする
+							If dati2(1) > A_KEI_MAT Then dati2(1) = 1
+							If dati2(2) > A_KEI_MAT Then dati2(2) = dati2(1)
 							InitData(s_cnt)
 							PutOneData(s_cnt, 1)
 							s_cnt += 1

@@ -16,7 +16,7 @@ Partial Public Class frmMain
     ''' CurData is 1-based, so CurData = Counter+1 means the new entry.
     ''' </summary>
     Private Counter As Integer  '入力データ数(データセットの最大数)
-    Private CurData As Integer  '表示しているデータ数(入力モード時は入力中のデータ)
+    Private CurData As Integer = 1  '表示しているデータ数(入力モード時は入力中のデータ)
     Private CurMode As Integer  '0:表示,1:入力
     Private Data() As OneData   '現在の全データ (1～Counter)
     Private CurPath As String   '現在の全データのファイルパス名
