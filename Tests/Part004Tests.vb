@@ -57,20 +57,6 @@ Public Class Part004Tests
         Return String.Join(",", f.cboTitle.Items.Cast(Of String))
     End Function
 
-    ' A file dialog gets the path and is accepted once it has listed its folder.
-    Private Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
-        d.FileName = p
-        WhenShown(Of Form)(AddressOf Accept)
-        command.PerformClick()
-    End Sub
-
-    Private Sub Accept(ByVal x As Form)
-        For i As Integer = 1 To 10
-            Threading.Thread.Sleep(30) : Application.DoEvents()
-        Next
-        x.AcceptButton.PerformClick()
-    End Sub
-
     ' b/tf = 75/9, d/tw = 282/6.5 (ny 0.455 > web share 0.404), 8.33²/206 + 43.4²/2085 = 1.24;
     ' Ny = 46.78 cm2 x 23.5, λc = √(1099/9117), Nc = (1 - 0.5(0.347 - 0.15)/1.141) Ny;
     ' ny･λc² = 0.455 x 0.347²; Mp = Mc = 235 Zp (with the fillets).
@@ -337,9 +323,7 @@ Public Class Part004Tests
         Assert.Equal("データの保存を行わずに終了してもよろしいですか？|True", Messages.Last() & "|" & f.Visible)
         ' No: saved first (through the save-as dialog), then closed.
         MessageAnswer = DialogResult.No
-        f.SaveFileDialog1.FileName = p
-        WhenShown(Of Form)(AddressOf Accept)
-        f.mnuExit.PerformClick()
+        FileDialog(f.SaveFileDialog1, p, f.mnuExit)
         Assert.True(f.IsDisposed And File.Exists(p))
         ' Yes: closed as it is.
         Dim g = StartMain()

@@ -45,13 +45,6 @@ Public Class Part015Tests
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
     End Sub
 
-    ' Answers the file dialog that command opens with the path p.
-    Private Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
-        d.FileName = p
-        WhenShown(Of Form)(Sub(x) x.AcceptButton.PerformClick())
-        command.PerformClick()
-    End Sub
-
     ' NL 1000 / NE 200 kN: ΣN, σ, M, at, Q, τ, τa1, fa, QPD, QPA and bars, long term X, Y, then short term.
     Private Const RESULT As String = "48|1048|0|262|262|141|1780|375|0.51|2.43|0.95|798|1281|7-D19|1048|0|||141|1780|375|0.51|2.43|0.95|||7-D19|1248|0|312|312|169|1331|450|0.61|4.08|1.43|957|1921|5-D19|1248|0|||169|1331|450|0.61|4.08|1.43|||5-D19"
 

@@ -26,13 +26,6 @@ Public Class Part026Tests
         Return ""
     End Function
 
-    ' Answers the file dialog that command opens with the path p.
-    Private Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
-        d.FileName = p
-        WhenShown(Of Form)(Sub(x) x.AcceptButton.PerformClick())
-        command.PerformClick()
-    End Sub
-
     ' Load slot (0-2) gets list item `item` with values v; returns what look read in the dialog.
     Private Function EditLoad(ByVal f As SBeam1Main, ByVal slot As Integer, ByVal item As Integer, ByVal v() As String, Optional ByVal look As Func(Of SBeam1InputLoad, String) = Nothing) As String
         Dim seen As String = ""

@@ -25,6 +25,19 @@ Public Module UiTestHelper
         Return CType(GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", flags).GetValue(app), Form)
     End Function
 
+    ' Answers the file dialog that command opens with the path p, once the dialog has listed its
+    ' folder (accepting sooner can crash Mono's folder-listing thread).
+    Public Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
+        d.FileName = p
+        WhenShown(Of Form)(Sub(x)
+                               For i As Integer = 1 To 10
+                                   Threading.Thread.Sleep(30) : Application.DoEvents()
+                               Next
+                               x.AcceptButton.PerformClick()
+                           End Sub)
+        command.PerformClick()
+    End Sub
+
     ' Starts answering message boxes on this thread; clears the texts seen so far.
     Public Sub Start()
         Messages.Clear()
