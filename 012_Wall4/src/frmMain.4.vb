@@ -568,7 +568,7 @@ Partial Public Class frmMain
         Next
 
         '検定
-        m_dsp(27) = -(resf(39).ToString("#######"))
+        m_dsp(27) = (-resf(39)).ToString("#######")
 
         ' This works the same way as the check above, with datf(10) and resf(40). The red flag
         ' goes on label 27, while the sign text goes to label 35.
