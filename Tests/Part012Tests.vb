@@ -64,10 +64,8 @@ Public Class Part012Tests
     <Fact>
     Public Sub StartFillsTheListsAndReadsTheCommandLineFile()
         Dim f = StartMain()
-        Assert.Equal("無題 - 壁付き柱の設計 新しいデータ 1 / 0", f.Text & " " & Titles(f) & " " & f.lblDataNum.Text)
-        Assert.Equal({"   D10", "   D25"}, {f.cboWBar1.Items(0), f.cboWBar2.Items(8)})
-        Assert.Equal({11, 12, 11}, {f.cboBar20.Items.Count, f.cboBar21.Items.Count, f.cboBar22.Items.Count})
-        Assert.Equal("高強度", f.cboBar21.Items(11))
+        Assert.Equal({"無題 - 壁付き柱の設計", "新しいデータ", "1 / 0", "   D10", "   D25", "D41", "高強度", "D41"},
+                     {f.Text, Titles(f), f.lblDataNum.Text, f.cboWBar1.Items(0), f.cboWBar2.Items(8), f.cboBar20.Items(10), f.cboBar21.Items(11), f.cboBar22.Items(10)})
         Assert.StartsWith("壁付き柱の設計(*.R24)|*.R24|", f.OpenFileDialog1.Filter)
         Assert.Equal(New String("|"c, 36), R(f))
         ' The runner's first argument (Tests.dll) is handed to FileToData and refused.
@@ -78,8 +76,7 @@ Public Class Part012Tests
     Public Sub CalcShowsBothSidesAndTheShearCheck()
         Dim f = StartMain()
         Fill(f, "W1", "1000") : f.btnCalc.PerformClick()
-        Assert.Equal("", f.lblWarning.Text)
-        Assert.Equal(RESULT, R(f))
+        Assert.Equal({"", RESULT}, {f.lblWarning.Text, R(f)})
         ' Without the left wall the centroid moves right and the right side's MA fails.
         Fill(f, "W1", "") : f.mnuCalc.PerformClick()
         Assert.Equal({"235", "→ 柱の主筋による", "227", " < 300"}, {f.lblResf0.Text, f.lblResf8.Text, f.lblResf27.Text, f.lblResf35.Text})
@@ -107,8 +104,7 @@ Public Class Part012Tests
             Fill(f, "E", "")
             c.Value.Invoke()
             f.btnCalc.PerformClick()
-            Assert.Equal(c.Key, f.lblWarning.Text)
-            Assert.Equal(New String("|"c, 36), R(f))
+            Assert.Equal({c.Key, New String("|"c, 36)}, {f.lblWarning.Text, R(f)})
             f.cboBar21.SelectedIndex = 1
         Next
     End Sub
@@ -119,12 +115,9 @@ Public Class Part012Tests
         Assert.False(f.cboWBar2.Enabled Or f.txtDati11.Enabled)
         f.chkDati12.Checked = False
         Assert.True(f.cboWBar2.Enabled And f.txtDati11.Enabled)
-        f.chkDati7.Checked = True
-        Assert.False(f.cboWBar2.Enabled)
-        f.chkDati13.Checked = True
+        f.chkDati7.Checked = True : f.chkDati13.Checked = True : f.chkDati6.Checked = True
+        Assert.Equal({False, False, False}, {f.cboWBar2.Enabled, f.txtDati1.Enabled, f.lblDati1.Enabled})
         Assert.Equal("1 -", f.lblWBar1.Text)
-        f.chkDati6.Checked = True
-        Assert.False(f.txtDati1.Enabled Or f.lblDati1.Enabled)
     End Sub
 
     <Fact>
@@ -149,21 +142,18 @@ Public Class Part012Tests
         ' The entry slot keeps what was on the screen when it was left: the duplicate.
         Assert.Equal({"4 / 3", "W3"}, {f.lblDataNum.Text, f.txtTitle.Text})
         WhenShown(Of Base3.frmCopyData)(Sub(d)
-                                      d.lstTitle.SelectedIndex = 1
-                                      d.btnOk.PerformClick()
-                                  End Sub)
+                                            d.lstTitle.SelectedIndex = 1 : d.btnOk.PerformClick()
+                                        End Sub)
         f.mnuCopyData.PerformClick()
         Assert.Equal({"W2", ""}, {f.txtTitle.Text, f.txtDatf2.Text})
         MessageAnswer = DialogResult.Yes
         WhenShown(Of frmSelectData)(Sub(d)
-                                        d.lstTitle.SetItemChecked(1, True)
-                                        d.btnOk.PerformClick()
+                                        d.lstTitle.SetItemChecked(1, True) : d.btnOk.PerformClick()
                                     End Sub)
         f.mnuDeleteData.PerformClick()
         Assert.Equal("W1x,W3,新しいデータ", Titles(f))
         WhenShown(Of frmSortData)(Sub(d)
-                                      d.lstTitle.SelectedIndex = 1
-                                      d.btnUp.PerformClick()
+                                      d.lstTitle.SelectedIndex = 1 : d.btnUp.PerformClick()
                                       d.btnOK.PerformClick()
                                   End Sub)
         f.mnuSortData.PerformClick()
@@ -182,9 +172,8 @@ Public Class Part012Tests
         FileDialog(f.SaveFileDialog1, bin, f.btnSave)
         Assert.Equal("a - 壁付き柱の設計 5024", f.Text & " " & BitConverter.ToInt16(File.ReadAllBytes(bin), 2))
         Fill(f, "W2", "") : f.btnPutData.PerformClick()
-        Dim n As Long = New FileInfo(bin).Length
         f.mnuSave.PerformClick()
-        Assert.True(New FileInfo(bin).Length > n)
+        Assert.Contains("W2", File.ReadAllText(bin))
         FileDialog(f.SaveFileDialog1, xml, f.mnuName)
         Assert.Contains("<HOOP>2-D13@100</HOOP>", File.ReadAllText(xml))
         FileDialog(f.SaveFileDialog1, xml, f.mnuNameOld)
@@ -242,17 +231,14 @@ Public Class Part012Tests
         Assert.Equal({"490", "-1564"}, {f.lblResf2.Text, f.lblResf4.Text})
         f.cboBar21.SelectedIndex = 11
         WhenShown(Of RCol2.frmHiBar)(Sub(d)
-                                   d.txtBarName.Text = "UHY785" : d.txtBar0.Text = "14" : d.txtBar1.Text = "1.267"
-                                   d.txtBar2.Text = "13" : d.txtBar3.Text = "785"
-                                   d.btnOk.PerformClick()
-                               End Sub)
+                                         d.txtBarName.Text = "UHY785" : d.txtBar0.Text = "14" : d.txtBar1.Text = "1.267"
+                                         d.txtBar2.Text = "13" : d.txtBar3.Text = "785" : d.btnOk.PerformClick()
+                                     End Sub)
         ClickLink(f.LinkHiBar)
         Assert.Equal({"UHY785", "14", "785"}, {modMain.hi_bar_name, modMain.hi_bar(0).ToString(), modMain.hi_bar(3).ToString()})
         f.btnCalc.PerformClick()
         ' QA = Qw at SD490 (626) + Qc from the hoop's own strength and area (553).
         Assert.Equal({"", "1180"}, {f.lblWarning.Text, f.lblResf33.Text})
-        Registry.CurrentUser.DeleteSubKeyTree(KEY_BARMAT, False)
-        Registry.CurrentUser.DeleteSubKeyTree("Software\Structure\RCS8\HiBar", False)
     End Sub
 
     <Fact>
@@ -261,26 +247,20 @@ Public Class Part012Tests
         Fill(f, "W1", "") : f.txtDatf4.Text = "" : ClickLink(f.LinkShowGraph)
         Assert.Equal("壁厚の値に誤りがある", f.lblWarning.Text)
         Fill(f, "W1", "")
-        Dim blue As Integer = -1, red As Integer = -1, copied As Image = Nothing
+        Dim shown As New Bitmap(252, 252), copied As Bitmap = Nothing
         WhenShown(Of frmShowGraph)(Sub(d)
-                                       Dim bmp As New Bitmap(d.picGraph.Width, d.picGraph.Height)
-                                       d.picGraph.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
-                                       blue = 0 : red = 0
-                                       For x = 0 To bmp.Width - 1
-                                           For y = 0 To bmp.Height - 1
-                                               Dim c = bmp.GetPixel(x, y)
-                                               If c.B > 200 And c.R < 100 Then blue += 1
-                                               If c.R > 200 And c.B < 100 Then red += 1
-                                           Next
-                                       Next
+                                       d.picGraph.DrawToBitmap(shown, New Rectangle(0, 0, 252, 252))
                                        ClickLink(d.LinkCopy)
                                        ' Mono's clipboard gives the bitmap back by its type, not as DataFormats.Bitmap.
                                        copied = Clipboard.GetDataObject().GetData(GetType(Bitmap))
                                        d.btnClose.PerformClick()
                                    End Sub)
         ClickLink(f.LinkShowGraph)
-        Assert.True(blue > 300 And red > 50, blue & " " & red)
-        Assert.Equal(New Size(252, 252), copied.Size)
+        ' The blue N-M curve and the red design points, on the screen and on the clipboard.
+        For Each b In {shown, copied}
+            Dim px = (From x In Enumerable.Range(0, b.Width) From y In Enumerable.Range(0, b.Height) Select b.GetPixel(x, y)).ToArray()
+            Assert.True(px.Count(Function(c) c.B > 200 And c.R < 100) > 300 And px.Count(Function(c) c.R > 200 And c.B < 100) > 50)
+        Next
     End Sub
 
     <Fact>
@@ -290,8 +270,7 @@ Public Class Part012Tests
             Fill(f, t, "1000") : f.btnPutData.PerformClick()
         Next
         WhenShown(Of frmPrnStyle)(Sub(d)
-                                      d.txtDati0.Value = 20
-                                      d.btnOK.PerformClick()
+                                      d.txtDati0.Value = 20 : d.btnOK.PerformClick()
                                   End Sub)
         f.mnuPrnStyle.PerformClick()
         Using key = Registry.CurrentUser.OpenSubKey(KEY_PRINTER)
@@ -302,8 +281,7 @@ Public Class Part012Tests
         Dim pages As Integer = 0
         AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pages += 1
         WhenShown(Of frmPreview)(Sub(d)
-                                     Application.DoEvents()
-                                     d.btnPrint.PerformClick()
+                                     Application.DoEvents() : d.btnPrint.PerformClick()
                                  End Sub)
         f.btnPreview.PerformClick()
         ' Three cases to a page under the start's style.
