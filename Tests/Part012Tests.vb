@@ -48,17 +48,6 @@ Public Class Part012Tests
         Return String.Join(",", f.cboTitle.Items.Cast(Of String))
     End Function
 
-    Private Sub ClickLink(ByVal l As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
-    End Sub
-
-    ' Answers the file dialog that command opens with the path p.
-    Private Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
-        d.FileName = p
-        WhenShown(Of Form)(Sub(x) x.AcceptButton.PerformClick())
-        command.PerformClick()
-    End Sub
-
     Private Const RESULT As String = "|3192|295|660000|-942||9240||→ 曲げ補強筋による|2542|2542|13|295|957|1018|4620|1227|773|→ 曲げ補強筋による|2542|2542|13|295|957|-1018|4620|-1227|773|410|774|377|0.47|397|774| > 300| > 300| > 400"
 
     <Fact>

@@ -38,6 +38,11 @@ Public Module UiTestHelper
         command.PerformClick()
     End Sub
 
+    ' Clicks a link label's first link (LinkLabel has no PerformClick).
+    Public Sub ClickLink(ByVal l As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
+    End Sub
+
     ' Starts answering message boxes on this thread; clears the texts seen so far.
     Public Sub Start()
         Messages.Clear()
