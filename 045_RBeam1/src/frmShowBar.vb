@@ -184,8 +184,8 @@ Public Class frmShowBar
             ' Each compression ratio b has four labels: ns is pt (%), ns+1 is the area, ns+2 is
             ' the top-bar count and ns+3 is the bottom-bar count.
             ns = 4 * (j - 1)
-            km = CalcPt(ma, bw, dt, d, dc, z, ft, GetN(datf(30)), b, pt)
-            ' A zero return from CalcPt means no pt was found, and it is shown as a red "> 2.0".
+            km = GetPt(ma, bw, dt, d, dc, z, ft, GetN(datf(30)), b, pt)
+            ' A zero return from GetPt means no pt was found, and it is shown as a red "> 2.0".
             If km = 0 Then
                 lblResm(ns).ForeColor = Color.Red
                 lblResm(ns).Text = "> 2.0"

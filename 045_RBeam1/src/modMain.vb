@@ -1041,7 +1041,7 @@ Next_i:
     'Call from CalcPt()
     '   input: md, b, d, dt, dc, fc, ft, n, r
     '   output: pt
-    Private Function GetPt(ByVal md As Double, ByVal b As Double, ByVal d As Double, ByVal dt As Double, ByVal dc As Double, ByVal fc As Double, ByVal ft As Double, ByVal n As Double, ByVal r As Double, ByRef pt As Double) As Integer
+    Function GetPt(ByVal md As Double, ByVal b As Double, ByVal d As Double, ByVal dt As Double, ByVal dc As Double, ByVal fc As Double, ByVal ft As Double, ByVal n As Double, ByVal r As Double, ByRef pt As Double) As Integer
         ' Bisects pt on 0–0.02 to 0.0001 for a fixed r and returns the upper bound, so the
         ' capacity is never below md. Returns 0 when md exceeds the capacity at 2%.
         Dim d_w, r_w, tmp As Double
