@@ -730,6 +730,7 @@ Partial Module RCS8
 		FileGet(fn, buf, head + nLen - 1)
 		If temp = "" And NoBlank = 1 Then temp = "-"
         ReadOldString = temp
+        LendFile(Nothing, fn)
     End Function
 	<Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
 	Public Sub WriteOldString(ByVal fn As Integer, ByVal nLen As Integer, ByVal buf As String, ByVal head As Integer)
@@ -743,6 +744,7 @@ Partial Module RCS8
         ' The last byte of the field is written even for empty text, matching the byte
         ' ReadOldString skips.
         FilePut(fn, "\", head + nLen - 1)
+        LendFile(Nothing, fn)
     End Sub
 	
 	'印刷のスタイルを取得する

@@ -177,13 +177,15 @@ Partial Public Module RCS8
     End Function
 
     ' VB file numbers belong to the assembly that opened the file. ReadOldString and WriteOldString
-    ' work on a part's open file fn, so the part's channel is lent to this library under that number.
+    ' work on a part's open file fn, so the part's channel is lent to this library under that number,
+    ' and taken back (caller Nothing) when they end: a stale channel would block the library's own
+    ' FileOpen of that number once the part has closed its file.
     Private Sub LendFile(ByVal caller As Reflection.Assembly, ByVal fn As Integer)
         Dim bf As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
         Dim pd As Object = GetType(CompilerServices.ProjectData).GetMethod("GetProjectData", bf).Invoke(Nothing, Nothing)
         Dim data As Reflection.MethodInfo = pd.GetType().GetMethod("GetAssemblyData", bf)
         Dim files As Reflection.FieldInfo = data.ReturnType.GetField("m_Files")
-        CType(files.GetValue(data.Invoke(pd, {GetType(RCS8).Assembly})), ArrayList)(fn) = CType(files.GetValue(data.Invoke(pd, {caller})), ArrayList)(fn)
+        CType(files.GetValue(data.Invoke(pd, {GetType(RCS8).Assembly})), ArrayList)(fn) = If(caller Is Nothing, Nothing, CType(files.GetValue(data.Invoke(pd, {caller})), ArrayList)(fn))
     End Sub
 
 End Module
