@@ -63,12 +63,6 @@ Public Class Part045Tests
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
     End Sub
 
-    ' Answers the file dialog that command opens with the path p, typed into its file name box.
-    Private Sub FileDialog(ByVal p As String, ByVal command As ToolStripItem)
-        WhenShown(Of Form)(Sub(x) Run(Sub() x.Controls.OfType(Of ComboBox)()(1).Text = p, AddressOf x.AcceptButton.PerformClick))
-        command.PerformClick()
-    End Sub
-
     ' Dark pixels of an image, every second one each way.
     Private Function Ink(ByVal i As Image) As Integer
         Dim b As New Bitmap(i), w As Integer = b.Width \ 2
@@ -251,18 +245,18 @@ Public Class Part045Tests
         For Each p In {bin, xml, old} : File.Delete(p) : Next
         Dim f = StartMain()
         Fill(f, "C1", "150") : f.btnPutData.PerformClick()
-        FileDialog(bin, f.btnSave)
+        FileDialog(f.SaveFileDialog1, bin, f.btnSave)
         Fill(f, "C2", "250") : f.btnPutData.PerformClick()
         f.mnuSave.PerformClick()
-        FileDialog(xml, f.mnuName)
-        FileDialog(old, f.mnuNameOld)
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
         Assert.Equal("o - 大梁の設計", f.Text)
         ' Case count and format ID of the binary file, ID of the old-format file, the XML root.
         Assert.Equal("2 5002 1902 True", BitConverter.ToInt16(File.ReadAllBytes(bin), 0) & " " & BitConverter.ToInt16(File.ReadAllBytes(bin), 2) & " " &
                      BitConverter.ToInt16(File.ReadAllBytes(old), 2) & " " & File.ReadAllText(xml).Contains("<梁の設計>"))
         For Each p In {bin, xml, old}
             Dim g = StartMain()
-            FileDialog(p, If(p = xml, g.mnuOpen, g.btnOpen))
+            FileDialog(g.OpenFileDialog1, p, If(p = xml, g.mnuOpen, g.btnOpen))
             Assert.Equal("C1,C2,新しいデータ C1 外 400 4", String.Join(" ", Titles(g), g.txtTitle.Text, g.cboTanbu0.Text, g.txtDatf0.Text, g.txtDati0.Value))
             ' The binary files keep or rebuild the results; the XML file keeps the inputs only.
             Assert.Equal(If(p = xml, NONE, RESULT), R(g))
@@ -272,7 +266,7 @@ Public Class Part045Tests
         Next
         ' The save prompt on exit: Cancel keeps the window, No saves and closes.
         Dim h = StartMain()
-        FileDialog(bin, h.mnuOpen)
+        FileDialog(h.OpenFileDialog1, bin, h.mnuOpen)
         h.txtTitle.Text = "C1x" : h.btnNext.PerformClick()
         MessageAnswer = DialogResult.Cancel
         h.mnuExit.PerformClick()
@@ -281,7 +275,7 @@ Public Class Part045Tests
         h.mnuExit.PerformClick()
         Assert.True(h.IsDisposed)
         h = StartMain()
-        FileDialog(bin, h.mnuOpen)
+        FileDialog(h.OpenFileDialog1, bin, h.mnuOpen)
         Assert.Equal("C1x", h.txtTitle.Text)
         h.mnuNew.PerformClick()
         Assert.Equal("無題 - 大梁の設計 新しいデータ", h.Text & " " & Titles(h))
@@ -294,15 +288,15 @@ Public Class Part045Tests
         File.WriteAllLines(txt, {"G1", "150 100 150 100 100 6", "200 0 200 0 0", "", "-50 80 -50 60 60 5", "100 0 100 0 0"})
         Dim f = StartMain()
         Fill(f, "X1", "150") : f.btnPutData.PerformClick()
-        FileDialog(xml, f.mnuName)
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
         Dim g = StartMain()
-        FileDialog(txt, g.mnuImportText)
+        FileDialog(g.OpenFileDialog2, txt, g.mnuImportText)
         Assert.Equal("G1,無題,新しいデータ 無題 - 大梁の設計 150 200 6", String.Join(" ", Titles(g), g.Text, g.txtDatf6.Text, g.txtDatf9.Text, g.txtDatf15.Text))
         g.btnNext.PerformClick()
         Assert.Equal("-50 5", g.txtDatf6.Text & " " & g.txtDatf15.Text)
         ' The browsed case counts as changed: the import asks before it drops it.
         MessageAnswer = DialogResult.Yes
-        FileDialog(xml, g.mnuImportXML)
+        FileDialog(g.OpenFileDialog2, xml, g.mnuImportXML)
         Assert.Equal("X1,新しいデータ 無題 - 大梁の設計 150 400", String.Join(" ", Titles(g), g.Text, g.txtDatf6.Text, g.txtDatf0.Text))
         Assert.Equal({"現在のデータを破棄してもよろしいですか？"}, Messages)
     End Sub

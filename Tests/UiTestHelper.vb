@@ -26,13 +26,15 @@ Public Module UiTestHelper
     End Function
 
     ' Answers the file dialog that command opens with the path p, once the dialog has listed its
-    ' folder (accepting sooner can crash Mono's folder-listing thread).
+    ' folder (accepting sooner can crash Mono's folder-listing thread). The path is also typed into
+    ' the dialog's file name box, for commands that clear FileName before they show it.
     Public Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
         d.FileName = p
         WhenShown(Of Form)(Sub(x)
                                For i As Integer = 1 To 10
                                    Threading.Thread.Sleep(30) : Application.DoEvents()
                                Next
+                               x.Controls.OfType(Of ComboBox)()(1).Text = p
                                x.AcceptButton.PerformClick()
                            End Sub)
         command.PerformClick()
