@@ -769,6 +769,27 @@ Partial Public Class frmMain
         Next
     End Sub
 
+    Private Sub ShowLoadData(ByVal nTarget As Integer)
+        Dim nLoad As Integer = dati1(5 + nTarget)
+        If nLoad = 0 Then
+            InitLoadData(nTarget)
+            Exit Sub
+        End If
+        picLoad(nTarget).Image = My.Resources.ResourceManager.GetObject("Cybebex" & cybebex_list(nLoad))
+        lblBoth(nTarget).Text = IIf(dati2(nTarget) = 1, "両側", "片側")
+        lblName(nTarget).Text = dat_name(nTarget)
+        For i As Integer = 0 To 4
+            If i < load_def(nLoad, 0) Then
+                lblInp1(nTarget, i).Text = dis_inp1(load_def(nLoad, i + 1))
+                lblInp2(nTarget, i).Text = FloatToStr(datf2(nTarget, i), 0) & " " & dis_inp2(load_def(nLoad, i + 1))
+            Else
+                lblInp1(nTarget, i).Text = ""
+                lblInp2(nTarget, i).Text = ""
+            End If
+        Next
+        lblDelete(nTarget).Visible = True
+    End Sub
+
     ' 荷重ダイアログ表示
     Private Sub EditLoad(ByVal nTarget As Integer)
         Dim Dlg As New frmInputLoad()
@@ -782,6 +803,7 @@ Partial Public Class frmMain
         For i = 0 To 4
             Dlg.Param(i) = datf2(nTarget, i)
         Next
+        Dlg.load_def = load_def : Dlg.dis_inp1 = dis_inp1 : Dlg.dis_inp2 = dis_inp2
         If Dlg.ShowDialog() = DialogResult.OK Then
             dati1(5 + nTarget) = Dlg.nLoad
             dati1(nTarget) = cybebex_list(Dlg.nLoad)
