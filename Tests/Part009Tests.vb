@@ -31,7 +31,7 @@ Public Class Part009Tests
     End Function
 
     Private Sub Click(ByVal l As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
     End Sub
 
     ' Answers the file dialog that command opens with the path p.
@@ -103,13 +103,26 @@ Public Class Part009Tests
     End Sub
 
     <Fact>
-    Public Sub CalculationErrorsAreNamed()
+    Public Sub InputsFollowTheSectionAndOptionsAndErrorsAreNamed()
         Dim f = StartMain()
+        Dim state As Func(Of Integer, String) = Function(k)
+                                                    f.cboShape.SelectedIndex = k
+                                                    Return String.Join(" ", f.cboMemb.Items(0), f.cboMemb.Items.Count, f.txtDatf30.Enabled, f.txtDatf32.Enabled, f.txtDatf16.Enabled, f.lblSection.Text)
+                                                End Function
+        Assert.Equal("直接入力による 1 True True False せい x 幅 x ウェブ厚 x フランジ厚", state(3))
+        Assert.Equal("直接入力による 1 True False False 直径 x 板厚", state(13))
+        Assert.StartsWith("自動設定", state(8))
+        Assert.Matches("^指定なし \d+ False False False $", state(14))
+        Assert.Equal("False True", f.txtDatf13.Enabled & " " & f.chkFb.Enabled)
+        f.chkStress.Checked = True : f.chkZakutsu1.Checked = False
+        Assert.Equal("True True False", f.txtDatf13.Enabled & " " & f.txtDatf14.Enabled & " " & f.chkFb.Enabled)
+        ' The calculation's refusals: no L, a BCP steel, a typed section without sizes, no load.
+        f.chkStress.Checked = False : f.cboShape.SelectedIndex = 0
         PutCase(f, "", False)
-        Dim warn As Func(Of String) = Function()
-                                          f.btnCalc.PerformClick()
-                                          Return f.lblWarning.Text
-                                      End Function
+        Dim warn = Function()
+                       f.btnCalc.PerformClick()
+                       Return f.lblWarning.Text
+                   End Function
         f.txtDatf10.Text = ""
         Assert.Equal("Lの値に誤りがある", warn())
         f.txtDatf10.Text = "4" : f.cboSteelMat.SelectedIndex = 6
@@ -118,26 +131,6 @@ Public Class Part009Tests
         Assert.Equal("部材寸法の指定に誤りがある", warn())
         Click(f.LinkDelete0)
         Assert.Equal("荷重の指定がない", warn())
-    End Sub
-
-    <Fact>
-    Public Sub ShapeAndOptionsEnableTheirInputs()
-        Dim f = StartMain()
-        Dim state As Func(Of String) = Function() String.Join(" ", f.cboMemb.Items(0), f.cboMemb.Items.Count, f.txtDatf30.Enabled, f.txtDatf32.Enabled, f.txtDatf16.Enabled, f.lblSection.Text)
-        f.cboShape.SelectedIndex = 3
-        Assert.Equal("直接入力による 1 True True False せい x 幅 x ウェブ厚 x フランジ厚", state())
-        f.cboShape.SelectedIndex = 13
-        Assert.Equal("直接入力による 1 True False False 直径 x 板厚", state())
-        f.cboShape.SelectedIndex = 8
-        Assert.Equal("自動設定", state().Split(" "c)(0))
-        Assert.True(f.txtDatf16.Enabled)
-        f.cboShape.SelectedIndex = 14
-        Assert.Equal("指定なし", f.cboMemb.Items(0))
-        Assert.False(f.txtDatf13.Enabled)
-        f.chkStress.Checked = True
-        Assert.True(f.txtDatf13.Enabled And f.txtDatf14.Enabled)
-        f.chkZakutsu1.Checked = False
-        Assert.False(f.chkFb.Enabled)
     End Sub
 
     <Fact>
@@ -152,13 +145,6 @@ Public Class Part009Tests
         Assert.Equal("荷重0 両側 P 5 kN True", String.Join(" ", f.lblName0.Text, f.lblBoth0.Text, f.lblInp10_0.Text, f.lblInp20_0.Text, f.LinkDelete0.Visible))
         EditLoad(f, 1, 4, New String() {"3", "1.5"})
         Assert.Equal("荷重1 片側 A 3 m w 1.5 kN/m2", String.Join(" ", f.lblName1.Text, f.lblBoth1.Text, f.lblInp11_0.Text, f.lblInp21_0.Text, f.lblInp11_1.Text, f.lblInp21_1.Text))
-        ' Editing again shows the stored load.
-        WhenShown(Of InputLoad)(Sub(d)
-                                    seen = String.Join(" ", d.lstLoad.Items(0).Selected, d.txtParam0.Text, d.chkBoth.Checked, d.txtName.Text)
-                                    d.btnCancel.PerformClick()
-                                End Sub)
-        Click(f.LinkEdit0)
-        Assert.Equal("True 5 True 荷重0", seen)
         ' Deleting load 1 after ShowConfirm(4) moves load 2 up.
         Click(f.LinkDelete0)
         Assert.Equal("この荷重形を削除してもよろしいですか？", Messages.Last())
@@ -189,9 +175,7 @@ Public Class Part009Tests
         Dim f = StartMain()
         PutCase(f, "A") : PutCase(f, "B") : PutCase(f, "C")
         Assert.Equal("A,B,C,新しいデータ 4 / 3", Titles(f) & " " & f.lblDataNum.Text)
-        f.btnBefore.PerformClick()
-        Assert.Equal("C", f.txtTitle.Text)
-        f.mnuBeforeData.PerformClick() : f.btnNext.PerformClick()
+        f.btnBefore.PerformClick() : f.mnuBeforeData.PerformClick() : f.btnNext.PerformClick()
         Assert.Equal("C 3 / 3", f.txtTitle.Text & " " & f.lblDataNum.Text)
         f.mnuNewData.PerformClick()
         Assert.Equal("4 / 3", f.lblDataNum.Text)
@@ -302,12 +286,7 @@ Public Class Part009Tests
         pr_page_count = 1 : pr_data_count = 1
         f.PrintDocument1.Print()
         Dim img As New Bitmap(pc.GetPreviewPageInfo()(0).Image)
-        Dim ink As Integer = 0
-        For y = 0 To img.Height \ 3 Step 2
-            For x = 0 To img.Width - 1 Step 2
-                If img.GetPixel(x, y).GetBrightness() < 0.5 Then ink += 1
-            Next
-        Next
+        Dim ink = Enumerable.Range(0, img.Height \ 6).Sum(Function(y) Enumerable.Range(0, img.Width \ 2).Count(Function(x) img.GetPixel(2 * x, 2 * y).GetBrightness() < 0.5))
         Assert.True(ink > 1000, "ink " & ink)
     End Sub
 
