@@ -34,13 +34,6 @@ Public Class Part009Tests
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
     End Sub
 
-    ' Answers the file dialog that command opens with the path p.
-    Private Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
-        d.FileName = p
-        WhenShown(Of Form)(Sub(x) x.AcceptButton.PerformClick())
-        command.PerformClick()
-    End Sub
-
     ' Load slot (0-2) gets list item `item` with values v; returns what look read in the dialog.
     Private Function EditLoad(ByVal f As SCol1Main, ByVal slot As Integer, ByVal item As Integer, ByVal v() As String, Optional ByVal look As Func(Of InputLoad, String) = Nothing) As String
         Dim seen As String = ""
