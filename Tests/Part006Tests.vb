@@ -7,8 +7,6 @@ Imports Slab
 ' 006_Slab: the jobs of issue 12, run from the program's start.
 Public Class Part006Tests
 
-    Private Const NA As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
     ' Sub Main's setup, then the real main window.
     Private Function Start() As frmMain
         UiTestHelper.Start()
@@ -38,18 +36,6 @@ Public Class Part006Tests
     Private Sub Finish(ByVal f As frmMain)
         MessageAnswer = DialogResult.Yes
         f.Close()
-    End Sub
-
-    Private Sub Click(ByVal l As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", NA).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
-    End Sub
-
-    ' Answers the next file dialog with a path, as a user typing it and pressing its button.
-    Private Sub AnswerFile(ByVal dlg As FileDialog, ByVal path As String)
-        WhenShown(Of Form)(Sub(d)
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", NA).GetValue(dlg), ComboBox).Text = path
-                               CType(GetType(FileDialog).GetField("openSaveButton", NA).GetValue(dlg), Button).PerformClick()
-                           End Sub)
     End Sub
 
     Private Function Titles(ByVal f As frmMain) As String()
@@ -142,11 +128,9 @@ Public Class Part006Tests
     ' Saves through the dialog, starts anew and opens the file again.
     Private Sub SaveNewOpen(ByVal f As frmMain, ByVal fn As String)
         File.Delete(fn)
-        AnswerFile(f.SaveFileDialog1, fn)
-        f.mnuName.PerformClick()
+        FileDialog(f.SaveFileDialog1, fn, f.mnuName)
         f.mnuNew.PerformClick()
-        AnswerFile(f.OpenFileDialog1, fn)
-        f.btnOpen.PerformClick()
+        FileDialog(f.OpenFileDialog1, fn, f.btnOpen)
     End Sub
 
     <Fact>
@@ -160,8 +144,7 @@ Public Class Part006Tests
         f.txtTitle.Text = "A2"
         f.btnSave.PerformClick()
         f.mnuNew.PerformClick()
-        AnswerFile(f.OpenFileDialog1, Path.Combine(Path.GetTempPath(), "slab006.R01"))
-        f.mnuOpen.PerformClick()
+        FileDialog(f.OpenFileDialog1, Path.Combine(Path.GetTempPath(), "slab006.R01"), f.mnuOpen)
         Assert.Equal({"A2", "B", "新しいデータ"}, Titles(f))
         ' XML keeps the input only: the results come from a new calculation.
         SaveNewOpen(f, Path.Combine(Path.GetTempPath(), "slab006.xml"))
@@ -177,13 +160,11 @@ Public Class Part006Tests
         Dim f As frmMain = StartWithCases("A")
         Dim fn As String = Path.Combine(Path.GetTempPath(), "slab006old.R01")
         File.Delete(fn)
-        AnswerFile(f.SaveFileDialog1, fn)
-        f.mnuNameOld.PerformClick()
+        FileDialog(f.SaveFileDialog1, fn, f.mnuNameOld)
         Assert.Equal(1901, BitConverter.ToInt16(File.ReadAllBytes(fn), 2))
         MessageAnswer = DialogResult.Yes
         f.mnuNew.PerformClick()
-        AnswerFile(f.OpenFileDialog1, fn)
-        f.mnuOpen.PerformClick()
+        FileDialog(f.OpenFileDialog1, fn, f.mnuOpen)
         Assert.Equal({"A", "新しいデータ"}, Titles(f))
         Assert.Equal("8.9", f.lblResf0.Text.Trim())
         Finish(f)
@@ -199,8 +180,7 @@ Public Class Part006Tests
             w.Write(-1) : w.Write(4) : w.Write(System.Text.Encoding.GetEncoding(932).GetBytes("床S1"))
         End Using
         Dim f As frmMain = Start()
-        AnswerFile(f.OpenFileDialog1, fn)
-        f.mnuOpen.PerformClick()
+        FileDialog(f.OpenFileDialog1, fn, f.mnuOpen)
         Assert.Equal({"床S1", "新しいデータ"}, Titles(f))
         Assert.Equal("3.5", f.txtDatf0.Text)
         Finish(f)
@@ -256,17 +236,17 @@ Public Class Part006Tests
                                        Assert.Equal("0.33", d.Label1.Text)
                                        Assert.Equal(Color.LightBlue, d.Label4.BackColor)
                                        Assert.Equal(Color.OrangeRed, d.Label11.ForeColor)
-                                       GetType(Control).GetMethod("OnClick", NA).Invoke(d.Label27, New Object() {EventArgs.Empty})
+                                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.Label27, New Object() {EventArgs.Empty})
                                        Assert.Equal({Color.LightBlue, Color.White}, {d.Label27.BackColor, d.Label4.BackColor})
-                                       Click(d.LinkNext)
+                                       ClickLink(d.LinkNext)
                                        Assert.Equal(1, d.cboID.SelectedIndex)
                                        ' The bond perimeter counts where it needs more: 900 / 600 mm.
                                        d.svf2(0) = 900
-                                       Click(d.LinkBefore) : Click(d.LinkBefore)
+                                       ClickLink(d.LinkBefore) : ClickLink(d.LinkBefore)
                                        Assert.Equal({"0", "1.50"}, {CStr(d.cboID.SelectedIndex), d.Label1.Text})
                                        d.btnOk.PerformClick()
                                    End Sub)
-        Click(f.LinkSelectBar)
+        ClickLink(f.LinkSelectBar)
         Assert.Equal({"   D13", "@150", " 0.56"}, {f.cboBarKei0.Text, f.cboBarPitch0.Text, f.lblResf28.Text})
         Finish(f)
     End Sub
@@ -280,7 +260,7 @@ Public Class Part006Tests
                                         d.cboBarPitch0.SelectedIndex = 6
                                         d.btnOk.PerformClick()
                                     End Sub)
-        Click(f.LinkDefBar)
+        ClickLink(f.LinkDefBar)
         GetBarDef(1, 7, def)
         Assert.Equal({4, 6}, def.Take(2))
         f.mnuNew.PerformClick()
@@ -298,7 +278,7 @@ Public Class Part006Tests
                                     d.cboMat(0).SelectedIndex = 1
                                     d.btnOK.PerformClick()
                                 End Sub)
-        Click(f.LinkBarMat)
+        ClickLink(f.LinkBarMat)
         Assert.Equal(1, modMain.kei_mat(0))
         PutBarMat(old)
         Finish(f)
