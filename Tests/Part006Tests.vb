@@ -7,6 +7,9 @@ Imports Slab
 ' 006_Slab: the jobs of issue 12, run from the program's start.
 Public Class Part006Tests
 
+    ' A folder of its own, so that the file dialogs list few files.
+    Private ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "Part006")).FullName
+
     ' Sub Main's setup, then the real main window.
     Private Function Start() As frmMain
         UiTestHelper.Start()
@@ -87,6 +90,12 @@ Public Class Part006Tests
         Fill(f, "A", "4", "")
         f.btnCalc.PerformClick()
         Assert.Equal("Lyの値に誤りがある", f.lblWarning.Text)
+        f.cboBound.SelectedIndex = 1 : Fill(f, "A")
+        f.btnCalc.PerformClick()
+        Assert.Equal("9.7", f.lblResf0.Text.Trim())          ' PlateStr: 0.0757 w lx^2 at ly/lx 1.5
+        f.cboBound.SelectedIndex = 5 : Fill(f, "A", "2.5")
+        f.btnCalc.PerformClick()
+        Assert.Equal("辺長比が適用外", f.lblWarning.Text)
         Finish(f)
     End Sub
 
@@ -137,17 +146,17 @@ Public Class Part006Tests
     Public Sub FilesSaveAndOpenBinaryAndXml()
         Dim f As frmMain = StartWithCases("A", "B")
         MessageAnswer = DialogResult.Yes
-        SaveNewOpen(f, Path.Combine(Path.GetTempPath(), "slab006.R01"))
+        SaveNewOpen(f, Path.Combine(Dir, "slab006.R01"))
         Assert.Equal({"A", "B", "新しいデータ"}, Titles(f))
         Assert.Equal("8.9", f.lblResf0.Text.Trim())
         Assert.Equal("slab006 - スラブの設計", f.Text)
         f.txtTitle.Text = "A2"
         f.btnSave.PerformClick()
         f.mnuNew.PerformClick()
-        FileDialog(f.OpenFileDialog1, Path.Combine(Path.GetTempPath(), "slab006.R01"), f.mnuOpen)
+        FileDialog(f.OpenFileDialog1, Path.Combine(Dir, "slab006.R01"), f.mnuOpen)
         Assert.Equal({"A2", "B", "新しいデータ"}, Titles(f))
         ' XML keeps the input only: the results come from a new calculation.
-        SaveNewOpen(f, Path.Combine(Path.GetTempPath(), "slab006.xml"))
+        SaveNewOpen(f, Path.Combine(Dir, "slab006.xml"))
         Assert.Equal({"A2", "B", "新しいデータ"}, Titles(f))
         Assert.Equal("", f.lblResf0.Text)
         f.btnCalc.PerformClick()
@@ -158,7 +167,7 @@ Public Class Part006Tests
     <Fact>
     Public Sub SaveInTheOldFormatAndOpenAgain()
         Dim f As frmMain = StartWithCases("A")
-        Dim fn As String = Path.Combine(Path.GetTempPath(), "slab006old.R01")
+        Dim fn As String = Path.Combine(Dir, "slab006old.R01")
         File.Delete(fn)
         FileDialog(f.SaveFileDialog1, fn, f.mnuNameOld)
         Assert.Equal(1901, BitConverter.ToInt16(File.ReadAllBytes(fn), 2))
@@ -172,7 +181,7 @@ Public Class Part006Tests
 
     <Fact>
     Public Sub OpenReadsTheDotNetBinaryFormat()
-        Dim fn As String = Path.Combine(Path.GetTempPath(), "slab006net.R01")
+        Dim fn As String = Path.Combine(Dir, "slab006net.R01")
         Using w As New BinaryWriter(File.Create(fn))
             For Each v As Short In {1, 5101, 0, 0} : w.Write(v) : Next
             For k As Integer = 0 To 46 : w.Write(If(k = 0, 3.5, 0.0)) : Next
