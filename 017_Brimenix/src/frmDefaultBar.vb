@@ -5,7 +5,14 @@ Public Class frmDefaultBar
     ''' <summary>
     ''' Inclusive last row index; rows run in screen order.
     ''' </summary>
-    Dim nPos As Integer = 7
+    Public nPos As Integer = 7
+    ''' <summary>
+    ''' The caller's tables: OK writes into this def_bar array. m_Name, when set, names the rows.
+    ''' </summary>
+    Public def_bar() As Integer = modMain.def_bar
+    Public kei() As String = modMain.kei
+    Public at_n() As String = modMain.at_n
+    Public m_Name() As String
 
     Private Sub frmDefaultBar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -29,6 +36,14 @@ Public Class frmDefaultBar
 
         Dim i As Integer
         Dim j As Integer
+        Dim lblName() As Label = {Label56, Label55, Label52, Label50, Label40, Label39, Label37, Label34}
+
+        For i = 0 To 7
+            If m_Name IsNot Nothing AndAlso i <= nPos Then lblName(i).Text = m_Name(i)
+            lblName(i).Visible = i <= nPos
+            cboBarKei(i).Visible = i <= nPos
+            cboBarPitch(i).Visible = i <= nPos
+        Next
 
         For i = 0 To nPos
             For j = 0 To 8

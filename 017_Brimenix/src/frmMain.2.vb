@@ -4,7 +4,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 #Region "コントロール"
-	Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
 		
 		Dim j As Integer
@@ -153,7 +153,7 @@ Partial Public Class frmMain
         PanelResult.BackColor = GetBackColor()
 		
 		GetBarMat(kei_mat)
-        GetBarDef(13, 7, def_bar)
+        GetBarDef(13, 15, def_bar)
 		
 		pr_xw = 92
         pr_yw = 19

@@ -23,6 +23,16 @@ Partial Public Class frmMain
 
     Private pr_flag() As Integer
 
+    Const MD_NEW As Integer = 0
+    Const MD_OLD As Integer = 1
+    Const A_LBL_RESF As Integer = 33
+    Private lblResf(A_LBL_RESF) As Label
+    Private m_dsp(A_LBL_RESF) As String
+    Private dsp_flag(A_LBL_RESF) As Integer
+    Private cboBarKei(7) As ComboBox
+    Private cboBarPitch(7) As ComboBox
+    Private RecentFile As String
+
     ''' <summary>
     ''' Reads the legacy binary format. The field order per record must match DataToOldFile: a
     ''' 51-character title, 16 Singles into datf, 5 by 8 Singles into resf, 24 bar Shorts, three
@@ -758,7 +768,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim ret As Integer
 
         ' If ShowConfirm(1) returns 0 the data is saved first, -1 cancels the close, and any other

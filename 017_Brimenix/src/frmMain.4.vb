@@ -405,7 +405,7 @@ Partial Public Class frmMain
 
         If defbarForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The bar defaults are stored only when the dialog is closed with OK.
-            Call PutBarDef(13, 7, def_bar)
+            Call PutBarDef(13, 15, def_bar)
         End If
 
         defbarForm.Dispose()
