@@ -440,7 +440,7 @@ Partial Class frmMain
         'btnSave
         '
         Me.btnSave.Name = "btnSave"
-        Me.btnSave.Text = "上書き保存"
+        Me.btnSave.Text = "保存"
         '
         'btnPrint
         '
@@ -450,12 +450,12 @@ Partial Class frmMain
         'btnPreview
         '
         Me.btnPreview.Name = "btnPreview"
-        Me.btnPreview.Text = "印刷プレビュー"
+        Me.btnPreview.Text = "プレビュー"
         '
         'btnDuplicate
         '
         Me.btnDuplicate.Name = "btnDuplicate"
-        Me.btnDuplicate.Text = "直前のデータをコピー"
+        Me.btnDuplicate.Text = "コピー"
         '
         'ToolStripSeparator3
         '
@@ -470,7 +470,7 @@ Partial Class frmMain
         '
         Me.cboTitle.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboTitle.Name = "cboTitle"
-        Me.cboTitle.Size = New System.Drawing.Size(220, 23)
+        Me.cboTitle.Size = New System.Drawing.Size(180, 23)
         Me.cboTitle.ToolTipText = "現在表示しているデータ"
         '
         'lblDataNum
@@ -481,17 +481,17 @@ Partial Class frmMain
         'btnBefore
         '
         Me.btnBefore.Name = "btnBefore"
-        Me.btnBefore.Text = "前のデータ"
+        Me.btnBefore.Text = "前へ"
         '
         'btnNext
         '
         Me.btnNext.Name = "btnNext"
-        Me.btnNext.Text = "次のデータ"
+        Me.btnNext.Text = "次へ"
         '
         'btnNewData
         '
         Me.btnNewData.Name = "btnNewData"
-        Me.btnNewData.Text = "新しいデータ"
+        Me.btnNewData.Text = "新規"
         '
         'btnPutData
         '
