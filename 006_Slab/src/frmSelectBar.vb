@@ -45,16 +45,17 @@ Partial Public Class frmSelectBar
     Private ft(7) As Double              '押され剛性一時保存用配列
 
     ''' <summary>
-    ''' Public, so code outside the form can read and write these values. Holds 5 slots, indices 0
-    ''' to 4, as do svf2 and svf3.
+    ''' Public, so code outside the form can read and write these values. Holds 8 slots, indices 0
+    ''' to 7, as do svf2 and svf3.
     ''' </summary>
-    Public svf1(4) As Double             'スラブ剛性用配列
-    Public svf2(4) As Double             'スラブ剛性用配列
-    Public svf3(4) As Double             'スラブ剛性用配列
+    Public svf1(7) As Double             'スラブ剛性用配列
+    Public svf2(7) As Double             'スラブ剛性用配列
+    Public svf3(7) As Double             'スラブ剛性用配列
     ''' <summary>
-    ''' 15 slots, indices 0 to 14.
+    ''' 24 slots, indices 0 to 23.
     ''' </summary>
-    Public svi1(14) As Integer
+    Public svi1(23) As Integer
+    Public JobFlag As Integer = -1       '階段の計算ケース（-1:スラブの4箇所）
     Public load_case As Integer
     Public atf(,) As Double              '鉄筋断面積（系,ピッチ）呼出側で設定
     Public atp(,) As Double              '鉄筋周長（系,ピッチ）呼出側で設定
@@ -71,6 +72,15 @@ Partial Public Class frmSelectBar
                 AddHandler lblResf(k, p).Click, AddressOf lblResf_Click
             Next p
         Next k
+        ' 階段（017）: 計算ケースごとの設計箇所
+        If JobFlag >= 0 Then
+            Dim pos() As String = {"段床X方向上端筋", "段床X方向下端筋", "段床Y方向上端筋", "段床Y方向下端筋", "踊場X方向上端筋", "踊場X方向下端筋", "踊場Y方向上端筋", "踊場Y方向下端筋"}
+            Dim stair()() As Integer = {New Integer() {4, 5, 6, 7}, New Integer() {4, 5, 6, 7}, New Integer() {0, 1, 2, 3, 4, 5, 6, 7}, New Integer() {0, 1, 4, 5}, New Integer() {0, 1, 4, 5}, New Integer() {6}}
+            cboID.Items.Clear()
+            For Each k In stair(JobFlag)
+                cboID.Items.Add(pos(k))
+            Next
+        End If
         cboID.SelectedIndex = id
     End Sub
 
@@ -113,7 +123,7 @@ Partial Public Class frmSelectBar
     End Sub
 
     Private Sub LinkNext_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkNext.LinkClicked
-        If id < MAX_POS Then cboID.SelectedIndex = id + 1
+        If id < cboID.Items.Count - 1 Then cboID.SelectedIndex = id + 1
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click

@@ -623,6 +623,7 @@ Partial Public Class frmMain
         Dim f As New frmSelectBar
 
         f.JobFlag = dati(2)
+        f.atf = atf : f.atp = atp
         ' Row j, column i of bar_pla sits at 8*j + i. Cases below 2 pass columns 4 to 7 and case 2
         ' passes all eight. Cases 3 and 4 pass columns 0, 1, 4 and 5 packed into slots 0 to 3, and
         ' any other case passes column 6 only.
