@@ -5,7 +5,7 @@ Partial Public Class frmMain
 
     '変数定義
     Private Counter As Integer          ' 現在のデータ数
-    Private CurData As Integer          ' 現在の表示データ番号
+    Private CurData As Integer = 1      ' 現在の表示データ番号
     Private CurMode As Integer          '  0:新規データ
     '  1:既存データ表示中
     Private Data() As OneData           ' データ
