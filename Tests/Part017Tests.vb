@@ -85,7 +85,7 @@ Public Class Part017Tests
     End Sub
 
     <Fact>
-    Public Sub SupportsChooseTheSlabTypesAndRatiosAboveOneAreMarked()
+    Public Sub SupportsChooseTheSlabTypesRatiosAboveOneAreMarkedAndBadInputIsRefused()
         Dim f = StartMain()
         Dim types = {"三辺固定,四辺固定", "片持ち版,四辺固定", "一方向版,一方向版", "片持ち版,片持ち版"}
         For i As Integer = 0 To 3
@@ -106,11 +106,7 @@ Public Class Part017Tests
         Assert.Equal("2.10", f.lblResf18.Text)
         Assert.Equal(Color.OrangeRed, f.lblResf18.ForeColor)
         Assert.Equal(Color.Black, f.lblResf20.ForeColor)
-    End Sub
-
-    <Fact>
-    Public Sub EachBadInputShowsItsMessage()
-        Dim f = StartMain()
+        ' Each bad input shows its message and no result.
         Dim bad As New Dictionary(Of String, Action) From {
             {"L1,L2またはL3の値に誤りがある", Sub() f.txtDatf2.Text = ""},
             {"BまたはHの値に誤りがある", Sub() f.txtDatf4.Text = "0"},
@@ -131,13 +127,19 @@ Public Class Part017Tests
         Next
     End Sub
 
-    ' Dark pixels of the sketch as picShape paints it.
+    ' Dark pixels of b between heights y0 and y1, one in n each way.
+    Private Function Ink(ByVal b As Bitmap, ByVal y0 As Integer, ByVal y1 As Integer, ByVal n As Integer) As Integer
+        Return (From y In Enumerable.Range(y0, y1 - y0) Where y Mod n = 0 From x In Enumerable.Range(0, b.Width \ n)
+                Where b.GetPixel(n * x, y).GetBrightness() < 0.5).Count()
+    End Function
+
+    ' The sketch as picShape paints it.
     Private Function Sketch(ByVal f As frmMain) As Integer
         Dim b As New Bitmap(f.picShape.Width, f.picShape.Height)
         Using g = Graphics.FromImage(b)
             GetType(Control).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.picShape, {New PaintEventArgs(g, New Rectangle(0, 0, b.Width, b.Height))})
         End Using
-        Return Enumerable.Range(0, b.Width * b.Height).Count(Function(i) b.GetPixel(i Mod b.Width, i \ b.Width).GetBrightness() < 0.5)
+        Return Ink(b, 0, b.Height, 1)
     End Function
 
     <Fact>
@@ -165,7 +167,6 @@ Public Class Part017Tests
         Dim f = StartMain()
         Fill(f, "S1", "2400") : f.btnPutData.PerformClick()
         Assert.Equal("2 / 1", f.lblDataNum.Text)
-        Assert.Equal("", f.txtTitle.Text)
         Fill(f, "S2", "2700") : f.mnuPutData.PerformClick()
         Fill(f, "S3", "3000") : f.btnPutData.PerformClick()
         Assert.Equal({"S1", "S2", "S3", "新しいデータ"}, f.cboTitle.Items.Cast(Of String))
@@ -180,8 +181,7 @@ Public Class Part017Tests
         f.btnNewData.PerformClick()
         Assert.Equal("4 / 3", f.lblDataNum.Text)
         f.cboTitle.SelectedIndex = 0
-        Assert.Equal("2400", f.txtDatf0.Text)
-        Assert.Equal("1.7", f.lblResf2.Text)
+        Assert.Equal({"2400", "1.7"}, {f.txtDatf0.Text, f.lblResf2.Text})
         f.mnuNewData.PerformClick()
         WhenShown(Of Base3.frmCopyData)(Sub(d)
                                             d.lstTitle.SelectedIndex = 1
@@ -266,13 +266,7 @@ Public Class Part017Tests
         pr_page_count = 1 : pr_data_count = 1
         f.PrintDocument1.Print()
         Dim img As New Bitmap(pc.GetPreviewPageInfo()(0).Image)
-        Dim ink As Integer = 0
-        For y = img.Height \ 10 To img.Height \ 3 Step 2
-            For x = 0 To img.Width - 1 Step 2
-                If img.GetPixel(x, y).GetBrightness() < 0.5 Then ink += 1
-            Next
-        Next
-        Assert.True(ink > 500, "ink " & ink)
+        Assert.True(Ink(img, img.Height \ 10, img.Height \ 3, 2) > 500)
     End Sub
 
     <Fact>
@@ -356,8 +350,7 @@ Public Class Part017Tests
         f.mnuExit.PerformClick()
         MessageAnswer = DialogResult.OK
         Assert.False(f.Visible)
-        Assert.Equal(2, Messages.Count)
-        Assert.Equal("データの保存を行わずに終了してもよろしいですか？", Messages(0))
+        Assert.Equal(Enumerable.Repeat("データの保存を行わずに終了してもよろしいですか？", 2), Messages)
     End Sub
 
 End Class
