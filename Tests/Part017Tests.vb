@@ -28,9 +28,9 @@ Public Class Part017Tests
         Return f
     End Function
 
-    ' L1 2400, L2 1200, L3 1200, L4 100, B 300, H 150, t 150, dt 40, w1 8, w2 7 kN/m2.
+    ' L1 2400, L2 1200, L3 1100, L4 100, B 300, H 150, t 150, dt 40, w1 8, w2 7 kN/m2.
     Private Sub Fill(ByVal f As frmMain, ByVal t As String, ByVal l1 As String)
-        f.txtTitle.Text = t : f.txtDatf0.Text = l1 : f.txtDatf1.Text = "1200" : f.txtDatf2.Text = "1200"
+        f.txtTitle.Text = t : f.txtDatf0.Text = l1 : f.txtDatf1.Text = "1200" : f.txtDatf2.Text = "1100"
         f.txtDatf3.Text = "100" : f.txtDatf4.Text = "300" : f.txtDatf5.Text = "150" : f.txtDatf6.Text = "150"
         f.txtDatf7.Text = "40" : f.txtDatf8.Text = "8" : f.txtDatf9.Text = "7"
     End Sub
@@ -69,12 +69,12 @@ Public Class Part017Tests
         Fill(f, "S1", "2400")
         f.btnCalc.PerformClick()
         Assert.Equal("", f.lblWarning.Text)
-        ' Flight per tread: M = 8 x 0.3 x 1.2^2 / 2, at = M / (195 x 0.2545 x 7/8), 1-D10.
-        Assert.Equal({"1.7", "40", "1-D10", "0.56"}, {f.lblResf2.Text, f.lblResf28.Text, f.lblResf10.Text, f.lblResf18.Text})
+        ' Flight per tread: M = 8 x 0.3 x 1.1^2 / 2, at = M / (195 x 0.2545 x 7/8), 1-D10.
+        Assert.Equal({"1.5", "33", "1-D10", "0.47"}, {f.lblResf2.Text, f.lblResf28.Text, f.lblResf10.Text, f.lblResf18.Text})
         Assert.Equal({"片持ち版", "三辺固定"}, {f.lblResf24.Text, f.lblResf25.Text})
-        ' The landing, L2 1.2 by 2 L3 + L4 = 2.5 m, from PlateStr; D10 at the widest pitch that holds.
+        ' The landing, L2 1.2 by 2 L3 + L4 = 2.3 m, from PlateStr; D10 at the widest pitch that holds.
         Dim ts(5) As Double
-        Assert.Equal(0, RCS8.PlateStr(2, 1.2, 2.5, 7, ts))
+        Assert.Equal(0, RCS8.PlateStr(2, 1.2, 2.3, 7, ts))
         Assert.Equal(ts(0).ToString("###0.0"), f.lblResf4.Text)
         Dim at As Double = 1000000.0 * ts(0) / (195 * 110 * 7 / 8)
         Assert.Equal(at.ToString("####0"), f.lblResf30.Text)
@@ -98,12 +98,12 @@ Public Class Part017Tests
             Assert.Equal(types(i), f.lblResf24.Text & "," & f.lblResf25.Text)
             Assert.NotEqual("", f.lblResf6.Text & f.lblResf4.Text)
         Next
-        ' One D10 bar under a heavy flight: 2.10 is drawn OrangeRed.
+        ' One D10 bar under a heavy flight: 1.77 is drawn OrangeRed.
         f.mnuNew.PerformClick()
         Fill(f, "S", "2400")
         f.txtDatf8.Text = "30" : f.txtDati.Value = 1
         f.btnCalc.PerformClick()
-        Assert.Equal("2.10", f.lblResf18.Text)
+        Assert.Equal("1.77", f.lblResf18.Text)
         Assert.Equal(Color.OrangeRed, f.lblResf18.ForeColor)
         Assert.Equal(Color.Black, f.lblResf20.ForeColor)
         ' Each bad input shows its message and no result.
@@ -181,7 +181,7 @@ Public Class Part017Tests
         f.btnNewData.PerformClick()
         Assert.Equal("4 / 3", f.lblDataNum.Text)
         f.cboTitle.SelectedIndex = 0
-        Assert.Equal({"2400", "1.7"}, {f.txtDatf0.Text, f.lblResf2.Text})
+        Assert.Equal({"2400", "1.5"}, {f.txtDatf0.Text, f.lblResf2.Text})
         f.mnuNewData.PerformClick()
         WhenShown(Of Base3.frmCopyData)(Sub(d)
                                             d.lstTitle.SelectedIndex = 1
@@ -224,7 +224,7 @@ Public Class Part017Tests
             Assert.Equal({"S1", "S2", "新しいデータ"}, g.cboTitle.Items.Cast(Of String))
             Assert.Equal("p017 - 階段の設計", g.Text)
             ' The XML file keeps the inputs only.
-            Assert.Equal({"2400", If(ext = ".xml", "", "1.7")}, {g.txtDatf0.Text, g.lblResf2.Text})
+            Assert.Equal({"2400", If(ext = ".xml", "", "1.5")}, {g.txtDatf0.Text, g.lblResf2.Text})
             g.btnNext.PerformClick()
             Assert.Equal({"2700", "0.5", If(ext = ".xml", "", "一方向版")}, {g.txtDatf0.Text, g.txtDatf12.Text, g.lblResf24.Text})
             Assert.False(g.chkOpt10.Checked)
@@ -318,7 +318,7 @@ Public Class Part017Tests
         ClickLink(f.LinkBarMat)
         f.btnCalc.PerformClick()
         ' D10 at SD345: 215 N/mm2 instead of 195.
-        Assert.Equal("36", f.lblResf28.Text)
+        Assert.Equal("30", f.lblResf28.Text)
     End Sub
 
     <Fact>
