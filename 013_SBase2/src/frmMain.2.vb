@@ -240,13 +240,13 @@ Partial Public Class frmMain
                 Case 1
                     lblWarning.Text = "部材が指定されていない"
                 Case 2
-                    lblWarning.Text = "ガセットプレートの寸法に誤りがある"
+                    lblWarning.Text = "ベースプレートの寸法に誤りがある"
                 Case 3
                     lblWarning.Text = "ボルト本数が指定されていない"
                 Case 4
                     lblWarning.Text = "ボルトのピッチまたは「はしあき」の値に誤りがある"
                 Case 5
-                    lblWarning.Text = "耐力の安全率の値に誤りがある"
+                    lblWarning.Text = "入力値に誤りがある"
             End Select
             Exit Sub
         End If
