@@ -158,21 +158,21 @@ Module modMain
         RCS8.Print_1(g, f, RCS8.Inc(xp), 2, "設計応力：" + s(0) + s(1) + s(2))
 
         '   #### 検定 ####
-        s(0) = resf(2).ToString("##0.00") & " < 1.0  ( σc = " & resf(0).ToString("##0.00") & " / " _
+        s(0) = resf(2).ToString("##0.00") & If(resf(2) > 1.0, " > ", " < ") & "1.0  ( σc = " & resf(0).ToString("##0.00") & " / " _
             & resf(1).ToString("##0.00") & "N/mm2 )"
-        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "コンクリートの圧縮に関する検定比", 40, s(0))
-        s(0) = resf(9).ToString("##0.00") & " < 1.0  ( T = " & resf(3).ToString("####0") & "kN, Ta = " _
+        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "コンクリートの圧縮に関する検定比", 42, s(0))
+        s(0) = resf(9).ToString("##0.00") & If(resf(9) > 1.0, " > ", " < ") & "1.0  ( T = " & resf(3).ToString("####0") & "kN, Ta = " _
             & resf(4).ToString("####0") & "kN )"
-        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "アンカーボルトの引張に関する検定比", 40, s(0))
+        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "アンカーボルトの引張に関する検定比", 42, s(0))
         s(0) = resf(12).ToString("#####0") & "mm2" & If(resf(12) < resf(13), " < ", " > ") & "設計 at = " _
             & resf(13).ToString("#####0") & "  ( M = " & resf(6).ToString("####0") & "kN･m, j = " & resf(8).ToString("####0") & "mm )"
-        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "主筋の必要断面積 at", 27, s(0))
+        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "主筋の必要断面積 at", 30, s(0))
         s(0) = resf(17).ToString("#####0") & "kN" & If(resf(17) > resf(14), " > ", " < ") & "rQ = " _
             & resf(14).ToString("#####0") & "  ( α = " & resf(10).ToString("0.00") & ", pw = " & (100.0 * resf(11)).ToString("0.00") & "% )"
-        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "根巻き柱のせん断耐力", 27, s(0))
+        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "根巻き柱のせん断耐力", 30, s(0))
         s(0) = resf(19).ToString("#####0") & "kN" & If(resf(19) > resf(18), " > ", " < ") & "sQ = " _
-            & resf(18).ToString("#####0") & "  ( " & method_c(dati(11)) & " )"
-        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "ベース下面のせん断耐力", 27, s(0))
+            & resf(18).ToString("#####0") & ", " & method_c(dati(11))
+        RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "ベース下面のせん断耐力", 30, s(0))
     End Sub
 
     ' *********************************************************
