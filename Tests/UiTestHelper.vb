@@ -25,6 +25,26 @@ Public Module UiTestHelper
         Return CType(GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", flags).GetValue(app), Form)
     End Function
 
+    ' Answers the file dialog that command opens with the path p, once the dialog has listed its
+    ' folder (accepting sooner can crash Mono's folder-listing thread). The path is also typed into
+    ' the dialog's file name box, for commands that clear FileName before they show it.
+    Public Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
+        d.FileName = p
+        WhenShown(Of Form)(Sub(x)
+                               For i As Integer = 1 To 10
+                                   Threading.Thread.Sleep(30) : Application.DoEvents()
+                               Next
+                               x.Controls.OfType(Of ComboBox)()(1).Text = p
+                               x.AcceptButton.PerformClick()
+                           End Sub)
+        command.PerformClick()
+    End Sub
+
+    ' Clicks a link label's first link (LinkLabel has no PerformClick).
+    Public Sub ClickLink(ByVal l As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
+    End Sub
+
     ' Starts answering message boxes on this thread; clears the texts seen so far.
     Public Sub Start()
         Messages.Clear()
