@@ -43,13 +43,6 @@ Public Class Part013Tests
         Return String.Join("", Enumerable.Range(0, 8).Select(Function(i) If(f.PanelResult.Controls("lblResf" & i).ForeColor = Color.OrangeRed, "x", "-")))
     End Function
 
-    ' Answers the file dialog that command opens with the path p.
-    Private Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
-        d.FileName = p
-        WhenShown(Of Form)(Sub(x) x.AcceptButton.PerformClick())
-        command.PerformClick()
-    End Sub
-
     ' σc 100/90000 over Fc/3, 300/90000 over 2Fc/3 → 0.24; T = 100 over 4 x 0.75 x 314 x 235 = 221 kN;
     ' M = MS 60: at = 60e6 / (345 x 7/8 x 440) = 452 < 2 x 387; rQ = 60 / 0.6 = 100 against
     ' 500 x 385 x (1.69 x 1.05 + 0.5 x 295 x (0.00284 - 0.002)) = 366; sQ = 100 - 40 = 60 against 0.4 x (100 - 200) → 0.
