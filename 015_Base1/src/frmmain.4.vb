@@ -16,7 +16,7 @@ Partial Public Class frmMain
     ''' CurData is 1-based, so CurData = Counter+1 means the new entry.
     ''' </summary>
     Private Counter As Integer  '入力データ数(データセットの最大数)
-    Private CurData As Integer  '表示しているデータ数(入力モード時は入力中のデータ)
+    Private CurData As Integer = 1  '表示しているデータ数(入力モード時は入力中のデータ)
     Private CurMode As Integer  '0:表示,1:入力
     Private Data() As OneData   '現在の全データ (1～Counter)
     Private CurPath As String   '現在の全データのファイルパス名
@@ -26,6 +26,11 @@ Partial Public Class frmMain
     Private Const TITLE_NONE As String = "無題"
     Private Const XML_ROOT As String = "独立基礎の設計"  'XMLのRootElement
     Private pr_flag() As Integer
+    Private RecentFile As String     '最近使ったファイル
+    Private Const A_LBL_RESF As Integer = 52   '結果ラベルの最大番号
+    Private lblResf(A_LBL_RESF) As Label
+    Private m_dsp(A_LBL_RESF) As String         '表示・印刷チェック
+    Private dsp_flag(A_LBL_RESF) As Integer     '違反マーク表示・印刷フラグ
 
     Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
 
