@@ -40,16 +40,6 @@ Public Class Part017Tests
         Return String.Join("|", Enumerable.Range(0, 34).Select(Function(i) f.PanelResult.Controls("lblResf" & i).Text))
     End Function
 
-    Private Sub ClickLink(ByVal l As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
-    End Sub
-
-    ' Answers the next file dialog with path p.
-    Private Sub FileAnswer(ByVal dlg As FileDialog, ByVal p As String)
-        dlg.FileName = p
-        WhenShown(Of Form)(Sub(d) CType(d.AcceptButton, Button).PerformClick())
-    End Sub
-
     <Fact>
     Public Sub StartShowsAnEmptyCaseAndRefusesTheCommandLineFile()
         Dim f = StartMain()
@@ -216,11 +206,9 @@ Public Class Part017Tests
         For Each ext In {".R13", ".xml", ".old"}
             Dim p = Path.Combine(Path.GetTempPath(), "p017" & ext)
             File.Delete(p)
-            FileAnswer(f.SaveFileDialog1, p)
-            If ext = ".old" Then f.mnuNameOld.PerformClick() Else f.mnuName.PerformClick()
+            FileDialog(f.SaveFileDialog1, p, If(ext = ".old", f.mnuNameOld, f.mnuName))
             Dim g = StartMain()
-            FileAnswer(g.OpenFileDialog1, p)
-            g.btnOpen.PerformClick()
+            FileDialog(g.OpenFileDialog1, p, g.btnOpen)
             Assert.Equal({"S1", "S2", "新しいデータ"}, g.cboTitle.Items.Cast(Of String))
             Assert.Equal("p017 - 階段の設計", g.Text)
             ' The XML file keeps the inputs only.
@@ -231,13 +219,11 @@ Public Class Part017Tests
         Next
         ' An edit saved over the binary file.
         Dim h = StartMain()
-        FileAnswer(h.OpenFileDialog1, Path.Combine(Path.GetTempPath(), "p017.R13"))
-        h.mnuOpen.PerformClick()
+        FileDialog(h.OpenFileDialog1, Path.Combine(Path.GetTempPath(), "p017.R13"), h.mnuOpen)
         h.txtTitle.Text = "S1x"
         h.btnSave.PerformClick()
         h = StartMain()
-        FileAnswer(h.OpenFileDialog1, Path.Combine(Path.GetTempPath(), "p017.R13"))
-        h.mnuOpen.PerformClick()
+        FileDialog(h.OpenFileDialog1, Path.Combine(Path.GetTempPath(), "p017.R13"), h.mnuOpen)
         Assert.Equal("S1x", h.txtTitle.Text)
     End Sub
 
