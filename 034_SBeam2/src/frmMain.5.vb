@@ -796,6 +796,35 @@ Partial Public Class frmMain
         Next
     End Sub
 
+    Private Sub ShowLoadData(ByVal nTarget As Integer)
+
+        ' Shows one load slot from its data, the inverse of InitLoadData. Values are formatted as
+        ' WriteCybebexData writes them.
+        Dim nLoad As Integer = dati1(5 + nTarget)
+        If nLoad = 0 Then
+            InitLoadData(nTarget)
+            Exit Sub
+        End If
+        picLoad(nTarget).Image = My.Resources.ResourceManager.GetObject("Cybebex" & dati1(nTarget))
+        lblBoth(nTarget).Text = IIf(dati2(nTarget) = 1, "両側", "片側")
+        lblName(nTarget).Text = dat_name(nTarget)
+        For j As Integer = 0 To 4
+            lblInp1(nTarget, j).Text = ""
+            lblInp2(nTarget, j).Text = ""
+        Next
+        For k As Integer = 1 To load_def(nLoad, 0)
+            lblInp1(nTarget, k - 1).Text = dis_inp1(load_def(nLoad, k))
+            Dim sFormat As String = "#####0.0"
+            If dis_inp1(load_def(nLoad, k)) = "n" Then
+                sFormat = "####0"
+            ElseIf dis_inp2(load_def(nLoad, k)) = "m" Then
+                sFormat = "####0.00"
+            End If
+            lblInp2(nTarget, k - 1).Text = Trim(datf2(nTarget, k - 1).ToString(sFormat) & " " & dis_inp2(load_def(nLoad, k)))
+        Next
+        lblDelete(nTarget).Visible = True
+    End Sub
+
     Private Sub EditLoad(ByVal nTarget As Integer)
 
         Dim frm As New frmInputLoad
@@ -806,6 +835,7 @@ Partial Public Class frmMain
         frm.nBoth = dati2(nTarget)
         frm.aName = dat_name(nTarget)
         frm.fSpan = StrToFloat(txtDatf10.Text)
+        frm.load_def = load_def : frm.dis_inp1 = dis_inp1 : frm.dis_inp2 = dis_inp2
         For i As Integer = 0 To 4
             frm.Param(i) = datf2(nTarget, i)
         Next
