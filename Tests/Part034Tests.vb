@@ -198,8 +198,13 @@ Public Class Part034Tests
     Public Sub PreviewPrintsThePagesAndPrintingIsRefused()
         StartMain()
         PutCase("A")
-        WhenShown(Of frmPrnStyle)(Sub(d) d.btnOK.PerformClick())
+        Dim styled As Boolean = False
+        WhenShown(Of frmPrnStyle)(Sub(d)
+                                      styled = True
+                                      d.btnOK.PerformClick()
+                                  End Sub)
         f.mnuPrnStyle.PerformClick()
+        Assert.True(styled)
         Dim pages As Integer = 0
         AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pages += 1
         WhenShown(Of frmPreview)(Sub(d)
