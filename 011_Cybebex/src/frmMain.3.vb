@@ -194,6 +194,34 @@ Partial Public Class frmMain
         Next i
     End Sub
 
+    Private Sub ShowLoadData(ByVal nTarget As Integer)
+        Dim i, n As Integer
+        Dim nLoad As Integer = dati1(8 + nTarget)
+
+        If nLoad = 0 Then
+            picLoad(nTarget).Image = My.Resources.Cybebex00
+        Else
+            picLoad(nTarget).Image = My.Resources.ResourceManager.GetObject("Cybebex" & dati1(nTarget))
+            n = load_def(nLoad, 0)
+        End If
+        lblBoth(nTarget).Text = IIf(nLoad = 0, "", IIf(dati2(nTarget) = 1, "両側", "片側"))
+        lblName(nTarget).Text = IIf(nLoad = 0, "", dat_name(nTarget))
+        For i = 0 To 4
+            lblInp1(nTarget, i).Text = "" : lblInp2(nTarget, i).Text = ""
+            If i < n Then
+                lblInp1(nTarget, i).Text = dis_inp1(load_def(nLoad, i + 1))
+                If dis_inp1(load_def(nLoad, i + 1)) = "n" Then
+                    lblInp2(nTarget, i).Text = datf2(nTarget, i).ToString("####0")
+                ElseIf dis_inp2(load_def(nLoad, i + 1)) = "m" Then
+                    lblInp2(nTarget, i).Text = datf2(nTarget, i).ToString("####0.00")
+                Else
+                    lblInp2(nTarget, i).Text = datf2(nTarget, i).ToString("#####0.0")
+                End If
+            End If
+        Next i
+        lblDelete(nTarget).Visible = nLoad > 0
+    End Sub
+
     '++++++++++++++++++++++++++++++
     '*****                   *****
     '*****    荷重項の入力   *****
@@ -222,6 +250,7 @@ Partial Public Class frmMain
             ifrm.Param(i) = datf2(nTarget, i)
         Next i
 
+        ifrm.load_def = load_def : ifrm.dis_inp1 = dis_inp1 : ifrm.dis_inp2 = dis_inp2
         '荷重項の入力範囲設定
         If ifrm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             dati1(8 + nTarget) = ifrm.nLoad
