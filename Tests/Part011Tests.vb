@@ -52,8 +52,10 @@ Public Class Part011Tests
         If put Then f.btnPutData.PerformClick()
     End Sub
 
-    Private Function R(ByVal f As CybebexMain) As String
-        Return String.Join("|", Enumerable.Range(0, 10).Select(Function(i) f.Controls.Find("lblResf" & i, True)(0).Text.Trim()))
+    ' Runs the calculation command c (btnCalc when none); the warning, then lblResf0-9.
+    Private Function Warn(ByVal f As CybebexMain, Optional ByVal c As ToolStripItem = Nothing) As String
+        If c Is Nothing Then f.btnCalc.PerformClick() Else c.PerformClick()
+        Return f.lblWarning.Text & String.Join("|", Enumerable.Range(0, 10).Select(Function(i) f.Controls.Find("lblResf" & i, True)(0).Text.Trim()))
     End Function
 
     Private Function Titles(ByVal f As CybebexMain) As String
@@ -73,38 +75,23 @@ Public Class Part011Tests
     Public Sub CalculateGivesLoadTermsAndDeflection()
         Dim f = StartMain()
         PutCase(f, "", False)
-        f.btnCalc.PerformClick()
-        Assert.Equal("7.5|7.5|15.0|5.0|5.0|15.0|3.00|45.000|45.000|3.00", R(f))
+        Assert.Equal("7.5|7.5|15.0|5.0|5.0|15.0|3.00|45.000|45.000|3.00", Warn(f))
         ' Self-weight 2 kN/m adds wL2/12, wL2/8, wL/2 and 5wL4/384.
         f.txtDatf11.Text = "2"
-        f.mnuCalc.PerformClick()
-        Assert.Equal("13.5|13.5|24.0|11.0|11.0|24.0|3.00|78.750|78.750|3.00", R(f))
+        Assert.Equal("13.5|13.5|24.0|11.0|11.0|24.0|3.00|78.750|78.750|3.00", Warn(f, f.mnuCalc))
         ' 9 kN at 2 m (list item 3): Pab²/L², Pa²b/L², M at mid-span, Pab/L at a, E·I·y; Q of
         ' the simple beam, then of the fixed-end beam (plus and minus (CL - CR) / L).
-        f.txtDatf11.Text = ""
-        EditLoad(f, 0, 3, New String() {"2", "0", "9"})
-        f.btnCalc.PerformClick()
-        Dim q0 As String = R(f)
+        f.txtDatf11.Text = "" : EditLoad(f, 0, 3, New String() {"2", "0", "9"})
+        Assert.Equal("8.0|4.0|9.0|6.0|3.0|12.0|2.00|34.500|34.837|2.73", Warn(f))
         f.radQ1.Checked = True
-        f.btnCalc.PerformClick()
-        Assert.Equal("8.0|4.0|9.0|6.0|3.0|12.0|2.00|34.500|34.837|2.73", q0)
-        Assert.Equal("6.7|2.3", f.lblResf3.Text.Trim() & "|" & f.lblResf4.Text.Trim())
-    End Sub
-
-    <Fact>
-    Public Sub CalculationErrorsAreNamed()
-        Dim f = StartMain()
-        Dim warn = Function()
-                       f.btnCalc.PerformClick()
-                       Return f.lblWarning.Text & R(f)
-                   End Function
-        f.txtDatf10.Text = "6"
-        Assert.Equal("荷重が指定されていない|||||||||", warn())
-        PutCase(f, "", False)
+        Assert.Equal("8.0|4.0|9.0|6.7|2.3|12.0|2.00|34.500|34.837|2.73", Warn(f))
+        ' Errors 1-3 blank the results: no span, a beam load under 片持梁, no load at all.
         f.txtDatf10.Text = ""
-        Assert.Equal("Lの値に誤りがある|||||||||", warn())
+        Assert.Equal("Lの値に誤りがある|||||||||", Warn(f))
         f.txtDatf10.Text = "6" : f.radType1.Checked = True
-        Assert.Equal("梁の種別と荷重形番号が一致しない|||||||||", warn())
+        Assert.Equal("梁の種別と荷重形番号が一致しない|||||||||", Warn(f))
+        ClickLink(f.LinkDelete0)
+        Assert.Equal("荷重が指定されていない|||||||||", Warn(f))
     End Sub
 
     <Fact>
@@ -122,8 +109,7 @@ Public Class Part011Tests
         ' A beam load under 片持梁: ShowConfirm(5); No keeps it, Yes clears it and the dialog
         ' offers the four cantilever loads.
         f.radType1.Checked = True
-        MessageAnswer = DialogResult.No
-        ClickLink(f.LinkEdit0)
+        MessageAnswer = DialogResult.No : ClickLink(f.LinkEdit0)
         Assert.Equal("設定された梁種別と荷重形が一致しません" & vbLf & "この荷重形を削除してもよろしいですか？ 荷重0", Messages.Last() & " " & f.lblName0.Text)
         MessageAnswer = DialogResult.Yes
         seen = EditLoad(f, 0, 1, New String() {"5"}, Function(d) d.lstLoad.Items.Count & " " & d.lblParam0.Text)
@@ -172,11 +158,9 @@ Public Class Part011Tests
     Public Sub NewAsksBeforeDiscarding()
         Dim f = StartMain()
         PutCase(f, "A")
-        MessageAnswer = DialogResult.No
-        f.mnuNew.PerformClick()
+        MessageAnswer = DialogResult.No : f.mnuNew.PerformClick()
         Assert.Equal("現在のデータを破棄してもよろしいですか？ A,新しいデータ", Messages.Last() & " " & Titles(f))
-        MessageAnswer = DialogResult.Yes
-        f.mnuNew.PerformClick()
+        MessageAnswer = DialogResult.Yes : f.mnuNew.PerformClick()
         Assert.Equal("新しいデータ 1 / 0 ", Titles(f) & " " & f.lblDataNum.Text & " " & f.lblName0.Text)
     End Sub
 
@@ -190,8 +174,7 @@ Public Class Part011Tests
         FileDialog(f.SaveFileDialog1, bin, f.btnSave)
         Assert.Equal("a - 荷重項の計算 5015", f.Text & " " & BitConverter.ToInt16(File.ReadAllBytes(bin), 2))
         PutCase(f, "乙")
-        Dim n As Long = New FileInfo(bin).Length
-        f.mnuSave.PerformClick()
+        Dim n As Long = New FileInfo(bin).Length : f.mnuSave.PerformClick()
         Assert.True(New FileInfo(bin).Length > n)
         FileDialog(f.SaveFileDialog1, xml, f.mnuName)
         Assert.Contains("<LoadName ID=""1"" Status=""0"">荷重0</LoadName>", File.ReadAllText(xml))
@@ -202,8 +185,7 @@ Public Class Part011Tests
         For Each p In {bin, xml, old}
             Dim g = StartMain()
             FileDialog(g.OpenFileDialog1, p, g.btnOpen)
-            Assert.Equal("甲,乙,新しいデータ 甲 6 荷重0 P 10.0", String.Join(" ", Titles(g), g.txtTitle.Text, g.txtDatf10.Text, g.lblName0.Text, g.lblInp10_0.Text, g.lblInp20_0.Text))
-            Assert.Empty(Messages)
+            Assert.Equal("甲,乙,新しいデータ 甲 6 荷重0 P 10.0 0", String.Join(" ", Titles(g), g.txtTitle.Text, g.txtDatf10.Text, g.lblName0.Text, g.lblInp10_0.Text, g.lblInp20_0.Text, Messages.Count))
         Next
     End Sub
 
@@ -213,17 +195,14 @@ Public Class Part011Tests
         PutCase(f, "A")
         f.txtTitle.Text = "B" : f.txtDatf10.Text = "6"
         EditLoad(f, 0, 4, New String() {"1.5", "2"})
-        Dim before As Object
-        Using key = Registry.CurrentUser.CreateSubKey(KEY_PRINTER)
-            before = key.GetValue("LineSpace", 0)
-        End Using
+        Dim before As Integer = CInt(Registry.GetValue("HKEY_CURRENT_USER\" & KEY_PRINTER, "LineSpace", 0))
         WhenShown(Of frmPrnStyle)(Sub(d)
-                                      d.cboLineSpace.SelectedIndex = If(CInt(before) = 1, 2, 1)
+                                      d.cboLineSpace.SelectedIndex = If(before = 1, 2, 1)
                                       d.btnOK.PerformClick()
                                   End Sub)
         f.mnuPrnStyle.PerformClick()
         Using key = Registry.CurrentUser.CreateSubKey(KEY_PRINTER)
-            Assert.Equal(If(CInt(before) = 1, 2, 1), key.GetValue("LineSpace"))
+            Assert.Equal(If(before = 1, 2, 1), key.GetValue("LineSpace"))
             key.SetValue("LineSpace", before)
         End Using
         Dim pages As Integer = 0
@@ -235,8 +214,7 @@ Public Class Part011Tests
         f.btnPreview.PerformClick()
         Assert.True(pages >= 1)
         ' The loads being entered survived the preview, which read case A.
-        f.btnPutData.PerformClick()
-        f.cboTitle.SelectedIndex = 1
+        f.btnPutData.PerformClick() : f.cboTitle.SelectedIndex = 1
         Assert.Equal("B A 1.50", f.txtTitle.Text & " " & f.lblInp10_0.Text & " " & f.lblInp20_0.Text)
         ' The preview's print button, then the three print commands: the trial rule.
         f.mnuPrint.PerformClick() : f.mnuPrintData.PerformClick() : f.btnPrint.PerformClick()
@@ -245,8 +223,7 @@ Public Class Part011Tests
         WhenShown(Of frmPreview)(Sub(d) d.DialogResult = DialogResult.Cancel)
         f.mnuPreview.PerformClick()
         Dim pc As New PreviewPrintController
-        f.PrintDocument1.PrintController = pc
-        pr_page_count = 1 : pr_data_count = 1
+        f.PrintDocument1.PrintController = pc : pr_page_count = 1 : pr_data_count = 1
         f.PrintDocument1.Print()
         Dim img As New Bitmap(pc.GetPreviewPageInfo()(0).Image)
         Dim ink = Enumerable.Range(0, img.Height \ 6).Sum(Function(y) Enumerable.Range(0, img.Width \ 2).Count(Function(x) img.GetPixel(2 * x, 2 * y).GetBrightness() < 0.5))
@@ -262,11 +239,9 @@ Public Class Part011Tests
                                     d.btnCancel.PerformClick()
                                 End Sub)
         ClickLink(f.LinkEdit1)
-        MessageAnswer = DialogResult.Cancel
-        f.mnuExit.PerformClick()
+        MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
         Assert.Equal("データの保存を行わずに終了してもよろしいですか？ True", Messages.Last() & " " & f.Visible)
-        MessageAnswer = DialogResult.Yes
-        f.mnuExit.PerformClick()
+        MessageAnswer = DialogResult.Yes : f.mnuExit.PerformClick()
         Assert.True(f.IsDisposed)
         Using key = Registry.CurrentUser.CreateSubKey(KEY_STARTUP)
             Assert.Equal(1, key.GetValue("CybebexView"))
