@@ -14,8 +14,7 @@ Public Class frmShowBar
     Private ud(1) As Integer
     Private load_case, section, pitch As Integer
     ''' <summary>
-    ''' IMAX is both the last bar index and the stride between the two directions in datf, so
-    ''' changing it moves both.
+    ''' IMAX is the last bar index.
     ''' </summary>
     Private Const IMAX As Integer = 10
 
@@ -103,8 +102,8 @@ Public Class frmShowBar
         Dim jud, i, np As Integer
 
         ud = Me.ud(section)
-        M2 = datf(IMAX * section)
-        M3 = datf(IMAX * section + 1)
+        M2 = datf(section * 14)
+        M3 = datf(section * 14 + 1)
         F2 = resf(42 + section)
         ' When dati(19) = 1, the jud = 1 allowables are used even for load_case 0.
         If (dati(19) = 1) Then

@@ -7,8 +7,12 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ReDim lblResf(A_LBL_RESF) : ReDim m_dsp(A_LBL_RESF) : ReDim dsp_flag(A_LBL_RESF)
+        ReDim txtDatf(MAX_DATF) : ReDim txtQs(MAX_QS) : ReDim txtDati(MAX_DATI)
+        datf_ind = New Integer() {0, 1, 14, 15, 3, 17, 4, 18, 5, 19, 30, 31, 7, 21, 8, 22, 32, 33, 34, 35}
+        CurData = 1
         '配列の設定
         '鉄筋断面配列
         bar_ft(0, 0) = bar_si(0)
