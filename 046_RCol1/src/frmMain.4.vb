@@ -565,10 +565,10 @@ Partial Public Class frmMain
                 ' 柱頭、柱脚の曲げは絶対値の大きい方をとる
                 For i = 0 To 7
                     k = i
-                    If (i = 1 Or i = 5) And Math.Abs(v1(i + 1)) >= Math.Abs(v1(i)) Then k = i + 1
+                    If (i = 1 Or i = 5) AndAlso Math.Abs(v1(i + 1)) >= Math.Abs(v1(i)) Then k = i + 1
                     If i <> 2 And i <> 6 Then datf(a(i)) = v1(k)
                     k = i
-                    If (i = 1 Or i = 5) And Math.Abs(v2(i + 1)) >= Math.Abs(v2(i)) Then k = i + 1
+                    If (i = 1 Or i = 5) AndAlso Math.Abs(v2(i + 1)) >= Math.Abs(v2(i)) Then k = i + 1
                     If i <> 2 And i <> 6 Then datf(b(i)) = v2(k)
                 Next
                 InitData(m)

@@ -720,7 +720,7 @@ term:
                 a = 2.0# * (1000.0# * datf(j * 14 + 8) - d * e * fs(1))
                 a = a / (d * e * pw(1)) + g
                 If a < g Then a = g
-                b = a * d * 0.1# * dati(j * 6 + 2) / c
+                b = a * d * dati(j * 6 + 2) / c
                 f = Fix(b) + 1
                 dati(j * 6 + 1) = f
             End If
