@@ -14,8 +14,7 @@ Public Class Part046Tests
     Private ReadOnly opened As New List(Of Form)
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        opened.ForEach(Sub(f) f.Dispose())
-        MessageAnswer = DialogResult.OK
+        opened.ForEach(Sub(f) f.Dispose()) : MessageAnswer = DialogResult.OK
     End Sub
 
     Private Function StartMain() As frmMain
@@ -25,8 +24,7 @@ Public Class Part046Tests
         modMain.hi_bar_name = ""
         Assert.True(SetUserInfo(modMain.JOB_ID1, modMain.JOB_ID2))
         Dim f As New frmMain
-        opened.Add(f)
-        f.Show()
+        opened.Add(f) : f.Show()
         Return f
     End Function
 
@@ -35,23 +33,15 @@ Public Class Part046Tests
     Private Sub Fill(ByVal f As frmMain, ByVal t As String, ByVal nl As String)
         f.txtTitle.Text = t
         Dim v() As String = {"600", "600", "", "", nl, "", "300", "200", "50", "40", "300", "250", "30", "20", "", "", "150", "120", "0.3", "0.3"}
-        For i As Integer = 0 To 19
-            f.TabPageInp1.Controls.Find("txtDatf" & i, True)(0).Text = v(i)
-        Next
+        For i As Integer = 0 To 19 : f.TabPageInp1.Controls.Find("txtDatf" & i, True)(0).Text = v(i) : Next
     End Sub
 
-    Private Function R(ByVal f As frmMain) As String
-        Return Texts(f.PanelResult, "lblResf", 26, "|")
-    End Function
-
+    Private ReadOnly R As Func(Of frmMain, String) = Function(f) Texts(f.PanelResult, "lblResf", 26, "|")
     Private Function Texts(ByVal c As Control, ByVal name As String, ByVal n As Integer, Optional ByVal sep As String = ",") As String
         Return String.Join(sep, Enumerable.Range(0, n).Select(Function(i) c.Controls.Find(name & i, True)(0).Text))
     End Function
 
-    Private Function Titles(ByVal f As frmMain) As String
-        Return String.Join(",", f.cboTitle.Items.Cast(Of String))
-    End Function
-
+    Private ReadOnly Titles As Func(Of frmMain, String) = Function(f) String.Join(",", f.cboTitle.Items.Cast(Of String))
     Private Sub Run(ParamArray ByVal steps() As Action)
         Array.ForEach(steps, Sub(a) a())
     End Sub
@@ -71,11 +61,9 @@ Public Class Part046Tests
 
     <Fact>
     Public Sub CalcFillsBothDirections()
-        Dim f = StartMain()
-        Fill(f, "C1", "1500")
+        Dim f = StartMain() : Fill(f, "C1", "1500")
         f.btnCalc.PerformClick()
-        Assert.Equal("", f.lblWarning.Text)
-        Assert.Equal(RESULT, R(f))
+        Assert.Equal(RESULT, f.lblWarning.Text & R(f))
         ' Y only, given its own section: X's inputs are dropped and its column stays blank.
         f.chkHoko0.Checked = False : f.txtDatf2.Text = "600" : f.txtDatf3.Text = "600"
         f.mnuCalc.PerformClick()
@@ -106,8 +94,7 @@ Public Class Part046Tests
 
     <Fact>
     Public Sub RequiredBarsAreDesignedIntoTheCountBoxes()
-        Dim f = StartMain()
-        Fill(f, "C1", "1500")
+        Dim f = StartMain() : Fill(f, "C1", "1500")
         f.txtDatf14.Text = "400" : f.cboXqs.SelectedIndex = 0
         ClickLink(f.LinkCalcBar)
         ' Main bars 2 (X) and 1 (Y) a face, X's hoops 4 legs for the direct QS 400, whose ratio falls to 0.98.
@@ -115,8 +102,7 @@ Public Class Part046Tests
     End Sub
     <Fact>
     Public Sub RequiredBarTableOpensForAValidCaseOnly()
-        Dim f = StartMain()
-        Fill(f, "C1", "1500")
+        Dim f = StartMain() : Fill(f, "C1", "1500")
         Dim seen As New List(Of String)
         WhenShown(Of frmShowBar)(Sub(d)
                                      seen.Add(Texts(d, "lblResm", 9) & " " & Texts(d, "lblNd", 2))
@@ -131,28 +117,24 @@ Public Class Part046Tests
         ' X long term: ratio, area, bars at NS+, NS- and 0.8 %; then Y short term and the hoop table.
         Assert.Equal("0.14,506,2-D22,0.21,759,2-D22,0.80,2880,8-D22 1800,1200/0.00,0,1-D22,0.01,28,1-D22,0.80,2880,8-D22 311,360,409,458 200/True", String.Join("/", seen))
         Assert.Empty(Messages)
-        f.txtFc.Text = ""
-        ClickLink(f.LinkShowBar)
+        f.txtFc.Text = "" : ClickLink(f.LinkShowBar)
         Assert.Equal({"データにエラーがあるために処理を続行できません"}, Messages)
         Assert.Equal("コンクリート強度の値に誤りがある", f.lblWarning.Text)
     End Sub
 
     <Fact>
     Public Sub BarMaterialReachesTheResult()
-        Dim f = StartMain()
-        Fill(f, "C1", "1500")
+        Dim f = StartMain() : Fill(f, "C1", "1500")
         Dim seen As Integer = -1
         WhenShown(Of frmBarMat)(Sub(d) Run(Sub() seen = d.cboMat(4).SelectedIndex, Sub() d.cboMat(4).SelectedIndex = 0, AddressOf d.btnOK.PerformClick))
         ClickLink(f.LinkBarMat)
         f.btnCalc.PerformClick()
         Assert.Equal("1 0 " & RESULT.Replace("540|523", "521|505"), seen & " " & modMain.kei_mat(4) & " " & R(f))
-        Registry.CurrentUser.DeleteSubKeyTree(KEY_BARMAT, False)
     End Sub
 
     <Fact>
     Public Sub HighStrengthHoopNeedsItsName()
-        Dim f = StartMain()
-        Fill(f, "C1", "1500")
+        Dim f = StartMain() : Fill(f, "C1", "1500")
         f.cboBar2.SelectedIndex = 11
         f.btnCalc.PerformClick()
         Assert.Equal("高強度筋が定義されていない", f.lblWarning.Text)
@@ -165,7 +147,6 @@ Public Class Part046Tests
         Assert.Equal("UHY785 13 785", modMain.hi_bar_name & " " & modMain.hi_bar(0) & " " & modMain.hi_bar(3))
         f.btnCalc.PerformClick()
         Assert.Equal(" " & RESULT.Replace("0.82|0.64|0.24|0.24", "0.47|0.37|0.42|0.42"), f.lblWarning.Text & " " & R(f))
-        Registry.CurrentUser.DeleteSubKeyTree(KEY_HIBAR, False)
     End Sub
 
     <Fact>
@@ -194,10 +175,7 @@ Public Class Part046Tests
     <Fact>
     Public Sub CopyDeleteAndSortChangeTheList()
         Dim f = StartMain()
-        For Each c In {"C1", "C2", "C3"}
-            Fill(f, c, CStr(1000 * CInt(c.Substring(1))))
-            f.btnPutData.PerformClick()
-        Next
+        For Each c In {"C1", "C2", "C3"} : Fill(f, c, CStr(1000 * CInt(c.Substring(1)))) : f.btnPutData.PerformClick() : Next
         WhenShown(Of Base3.frmCopyData)(Sub(d) Run(Sub() d.lstTitle.SelectedIndex = 1, AddressOf d.btnOk.PerformClick))
         f.mnuCopyData.PerformClick()
         Assert.Equal("C2 2000", f.txtTitle.Text & " " & f.txtDatf4.Text)
@@ -241,8 +219,7 @@ Public Class Part046Tests
         FileDialog(h.OpenFileDialog1, bin, h.mnuOpen)
         h.mnuNew.PerformClick()
         Assert.Equal("無題 - 柱の設計 新しいデータ", h.Text & " " & Titles(h))
-        h.mnuExit.PerformClick()
-        Assert.True(h.IsDisposed)
+        h.mnuExit.PerformClick() : Assert.True(h.IsDisposed)
     End Sub
 
     <Fact>
@@ -277,13 +254,10 @@ Public Class Part046Tests
         f.mnuPrint.PerformClick() : f.mnuPrintData.PerformClick() : f.btnPrint.PerformClick()
         Assert.Equal(Enumerable.Repeat("体験版では印刷は行えません", 4), Messages)
         Dim shown As Boolean = False
-        WhenShown(Of frmPrnStyle)(Sub(d) Run(Sub() shown = True, AddressOf d.btnCancel.PerformClick))
-        f.mnuPrnStyle.PerformClick()
+        WhenShown(Of frmPrnStyle)(Sub(d) Run(Sub() shown = True, AddressOf d.btnCancel.PerformClick)) : f.mnuPrnStyle.PerformClick()
         Assert.True(shown)
         Dim pc As New PreviewPrintController
-        f.PrintDocument1.PrintController = pc
-        pr_page_count = 1 : pr_data_count = 1
-        f.PrintDocument1.Print()
+        f.PrintDocument1.PrintController = pc : pr_page_count = 1 : pr_data_count = 1 : f.PrintDocument1.Print()
         Dim b As New Bitmap(pc.GetPreviewPageInfo()(0).Image)
         Assert.True(Enumerable.Range(0, b.Width \ 4).Count(Function(x) Enumerable.Range(0, b.Height \ 4).Any(Function(y) b.GetPixel(4 * x, 4 * y).GetBrightness() < 0.5)) > 50)
     End Sub
