@@ -1,0 +1,87 @@
+Option Strict Off
+Option Explicit On
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Private Const XML_ROOT As String = "耐震壁のせん断強度"
+    Private Const TITLE_NEW As String = "新しいデータ"
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBeforeData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNextData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNewData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCopyData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeleteData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSortData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRun As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCalc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPutData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPreview As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lblThisData As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents cboTitle As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents lblDataNum As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents btnBefore As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnNewData As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPutData As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCalc As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents PanelResult As System.Windows.Forms.Panel
+    Friend WithEvents txtTitle As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPrnStyle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents mnuPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrintData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnDuplicate As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuDuplicate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinkBarMat As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents mnuNameOld As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinkHiBar As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblWarning As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+
+End Class
