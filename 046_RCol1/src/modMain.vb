@@ -8,7 +8,7 @@ Imports System.IO
 ''' Shared state for the whole program. Inputs are in datf and dati and results in resf, all at
 ''' fixed slots with one block per direction.
 ''' </summary>
-Module modMain
+Public Module modMain
 
     Public Const JOB_NAME As String = "柱の設計"
     Public Const JOB_ID1 As Integer = 1
