@@ -60,7 +60,7 @@ Partial Public Class frmMain
     Friend WithEvents mnuNameOld As System.Windows.Forms.ToolStripMenuItem
 #End Region
 
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These control arrays must be filled before InitControl runs, because it indexes all of
         ' them. Their sizes (4, 16, 2x4, 4, 2, 2) must match the loop bounds in InitControl.
