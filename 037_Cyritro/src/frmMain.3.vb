@@ -235,7 +235,7 @@ Partial Public Class frmMain
 
 #Region "ファイル"
 
-    Private Function FileToData(ByVal aPath As String) As Integer
+    Friend Function FileToData(ByVal aPath As String) As Integer
         Dim nCount As Short
         Dim nID As Short
         Dim nRet As Integer
