@@ -571,6 +571,8 @@ Module modMain
                                 dati(14) = GetIntAttr(reader, "せん断面")
                             Case "径"
                                 dati(10) = GetIntAttr(reader, "ID")
+                            Case "必要強度"
+                                datf(0) = GetFloatAttr(reader, "安全率")
                         End Select
 
                     Case System.Xml.XmlNodeType.Text
@@ -600,8 +602,6 @@ Module modMain
                                 dati(2) = StrToInt(s1)
                             Case "S"
                                 dati(7) = StrToInt(s1)
-                            Case "安全率"
-                                datf(0) = StrToFloat(s1)
                         End Select
                     Case System.Xml.XmlNodeType.EndElement
                         ' 1 is returned only at the end of "Record". If the stream runs out first,
