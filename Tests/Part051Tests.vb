@@ -15,8 +15,7 @@ Public Class Part051Tests
         opened.ForEach(Sub(f) f.Dispose())
     End Sub
 
-    ' Sub Main's setup and the main window; cmdDir, when given, is the current folder while the
-    ' window loads (the runner's command line names Tests.dll by a relative path).
+    ' Sub Main's setup and the main window; cmdDir is the current folder while it loads.
     Private Function StartMain(Optional ByVal cmdDir As String = Nothing) As frmMain
         UiTestHelper.Start()
         Assert.True(SetUserInfo(modMain.JOB_ID1, modMain.JOB_ID2))
@@ -93,8 +92,7 @@ Public Class Part051Tests
     <Fact>
     Public Sub CalcShowsTheRatiosAndTheRank()
         Dim f = StartMain()
-        Fill(f, "C1")
-        f.btnCalc.PerformClick()
+        Fill(f, "C1") : f.btnCalc.PerformClick()
         Assert.Equal("", f.lblWarning.Text)
         Assert.Equal(RESULT, R(f))
         Assert.Equal({Color.OrangeRed, Color.Black, Color.Black}, {f.lblResf0.ForeColor, f.lblResf4.ForeColor, f.lblResf22.ForeColor})
@@ -113,9 +111,7 @@ Public Class Part051Tests
             {"部材が指定されていない", Sub() f.cboMemb.SelectedIndex = 0},
             {"部材寸法の値に誤りがある", Sub() f.cboShape.SelectedIndex = 3}}
         For Each c In bad
-            Fill(f, "E")
-            c.Value.Invoke()
-            f.mnuCalc.PerformClick()
+            Fill(f, "E") : c.Value.Invoke() : f.mnuCalc.PerformClick()
             Assert.Equal(c.Key, f.lblWarning.Text)
             Assert.Equal(New String("|"c, 22), R(f))
         Next
@@ -123,9 +119,8 @@ Public Class Part051Tests
 
     <Fact>
     Public Sub GraphRedrawsByDirectionAndLoadAndCopies()
-        Dim f = StartMain()
-        Fill(f, "G") : f.btnCalc.PerformClick()
-        Dim ink As New List(Of Integer), copied As Boolean, shown As Boolean
+        Dim f = StartMain() : Fill(f, "G") : f.btnCalc.PerformClick()
+        Dim ink As New List(Of Integer), copied As Boolean
         Dim count = Function(p As PictureBox)
                         Dim b As New Bitmap(p.Width, p.Height)
                         p.DrawToBitmap(b, New Rectangle(0, 0, p.Width, p.Height))
@@ -133,7 +128,6 @@ Public Class Part051Tests
                                 Where b.GetPixel(x, y).GetBrightness() < 0.5 Select x * 7 + y * 3).Sum()
                     End Function
         WhenShown(Of frmShowGraph)(Sub(d)
-                                       shown = True
                                        ink.Add(count(d.picGraph))
                                        d.radDir1.Checked = True : ClickLink(d.LinkDraw) : ink.Add(count(d.picGraph))
                                        d.radLoad0.Checked = True : ClickLink(d.LinkDraw) : ink.Add(count(d.picGraph))
@@ -141,15 +135,13 @@ Public Class Part051Tests
                                        d.btnClose.PerformClick()
                                    End Sub)
         ClickLink(f.LinkShowGraph)
-        Assert.True(shown)
         Assert.Equal(3, ink.Distinct().Count())
                 Assert.True(copied)
     End Sub
 
     <Fact>
     Public Sub CasesArePutBrowsedDuplicatedCopiedDeletedAndSorted()
-        Dim f = StartMain()
-        Put(f, "A", "BB")
+        Dim f = StartMain() : Put(f, "A", "BB")
         Assert.Equal("A,BB,新しいデータ|3 / 2|", Titles(f) & "|" & f.lblDataNum.Text & "|" & f.txtTitle.Text)
         f.btnBefore.PerformClick()
         Assert.Equal("BB|200|2 / 2", f.txtTitle.Text & "|" & f.txtDatf13.Text & "|" & f.lblDataNum.Text)
@@ -187,8 +179,7 @@ Public Class Part051Tests
         Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p051")).FullName
         Dim bin = Path.Combine(dir, "a.S07"), xml = Path.Combine(dir, "a.xml"), old = Path.Combine(dir, "o.S07"), txt = Path.Combine(dir, "i.txt")
         For Each p In {bin, xml, old} : File.Delete(p) : Next
-        Dim f = StartMain()
-        Put(f, "甲", "乙乙")
+        Dim f = StartMain() : Put(f, "甲", "乙乙")
         FileDialog(f.SaveFileDialog1, bin, f.btnSave)
         Assert.Equal("a - 柱の設計|" & GetDataID(2, 7), f.Text & "|" & BitConverter.ToInt16(File.ReadAllBytes(bin), 2))
         FileDialog(f.SaveFileDialog1, xml, f.mnuName)
@@ -197,15 +188,13 @@ Public Class Part051Tests
         Assert.Equal(2707, BitConverter.ToInt16(File.ReadAllBytes(old), 2))
         Assert.Empty(Messages)
         For Each p In {bin, xml, old}
-            Dim g = StartMain()
-            Messages.Clear()
+            Dim g = StartMain() : Messages.Clear()
             FileDialog(g.OpenFileDialog1, p, If(p = xml, g.mnuOpen, g.btnOpen))
             Assert.Equal("甲,乙乙,新しいデータ|甲|100|H- 300 x 150 x 6.5 x 9", String.Join("|", Titles(g), g.txtTitle.Text, g.txtDatf13.Text, g.cboMemb.Text))
             Assert.Empty(Messages)
         Next
         File.WriteAllLines(txt, {"T1", "1 2 3 4 5 6 7 8", "9 10 11 12 13 14 15 16", "", "1 1 1 1 1 1 1 1", "2 2 2 2 2 2 2 2"}, Text.Encoding.GetEncoding(932))
-        Dim h = StartMain()
-        FileDialog(h.OpenFileDialog2, txt, h.mnuImportText)
+        Dim h = StartMain() : FileDialog(h.OpenFileDialog2, txt, h.mnuImportText)
         Assert.Equal("T1,無題,新しいデータ|無題 - 柱の設計", Titles(h) & "|" & h.Text)
         h.cboTitle.SelectedIndex = 0
         Assert.Equal("1|5|2|6|3|7|4|8|9|13", String.Join("|", {3, 4, 7, 8, 9, 10, 15, 16, 5, 6}.Select(Function(i) h.Controls.Find("txtDatf1" & i, True)(0).Text)))
@@ -218,8 +207,7 @@ Public Class Part051Tests
         Dim cmd As String = GetCmdLine()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "p051cmd")
         Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(dir, cmd)))
-        Dim f = StartMain()
-        Put(f, "A", "BB")
+        Dim f = StartMain() : Put(f, "A", "BB")
         FileDialog(f.SaveFileDialog1, Path.Combine(dir, cmd), f.mnuName)
         Dim g = StartMain(dir)
         Assert.Equal("A,BB,新しいデータ|A|1 / 2|Tests - 柱の設計|0.34", String.Join("|", Titles(g), g.txtTitle.Text, g.lblDataNum.Text, g.Text, g.lblResf0.Text))
@@ -228,25 +216,20 @@ Public Class Part051Tests
 
     <Fact>
     Public Sub PrintStyleOpensThePreviewDrawsAndPrintingIsRefused()
-        Dim f = StartMain()
-        Dim style As Boolean
+        Dim f = StartMain(), style As Boolean
         WhenShown(Of frmPrnStyle)(Sub(d)
                                       style = True
                                       d.Close()
                                   End Sub)
-        f.mnuPrnStyle.PerformClick()
-        Assert.True(style)
+        f.mnuPrnStyle.PerformClick() : Assert.True(style)
         Put(f, "A", "BB")
-        Dim pages As Integer = 0
+        Dim pages As Integer
         AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pages += 1
-        Messages.Clear()
         WhenShown(Of frmPreview)(Sub(d)
-                                     Application.DoEvents()
-                                     d.Close()
+                                     Application.DoEvents() : d.Close()
                                  End Sub)
-        f.btnPreview.PerformClick()
-        Assert.True(pages >= 1)
-        f.mnuPrint.PerformClick() : f.mnuPrintData.PerformClick() : f.btnPrint.PerformClick()
+        f.btnPreview.PerformClick() : Assert.True(pages >= 1)
+        Messages.Clear() : f.mnuPrint.PerformClick() : f.mnuPrintData.PerformClick() : f.btnPrint.PerformClick()
         Assert.Equal(Enumerable.Repeat("体験版では印刷は行えません", 3), Messages)
     End Sub
 
@@ -254,17 +237,13 @@ Public Class Part051Tests
     Public Sub NewAndExitAskWhenThereAreChanges()
         Dim p As String = Path.Combine(Path.GetTempPath(), "p051exit.S07")
         File.Delete(p)
-        Dim f = StartMain()
-        Put(f, "A")
-        MessageAnswer = DialogResult.No
-        f.mnuNew.PerformClick()
+        Dim f = StartMain() : Put(f, "A")
+        MessageAnswer = DialogResult.No : f.mnuNew.PerformClick()
         Assert.Equal("A,新しいデータ", Titles(f))
-        MessageAnswer = DialogResult.Yes
-        f.mnuNew.PerformClick()
+        MessageAnswer = DialogResult.Yes : f.mnuNew.PerformClick()
         Assert.Equal("新しいデータ|無題 - 柱の設計", Titles(f) & "|" & f.Text)
         Put(f, "A")
-        MessageAnswer = DialogResult.Cancel
-        f.mnuExit.PerformClick()
+        MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
         Assert.True(f.Visible)
         MessageAnswer = DialogResult.No
         FileDialog(f.SaveFileDialog1, p, f.mnuExit)
