@@ -33,6 +33,8 @@ Partial Public Module RCS8
         rgb_1 = 224
         rgb_2 = 224
         rgb_3 = 224
+        ' First page number until frmPrnStyle or a part's mnuNew sets it.
+        pr_page_num = 1
     End Sub
 
     '数値変換
