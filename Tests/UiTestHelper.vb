@@ -33,6 +33,8 @@ Public Module UiTestHelper
                                For i As Integer = 1 To 10
                                    Threading.Thread.Sleep(30) : Application.DoEvents()
                                Next
+                               ' Also typed in, for the commands that clear FileName before showing the dialog.
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), ComboBox).Text = p
                                x.AcceptButton.PerformClick()
                            End Sub)
         command.PerformClick()

@@ -341,7 +341,7 @@ Module modMain
     End Function
 
     Private Function Stress(ByVal v As Double, ByVal r As Double) As String
-        Return Trim(RCS8.Form_60(v, 0)) & "(" & r.ToString("0.00") & ")"
+        Return v.ToString("0") & "(" & r.ToString("0.00") & ")"
     End Function
 
     '****************************************
@@ -352,9 +352,8 @@ Module modMain
         Dim fnt As New Font(RCS8.pr_font_name, RCS8.pr_font_size1)
         Dim sp(4) As Double
         Dim c(22) As String
-        Dim rows() As String = {"", "", "B x D", "主筋 上", "主筋 下", "ST.", "pw %", "鉄骨 H x B", "     tw x tf", "sZ  cm3", _
-            "ML   (検定比)", "ME", "MS上 (検定比)", "MS下 (検定比)", "QL", "QE", "sMd / M", "QL(S)  (検定比)", "QL(RC) (検定比)", _
-            "QS(S)  (検定比)", "QS(RC) (検定比)", "sMo", "rMo  上, 下"}
+        Dim rows() As String = {"", "", "B x D", "主筋 上", "主筋 下", "ST.", "pw %", "鉄骨 H x B", "  tw x tf", "sZ  cm3", _
+            "ML", "ME", "MS上", "MS下", "QL", "QE", "sMd / M", "QL (S)", "QL (RC)", "QS (S)", "QS (RC)", "sMo", "rMo 上, 下"}
 
         RCS8.pr_scale_x = 1.0
         RCS8.pr_scale_y = 1.0
@@ -377,20 +376,20 @@ Module modMain
             If GetSteel(SteelPos(d), sp) = 3 Then c(7) = "BH-" Else c(7) = "H-"
             c(7) = c(7) & sp(0) & "x" & sp(1)
             c(8) = sp(2) & "x" & sp(3)
-            c(9) = Trim(RCS8.Form_60(resf(d, 28), 0))
+            c(9) = resf(d, 28).ToString("0")
             c(10) = Stress(resf(d, 0), resf(d, 13))
-            c(11) = Trim(RCS8.Form_60(resf(d, 3), 0))
+            c(11) = resf(d, 3).ToString("0")
             c(12) = Stress(resf(d, 1), resf(d, 14))
             c(13) = Stress(resf(d, 2), resf(d, 15))
-            c(14) = Trim(RCS8.Form_60(resf(d, 5), 0))
-            c(15) = Trim(RCS8.Form_60(resf(d, 6), 0))
+            c(14) = resf(d, 5).ToString("0")
+            c(15) = resf(d, 6).ToString("0")
             c(16) = resf(d, 23).ToString("0.00")
             c(17) = Stress(resf(d, 23) * resf(d, 5), resf(d, 16))
             c(18) = Stress((1 - resf(d, 23)) * resf(d, 5), resf(d, 17))
             c(19) = Stress(resf(d, 23) * (resf(d, 5) + resf(d, 6)), resf(d, 18))
             c(20) = Stress(resf(d, 26), resf(d, 19))
-            c(21) = Trim(RCS8.Form_60(resf(d, 8), 0))
-            c(22) = Trim(RCS8.Form_60(resf(d, 11), 0)) & ", " & Trim(RCS8.Form_60(resf(d, 12), 0))
+            c(21) = resf(d, 8).ToString("0")
+            c(22) = resf(d, 11).ToString("0") & ", " & resf(d, 12).ToString("0")
             For y = 1 To 22
                 RCS8.Print_1(g, fnt, y, 14 * d + 13, c(y))
             Next y
@@ -405,8 +404,9 @@ Module modMain
             If(opt(11) = 1, "   Σ rMy / L' = " & resf(0, 10).ToString("0"), If(opt(11) = 2, "   n = " & datf1(32).ToString("0.00"), "")))
         RCS8.Print_1(g, fnt, y + 3, 1, "鉄骨 端部 " & stl_c(opt(4)) & ", 中央 " & stl_c(opt(5)) & "   " & If(opt(6) = 1, "ウェブの有効率 端部 " & _
             datf1(34).ToString("0.00") & ", 継手部 " & datf1(35).ToString("0.00"), "ウェブの曲げ耐力を考慮しない"))
-        RCS8.Print_1(g, fnt, y + 4, 1, "使用コンクリート " & If(opt(2) = 0, "Fc", "Lc") & datf1(30) & "   使用鉄筋 " & bar_m_c(kei_mat(opt(12))) & _
-            "(主筋), " & bar_m_c(kei_mat(opt(13))) & "(ST.)   力の単位 M：kN･m, Q：kN")
+        RCS8.Print_1(g, fnt, y + 4, 1, "使用材料 " & If(opt(2) = 0, "Fc", "Lc") & datf1(30) & ", " & bar_m_c(kei_mat(opt(12))) & "(主筋), " & _
+            bar_m_c(kei_mat(opt(13))) & "(ST.)")
+        RCS8.Print_1(g, fnt, y + 4, 50, "( ) 内は検定比, M：kN･m, Q：kN")
 
         '-- ライン描画
         For Each y In {2, 10, 16, 21, 23}
