@@ -26,18 +26,35 @@ Public Module UiTestHelper
     End Function
 
     ' Answers the file dialog that command opens with the path p, once the dialog has listed its
-    ' folder (accepting sooner can crash Mono's folder-listing thread).
+    ' folder (accepting sooner can crash Mono's folder-listing thread). The path is also typed into
+    ' the dialog's file name box, for commands that clear FileName before they show it.
     Public Sub FileDialog(ByVal d As FileDialog, ByVal p As String, ByVal command As ToolStripItem)
         d.FileName = p
         WhenShown(Of Form)(Sub(x)
-                               For i As Integer = 1 To 10
-                                   Threading.Thread.Sleep(30) : Application.DoEvents()
-                               Next
-                               ' Also typed in, for the commands that clear FileName before showing the dialog.
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), ComboBox).Text = p
+                               WaitForFolderListing(d)
+                               x.Controls.OfType(Of ComboBox)()(1).Text = p
                                x.AcceptButton.PerformClick()
                            End Sub)
         command.PerformClick()
+    End Sub
+
+    ' Mono lists the dialog's folder on a worker thread; acting on the dialog before it ends can
+    ' crash the runtime.
+    Private Sub WaitForFolderListing(ByVal d As FileDialog)
+        Const flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim vfs As Object = GetType(FileDialog).GetField("vfs", flags).GetValue(d)
+        Dim quiet As Integer = 0
+        For i As Integer = 1 To 400
+            Threading.Thread.Sleep(25) : Application.DoEvents()
+            Dim worker As Threading.Thread = CType(vfs.GetType().GetField("worker", flags).GetValue(vfs), Threading.Thread)
+            quiet = If(worker Is Nothing OrElse Not worker.IsAlive, quiet + 1, 0)
+            If quiet >= 4 Then Exit For
+        Next
+    End Sub
+
+    ' Clicks a link label's first link (LinkLabel has no PerformClick).
+    Public Sub ClickLink(ByVal l As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
     End Sub
 
     ' Starts answering message boxes on this thread; clears the texts seen so far.

@@ -415,6 +415,7 @@ Module modMain
         For k = 0 To 4
             RCS8.PrintLine(g, (14 * k + 12) * RCS8.chrx, RCS8.line_h, (14 * k + 12) * RCS8.chrx, 23 * RCS8.line_h, 0, 1)
         Next k
+        fnt.Dispose()
     End Sub
 
     '***************************************************
