@@ -5,7 +5,7 @@ Partial Public Class frmMain
 
     '変数定義
     Private Counter As Integer          ' 現在のデータ数
-    Private CurData As Integer          ' 現在の表示データ番号
+    Private CurData As Integer = 1      ' 現在の表示データ番号
     Private CurMode As Integer          '  0:新規データ
     '  1:既存データ表示中
     Private Data() As OneData           ' データ
@@ -22,6 +22,16 @@ Partial Public Class frmMain
     Const XML_ROOT As String = "階段の設計"
 
     Private pr_flag() As Integer
+
+    Const MD_NEW As Integer = 0
+    Const MD_OLD As Integer = 1
+    Const A_LBL_RESF As Integer = 33
+    Private lblResf(A_LBL_RESF) As Label
+    Private m_dsp(A_LBL_RESF) As String
+    Private dsp_flag(A_LBL_RESF) As Integer
+    Private cboBarKei(7) As ComboBox
+    Private cboBarPitch(7) As ComboBox
+    Private RecentFile As String
 
     ''' <summary>
     ''' Reads the legacy binary format. The field order per record must match DataToOldFile: a
@@ -613,6 +623,7 @@ Partial Public Class frmMain
         Dim f As New frmSelectBar
 
         f.JobFlag = dati(2)
+        f.atf = atf : f.atp = atp
         ' Row j, column i of bar_pla sits at 8*j + i. Cases below 2 pass columns 4 to 7 and case 2
         ' passes all eight. Cases 3 and 4 pass columns 0, 1, 4 and 5 packed into slots 0 to 3, and
         ' any other case passes column 6 only.
@@ -758,7 +769,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim ret As Integer
 
         ' If ShowConfirm(1) returns 0 the data is saved first, -1 cancels the close, and any other

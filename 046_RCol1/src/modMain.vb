@@ -8,7 +8,7 @@ Imports System.IO
 ''' Shared state for the whole program. Inputs are in datf and dati and results in resf, all at
 ''' fixed slots with one block per direction.
 ''' </summary>
-Module modMain
+Public Module modMain
 
     Public Const JOB_NAME As String = "柱の設計"
     Public Const JOB_ID1 As Integer = 1
@@ -720,7 +720,7 @@ term:
                 a = 2.0# * (1000.0# * datf(j * 14 + 8) - d * e * fs(1))
                 a = a / (d * e * pw(1)) + g
                 If a < g Then a = g
-                b = a * d * 0.1# * dati(j * 6 + 2) / c
+                b = a * d * dati(j * 6 + 2) / c
                 f = Fix(b) + 1
                 dati(j * 6 + 1) = f
             End If
