@@ -146,12 +146,12 @@ Module modMain
         For d = 0 To 1
             If opt(1 + d) = 0 Then Continue For
             k = 14 * d
-            'RC 断面: 円形は直径 D, 主筋は全本数; 長方形は 1 面の本数; dt = かぶり + HOOP + 主筋/2
+            'RC 断面: 円形は直径 D; dt = かぶり + HOOP + 主筋/2
             dd = datf1(k + 1)
             b = datf1(k)
             If opt(0) = 1 Then b = 0
             dt = datf1(29) + bar_d1(opt(7)) + 0.5 * bar_d1(opt(6))
-            ast = dati1(6 * d) * bar_at(opt(6))
+            ast = Bars(d) * bar_at(opt(6))
             SteelPart(d, ext_d, ext_b, ws, saw)
 
             If dd < 10 Or (opt(0) = 0 And b < 10) Then
@@ -163,7 +163,7 @@ Module modMain
                 err_num = 10
             ElseIf dati1(6 * d + 3) = 2 And datf1(k + 12) < 1 Then
                 err_num = 11
-            ElseIf opt(0) = 1 And dati1(6 * d) < 8 Then
+            ElseIf opt(0) = 1 And Bars(d) < 8 Then
                 err_num = 12
             ElseIf ext_d >= dd Or ext_b >= If(opt(0) = 1, dd, b) Then
                 err_num = 14
@@ -234,7 +234,7 @@ Module modMain
                 Case 0
                     q = (1 - beta) * resf(d, 6)
                 Case 1
-                    If opt(0) = 1 Then ast = If(dati1(6 * d) <= 4, 2, 2 + (dati1(6 * d) - 4) / 4) * bar_at(opt(6))
+                    If opt(0) = 1 Then ast = If(Bars(d) <= 4, 2, 2 + (Bars(d) - 4) / 4) * bar_at(opt(6))
                     m = 1000 * Math.Max(0, resf(d, 0)) * resf(d, 19) / (resf(d, 19) + resf(d, 9))
                     m = Math.Min(m, 0.4 * rb * (rd + dt) * datf1(28))
                     m = (0.8 * ast * fta(1) * (rd + dt) + 0.5 * m * (rd + dt) * (1 - m / (rb * (rd + dt) * datf1(28)))) * 0.000001
@@ -258,6 +258,11 @@ Module modMain
         Next d
 
         Return 1
+    End Function
+
+    '方向 d の主筋の本数 (円形は X 方向の欄の全本数)
+    Private Function Bars(ByVal d As Integer) As Integer
+        Return dati1(If(opt(0) = 1, 0, 6 * d))
     End Function
 
     Private Function Ratio(ByVal v As Double, ByVal c As Double) As Double
@@ -518,7 +523,7 @@ Module modMain
             k = 14 * d
             c(1) = If(d = 0, "X方向", "Y方向")
             If opt(0) = 1 Then c(2) = "φ" & datf1(k + 1) Else c(2) = datf1(k) & " x " & datf1(k + 1)
-            c(3) = dati1(6 * d) & "-" & bar_d_c(opt(6)) & " (" & resf(d, 28).ToString("0") & ")"
+            c(3) = Bars(d) & "-" & bar_d_c(opt(6)) & " (" & resf(d, 28).ToString("0") & ")"
             c(4) = dati1(6 * d + 1) & "-" & bar_d_c(opt(7)) & "@" & dati1(6 * d + 2) & " (" & (100 * resf(d, 29)).ToString("0.00") & ")"
             c(5) = SteelText(d)
             c(6) = datf1(k + 3).ToString("0") & ", " & datf1(k + 4).ToString("0")
