@@ -10,6 +10,8 @@ Public Class Part043Tests
     Implements IDisposable
 
     Private ReadOnly opened As New List(Of Form)
+    ' The test files, in a folder of their own (the file dialogs list the whole folder).
+    Private ReadOnly dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p043t")).FullName
 
     Public Sub Dispose() Implements IDisposable.Dispose
         MessageAnswer = DialogResult.OK
@@ -253,5 +255,130 @@ Public Class Part043Tests
         f.mnuSortData.PerformClick()
         f.cboTitle.SelectedIndex = 0
         Assert.Equal("CCC,A,新しいデータ|CCC|461", Titles(f) & "|" & f.txtTitle.Text & "|" & f.lblResf20.Text)
+    End Sub
+
+    ' The binary file is saved under the runner's command-line name and opened at the start; the
+    ' old format is also read under its two older ids.
+    <Fact>
+    Public Sub FilesAreSavedAndOpenedInEveryFormat()
+        Dim bin = Path.Combine(dir, GetCmdLine()), xml = Path.Combine(dir, "a.xml"), old = Path.Combine(dir, "o.P02")
+        Directory.CreateDirectory(Path.GetDirectoryName(bin))
+        For Each p In {bin, xml, old} : File.Delete(p) : Next
+        Dim f = StartMain()
+        Put(f, "甲", "乙乙")
+        Fill(f, "甲甲甲", "300") : SetC(f, "radType2=1;cboShape0=3;txtDatf20=450;txtDatf21=200;txtDatf22=9;txtDatf23=16;cboOpt1=1;txtQs6=3.5;cboOpt3=1;txtQs4=500")
+        f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, bin, f.btnSave)
+        Assert.Equal("Tests - 柱の設計|7002", f.Text & "|" & BitConverter.ToInt16(File.ReadAllBytes(bin), 2))
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        Assert.Equal(4, {"<Place Status=""1"" Name=""X"">", "<鉄骨>BH-450x200x9x16</鉄骨>", "<主筋>5-D22</主筋>", "<梁My上>500</梁My上>"}.Count(Function(t) File.ReadAllText(xml).Contains(t)))
+        FileDialog(f.SaveFileDialog1, xml, f.mnuNameOld)
+        Assert.Equal("このファイル形式は選択できません", Messages.Last())
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Assert.Equal(3702, BitConverter.ToInt16(File.ReadAllBytes(old), 2))
+        For Each p In {bin, xml, old, old, old}
+            If p = old Then
+                Dim b = File.ReadAllBytes(old)
+                Dim id = {3702, 3610, 3510, 3702}(Array.IndexOf({3702S, 3610S, 3510S}, BitConverter.ToInt16(b, 2)) + 1)
+                BitConverter.GetBytes(CShort(id)).CopyTo(b, 2) : File.WriteAllBytes(old, b)
+            End If
+            Dim g = StartMain(If(p = bin, dir, Nothing))
+            If p <> bin Then Messages.Clear() : FileDialog(g.OpenFileDialog1, p, If(p = xml, g.mnuOpen, g.btnOpen))
+            Assert.Equal("甲,乙乙,甲甲甲,新しいデータ|甲|100|H- 446 x 199 x 8 x 12|0.23", String.Join("|", Titles(g), g.txtTitle.Text, g.txtDatf18.Text, g.cboMemb0.Text, g.lblResf8.Text))
+            g.cboTitle.SelectedIndex = 2
+            Assert.Equal("True|BH|450|1|3.5|500|0.82", String.Join("|", g.radType2.Checked, g.cboShape0.Text, g.txtDatf20.Text, g.cboOpt3.SelectedIndex, g.txtQs6.Text, g.txtQs4.Text, g.lblResf8.Text))
+            Assert.Empty(Messages)
+        Next
+        Dim h = StartMain()
+        FileDialog(h.OpenFileDialog1, bin, h.btnOpen)
+        h.txtTitle.Text = "丙" : h.mnuSave.PerformClick()
+        h = StartMain(dir)
+        Assert.Equal("丙,乙乙,甲甲甲,新しいデータ", Titles(h))
+    End Sub
+
+    <Fact>
+    Public Sub StressesAreImportedFromTextAndXml()
+        Dim txt = Path.Combine(dir, "s.txt"), xml = Path.Combine(dir, "s.xml")
+        File.WriteAllLines(txt, {"C1", "1500 50 -80 30 1400 40 20 20", "500 300 280 150 400 250 260 120", "C2", "900,0,0,10,900,0,0,10", "0 0 0 0 0 0 0 0"})
+        File.WriteAllText(xml, "<?xml version=""1.0""?><R><Record><Name>S1</Name><Place Name=""X""><B>600</B><D>700</D><NL>1500</NL><ML>50</ML>" &
+            "<ME>300</ME></Place><Place Name=""Y""><QE>120</QE></Place></Record></R>")
+        Dim f = StartMain()
+        Put(f, "A")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
+        Assert.Equal("C1,C2,新しいデータ|無題 - 柱の設計|1500|-80|500|300|30|150|40|260|120", String.Join("|", Titles(f), f.Text, f.txtDatf14.Text, f.txtDatf18.Text,
+                     f.txtDatf16.Text, f.txtDatf110.Text, f.txtDatf112.Text, f.txtDatf114.Text, f.txtDatf19.Text, f.txtDatf111.Text, f.txtDatf115.Text))
+        Assert.Equal(BLANK, R(f))
+        f.btnNext.PerformClick()
+        Assert.Equal("C2|900|10", String.Join("|", f.txtTitle.Text, f.txtDatf14.Text, f.txtDatf112.Text))
+        FileDialog(f.OpenFileDialog2, xml, f.mnuImportXML)
+        Assert.Equal("S1,新しいデータ|無題 - 柱の設計|600|700|1500|50|300|120", String.Join("|", Titles(f), f.Text, f.txtDatf10.Text, f.txtDatf11.Text,
+                     f.txtDatf14.Text, f.txtDatf18.Text, f.txtDatf110.Text, f.txtDatf115.Text))
+        ' With the bars and steel given (the imported case starts from SetDefault's D10 and no web), it calculates.
+        Fill(f, "S1") : SetC(f, "cboBar1=4;chkWeb=1") : f.btnCalc.PerformClick()
+        Assert.Equal(RESULT, R(f))
+    End Sub
+
+    ' Dark pixels of the first page the report draws for the cases the last preview marked.
+    Private Function Page(ByVal f As frmMain) As Integer
+        Dim pc As New PreviewPrintController
+        f.PrintDocument1.PrintController = pc
+        pr_page_count = 1 : pr_data_count = 1
+        f.PrintDocument1.Print()
+        Return Ink(New Bitmap(pc.GetPreviewPageInfo()(0).Image))
+    End Function
+
+    <Fact>
+    Public Sub PrintStylePreviewAndTheRefusedPrint()
+        Dim f = StartMain()
+        Dim shown As Boolean = False
+        WhenShown(Of frmPrnStyle)(Sub(d)
+                                      shown = True
+                                      d.Close()
+                                  End Sub)
+        f.mnuPrnStyle.PerformClick()
+        Assert.True(shown)
+        ' The preview's page; then a case that no longer calculates leaves its block out.
+        Put(f, "A", "BB")
+        Dim pages As Integer = 0
+        AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pages += 1
+        Messages.Clear()
+        WhenShown(Of frmPreview)(Sub(d)
+                                     Application.DoEvents()
+                                     d.btnPrint.PerformClick()
+                                 End Sub)
+        f.btnPreview.PerformClick()
+        Dim two As Integer = Page(f)
+        f.cboTitle.SelectedIndex = 1 : f.txtFc.Text = "" : f.btnBefore.PerformClick()
+        Dim one As Integer = Page(f)
+        Assert.True(pages = 3 And one > 2000 And one < two * 0.7, pages & ": " & one & " / " & two)
+        f.mnuPrint.PerformClick() : f.mnuPrintData.PerformClick() : f.btnPrint.PerformClick()
+        Assert.Equal(Enumerable.Repeat("体験版では印刷は行えません", 4), Messages)
+    End Sub
+
+    <Fact>
+    Public Sub NewAndExitAskWhenThereAreChanges()
+        Dim p As String = Path.Combine(dir, "exit.P02")
+        File.Delete(p)
+        Dim f = StartMain()
+        Put(f, "A")
+        MessageAnswer = DialogResult.No
+        f.mnuNew.PerformClick()
+        Assert.Equal("現在のデータを破棄してもよろしいですか？|A,新しいデータ", Messages.Last() & "|" & Titles(f))
+        MessageAnswer = DialogResult.Yes
+        f.mnuNew.PerformClick()
+        Assert.Equal("新しいデータ|1 / 0|無題 - 柱の設計", Titles(f) & "|" & f.lblDataNum.Text & "|" & f.Text)
+        Put(f, "A")
+        MessageAnswer = DialogResult.Cancel
+        f.mnuExit.PerformClick()
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？|True", Messages.Last() & "|" & f.Visible)
+        MessageAnswer = DialogResult.No
+        FileDialog(f.SaveFileDialog1, p, f.mnuExit)
+        Assert.True(f.IsDisposed And File.Exists(p))
+        Dim g = StartMain()
+        Put(g, "B")
+        MessageAnswer = DialogResult.Yes
+        g.mnuExit.PerformClick()
+        Assert.True(g.IsDisposed)
     End Sub
 End Class

@@ -659,7 +659,7 @@ Module modMain
                             opt(3) = XmlMod.GetIntAttr(reader, "ID")
                         Case "Place"
                             j = Array.IndexOf({"X", "Y"}, XmlMod.GetStrAttr(reader, "Name"))
-                            If j >= 0 Then opt(1 + j) = XmlMod.GetIntAttr(reader, "Status")
+                            If j >= 0 And XmlMod.GetStrAttr(reader, "Status") <> "" Then opt(1 + j) = XmlMod.GetIntAttr(reader, "Status")
                         Case "短期設計せん断力"
                             If j >= 0 Then
                                 dati1(6 * j + 3) = XmlMod.GetIntAttr(reader, "Method")
