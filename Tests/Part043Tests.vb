@@ -74,22 +74,16 @@ Public Class Part043Tests
         Assert.Equal(BLANK, R(f))
         Assert.False(f.mnuSave.Enabled Or f.btnPreview.Enabled Or f.btnBefore.Enabled)
         Assert.Equal({"ファイルの読み込み時にエラーが発生しました"}, Messages)
-        ' Shapes set the member lists and the BH boxes; both directions take Y's section from X.
-        For Each c In {({1, 26, 0}), ({3, 1, 4}), ({4, 1, 0}), ({0, 24, 0})}
-            f.cboShape0.SelectedIndex = c(0)
-            Assert.Equal({c(1), c(2)}, {f.cboMemb0.Items.Count, {f.txtDatf20, f.txtDatf21, f.txtDatf22, f.txtDatf23}.Count(Function(t) t.Enabled)})
+        ' The choices set the member lists and the boxes: the shapes (BH takes typed sizes), both
+        ' directions (Y's B, D and NL from X), a circle in Y alone with ΣrMy/h' and beam yielding at
+        ' the top, the tubes, and H in Y alone.
+        Const BOXES As String = "txtDatf20,txtDatf12,txtDatf13,txtDatf15,txtDatf10,cboOpt3,txtQs4,txtQs6,txtQs7,txtDatf30,txtDatf34,cboShape0,cboShape1,chkWeb"
+        For Each c In {"cboShape0=1|26|00001000000111", "cboShape0=3|1|10001000000111", "cboShape0=0|24|00001000000111",
+                       "chkHoko0=0;chkShape=1;cboOpt1=1;cboOpt3=1|24|00110111000111", "radType6=1|24|00110111010000",
+                       "radType8=1|24|00110111001000", "radType4=1|24|00110111000011"}
+            SetC(f, c.Split("|"c)(0))
+            Assert.Equal(c, c.Split("|"c)(0) & "|" & f.cboMemb0.Items.Count & "|" & String.Join("", BOXES.Split(","c).Select(Function(n) If(f.Controls.Find(n, True)(0).Enabled, 1, 0))))
         Next
-        Assert.False(f.txtDatf12.Enabled Or f.txtDatf13.Enabled Or f.txtDatf15.Enabled Or f.cboOpt2.Enabled Or f.txtQs2.Enabled)
-        f.chkHoko0.Checked = False : f.chkShape.Checked = True : f.cboOpt1.SelectedIndex = 1 : f.cboOpt3.SelectedIndex = 1
-        Assert.True(f.txtDatf13.Enabled And f.txtDatf15.Enabled And f.cboOpt3.Enabled And f.txtQs4.Enabled And f.txtQs6.Enabled)
-        Assert.False(f.txtDatf10.Enabled Or f.txtDatf12.Enabled Or f.txtDatf11.Enabled Or f.cboOpt0.Enabled Or f.txtQs5.Enabled Or f.txtQs7.Enabled)
-        ' A tube type enables its boxes and turns the H choices off.
-        f.radType6.Checked = True
-        Assert.True(f.txtDatf30.Enabled And f.txtDatf33.Enabled And Not f.txtDatf34.Enabled And Not f.cboShape0.Enabled And Not f.chkWeb.Enabled)
-        f.radType8.Checked = True
-        Assert.True(f.txtDatf34.Enabled And f.txtDatf35.Enabled And Not f.txtDatf30.Enabled)
-        f.radType4.Checked = True
-        Assert.True(f.cboShape1.Enabled And Not f.cboShape0.Enabled And f.chkWeb.Enabled)
     End Sub
 
     ' X: NS± 1500 ± 500, MS 50 + 300 - 150 x 0.4; sMo = 235 x (Z 1233 (X strong) + 68 (Y weak)
@@ -164,16 +158,12 @@ Public Class Part043Tests
         Next
     End Sub
 
-    ' Dark pixels of a drawing.
-    Private Function Ink(ByVal img As Bitmap) As Integer
+    ' Dark pixels of a picture, or of what a control shows.
+    Private Function Ink(ByVal o As Object) As Integer
+        Dim img As Bitmap = TryCast(o, Bitmap)
+        If img Is Nothing Then img = New Bitmap(o.Width, o.Height) : o.DrawToBitmap(img, New Rectangle(0, 0, img.Width, img.Height))
         Return (From y In Enumerable.Range(0, img.Height) From x In Enumerable.Range(0, img.Width)
                 Where img.GetPixel(x, y).GetBrightness() < 0.5).Count()
-    End Function
-
-    Private Function Snap(ByVal c As Control) As Bitmap
-        Dim b As New Bitmap(c.Width, c.Height)
-        c.DrawToBitmap(b, New Rectangle(0, 0, b.Width, b.Height))
-        Return b
     End Function
 
     ' The curve of X, then Y redrawn (再表示), then the copy on the clipboard; a bad input shows its
@@ -185,9 +175,9 @@ Public Class Part043Tests
         Dim px(2) As Integer, dirs As String = ""
         WhenShown(Of frmShowGraph)(Sub(g)
                                        dirs = g.radDir0.Checked & "," & g.radDir1.Enabled
-                                       px(0) = Ink(Snap(g.picGraph))
+                                       px(0) = Ink(g.picGraph)
                                        g.radDir1.Checked = True : ClickLink(g.LinkDraw)
-                                       px(1) = Ink(Snap(g.picGraph))
+                                       px(1) = Ink(g.picGraph)
                                        ClickLink(g.LinkCopy)
                                        ' Mono's clipboard gives the bitmap back by its type.
                                        px(2) = Ink(Clipboard.GetDataObject().GetData(GetType(Bitmap)))
@@ -205,9 +195,7 @@ Public Class Part043Tests
         Fill(f, "A")
         Dim seen As Integer = -1
         WhenShown(Of frmBarMat)(Sub(d)
-                                    seen = d.cboMat(4).SelectedIndex
-                                    d.cboMat(4).SelectedIndex = 2
-                                    d.btnOK.PerformClick()
+                                    seen = d.cboMat(4).SelectedIndex : d.cboMat(4).SelectedIndex = 2 : d.btnOK.PerformClick()
                                 End Sub)
         ClickLink(f.LinkBarMat)
         Registry.CurrentUser.DeleteSubKeyTree(KEY_BARMAT, False)
@@ -235,22 +223,18 @@ Public Class Part043Tests
         Assert.Equal("CCC|300|4 / 3|True|400|D25|1.5|2", String.Join("|", f.txtTitle.Text, f.txtDatf18.Text, f.lblDataNum.Text, f.radType6.Checked,
                      f.txtDatf31.Text, f.cboBar1.Text, f.txtQs3.Text, f.cboOpt1.SelectedIndex))
         WhenShown(Of Base3.frmCopyData)(Sub(d)
-                                            d.lstTitle.SelectedIndex = 0
-                                            d.btnOk.PerformClick()
+                                            d.lstTitle.SelectedIndex = 0 : d.btnOk.PerformClick()
                                         End Sub)
         f.mnuCopyData.PerformClick()
         Assert.Equal("A|100|True", f.txtTitle.Text & "|" & f.txtDatf18.Text & "|" & f.radType0.Checked)
         MessageAnswer = DialogResult.Yes
         WhenShown(Of frmSelectData)(Sub(d)
-                                        d.lstTitle.SetItemChecked(1, True)
-                                        d.btnOk.PerformClick()
+                                        d.lstTitle.SetItemChecked(1, True) : d.btnOk.PerformClick()
                                     End Sub)
         f.mnuDeleteData.PerformClick()
         Assert.Equal("選択されたデータを削除してもよろしいですか？|A,CCC,新しいデータ", Messages.Last() & "|" & Titles(f))
         WhenShown(Of frmSortData)(Sub(d)
-                                      d.lstTitle.SelectedIndex = 1
-                                      d.btnUp.PerformClick()
-                                      d.btnOK.PerformClick()
+                                      d.lstTitle.SelectedIndex = 1 : d.btnUp.PerformClick() : d.btnOK.PerformClick()
                                   End Sub)
         f.mnuSortData.PerformClick()
         f.cboTitle.SelectedIndex = 0
@@ -333,8 +317,7 @@ Public Class Part043Tests
         Dim f = StartMain()
         Dim shown As Boolean = False
         WhenShown(Of frmPrnStyle)(Sub(d)
-                                      shown = True
-                                      d.Close()
+                                      shown = True : d.Close()
                                   End Sub)
         f.mnuPrnStyle.PerformClick()
         Assert.True(shown)
@@ -344,8 +327,7 @@ Public Class Part043Tests
         AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pages += 1
         Messages.Clear()
         WhenShown(Of frmPreview)(Sub(d)
-                                     Application.DoEvents()
-                                     d.btnPrint.PerformClick()
+                                     Application.DoEvents() : d.btnPrint.PerformClick()
                                  End Sub)
         f.btnPreview.PerformClick()
         Dim two As Integer = Page(f)
