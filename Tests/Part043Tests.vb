@@ -161,7 +161,7 @@ Public Class Part043Tests
     ' Dark pixels of a picture, or of what a control shows.
     Private Function Ink(ByVal o As Object) As Integer
         Dim img As Bitmap = TryCast(o, Bitmap)
-        If img Is Nothing Then img = New Bitmap(o.Width, o.Height) : o.DrawToBitmap(img, New Rectangle(0, 0, img.Width, img.Height))
+        If img Is Nothing Then img = New Bitmap(CInt(o.Width), CInt(o.Height)) : o.DrawToBitmap(img, New Rectangle(0, 0, img.Width, img.Height))
         Return (From y In Enumerable.Range(0, img.Height) From x In Enumerable.Range(0, img.Width)
                 Where img.GetPixel(x, y).GetBrightness() < 0.5).Count()
     End Function

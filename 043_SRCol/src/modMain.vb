@@ -88,7 +88,7 @@ Module modMain
     '****************************************
     Function DoCalc() As Integer
         Dim d, k, p As Integer
-        Dim b, dd, dt, ast, n, F, ext_d, ext_b, ws, saw, rnc, rnt, nb, beta, rb, rd, fs, wft, pw, m, q As Double
+        Dim b, dd, dt, ast, F, ext_d, ext_b, ws, saw, rnc, rnt, nb, beta, rb, rd, fs, wft, pw, m, q As Double
         Dim sp(4) As Double
 
         err_num = 0
@@ -132,7 +132,6 @@ Module modMain
         If err_num > 0 Then Return 0
 
         '許容応力度 (0 長期, 1 短期): コンクリート Fc/3, 2Fc/3; 主筋 (D29 以上の長期は bar_si(6)); 鉄骨 F/1.5, F
-        n = RCS8.GetN(datf1(28))
         F = stl_f(opt(5))
         For k = 0 To 1
             fca(k) = datf1(28) * (k + 1) / 3
@@ -146,10 +145,11 @@ Module modMain
         For d = 0 To 1
             If opt(1 + d) = 0 Then Continue For
             k = 14 * d
-            'RC 断面: 円形は直径 D; dt = かぶり + HOOP + 主筋/2
+            'RC 断面: 円形は直径 D (せん断などは同じ面積の正方形 rb); dt = かぶり + HOOP + 主筋/2
             dd = datf1(k + 1)
             b = datf1(k)
-            If opt(0) = 1 Then b = 0
+            rb = b
+            If opt(0) = 1 Then b = 0 : rb = Math.Sqrt(Math.PI / 4) * dd
             dt = datf1(29) + bar_d1(opt(7)) + 0.5 * bar_d1(opt(6))
             ast = Bars(d) * bar_at(opt(6))
             SteelPart(d, ext_d, ext_b, ws, saw)
@@ -165,7 +165,7 @@ Module modMain
                 err_num = 11
             ElseIf opt(0) = 1 And Bars(d) < 8 Then
                 err_num = 12
-            ElseIf ext_d >= dd Or ext_b >= If(opt(0) = 1, dd, b) Then
+            ElseIf ext_d >= dd Or ext_b >= rb Then
                 err_num = 14
             ElseIf dd - 2 * dt <= ext_d Then
                 err_num = 13
@@ -214,10 +214,8 @@ Module modMain
             '鉄骨部の許容せん断力 sAw・F / (1.5√3), 短期は 1.5 倍
             resf(d, 15) = saw * sfa(0) / Math.Sqrt(3) * 0.001
             resf(d, 16) = 1.5 * resf(d, 15)
-            'RC 部 (円形は同じ面積の正方形): b' = b - 鉄骨の幅, rj = 7/8 (D - dt),
+            'RC 部: b' = b - 鉄骨の幅, rj = 7/8 (D - dt),
             '長期 b'・rj・α・fs, 短期 b'・rj・(1.5 fs + 0.5 wft (pw - 0.002)), pw は 1.2% まで
-            rb = b
-            If opt(0) = 1 Then rb = Math.Sqrt(Math.PI / 4) * dd
             rd = rb - dt
             If opt(0) = 0 Then rd = dd - dt
             pw = 0
@@ -518,6 +516,7 @@ Module modMain
         For y = 2 To 20
             RCS8.Print_1(g, fnt, y, 1, rows(y))
         Next y
+        RCS8.Print_2(g, fnt, 1, 1, "( ) 内は検定比", 66, "M：kN･m, N, Q：kN")
         For d = 0 To 1
             If opt(1 + d) = 0 Then Continue For
             k = 14 * d
@@ -554,7 +553,6 @@ Module modMain
             "   地震時の検定位置：" & If(opt(3) = 0, "部材フェイス", "節点"))
         RCS8.Print_1(g, fnt, y + 1, 1, "使用材料 " & If(opt(8) = 0, "Fc", "Lc") & datf1(28) & ", " & bar_m_c(kei_mat(opt(6))) & "(主筋), " & _
             bar_m_c(kei_mat(opt(7))) & "(HOOP)   かぶり厚 " & datf1(29) & "mm")
-        RCS8.Print_1(g, fnt, y + 1, 60, "( ) 内は検定比, M：kN･m, N, Q：kN")
 
         '-- ライン描画
         For Each y In {2, 9, 13, 16, 21}
