@@ -13,8 +13,10 @@ Partial Public Class frmMain
     ''' and addition boxes through them. A slot left empty here would be Nothing when InitControl
     ''' reaches it.
     ''' </summary>
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ReDim txtAddi(5), lblResf_1(A_LBL_RESF1), lblResf_2(A_LBL_RESF2)
+        ReDim m_dsp(A_LBL_RESF1 + A_LBL_RESF2 + 1), dsp_flag(A_LBL_RESF1 + A_LBL_RESF2 + 1)
         'ワークシート設定
         lblResf_1(0) = lblResf0
         lblResf_1(1) = lblResf1

@@ -129,7 +129,7 @@ Partial Public Class frmMain
 
     '内部変数
     Dim Counter As Integer    '現在のデータの数
-    Dim CurData As Integer    '現在表示中のデータNo
+    Dim CurData As Integer = 1    '現在表示中のデータNo
     Dim CurMode As Integer    'モード ADD:追加データ/EDIT:編集データ 
 
     ''' <summary>
@@ -190,5 +190,20 @@ Partial Public Class frmMain
     ''' </summary>
     Public m_dsp() As String       '印刷指示書表示文字列
     Private pr_flag() As Integer   '印刷指示書出力フラグ
+    Private dsp_flag() As Integer  '結果表示の色(1:検定比が1を超える)
+
+    Const FLG_OFF As Integer = 0
+    Const FLG_ON As Integer = 1
+
+    '1データ分の変数(modMainの配列の写し)
+    Private Structure OneData
+        Dim title As String
+        Dim datf1() As Double
+        Dim datf2() As Double
+        Dim dati() As Integer
+        Dim resf1() As Double
+        Dim resf2() As Double
+        Dim err_num As Integer
+    End Structure
 
 End Class
