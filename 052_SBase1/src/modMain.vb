@@ -715,7 +715,7 @@ Module modMain
             r0 = 0.1 * datf2(4)
             L1 = d1 - 2.0# * tf
             ec = b1 * tf * (d1 - tf) + L1 * L1 * tw / 4.0# + 0.4292 * r0 * r0 * (L1 - 0.4467 * r0)
-            L1 = 2.0# * tf + tw * (d1 - 2.0# * tf)
+            L1 = 2.0# * b1 * tf + tw * (d1 - 2.0# * tf)
             ' Ae
             a = L1 * m_fb
             If nd > a Then
@@ -1455,6 +1455,7 @@ Module modMain
                             n = 2
                         Case "リブプレート"
                             n = 3
+                            dati(9) = 1
                         Case "コンクリート"
                             n = 4
                         Case "せん断耐力"
