@@ -36,11 +36,12 @@ Partial Public Class frmMain
     'コントロール→変数
     Private Sub ControlToData()
         Dim i As Integer
+        Dim t() As TextBox = DatfBox()
         Dim c() As Control = DatiBox()
 
         title = txtTitle.Text
         For i = 0 To 16
-            datf1(i) = RCS8.StrToFloat(DatfBox()(i).Text)
+            datf1(i) = RCS8.StrToFloat(t(i).Text)
         Next i
         For i = 0 To A_DATF2
             datf2(i) = RCS8.StrToFloat(txtAddi(i).Text)
@@ -57,11 +58,12 @@ Partial Public Class frmMain
     '変数→コントロール
     Private Sub ShowData()
         Dim i As Integer
+        Dim t() As TextBox = DatfBox()
         Dim c() As Control = DatiBox()
 
         txtTitle.Text = title
         For i = 0 To 16
-            DatfBox()(i).Text = RCS8.FloatToStr(datf1(i), 0)
+            t(i).Text = RCS8.FloatToStr(datf1(i), 0)
         Next i
         For i = 0 To A_DATF2
             txtAddi(i).Text = RCS8.FloatToStr(datf2(i), 0)
