@@ -73,7 +73,7 @@ Partial Public Class frmMain
 	Friend WithEvents mnuNameOld As ToolStripMenuItem
 
 
-	Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		' Indices 0 to 8 of lblResf map to the labels lblResf0 to lblResf8 in that order.
 		lblResf(0) = lblResf0
