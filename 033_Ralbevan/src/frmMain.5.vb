@@ -95,6 +95,8 @@ Partial Public Class frmMain
         Dim row() As String = {"圧縮側  σc", "引張側  σb", "せん断  τ"}
 
         SetResultItem()
+        pr_scale_x = 1.0#
+        pr_scale_y = 1.0#
         PrintTitle(g, title, 0)
         PrintBox(g, 0.0!, line_h, chrx * pr_xw, line_h * (pr_yw - 1), 1)
         Print_4(g, pf, Inc(y), 1, "杭の材料", 14, "Fc = " & FloatToStr(datf(0), 0) & " N/mm2", 36, "σe = " & FloatToStr(datf(1), 0) & " N/mm2", 58, cboPile.Items(pile))
@@ -139,17 +141,18 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim root As String = Replace(XML_ROOT, " ", "")  'an element name holds no space
         Try
             Using sw As New StreamWriter(aPath, False, System.Text.Encoding.UTF8)
                 PutDeclare(sw)
-                PutTagOpen(sw, XML_ROOT, "", -1)
+                PutTagOpen(sw, root, "", -1)
                 For i As Integer = 0 To Counter - 1
                     GetOneData(i)
                     PutTagOpen(sw, "Record", "", 0)
                     WriteXml(sw)
                     PutTagClose(sw, "Record", 0)
                 Next
-                PutTagClose(sw, XML_ROOT, -1)
+                PutTagClose(sw, root, -1)
             End Using
             DataChanged = 0
             Return 1
