@@ -27,8 +27,24 @@ Partial Public Class frmMain
     Private Const TITLE_NEW As String = "新しいデータ"
     Private Const TITLE_NONE As String = "無題"
 
-    Private cboBarKei() As System.Windows.Forms.ComboBox
-    Private cboBarPitch() As System.Windows.Forms.ComboBox
+    Private cboBarKei(3) As System.Windows.Forms.ComboBox
+    Private cboBarPitch(3) As System.Windows.Forms.ComboBox
+    Private Const A_LBL_RESF As Integer = 35        '結果ラベルの最後
+    Private lblResf(A_LBL_RESF) As Label
+    Private m_dsp(A_LBL_RESF) As String
+    Private dsp_flag(A_LBL_RESF) As Integer
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 #End Region
 
 #Region " 図形処理 "
@@ -255,6 +271,7 @@ Partial Public Class frmMain
             calcf.svf2(i) = res2(3, i)
             calcf.svf3(i) = res2(5, i)
         Next i
+        calcf.atf = atf : calcf.atp = atp
         res = calcf.ShowDialog()
         If res = DialogResult.OK Then
             For j = 0 To 3
@@ -910,6 +927,7 @@ Partial Public Class frmMain
         Dim rtn As Integer
 
         fm = New frmDefaultBar
+        fm.def_bar = def_bar : fm.kei = kei : fm.at_n = at_n
         rtn = fm.ShowDialog()
         If rtn = DialogResult.OK Then
             Call PutBarDef(14, 7, def_bar)
