@@ -8,7 +8,7 @@ Partial Public Class frmMain
     ''' Number of records. The current record CurData is counted from 1.
     ''' </summary>
     Private Counter As Integer
-    Private CurData As Integer
+    Private CurData As Integer = 1
     Private CurMode As Integer
     Private Data() As OneData
 
