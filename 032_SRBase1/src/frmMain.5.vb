@@ -421,7 +421,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub LinkBarMat_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkBarMat_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkBarMat.LinkClicked
         Dim f As New frmBarMat
         Dim i As Integer
         For i = 0 To 10
