@@ -78,10 +78,10 @@ Module modMain
                 resf(d, o) = 0
             Next o
         Next d
-        '両方向を計算する時, Y 方向の断面は X 方向の B と D を入れ替えたもの, NL は X 方向と同じ
+        '両方向を計算する時, Y 方向の断面は X 方向の B と D を入れ替えたもの (円形柱は直径), NL は X 方向と同じ
         If opt(1) = 1 And opt(2) = 1 Then
             datf1(14) = datf1(1)
-            datf1(15) = datf1(0)
+            datf1(15) = If(opt(4) = 6, datf1(1), datf1(0))
             datf1(17) = datf1(3)
         End If
         err_num = CheckData()
@@ -380,7 +380,7 @@ Module modMain
             c(12) = resf(d, 3).ToString("0") & ", " & resf(d, 4).ToString("0")
             c(13) = resf(d, 5).ToString("0") & ", " & resf(d, 6).ToString("0")
             For y = 2 To 13
-                RCS8.Print_1(g, fnt, y, 15 + 13 * d, c(y))
+                RCS8.Print_1(g, fnt, y, 16 + 13 * d, c(y))
             Next y
             c(3) = resf(d, 1).ToString("0") & ", " & resf(d, 2).ToString("0")
             c(4) = (-resf(d, 17)).ToString("0") & ", " & resf(d, 18).ToString("0")
