@@ -1284,6 +1284,7 @@ err_out:
             End While
             ' The pile count is the number of Result elements read.
             opt(9) = i + 1
+            opt(8) = opt(0) \ 2   ' The pile group that ShowData lists, as OldFileToData sets it.
         Catch
             Return 0
         End Try
