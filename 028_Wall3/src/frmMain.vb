@@ -66,7 +66,7 @@ Partial Public Class frmMain
     Friend WithEvents Label64 As System.Windows.Forms.Label
     Friend WithEvents mnuNameOld As System.Windows.Forms.ToolStripMenuItem
 
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         ' Rows 0 to 2 of bar_ft take consecutive bar_si pairs, but row 3 takes indices 9 and 10,
         ' so bar_si(6) to bar_si(8) are not copied here.

@@ -278,7 +278,7 @@ Module modMain
             End If
             '
             '   壁なしの梁のせん断 resf(36):QAL resf(37):QL 
-            f(0) = RCS8.ConcreteFs(datF(11), dati(8))
+            f(0) = RCS8.ConcreteFs(datF(11), dati(18))
             f(1) = 1.5R * f(0)
             ' Units are mm x mm x N/mm2, and 0.001 converts N to kN.
             resf(36) = datF(4) * (datF(1) + datF(2) + datF(3)) * f(0)
