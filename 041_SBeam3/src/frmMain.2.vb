@@ -13,6 +13,8 @@ Partial Public Class frmMain
         Dim ext_cmd As String
         Dim ii As Integer
 
+        ReDim lblResf(A_LBL_RESF), m_dsp(A_LBL_RESF), dsp_flag(A_LBL_RESF)
+        ReDim txtDatf1(12), txtDatf2(2, 3), cboShape(2), cboMemb(2)
         '-----------------------------------------------------
         'コントロールへの参照
         '-----------------------------------------------------
