@@ -29,11 +29,11 @@ Partial Public Class frmMain
 
 #Region " オリジナルコード "
     ''' <summary>
-    ''' Until assigned, these fields hold their type defaults: 0 for the Integers and Nothing for
-    ''' the Strings and the array.
+    ''' Until assigned, these fields hold their type defaults: 0 for the Integers (CurData starts at
+    ''' 1, the new-data slot) and Nothing for the Strings and the array.
     ''' </summary>
     Private Counter As Integer
-    Private CurData As Integer
+    Private CurData As Integer = 1
     Private CurMode As Integer
     ''' <summary>
     ''' Declared without bounds, so Data is Nothing until a ReDim or an assignment. Taking its
