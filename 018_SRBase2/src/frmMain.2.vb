@@ -7,7 +7,6 @@ Public Partial Class frmMain
     'Requerido por el Diseñador de Windows Forms
 
     Dim CurData As Integer = 1
-    Const A_LBL_RESF As Integer = &H1B
     ''' <summary>
     ''' VB bounds are top indices, so &amp;H1B gives 28 slots, 0 to 27.
     ''' </summary>

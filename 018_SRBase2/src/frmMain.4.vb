@@ -19,7 +19,7 @@ Partial Public Class frmMain
 
     '応力データの書き込み
     Private Sub mnuPutData_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) _
-    Handles mnuPutData.Click
+    Handles mnuPutData.Click, btnPutData.Click
         ' Only the new entry is stored here; with Counter 3, CurData 4 stores Data(3).
         If Counter <= CurData - 1 Then
             Call ControlToData()
@@ -202,7 +202,7 @@ Partial Public Class frmMain
 
     '応力データの複写
     Private Sub mnuDuplicate_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) _
-    Handles mnuDuplicate.Click
+    Handles mnuDuplicate.Click, btnDuplicate.Click
         ' This copies the last stored entry into the controls, and only in new mode.
         If Counter = 0 Or CurMode = 1 Then Exit Sub
         Call GetOneData(Counter - 1)
