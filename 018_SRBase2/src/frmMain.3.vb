@@ -338,7 +338,7 @@ Partial Public Class frmMain
             ' Packs the four section boxes into datf1 9, 23, 10 and 24. For i=0 it gives
             ' 0*14+9+0=9, i=1 gives 14+9+0=23, i=2 gives 0+9+1=10 and i=3 gives 14+9+1=24.
             ' ShowData reads them back with the same formula, so change both together.
-            datf1(i Mod 2 * 14 + 9 + i \ 2) = StrToFloat(txtSvf(i).Text)
+            datf1((i Mod 2) * 14 + 9 + i \ 2) = StrToFloat(txtSvf(i).Text)
             i = i + 1
         Loop
 
@@ -472,7 +472,7 @@ Partial Public Class frmMain
         Do While (i <= 3)
             ' Uses the same index formula as ControlToData: boxes 0 to 3 show datf1 9, 23, 10 and
             ' 24.
-            txtSvf(i).Text = FloatToStr(datf1(i Mod 2 * 14 + 9 + i \ 2), 0)
+            txtSvf(i).Text = FloatToStr(datf1((i Mod 2) * 14 + 9 + i \ 2), 0)
             i = i + 1
         Loop
 

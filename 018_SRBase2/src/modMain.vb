@@ -118,7 +118,7 @@ Module modMain
             Else
                 For d = 0 To 1
                     RcSize(d, bb, dd)
-                    If dati2(7 + d) = 0 And bb < 0.1 And dati1(6 * d) < 8 Then err_num = 12
+                    If dati2(7 + d) = 0 And bb < 0.1 And dati1(RoundBars) < 8 Then err_num = 12
                 Next d
             End If
         End If
@@ -136,7 +136,7 @@ Module modMain
             If bb < 0.1 Then
                 dd = Math.Sqrt(Math.PI) / 2 * dd
                 bb = dd
-                at = at / 4
+                at = dati1(RoundBars) * bar_at(opt(6)) / 4
             End If
             dt = 40 + BarDia(opt(7)) + BarDia(opt(6)) / 2
             If dati1(2) > 0 Then pw = 2 * bar_at(opt(7)) / (bb * dati1(2)) Else pw = 0
@@ -296,6 +296,11 @@ Module modMain
         Return dati2(s)
     End Function
 
+    '円形柱の主筋の全本数 (計算する最初の方向の本数)
+    Private Function RoundBars() As Integer
+        Return If(opt(1) = 1, 0, 6)
+    End Function
+
     Private Function BarDia(ByVal i As Integer) As Double
         Return Val(Mid(bar_d_c(i), 2))
     End Function
@@ -368,7 +373,7 @@ Module modMain
         Dim rows() As String = {"", "", "", "柱  B x D  mm", "主筋", "鉄骨", "NL, NE  kN", "ML, ME  kN･m", "QL, QE  kN", _
             "計算位置, 内のり高  m", "NS＋, NS－, MS", "sMo, rMo  長期", "sMo, rMo  短期", "be  mm, fB  N/mm2", _
             "bML, bNL", "bMS＋, bNS＋", "bMS－, bNS－", "bMa 長期, 短期＋, 短期－", "検定比 bML, bMS＋, bMS－", _
-            "検定比 QL, QS (S), QS (RC)", "必要 bh  mm"}
+            "検定比 QL, QS(S), QS(RC)", "必要 bh  mm"}
 
         RCS8.pr_scale_x = 1.0
         RCS8.pr_scale_y = 1.0
@@ -404,12 +409,12 @@ Module modMain
         Next d
 
         y = 21
-        RCS8.Print_1(g, fnt, y, 1, "ベースプレート " & datf1(9) & " x " & datf1(23) & "mm   アンカーボルト " & dati1(1) & "-M" & opt(9) & " (X), " & _
-            dati1(7) & "-M" & opt(9) & " (Y)  Ax " & datf1(10) & ", Ay " & datf1(24) & "mm (" & stl_c(opt(10)) & ")   埋込み長さ " & datf1(30) & "mm")
-        RCS8.Print_1(g, fnt, y + 1, 1, "使用材料 " & If(opt(8) = 0, "Fc", "Lc") & datf1(28) & ", " & bar_m_c(kei_mat(opt(6))) & "(主筋), " & _
-            bar_m_c(kei_mat(opt(7))) & "(HOOP " & bar_d_c(opt(7)) & "@" & dati1(2) & "), 鉄骨 " & stl_c(opt(5)))
-        RCS8.Print_1(g, fnt, y + 2, 1, "鉄骨の負担曲げ sMd：" & smd_c(opt(11)) & "   ベース下部の負担軸力 bN：" & bn_c(opt(12)))
-        RCS8.Print_1(g, fnt, y + 2, 72, "M：kN･m, N, Q：kN")
+        RCS8.Print_1(g, fnt, y, 1, "ベース " & datf1(9) & " x " & datf1(23) & "mm  アンカーボルト X " & dati1(1) & "-M" & opt(9) & ", Y " & _
+            dati1(7) & "-M" & opt(9) & ", Ax " & datf1(10) & ", Ay " & datf1(24) & "mm (" & stl_c(opt(10)) & ")")
+        RCS8.Print_1(g, fnt, y + 1, 1, "埋込み長さ " & datf1(30) & "mm  使用材料 " & If(opt(8) = 0, "Fc", "Lc") & datf1(28) & ", " & bar_m_c(kei_mat(opt(6))) & _
+            "(主筋), " & bar_m_c(kei_mat(opt(7))) & "(HOOP " & bar_d_c(opt(7)) & "@" & dati1(2) & "), 鉄骨 " & stl_c(opt(5)))
+        RCS8.Print_1(g, fnt, y + 2, 1, "sMd：" & smd_c(opt(11)) & "   bN：" & bn_c(opt(12)))
+        RCS8.Print_1(g, fnt, y + 2, 70, "M：kN･m, N, Q：kN")
 
         For Each y In {3, 10, 21}
             RCS8.PrintLine(g, 0, y * RCS8.line_h, RCS8.pr_xw * RCS8.chrx, y * RCS8.line_h, 0, 1)
