@@ -73,4 +73,47 @@ Partial Class frmMain
     Friend WithEvents lblResf34 As System.Windows.Forms.Label
     Friend WithEvents lblResf26 As System.Windows.Forms.Label
     Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRun As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCalc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCalc As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblThisData As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents PanelResult As System.Windows.Forms.Panel
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents lblResf4 As System.Windows.Forms.Label
+    Friend WithEvents lblResf5 As System.Windows.Forms.Label
+    Friend WithEvents lblResf6 As System.Windows.Forms.Label
+    Friend WithEvents lblResf7 As System.Windows.Forms.Label
+    Friend WithEvents lblResf8 As System.Windows.Forms.Label
+    Friend WithEvents lblResf9 As System.Windows.Forms.Label
+    Friend WithEvents lblResf10 As System.Windows.Forms.Label
+    Friend WithEvents lblResf11 As System.Windows.Forms.Label
+    Friend WithEvents lblResf12 As System.Windows.Forms.Label
+    Friend WithEvents lblResf14 As System.Windows.Forms.Label
+    Friend WithEvents lblResf15 As System.Windows.Forms.Label
+    Friend WithEvents lblResf16 As System.Windows.Forms.Label
+    Friend WithEvents lblResf17 As System.Windows.Forms.Label
+    Friend WithEvents lblResf18 As System.Windows.Forms.Label
+    Friend WithEvents lblResf19 As System.Windows.Forms.Label
+    Friend WithEvents lblResf20 As System.Windows.Forms.Label
+    Friend WithEvents lblResf21 As System.Windows.Forms.Label
+    Friend WithEvents lblResf22 As System.Windows.Forms.Label
+    Friend WithEvents lblResf23 As System.Windows.Forms.Label
+    Friend WithEvents lblResf24 As System.Windows.Forms.Label
+    Friend WithEvents lblResf25 As System.Windows.Forms.Label
 End Class

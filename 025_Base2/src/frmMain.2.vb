@@ -10,7 +10,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Dim Counter As Integer              'データ数
-    Dim CurData As Integer              '現在のデータ
+    Dim CurData As Integer = 1          '現在のデータ
     Dim CurMode As Integer              '0=新規モード 1=履歴モード
     Dim Data() As OneData               'データ保存用配列 
     Dim CurPath As String               '現在のファイル
@@ -20,9 +20,9 @@ Partial Public Class frmMain
     Const A_LBL_RESF As Integer = 38
     Const XML_ROOT As String = "連続基礎の設計"
 
-    Dim lblResf() As Label
-    Public m_dsp() As String     '表示・印刷チェック
-    Public dsp_flag() As Integer    '違反マーク表示・印刷フラグ
+    Dim lblResf(A_LBL_RESF) As Label
+    Public m_dsp(A_LBL_RESF) As String     '表示・印刷チェック
+    Public dsp_flag(A_LBL_RESF) As Integer    '違反マーク表示・印刷フラグ
 
     Friend WithEvents mnuName As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
@@ -93,8 +93,8 @@ Partial Public Class frmMain
                 lblWarning.Text = "基礎スラブの曲げが負になる"
         End Select
 
-        ' dati2(13) selects which allowable-stress labels are shown.
-        If dati2(13) = 0 Then
+        ' dati2(7) selects which allowable-stress labels are shown, as in PrintData.
+        If dati2(7) = 0 Then
             Me.LabelTauA1.Text = "τa1"
             Me.LabelFa1.Text = "fa"
         Else

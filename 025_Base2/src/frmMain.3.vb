@@ -99,7 +99,7 @@ Partial Public Class frmMain
         frm.Dispose()
     End Sub
 
-    Private Sub cboTitle_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTitle_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTitle.SelectedIndexChanged
         ' Tag = 0 blocks this handler while the list is being rebuilt in code; otherwise
         ' PutCurData would store the controls into the wrong slot. Tag is read late-bound under
         ' Option Strict Off.
@@ -120,39 +120,39 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOpen.Click
         mnuOpen_Click(eventSender, eventArgs)
     End Sub
 
-    Private Sub btnSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSave.Click
         mnuSave_Click(eventSender, eventArgs)
     End Sub
 
-    Private Sub btnPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnPrint.Click
         mnuPrint_Click(eventSender, eventArgs)
     End Sub
 
-    Private Sub btnPreview_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnPreview_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnPreview.Click
         mnuPreview_Click(eventSender, eventArgs)
     End Sub
 
-    Private Sub btnCalc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnCalc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnCalc.Click
         mnuCalc_Click(eventSender, eventArgs)
     End Sub
 
-    Private Sub btnPutData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnPutData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnPutData.Click
         mnuPutData_Click(eventSender, eventArgs)
     End Sub
 
-    Private Sub btnBefore_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnBefore_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnBefore.Click
         mnuBeforeData_Click(eventSender, eventArgs)
     End Sub
 
-    Private Sub btnNext_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnNext_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNext.Click
         mnuNextData_Click(eventSender, eventArgs)
     End Sub
 
-    Private Sub btnNewData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnNewData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNewData.Click
         mnuNewData_Click(eventSender, eventArgs)
     End Sub
 
@@ -188,7 +188,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim ans As Integer
 
         If Counter > 0 And DataChanged > 0 Then
@@ -204,7 +204,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub mnuNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNew.Click
         If DataChanged > 0 Then
             ' Here an answer of 0 aborts and keeps the current cases.
             If ShowConfirm(2) = 0 Then Exit Sub
@@ -236,7 +236,7 @@ Partial Public Class frmMain
         err_num = -1
     End Sub
 
-    Private Sub mnuOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOpen.Click
         Dim i As Integer
 
         OpenFileDialog1.FilterIndex = 1                             'filter index
@@ -275,7 +275,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub mnuName_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuName_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuName.Click
         If Counter = 0 Then Exit Sub
 
         SaveFileDialog1.FilterIndex = 1
@@ -289,7 +289,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub mnuSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSave.Click
         If Counter = 0 Then Exit Sub
 
         ' XML paths always go through the Save As dialog; DataToFile("") writes only to a current
@@ -365,24 +365,24 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub mnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuExit.Click
        Me.Close()
     End Sub
 
-    Private Sub mnuBeforeData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuBeforeData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBeforeData.Click
         ' The index change runs the selection handler, which saves the case being left.
         If cboTitle.SelectedIndex > 0 Then
             cboTitle.SelectedIndex = cboTitle.SelectedIndex - 1
         End If
     End Sub
 
-    Private Sub mnuNextData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuNextData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNextData.Click
         If cboTitle.SelectedIndex < cboTitle.Items.Count - 1 Then
             cboTitle.SelectedIndex = cboTitle.SelectedIndex + 1
         End If
     End Sub
 
-    Private Sub mnuNewData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuNewData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNewData.Click
         ' On a stored case, this jumps to the last list item, the new-case slot. Through the
         ' selection handler, the current edits are saved first.
         If CurMode = 1 Then
@@ -390,14 +390,14 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub mnuCalc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuCalc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCalc.Click
         ' Calculates and shows results without storing the case.
         ControlToData()
         DoCalc()
         ShowResult()
     End Sub
 
-    Private Sub mnuPutData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuPutData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPutData.Click
         ' Storing is allowed only from the new-case slot, where CurData = Counter + 1.
         If CurData - 1 < Counter Then Exit Sub
 
@@ -434,7 +434,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub mnuCopyData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuCopyData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCopyData.Click
         Dim dlg As New frmCopyData
         Dim i As Integer
 
@@ -455,7 +455,7 @@ Partial Public Class frmMain
         dlg.Dispose()
     End Sub
 
-    Private Sub mnuDeleteData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuDeleteData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDeleteData.Click
         Dim dlg As New frmSelectData
         Dim i As Integer
         Dim j As Integer
@@ -517,7 +517,7 @@ Partial Public Class frmMain
         dlg.Dispose()
     End Sub
 
-    Private Sub mnuSort_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuSort_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSortData.Click
         Dim dlg As New frmSortData
         Dim i As Integer
         Dim tmp As String

@@ -58,7 +58,7 @@ Partial Public Class frmMain
     ''' is shown only when FileToData returns a positive value; otherwise the form stays on the
     ''' single new-case entry.
     ''' </summary>
-    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer = 0
 
         'せん断検討用の鉄筋情報を作成する
