@@ -978,7 +978,7 @@ Module modMain
                             Case "ME" : datf(12) = StrToFloat(st)
 
                             Case "設計配筋"
-                                SetBarData2(st, kei, 9, resd, dati2(1), dati1(0))
+                                If st <> "-" Then SetBarData2(st, kei, 9, resd, dati2(1), dati1(0))
 
                             Case "コンクリート材料"
                                 SetConcreteData(st, resd, datf(13))
