@@ -190,5 +190,14 @@ Public Class Part028Tests
         ' Qg from the stirrup's own area and strength: 0.8BD (1.05 + 785 (pw - 0.01 x 0.002) / 2).
         f.btnCalc.PerformClick()
         Assert.Equal({"UHY785", "", "512"}, {modMain.hi_bar_name, f.lblWarning.Text, f.lblResf20.Text})
+        ' The XML file names the high-strength stirrup, and reads it back as one.
+        Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p028hi")).FullName, "hi.xml")
+        f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        Assert.Contains("<ST>", File.ReadAllText(xml))
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, xml, g.mnuOpen)
+        Assert.Equal(11, g.cboBar21.SelectedIndex)
+        Assert.Empty(Messages)
     End Sub
 End Class

@@ -672,10 +672,10 @@ rewrite_f:
         End If
         s = s & "-" & bar_d_c(dati(4))
         PutElement(sw, "下端主筋", "", s, 1, 0)
-        s = dati(5) & "-" & bar_d_c(dati(6)) & "@" & dati(7)
+        s = dati(5) & "-" & If(dati(6) <= 10, bar_d_c(dati(6)), hi_bar_name) & "@" & dati(7)
         PutElement(sw, "ST", "", s, 1, 0)
         ' mm flags the bar sizes in use so that the material list below names only those.
-        mm(dati(4)) = 1 : mm(dati(6)) = 1
+        mm(dati(4)) = 1 : If dati(6) <= 10 Then mm(dati(6)) = 1
 
         prop = MakeStrProp("ps", (100.0R * resf(39)).ToString("#0.00"))
         s = "2-" & Trim(kei(dati(10))) & "@" & dati(11)
