@@ -14,8 +14,8 @@ Partial Public Class MainForm
     ''' </summary>
     Dim RecentFile As String        '最後に開いたファイルのパス
 
-    Dim txtDatq() As TextBox        '数値データ
-    Dim lblDatq() As Label
+    Dim txtDatq(12) As TextBox        '数値データ
+    Dim lblDatq(12) As Label
 
     Friend WithEvents lblWarning As System.Windows.Forms.Label
     Friend WithEvents chkOpt1 As System.Windows.Forms.CheckBox

@@ -70,7 +70,7 @@ Partial Public Class MainForm
     Friend WithEvents mnuNameOld As System.Windows.Forms.ToolStripMenuItem
 #End Region
 
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim CmdLine As String
 
         ' Fill the control arrays so later code can reach the fields by index 0 to 12. Each index
