@@ -75,6 +75,7 @@ Partial Public Class MainForm
 
     '旧版 (ID 1907) の形式でファイルに書き込む : OldFileToData の逆
     Private Function DataToOldFile(ByVal aPath As String) As Integer
+        ' pile_num 10 : the old layout without the single-pile block and the string
         Dim I, J As Integer, sid As Short, pile_num As Byte = 10, val0 As Single = 0
         Try
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Write)
@@ -218,13 +219,13 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click, btnPreview.Click
-        Dim frm As New frmPreview
         Dim ret As Integer = 0
 
         If err_num <> 0 Then
             ShowWarning(6)
             Exit Sub
         End If
+        Dim frm As New frmPreview
         pr_page_count = 1
         pr_data_count = 1
         If CurName = "" Then

@@ -611,7 +611,7 @@ NEXT_Renamed:
             rt2 = System.Math.Atan(1.0# / rt1)
             Dim rt3 As Double = 1.0# + r
             m0 = 0
-            mm = 0.01 * q * h * System.Math.Sqrt(rt1 * rt1 + 1.0#) * System.Math.Exp(-rt2)
+            mm = 0.01 * q * h * System.Math.Sqrt(rt1 * rt1 + 1.0#) * System.Math.Exp(-rt2) / (2.0# * r)
             lm = 0.01 * rt2 / beta
             y0 = q * h * h * h * (rt3 * rt3 * rt3 + 0.5#) / (3 * e0 * 10 ^ 2 * i0 * r * r * r)
         End If
@@ -969,8 +969,6 @@ NEXT_Renamed:
             Else
                 r1 = datf(i, 1)    ' QKHF(I)
             End If
-            ' Computed kh is held divided by 10000, so it is scaled back to the printed value.
-            If opt(5) <> 2 Then r1 = 10000.0# * r1
             XmlMod.PutElement(sw, "kh", "", r1.ToString("#####0"), 2, 0)
             'β
             XmlMod.PutElement(sw, "β", "", (100.0# * res2(i, 2)).ToString("#0.000"), 2, 0)
@@ -1103,7 +1101,7 @@ NEXT_Renamed:
                         Case "L"
                             If idtl <> -1 Then datf(idtl, 0) = RCS8.StrToFloat(st1)
                         Case "kh"
-                            If idtl <> -1 And opt(5) = 2 Then datf(idtl, 1) = 0.0001 * RCS8.StrToFloat(st1)
+                            If idtl <> -1 And opt(5) = 2 Then datf(idtl, 1) = RCS8.StrToFloat(st1)
                         Case "n"
                             If idtl <> -1 Then dati(idtl, 2) = RCS8.StrToInt(st1)
                     End Select
