@@ -90,7 +90,7 @@ Module modMain
             err_num = 5
         ElseIf dati(5) = 0 Then
             err_num = 6
-        ElseIf dati(8) = 2 And datf(6) < 0.1 Then
+        ElseIf dati(9) = 2 And datf(4) < 0.1 Then
             err_num = 7
         ElseIf dati(7) > 10 And hi_bar_name = "" Then
             err_num = 8
