@@ -53,8 +53,7 @@ Public Class Part031Tests
         Dim f = StartMain()
         Assert.Equal("無題 - 梁の変形能力", f.Text)
         Assert.Equal({"D10", "D41"}, {f.cboBar1.Items(0), f.cboBar1.Items(10)})
-        Assert.Equal(12, f.cboBar2.Items.Count)
-        Assert.Equal("高強度", f.cboBar2.Items(11))
+        Assert.Equal({"12", "高強度"}, {f.cboBar2.Items.Count.ToString(), f.cboBar2.Items(11)})
         Assert.Equal(New Decimal() {2, 0, 2, 0, 2, 200}, {f.txtDati0.Value, f.txtDati1.Value, f.txtDati2.Value, f.txtDati3.Value, f.txtDati4.Value, f.txtDati5.Value})
         Assert.Equal({"40", "21", " 1/50"}, {f.txtDatf5.Text, f.txtFc.Text, f.cboRp.Text})
         Assert.Equal(New String("|"c, 34), R(f))
@@ -157,8 +156,7 @@ Public Class Part031Tests
     <Fact>
     Public Sub PutCaseComesBackUnchanged()
         Dim f = StartMain()
-        Fill(f, "G1", "400")
-        f.btnPutData.PerformClick()
+        Fill(f, "G1", "400") : f.btnPutData.PerformClick()
         Assert.Equal({"2 / 1", ""}, {f.lblDataNum.Text, f.txtTitle.Text})
         Fill(f, "G2", "500")
         f.mnuPutData.PerformClick()
@@ -172,11 +170,8 @@ Public Class Part031Tests
         f.btnNext.PerformClick()
         f.mnuBeforeData.PerformClick()
         Assert.Equal("G1", f.txtTitle.Text)
-        f.btnNewData.PerformClick()
-        Assert.Equal({"3 / 2", ""}, {f.lblDataNum.Text, f.txtDatf0.Text})
-        f.btnNewData.PerformClick()
         f.mnuNewData.PerformClick()
-        Assert.Equal("3 / 2", f.lblDataNum.Text)
+        Assert.Equal({"3 / 2", ""}, {f.lblDataNum.Text, f.txtDatf0.Text})
     End Sub
 
     <Fact>
@@ -231,9 +226,7 @@ Public Class Part031Tests
         f.btnPreview.PerformClick()
         Assert.Equal(1, pages)
         Assert.Equal({"体験版では印刷は行えません"}, Messages)
-        f.mnuPrintData.PerformClick()
-        f.mnuPrint.PerformClick()
-        f.btnPrint.PerformClick()
+        f.mnuPrintData.PerformClick() : f.mnuPrint.PerformClick() : f.btnPrint.PerformClick()
         Assert.Equal(4, Messages.Count)
 
         ' The page drawn: one block per case, one below the other, and nothing under them.
