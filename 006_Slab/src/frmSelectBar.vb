@@ -59,6 +59,7 @@ Partial Public Class frmSelectBar
     Public load_case As Integer
     Public atf(,) As Double              '鉄筋断面積（系,ピッチ）呼出側で設定
     Public atp(,) As Double              '鉄筋周長（系,ピッチ）呼出側で設定
+    Public m_Name() As String            '設計箇所の名前（呼出側で設定、その数だけ）
 
     Private Sub frmSelectBar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim k, p As Integer
@@ -82,6 +83,10 @@ Partial Public Class frmSelectBar
             For Each k In stair(JobFlag)
                 cboID.Items.Add(pos(k))
             Next
+        End If
+        If m_Name IsNot Nothing Then
+            cboID.Items.Clear()
+            cboID.Items.AddRange(m_Name)
         End If
         cboID.SelectedIndex = id
     End Sub

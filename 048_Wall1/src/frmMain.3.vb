@@ -57,7 +57,7 @@ Partial Public Class frmMain
 
     '-- フォームロード
     Private Sub MainForm_Load(ByVal sender As System.Object, _
-                    ByVal e As System.EventArgs)
+                    ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim i, j As Integer
         Dim tmp(10) As Double
