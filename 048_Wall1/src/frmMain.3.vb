@@ -210,7 +210,12 @@ Partial Public Class frmMain
 
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         '-----コマンドライン引数がある場合
-        Dim argPath As String = GetCmdLine()
+        OpenFile(GetCmdLine())
+    End Sub
+
+    ' The data file named on the command line (a test names its own).
+    Friend Sub OpenFile(ByVal argPath As String)
+        Dim i As Integer
         If argPath <> "" Then
             ' The title list and the other controls are rebuilt only when FileToData returns a
             ' count above zero.

@@ -142,10 +142,10 @@ Module modMain
     Private Function EarthLoad(ByVal z As Double) As Double
         Dim s, sw As Double
 
-        s = Math.Max(z - datf(9), 0.0#)
+        s = z - datf(9)
         If dati(3) > 0 Then sw = Math.Max(z - datf(10), 0.0#)
         EarthLoad = GAMMA_W * sw
-        If s > 0.0# Then
+        If s >= 0.0# Then
             EarthLoad += datf(7) * (datf(6) * s - GAMMA_W * Math.Min(s, sw) + datf(8))
         End If
     End Function
