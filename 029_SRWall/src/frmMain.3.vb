@@ -1112,7 +1112,6 @@ Partial Public Class frmMain
         Me.txtTitle.Name = "txtTitle"
         Me.txtTitle.Size = New System.Drawing.Size(340, 19)
         Me.txtTitle.TabIndex = 1
-        Me.txtTitle.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Label24
         '

@@ -477,7 +477,7 @@ Partial Public Class frmMain
         ' equal value prints " > ", and the same holds for the comparisons below.
         If 100 * resf(4) < 0.25 Then
             buf = buf & " <  "
-            dsp_flag(0) = 1
+            dsp_flag(2) = 1
         Else
             buf = buf & " >  "
         End If
