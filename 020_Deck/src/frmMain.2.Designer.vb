@@ -61,4 +61,32 @@ Partial Class frmMain
     Friend WithEvents lblResf7 As System.Windows.Forms.Label
     Friend WithEvents ImgHifuku As System.Windows.Forms.ImageList
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents mnuNameOld As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cboBarMat As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelBarMat As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents txtFc As System.Windows.Forms.TextBox
+    Friend WithEvents txtGamma As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents LabelGamma As System.Windows.Forms.Label
+    Friend WithEvents LabelFc As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents cboFt As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelFt As System.Windows.Forms.Label
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picShape As System.Windows.Forms.PictureBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents LinkUpdateShape As System.Windows.Forms.LinkLabel
 End Class
