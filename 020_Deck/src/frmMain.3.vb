@@ -55,7 +55,7 @@ Partial Public Class frmMain
         pr_caption = XML_ROOT
         PanelResult.BackColor = GetBackColor()
         ' PrintData: 17 rows, the section sketch beside the lower left rows.
-        pr_xw = 80
+        pr_xw = 84
         pr_yw = 18
 
         InitControl(0)
