@@ -54,20 +54,13 @@ Partial Public Class frmMain
         SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         pr_caption = XML_ROOT
         PanelResult.BackColor = GetBackColor()
-        ' PrintData: 17 rows, the section sketch beside the lower left rows.
+        ' PrintData: rows 1-16 in a box of 84 columns, the section sketch left of rows 3-8.
         pr_xw = 84
         pr_yw = 18
 
-        InitControl(0)
         InitData(0)
+        AfterEdit()
         SetTitleBar()
-        SetStatus()
-        DataChanged = 0
-        cboTitle.Tag = 0
-        cboTitle.Items.Clear()
-        cboTitle.Items.Add(TITLE_NEW)
-        cboTitle.SelectedIndex = 0
-        cboTitle.Tag = 1
         ShowDeckList()
 
         Dim q_file As String = GetCmdLine()
