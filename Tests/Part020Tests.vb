@@ -83,6 +83,7 @@ Public Class Part020Tests
         Dim bad As New Dictionary(Of String, Action) From {
             {"デッキプレートの断面の値に誤りがある", Sub() f.txtDatf4.Text = ""},
             {"Sの値に誤りがある", Sub() f.txtDatf10.Text = ""},
+            {"スパン長の値に誤りがある", Sub() f.txtDatf11.Text = ""},
             {"Fcの値に誤りがある", Sub() f.txtFc.Text = "0"},
             {"単位重量の値に誤りがある", Sub() f.txtGamma.Text = ""},
             {"鉄筋の本数が入力されていない", Sub() f.cboDati0.SelectedIndex = 1},

@@ -65,7 +65,7 @@ Module modMain
 		Next 
 		
         'Start Err
-        For i = 0 To 12
+        For i = 0 To 13
 
             If ((i <= 9 Or i = 13) And (datf(i) < 0.001)) Then
 
