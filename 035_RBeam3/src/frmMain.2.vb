@@ -62,7 +62,7 @@ Partial Public Class frmMain
     Friend WithEvents chkCrack As System.Windows.Forms.CheckBox
     Friend WithEvents Label67 As System.Windows.Forms.Label
 
-    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         bar_ft(0, 0) = bar_si(0) : bar_ft(0, 1) = bar_si(1)
         bar_ft(1, 0) = bar_si(2) : bar_ft(1, 1) = bar_si(3)
         bar_ft(2, 0) = bar_si(4) : bar_ft(2, 1) = bar_si(5)
