@@ -225,7 +225,7 @@ Partial Public Class frmMain
     ''' バイナリ (Short UBound(Data), Short GetDataID(1, 19), Short 0 x 2, Data) または XML
     ''' </summary>
     ''' <returns>1 (XML はデータ数):成功 0:失敗</returns>
-    Private Function FileToData(ByVal aPath As String) As Integer
+    Friend Function FileToData(ByVal aPath As String) As Integer
         Dim nCount, nID As Short
 
         If IsXml(aPath) Then
