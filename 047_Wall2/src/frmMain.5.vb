@@ -33,7 +33,7 @@ Partial Public Class frmMain
 
     Private lblResf(A_LBL_RESF) As Label
     ' Input controls and the dati index each one holds (the names do not always match it).
-    Private txtDatf(24) As TextBox
+    Private txtDatf() As TextBox
     Private inpNud() As NumericUpDown, inpCbo() As ComboBox, inpChk() As CheckBox
     Private ReadOnly nud_ind() As Integer = {1, 20, 2, 4, 6, 8, 10, 11, 13, 37, 39, 41, 43, 45, 46}
     Private ReadOnly cbo_ind() As Integer = {0, 19, 3, 5, 7, 9, 12, 38, 40, 42, 44, 16}

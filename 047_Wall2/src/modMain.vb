@@ -765,8 +765,8 @@ Module modMain
             XmlMod.PutTagOpen(sw, s1, "", 1)
             XmlMod.PutElement(sw, "B", "", datf(6 + 2 * i).ToString("#####0"), 2, 0)
             XmlMod.PutElement(sw, "D", "", datf(7 + 2 * i).ToString("#####0"), 2, 0)
-            s2 = dati(8 + 3 * i) & "-" : s2 = s2 & bar_d_c(dati(9 + 3 * i)) & "@" & dati(10 + 3 * i)
-            mode(dati(9 + 3 * i)) = 1
+            If dati(9 + 3 * i) > 10 Then s2 = hi_bar_name Else s2 = bar_d_c(dati(9 + 3 * i)) : mode(dati(9 + 3 * i)) = 1
+            s2 = dati(8 + 3 * i) & "-" & s2 & "@" & dati(10 + 3 * i)
             XmlMod.PutElement(sw, "HOOP", "", s2, 2, 0)
             XmlMod.PutTagClose(sw, s1, 1)
         Next i
