@@ -140,7 +140,7 @@ Public Class Part047Tests
         f.btnCalc.PerformClick()
         Assert.Equal({"", "1879", "1198"}, {f.lblWarning.Text, f.lblResf7.Text, f.lblResf8.Text})
         ' The XML file names the high-strength hoop in place of a diameter and reads it back.
-        Dim xml As String = Path.Combine(Path.GetTempPath(), "p047hi.xml") : File.Delete(xml)
+        Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p047hi")).FullName, "h.xml")
         f.btnPutData.PerformClick() : FileDialog(f.SaveFileDialog1, xml, f.mnuName)
         Assert.Contains("<HOOP>2-UHY785@100</HOOP>", File.ReadAllText(xml))
         f.OpenFile(xml)
