@@ -278,7 +278,7 @@ Module modMain
             End If
             '
             '   壁なしの梁のせん断 resf(36):QAL resf(37):QL 
-            f(0) = RCS8.ConcreteFs(datF(11), dati(8))
+            f(0) = RCS8.ConcreteFs(datF(11), dati(18))
             f(1) = 1.5R * f(0)
             ' Units are mm x mm x N/mm2, and 0.001 converts N to kN.
             resf(36) = datF(4) * (datF(1) + datF(2) + datF(3)) * f(0)
@@ -672,10 +672,10 @@ rewrite_f:
         End If
         s = s & "-" & bar_d_c(dati(4))
         PutElement(sw, "下端主筋", "", s, 1, 0)
-        s = dati(5) & "-" & bar_d_c(dati(6)) & "@" & dati(7)
+        s = dati(5) & "-" & If(dati(6) <= 10, bar_d_c(dati(6)), hi_bar_name) & "@" & dati(7)
         PutElement(sw, "ST", "", s, 1, 0)
         ' mm flags the bar sizes in use so that the material list below names only those.
-        mm(dati(4)) = 1 : mm(dati(6)) = 1
+        mm(dati(4)) = 1 : If dati(6) <= 10 Then mm(dati(6)) = 1
 
         prop = MakeStrProp("ps", (100.0R * resf(39)).ToString("#0.00"))
         s = "2-" & Trim(kei(dati(10))) & "@" & dati(11)
