@@ -159,6 +159,14 @@ Partial Public Class frmMain
         ReDim Data(n).dati(4)
     End Sub
 
+    Private Sub SetTitle()
+        If CurData <= Counter Then
+            cboTitle.Tag = 0
+            cboTitle.Items(CurData - 1) = title
+            cboTitle.Tag = 1
+        End If
+    End Sub
+
     Private Sub UpdateDataNum()
         lblDataNum.Text = CStr(CurData) & " / " & CStr(Counter)
     End Sub
@@ -355,6 +363,7 @@ Partial Public Class frmMain
         If sender.Tag > 0 Then
             ' 離れるデータを格納
             ControlToData()
+            SetTitle()
             PutOneData(CurData - 1)
             CurData = cboTitle.SelectedIndex + 1
             GetOneData(CurData - 1)
