@@ -101,6 +101,21 @@ Public Class Part003Tests
     End Sub
 
     <Fact>
+    Public Sub TheOpenAddDialogStopsAtTheLimitToo()
+        Start()
+        ' Answer clears Messages, so each dialog's messages are kept here.
+        Dim seen As New List(Of String)
+        Answer(Of frmShapeH)(Enumerable.Repeat(H, 21).ToArray()) : Click(f.LinkAddH) : seen.AddRange(Messages)
+        Answer(Of frmShapeW)(Enumerable.Repeat(W, 11).ToArray()) : Click(f.LinkAddW) : seen.AddRange(Messages)
+        Answer(Of frmShapeC)(Enumerable.Repeat(C, 11).ToArray()) : Click(f.LinkAddC) : seen.AddRange(Messages)
+        Answer(Of frmShapeL)(Enumerable.Repeat(L, 11).ToArray()) : Click(f.LinkAddL) : seen.AddRange(Messages)
+        Assert.Equal(Enumerable.Repeat("これ以上データを追加できません", 4).ToArray(), seen.ToArray())
+        Assert.Equal({"20", "10", "10", "10"}, {f.lblSumH.Text, f.lblSumW.Text, f.lblSumC.Text, f.lblSumL.Text})
+        ' The spare rows that DeleteData copies from stay zero.
+        Assert.Equal({0.0F, 0.0F, 0.0F, 0.0F}, {ListH(20, 0), ListW(10, 0), ListC(10, 0), ListL(10, 0)})
+    End Sub
+
+    <Fact>
     Public Sub EditWritesTheRowBackAndCancelKeepsIt()
         Start()
         Answer(Of frmShapeC)({C})

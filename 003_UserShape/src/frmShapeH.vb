@@ -51,6 +51,10 @@ Public Class frmShapeH
         Next i
 
         If nMode = 0 Then   '追加
+            If NumH = MAX_H Then
+                ShowWarning(3)
+                Exit Sub
+            End If
             ' NumH goes up first, so the new row is ListH(NumH - 1).
             NumH += 1
 

@@ -56,6 +56,10 @@ Public Class frmShapeL
         Next i
 
         If nMode = 0 Then   '追加
+            If NumL = MAX_OTHER Then
+                ShowWarning(3)
+                Exit Sub
+            End If
             NumL += 1
 
             For i = 0 To MAX_DATF
