@@ -93,10 +93,10 @@ Public Class Part016Tests
         Dim f = StartMain()
         Dim bad As New List(Of KeyValuePair(Of String, Action)) From {
             New KeyValuePair(Of String, Action)("部材が指定されていない", Sub() f.cboMemb.SelectedIndex = 0),
-            New KeyValuePair(Of String, Action)("ベースプレートの寸法に誤りがある", Sub() f.txtDati2.Text = ""),
+            New KeyValuePair(Of String, Action)("ガセットプレートの寸法に誤りがある", Sub() f.txtDati2.Text = ""),
             New KeyValuePair(Of String, Action)("ボルト本数が指定されていない", Sub() f.txtDati3.Value = 0),
             New KeyValuePair(Of String, Action)("ボルトのピッチまたは「はしあき」の値に誤りがある", Sub() f.txtDati6.Text = ""),
-            New KeyValuePair(Of String, Action)("入力値に誤りがある", Sub() f.txtDatf0.Text = "0.9")}
+            New KeyValuePair(Of String, Action)("安全率の値が0.99未満である", Sub() f.txtDatf0.Text = "0.9")}
         For Each c In bad
             Fill(f, "E", "40")
             c.Value.Invoke()

@@ -202,13 +202,13 @@ Partial Public Class frmMain
                 Case 1
                     lblWarning.Text = "部材が指定されていない"
                 Case 2
-                    lblWarning.Text = "ベースプレートの寸法に誤りがある"
+                    lblWarning.Text = "ガセットプレートの寸法に誤りがある"
                 Case 3
                     lblWarning.Text = "ボルト本数が指定されていない"
                 Case 4
                     lblWarning.Text = "ボルトのピッチまたは「はしあき」の値に誤りがある"
                 Case 5
-                    lblWarning.Text = "入力値に誤りがある"
+                    lblWarning.Text = "安全率の値が0.99未満である"
             End Select
             Exit Sub
         End If
