@@ -187,6 +187,17 @@ Public Class Part020Tests
         Next
     End Sub
 
+    ' 構造スラブ also carries its topping S and γ in the dead load: they go through the XML file.
+    <Fact>
+    Public Sub XmlKeepsTheToppingOfAStructuralSlab()
+        Dim xml = Path.Combine(dir, "k.xml")
+        Dim f = StartMain() : Fill(f, "構") : f.cboDati0.SelectedIndex = 2 : f.btnCalc.PerformClick()
+        Dim calc As String = R(f)
+        f.btnPutData.PerformClick() : FileDialog(f.SaveFileDialog1, xml, f.btnSave)
+        Dim g = StartMain() : FileDialog(g.OpenFileDialog1, xml, g.mnuOpen) : g.btnCalc.PerformClick()
+        Assert.Equal(calc, R(g))
+    End Sub
+
     <Fact>
     Public Sub PreviewShowsTheReportAndPrintingIsRefused()
         Dim f = StartMain()

@@ -915,12 +915,10 @@ Module modMain
         Call PutElement(sw, "Ze2", "", datf(9).ToString("####0.0"), 1, 0)
         Call PutElement(sw, "ft", "", deck_si(dati(4)), 1, 0)
 
-        If (dati(0) < 2) Then
-            Call PutElement(sw, "S", "", datf(10).ToString("#####0"), 1, 0)
-            s_ps = MakeStrProp("γ", datf(12).ToString("#####0.0"))
-            nd = "Fc" & datf(11).ToString("#####0")
-            Call PutElement(sw, "コンクリート材料", s_ps, nd, 1, 0)
-        End If
+        Call PutElement(sw, "S", "", datf(10).ToString("#####0"), 1, 0)
+        s_ps = MakeStrProp("γ", datf(12).ToString("#####0.0"))
+        nd = "Fc" & datf(11).ToString("#####0")
+        Call PutElement(sw, "コンクリート材料", s_ps, nd, 1, 0)
 
         If (dati(0) = 1) Then
             nd = dati(2) & "-" & bar_d_c(dati(3))
