@@ -164,6 +164,20 @@ Public Class Part021Tests
         Assert.Equal("2 / 1", f.lblDataNum.Text)
     End Sub
 
+    <Fact>
+    Public Sub ATypedKaIsKeptWhenShownAfterACaseOfTheOtherStyle()
+        Dim f = StartMain()
+        Fill(f, "G", "2000") : f.radStyle1.Checked = True
+        f.txtDatf5.Text = "" : f.txtDatf8.Text = "1000" : f.txtDatf9.Text = "500"
+        f.btnPutData.PerformClick()
+        Fill(f, "K") : f.cboKa.SelectedIndex = 0 : f.txtDatf0.Text = "0.4"
+        f.btnPutData.PerformClick()
+        f.btnBefore.PerformClick() : f.btnBefore.PerformClick() : f.btnNext.PerformClick()
+        Assert.Equal({"K", "0.4", "1000"}, {f.txtTitle.Text, f.txtDatf0.Text, f.txtDatf6.Text})
+        f.btnCalc.PerformClick()
+        Assert.Equal({"", "0.40"}, {f.lblWarning.Text, Res(f, 13)(0)})
+    End Sub
+
     ' Saves through the dialog, starts anew and opens the file again.
     Private Sub SaveNewOpen(ByVal f As frmMain, ByVal fn As String, ByVal save As ToolStripItem)
         File.Delete(fn)

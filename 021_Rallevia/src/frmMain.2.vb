@@ -383,6 +383,13 @@ Partial Public Class frmMain
 	Private Sub ShowData()
 		Dim alpha As Integer
 		
+        cboKa.SelectedIndex = opt(12)
+        If opt(14) = 0 Then
+            radStyle0.Checked = True
+        Else
+            radStyle1.Checked = True
+        End If
+
         txtDatf0.Text = FloatToStr(datf(0), 0)
         txtDatf1.Text = FloatToStr(datf(1), 0)
         txtDatf2.Text = FloatToStr(datf(2), 0)
@@ -412,14 +419,6 @@ Partial Public Class frmMain
         txtDatf26.Text = FloatToStr(datf(28), 0)
         txtFc.Text = FloatToStr(datf(19), 0)
         txtGamma.Text = FloatToStr(datf(20), 0)
-
-        If opt(14) = 0 Then
-            radStyle0.Checked = True
-        Else
-            radStyle1.Checked = True
-        End If
-
-        cboKa.SelectedIndex = opt(12)
 
         chkOpt0.Checked = IntToBool(opt(15))
         chkOpt1.Checked = IntToBool(opt(16))
