@@ -170,10 +170,10 @@ Public Class Part027Tests
                                     d.dgvLd.Rows(2).Cells(3).Value = "500" : d.btnOK.PerformClick()
                                 End Sub)
         ClickLink(f.LinkLD)
-        Assert.Equal("L / d 低減値の登録 40 1550 1000 7", shown)
+        Assert.Equal("L / d 低減値の登録 400 15500 1000 7", shown)
         Dim tbl As String = Path.Combine(dir, "user", "RCS8.tbl")
         Dim b() As Byte = File.ReadAllBytes(tbl)
-        Assert.Equal("412 810 133 70 40 500", String.Join(" ", b.Length, BitConverter.ToInt32(b, 0), BitConverter.ToInt32(b, 44), BitConverter.ToInt32(b, 48), BitConverter.ToInt32(b, 132), BitConverter.ToInt32(b, 132 + 4 * 31)))
+        Assert.Equal("412 810 133 70 400 500", String.Join(" ", b.Length, BitConverter.ToInt32(b, 0), BitConverter.ToInt32(b, 44), BitConverter.ToInt32(b, 48), BitConverter.ToInt32(b, 132), BitConverter.ToInt32(b, 132 + 4 * 31)))
         ' 登録値: the registered row is not scaled by 10 (0.1 x 500 = 50 off Ra2).
         f.cboOpt4.SelectedIndex = 1 : f.btnCalc.PerformClick()
         Assert.Equal("50,1842,1950", String.Join(",", Rows(f.lvPile1).Split(","c).Skip(8).Take(3)))
@@ -186,7 +186,17 @@ Public Class Part027Tests
         WhenShown(Of frmPileLd)(Sub(d) Run(Sub() d.dgvLd.Rows(0).Cells(0).Value = "1", AddressOf d.btnCancel.PerformClick))
         ClickLink(g.LinkLD)
         b = File.ReadAllBytes(tbl)
-        Assert.Equal("500 412 7 3 133 40", String.Join(" ", shown, b.Length, BitConverter.ToInt32(b, 4), BitConverter.ToInt32(b, 8), BitConverter.ToInt32(b, 44), BitConverter.ToInt32(b, 132)))
+        Assert.Equal("500 412 7 3 133 400", String.Join(" ", shown, b.Length, BitConverter.ToInt32(b, 4), BitConverter.ToInt32(b, 8), BitConverter.ToInt32(b, 44), BitConverter.ToInt32(b, 132)))
+    End Sub
+
+    <Fact>
+    Public Sub RegisteringTheShownLdTableLeavesTheResults()
+        Dim f = StartMain() : CastInPlace(f)
+        f.btnCalc.PerformClick()
+        WhenShown(Of frmPileLd)(Sub(d) d.btnOK.PerformClick())
+        ClickLink(f.LinkLD)
+        f.cboOpt4.SelectedIndex = 1 : f.btnCalc.PerformClick()
+        Assert.Equal(CAST, Rows(f.lvPile1))
     End Sub
 
     <Fact>

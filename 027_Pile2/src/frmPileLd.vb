@@ -4,7 +4,8 @@
 ''' section CONTENTS_ID of the user file, in the header-and-block layout of 003_UserShape's RCS8.tbl.
 ''' </summary>
 Public Class frmPileLd
-    ' DoCalc's built-in table, shown until the user registers one.
+    ' DoCalc's built-in table, shown times 10 until the user registers one: DoCalc1 scales the
+    ' built-in table by 10 but a registered one not.
     Private ReadOnly l_d0() As Integer = {40, 50, 65, 80, 95, 110, 130, 150, 175, 200, 225, 255, 280, 310,
         80, 100, 130, 160, 190, 220, 260, 300, 350, 400, 450, 510, 560, 620,
         120, 150, 195, 240, 285, 330, 390, 450, 525, 600, 675, 765, 840, 930,
@@ -14,7 +15,7 @@ Public Class frmPileLd
     Private Sub frmPileLd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i, j As Integer
 
-        If SetUserLd() = 0 Then l_d0.CopyTo(l_d, 0)
+        If SetUserLd() = 0 Then Array.ConvertAll(l_d0, Function(v) 10 * v).CopyTo(l_d, 0)
         For j = 0 To 13
             dgvLd.Columns.Add("d" & j, CStr(700 + 100 * j))
             dgvLd.Columns(j).Width = 44
