@@ -153,6 +153,18 @@ Public Class Part028Tests
     End Sub
 
     <Fact>
+    Public Sub SingleWallBarsComeBackFromTheXmlFile()
+        Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p028single")).FullName, "s.xml")
+        Dim f = StartMain()
+        Fill(f, "W1", "1000", "500") : f.chkDati13.Checked = True : f.btnCalc.PerformClick() : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, xml, g.mnuOpen)
+        g.btnCalc.PerformClick()
+        Assert.Equal({"1 -", "0.24"}, {g.lblWBar2.Text, g.lblResf19.Text})
+    End Sub
+
+    <Fact>
     Public Sub PreviewDrawsTheCasesAndPrintingIsRefused()
         Dim f = StartMain()
         For Each t In {"W1", "W2", "W3", "W4"}

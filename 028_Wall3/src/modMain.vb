@@ -678,7 +678,7 @@ rewrite_f:
         mm(dati(4)) = 1 : If dati(6) <= 10 Then mm(dati(6)) = 1
 
         prop = MakeStrProp("ps", (100.0R * resf(39)).ToString("#0.00"))
-        s = "2-" & Trim(kei(dati(10))) & "@" & dati(11)
+        s = If(dati(13) = 0, "2-", "1-") & Trim(kei(dati(10))) & "@" & dati(11)
         PutElement(sw, "壁縦筋", prop, s, 1, 0)
         ' The substring test marks both sizes of a mixed pair such as D10D13.
         For i = 0 To 5
@@ -796,7 +796,7 @@ rewrite_f:
 
                         Case "割増率" : datf(10) = StrToFloat(s)
                         ' "壁筋" is accepted as another name for the wall bar element.
-                        Case "壁縦筋", "壁筋" : SetBarData2(s, kei, 9, n, dati(10), dati(11))
+                        Case "壁縦筋", "壁筋" : SetBarData2(s, kei, 9, n, dati(10), dati(11)) : dati(13) = If(n = 1, 1, 0)
 
                         ' n only receives an unused value here.
                         Case "一段目の曲げ補強筋" : SetBarData1(s, bar_d_c, 11, dati(14), n, dati(16))
