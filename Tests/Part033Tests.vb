@@ -227,4 +227,15 @@ Public Class Part033Tests
         f.mnuExit.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub
+
+    <Fact>
+    Public Sub ExitAsksWhenTheClassOfAStoredCaseChanged()
+        Dim p As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p033exit")).FullName, "a.R05")
+        Dim f = StartMain() : Fill(f, "P1") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, p, f.btnSave)
+        f.btnBefore.PerformClick() : f.cboPile.SelectedIndex = 3
+        MessageAnswer = DialogResult.Cancel
+        f.mnuExit.PerformClick()
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？ False", String.Join(",", Messages) & " " & f.IsDisposed)
+    End Sub
 End Class

@@ -308,6 +308,7 @@ Partial Public Class frmMain
 
     ' The class goes with the case; the results shown are no longer those of the inputs.
     Private Sub cboPile_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPile.SelectedIndexChanged
+        If CurData <= Counter AndAlso cboPile.SelectedIndex <> Data(CurData - 1).pile Then DataChanged += 1
         ClearResult()
         SetControl()
     End Sub
