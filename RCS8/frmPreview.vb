@@ -87,6 +87,8 @@ Public Class frmPreview
 
         page_num = 0
         RCS8.max_page = 0
+        ' Each preview gets a new controller: Mono's, once spent, gives the next preview no pages.
+        PrintPreviewControl1.Document.PrintController = New System.Drawing.Printing.PreviewPrintController
 
         Try
             firstsection = Registry.CurrentUser.OpenSubKey("Software\Structure\RCS8\Startup", True)

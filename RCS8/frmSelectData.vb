@@ -22,7 +22,9 @@ Public Class frmSelectData
         ' marks survive.
         If lstTitle.Items.Count = 0 Then
             For i = 0 To m_Count - 1
-                lstTitle.Items.Add(m_Title(i), False)
+                ' Numbered as in the sort dialog: Mono's CheckedListBox keeps its ticks by item
+                ' value, so two rows of the same title would be ticked together.
+                lstTitle.Items.Add(CStr(i + 1).PadLeft(2) & ". " & m_Title(i), False)
             Next i
         End If
     End Sub

@@ -225,6 +225,23 @@ Public Class Part006Tests
     End Sub
 
     <Fact>
+    Public Sub ASecondPreviewShowsTheReportAgain()
+        Dim f As frmMain = StartWithCases("A")
+        Dim shown As New List(Of Integer)
+        For i As Integer = 1 To 2
+            WhenShown(Of frmPreview)(Sub(d)
+                                         Application.DoEvents()
+                                         ' The pages in the pane (Mono's PrintPreviewControl keeps them there).
+                                         shown.Add(GetType(PrintPreviewControl).GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d.PrintPreviewControl1).Length)
+                                         d.Close()
+                                     End Sub)
+            f.btnPreview.PerformClick()
+        Next
+        Assert.Equal({1, 1}, shown)
+        Finish(f)
+    End Sub
+
+    <Fact>
     Public Sub PrintIsRefusedInTheTrialVersion()
         Dim f As frmMain = StartWithCases("A")
         WhenShown(Of frmPreview)(Sub(d) d.btnPrint.PerformClick())

@@ -239,6 +239,19 @@ Public Class Part045Tests
     End Sub
 
     <Fact>
+    Public Sub DeleteTakesJustTheTickedOneOfTwoSameTitles()
+        Dim f = StartMain()
+        For Each c In {"G1", "G2", "G2"}
+            Fill(f, c, "100")
+            f.btnPutData.PerformClick()
+        Next
+        MessageAnswer = DialogResult.Yes
+        WhenShown(Of frmSelectData)(Sub(d) Run(Sub() d.lstTitle.SetItemChecked(2, True), AddressOf d.btnOk.PerformClick))
+        f.mnuDeleteData.PerformClick()
+        Assert.Equal("G1,G2,新しいデータ", Titles(f))
+    End Sub
+
+    <Fact>
     Public Sub FilesAreSavedAndReadBackInEveryFormat()
         Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p045files")).FullName
         Dim bin = Path.Combine(dir, "a.R02"), xml = Path.Combine(dir, "a.xml"), old = Path.Combine(dir, "o.R02")
