@@ -196,6 +196,20 @@ Public Class Part029Tests
     End Sub
 
     <Fact>
+    Public Sub XmlKeepsTheOpeningBarsCheck()
+        Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p029")).FullName, "open.xml")
+        File.Delete(xml) : Dim f = StartMain() : Fill(f, "O")
+        f.txtDatf14.Text = "1.2" : f.txtDatf15.Text = "2" : f.chkOpen.Checked = True
+        f.txtDati1.Value = 3 : f.cboBar20.SelectedIndex = 2 : f.txtDati2.Value = 4 : f.cboBar21.SelectedIndex = 3 : f.txtDati5.Value = 0
+        ' No diagonal bars: the format carries none.
+        f.btnCalc.PerformClick() : Dim before As String = R(f) : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        Dim g = StartMain() : FileDialog(g.OpenFileDialog1, xml, g.mnuOpen) : g.btnCalc.PerformClick()
+        Assert.Equal("True|3|D16|4|D19|" & before, String.Join("|", g.chkOpen.Checked, g.txtDati1.Value, g.cboBar20.Text, g.txtDati2.Value, g.cboBar21.Text, R(g)))
+        Assert.NotEqual("", g.lblResf17.Text)
+    End Sub
+
+    <Fact>
     Public Sub CommandLineFileIsOpenedAtStart()
         Dim cmd As String = GetCmdLine(), dir As String = Path.Combine(Path.GetTempPath(), "p029cmd")
         Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(dir, cmd)))

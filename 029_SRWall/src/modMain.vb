@@ -709,6 +709,21 @@ Module modMain
             XmlMod.PutTagClose(sw, name, 1)
         End If
 
+        If dati(29) > 0 Then
+            For i = 0 To 1
+                If i = 0 Then
+                    name = "開口補強筋-縦"
+                Else
+                    name = "開口補強筋-横"
+                End If
+                XmlMod.PutTagOpen(sw, name, "", 1)
+                num = dati(2 + 2 * i) & "-" & bar_d_c(dati(3 + 2 * i))
+                bar(dati(3 + 2 * i)) = 1
+                XmlMod.PutElement(sw, "鉄筋", "", num, 2, 0)
+                XmlMod.PutTagClose(sw, name, 1)
+            Next
+        End If
+
         If dati(20) = 0 Then
             num = "Fc"
         Else
@@ -777,8 +792,10 @@ Module modMain
                             jssm = 1
                         Case "開口補強筋-縦"
                             jssm = 2
+                            dati(29) = 1
                         Case "開口補強筋-横"
                             jssm = 3
+                            dati(29) = 1
                         Case "材料"
                             If jssm <> -1 Then
                                 dati(24) = XmlMod.GetIntAttr(reader, "ID")
