@@ -196,6 +196,20 @@ Public Class Part047Tests
     End Sub
 
     <Fact>
+    Public Sub XmlKeepsTheOpeningReinforcementAndR3Switches()
+        Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p047sw")).FullName, "s.xml")
+        Dim f = StartMain()
+        Fill(f, "W1") : Opening(f)
+        f.chkR3.Checked = True : f.chkDati23.Checked = True
+        f.txtDatf15.Text = "1" : f.txtDatf16.Text = "3" : f.txtDatf17.Text = "0.75"
+        f.btnCalc.PerformClick()
+        Dim before As String = R(f)
+        f.btnPutData.PerformClick() : FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        f.OpenFile(xml) : f.btnCalc.PerformClick()
+        Assert.Equal({"True", "True", "True", before}, {f.chkDati24.Checked.ToString(), f.chkR3.Checked.ToString(), f.chkDati23.Checked.ToString(), R(f)})
+    End Sub
+
+    <Fact>
     Public Sub PreviewDrawsThePagesAndPrintingIsRefused()
         Dim f = StartMain()
         For Each t In {"W1", "W2", "W3", "W4"}

@@ -925,12 +925,12 @@ Module modMain
                         Case "コンクリート材料"
                             XmlMod.SetConcreteData(s_val, dati(15), datf(12))
 
-                        Case "Σho" : datf(15) = RCS8.StrToFloat(s_val)
-                        Case "Σh" : datf(16) = RCS8.StrToFloat(s_val)
-                        Case "λ" : datf(17) = RCS8.StrToFloat(s_val)
+                        Case "Σho" : datf(15) = RCS8.StrToFloat(s_val) : dati(17) = 1
+                        Case "Σh" : datf(16) = RCS8.StrToFloat(s_val) : dati(17) = 1
+                        Case "λ" : datf(17) = RCS8.StrToFloat(s_val) : dati(23) = 1
                         Case "λ算定用のlo" : datf(24) = RCS8.StrToFloat(s_val)
-                        Case "lo" : datf(18) = RCS8.StrToFloat(s_val)
-                        Case "ho" : datf(19) = RCS8.StrToFloat(s_val)
+                        Case "lo" : datf(18) = RCS8.StrToFloat(s_val) : dati(24) = 1
+                        Case "ho" : datf(19) = RCS8.StrToFloat(s_val) : dati(24) = 1
 
                         Case "開口補強縦筋"
                             XmlMod.SetBarData1(s_val, bar_d_c, 11, dati(2), i_tmp, dati(3))
