@@ -179,6 +179,19 @@ Public Class Part053Tests
     End Sub
 
     <Fact>
+    Public Sub XmlKeepsTheColumnMy()
+        Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p053my")).FullName, "my.xml")
+        File.Delete(xml)
+        Dim f = StartMain() : Fill(f, "My") : f.chkColMy.Checked = True : f.btnCalc.PerformClick()
+        Dim col = Function(x As frmMain) x.lblResf3.Text & "|" & x.lblResf4.Text & "|" & x.lblResf5.Text
+        Assert.Equal("1141|1141|2282", col(f))
+        f.btnPutData.PerformClick() : FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The file holds no fillet radius, so only the beam My shift a little.
+        Dim g = StartMain() : FileDialog(g.OpenFileDialog1, xml, g.mnuOpen) : g.btnCalc.PerformClick()
+        Assert.Equal("True|1141|1141|2282", g.chkColMy.Checked & "|" & col(g))
+    End Sub
+
+    <Fact>
     Public Sub CommandLineFileIsOpenedAtStart()
         Dim cmd As String = GetCmdLine()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "p053cmd")

@@ -781,6 +781,7 @@ LAST:
                                 End If
                             End If
                         Case "NL"
+                            dati(3) = 1
                             If (mode = 2) Then
                                 datf1(0) = RCS8.StrToFloat(cn)
                             ElseIf (mode = 3) Then
