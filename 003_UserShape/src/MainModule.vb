@@ -62,7 +62,7 @@ Module MainModule
                 rBuf = "C- " & RCS8.FloatToStr(shape(0), 0) & " x " & RCS8.FloatToStr(shape(1), 0)
                 txt = rBuf & " x " & RCS8.FloatToStr(shape(2), 0) & " x " & RCS8.FloatToStr(shape(3), 0)
             Case 3
-                rBuf = "L- " & RCS8.FloatToStr(shape(0), 0) & " x " & RCS8.FloatToStr(shape(0), 0)
+                rBuf = "L- " & RCS8.FloatToStr(shape(0), 0) & " x " & RCS8.FloatToStr(shape(1), 0)
                 txt = rBuf & " x " & RCS8.FloatToStr(shape(2), 0)
         End Select
 
