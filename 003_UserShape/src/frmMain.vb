@@ -210,9 +210,17 @@ Public Class frmMain
                 FileClose(1)
             Catch
                 FileClose(1)
-                ' A failed read counts as no file: the lists may be partly filled, but a fresh
+                ' A failed read counts as no file: the lists are cleared, and a fresh
                 ' empty table is written below.
                 nFirst = 0
+                Array.Clear(ListH, 0, ListH.Length)
+                Array.Clear(ListW, 0, ListW.Length)
+                Array.Clear(ListC, 0, ListC.Length)
+                Array.Clear(ListL, 0, ListL.Length)
+                NumH = 0
+                NumW = 0
+                NumC = 0
+                NumL = 0
             End Try
         End If
 
