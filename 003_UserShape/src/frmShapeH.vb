@@ -44,7 +44,7 @@ Public Class frmShapeH
             shape(i) = StrToFloat(txtDatf(i).Text)
 
             ' Index 4 (r) is exempt from the 0.001 mm minimum, so only r may be zero.
-            If shape(i) < 0.001 And i < MAX_DATF Then
+            If (shape(i) < 0.001 And i < MAX_DATF) Or shape(i) < 0 Then
                 ShowError(7)
                 Exit Sub
             End If
