@@ -216,16 +216,17 @@ Partial Public Class frmMain
     ''' <remarks></remarks>
     Private Function DataToXml(ByVal aPath As String) As Integer
         Dim i As Integer
+        Dim fs As FileStream = Nothing
+        Dim sw As StreamWriter = Nothing
 
         Try
-            Dim fs As FileStream
             ' File.OpenWrite does not truncate, so without the delete a shorter file would keep
             ' trailing bytes from the old one.
             If File.Exists(aPath) Then
                 File.Delete(aPath)
             End If
             fs = File.OpenWrite(aPath)
-            Dim sw As StreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
+            sw = New StreamWriter(fs, System.Text.Encoding.UTF8)
 
             PutDeclare(sw)
             PutTagOpen(sw, XML_ROOT, "", -1)
@@ -244,6 +245,12 @@ Partial Public Class frmMain
 
             Return 1
         Catch e As Exception
+            Try
+                If sw IsNot Nothing Then sw.Close()
+            Catch
+            Finally
+                If fs IsNot Nothing Then fs.Close()
+            End Try
             ShowError(8)
             DataToXml = 0
         End Try
@@ -255,8 +262,8 @@ Partial Public Class frmMain
 
         cnt = 0
         ResetShapeIndex(shape_index)
+        Dim reader As XmlTextReader = Nothing
         Try
-            Dim reader As XmlTextReader
             reader = New XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities are not fetched while reading.
             reader.XmlResolver = Nothing
@@ -283,6 +290,7 @@ Partial Public Class frmMain
             reader.Close()
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             cnt = 0
             ShowError(1)
         End Try
