@@ -279,8 +279,13 @@ Module modMain
         a0 = bar_at(dati1(7))
         ' a0 and argai are reused here for the hoop bar area and hoop strength. The bolt values
         ' already sit in resf(2) and resf(4), so this block must stay after them. bar_si is read
-        ' at the odd index 2·dati1(8)+1, e.g. dati1(8) = 1 reads bar_si(3) = 345.
-        argai = bar_si(2 * dati1(8) + 1)
+        ' at the odd index 2·dati1(8)+1 for the first three grades, e.g. dati1(8) = 1 reads
+        ' bar_si(3) = 345, and at bar_si(10) for the fourth grade.
+        If dati1(8) = 3 Then
+            argai = bar_si(10)
+        Else
+            argai = bar_si(2 * dati1(8) + 1)
+        End If
         ' Example: a column width of 800 with be 200 gives √4 = 2, so fB = 2 × 16 = 32 for Fc 24.
         ' The factor is capped at 12.
         bas = Math.Sqrt(datf1(0) / resf(5))
@@ -371,7 +376,7 @@ Module modMain
         If nd > ant / 2.0 + bnc Then
             cm = 0
         ElseIf nd > bnc Then
-            cm = am0 * (nd - bnc) / (ant / 2.0)
+            cm = am0 * (ant / 2.0 + bnc - nd) / (ant / 2.0)
         ElseIf nd > -ant / 2.0 Then
             pd1 = CSng(nd + ant / 2.0)
             pc = CSng(pd1 / bnc)
@@ -539,6 +544,7 @@ Module modMain
         s(0) = "参考値  柱の両端降伏時に設計曲げを0にするために必要な埋込み長さ "
         s(0) = s(0) + resf(13).ToString("####0") + "mm"
         RCS8.Print_1(g, f, RCS8.Inc(xp), 5, s(0))
+        f.Dispose()
     End Sub
 
 
