@@ -417,6 +417,15 @@ Partial Public Class frmMain
             Call GetOneData(CurData - 1)
 
             '計算結果はクリアされない
+            If nw > 0 Then
+                DataChanged = 0
+
+                '最近使ったファイル
+                If aPath <> RecentFile Then
+                    Call PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return nw
         Else
             Try
@@ -604,6 +613,9 @@ Partial Public Class frmMain
             bpath.Close()
             Return 1
         Catch ex As Exception
+            If bpath IsNot Nothing Then
+                bpath.Close()
+            End If
             ShowError(8)
             Return 0
         End Try
@@ -913,6 +925,9 @@ Partial Public Class frmMain
             xr.Close()
 
         Catch ex As Exception
+            If xr IsNot Nothing Then
+                xr.Close()
+            End If
             n = 0
             ShowError(1)
         End Try
@@ -1002,7 +1017,7 @@ Partial Public Class frmMain
                     ' A column holds pr_yn cases. With pr_xn = 1 a page ends after one column,
                     ' otherwise after the second. E.g. pr_xn = 2 and pr_yn = 3 give six cases a
                     ' page, and the next page starts at n + 1.
-                    If n < Counter And out_count = pr_yn Then   'データのある最後のデータではない場合
+                    If n < last_data And out_count = pr_yn Then   'データのある最後のデータではない場合
                         '１枚出力
                         out_count = 0
                         If pr_xn = 1 Or ukeyn = 1 Then
