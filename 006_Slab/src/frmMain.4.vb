@@ -319,8 +319,8 @@ Partial Public Class frmMain
         Dim frmPreview As frmPreview
         Dim i As Integer, answer As Integer
 
-        frmPreview = New frmPreview
         If Counter = 0 Then Exit Sub
+        frmPreview = New frmPreview
         If CurMode > 0 Then PutCurData()
         'ページ数　データ数カウントの初期化
         pr_page_count = 1 : pr_data_count = 1
@@ -432,8 +432,8 @@ Partial Public Class frmMain
         Dim frmCopy As frmCopyData
         Dim i As Integer
 
-        frmCopy = New frmCopyData
         If Counter = 0 Then Exit Sub
+        frmCopy = New frmCopyData
         frmCopy.m_Count = Counter
         ReDim frmCopy.m_Title(Counter)
         For i = 0 To Counter - 1
@@ -454,8 +454,8 @@ Partial Public Class frmMain
         Dim i As Integer, j As Integer
         Dim fn As String
 
-        frmSelect = New frmSelectData
         If Counter = 0 Then Exit Sub
+        frmSelect = New frmSelectData
         frmSelect.m_Job = 1
         frmSelect.m_Count = Counter : ReDim frmSelect.m_Title(Counter) : ReDim frmSelect.m_Select(Counter)
         For i = 0 To Counter - 1
@@ -505,8 +505,8 @@ Partial Public Class frmMain
         Dim frmSort As frmSortData
         Dim i As Integer, fn As String
 
-        frmSort = New frmSortData
         If Counter = 0 Then Exit Sub
+        frmSort = New frmSortData
         frmSort.m_Count = Counter : ReDim frmSort.m_Title(Counter) : ReDim frmSort.m_Sort(Counter)
         For i = 0 To Counter - 1
             frmSort.m_Title(i) = Data(i).title
