@@ -446,6 +446,9 @@ Module modMain
                 ' qxy(3) + 0.7*(qxy(4) − qxy(3)). The 0.0001 factor means qxy holds coefficients
                 ' times 10000.
                 ii1 = CInt(100.0# * (sx / lax + 0.00001))
+                If ii1 < 100 Then
+                    ii1 = 100
+                End If
                 ir2 = Int(ii1 / 10.0# - 10.0#)
                 For anum = 0 To 1
                     temp = qxy(anum, ir2)
@@ -773,6 +776,8 @@ Module modMain
             RCS8.PrintLine(g, 14 * RCS8.chrx * i, 5 * RCS8.line_h, _
                 14 * RCS8.chrx * i, 12 * RCS8.line_h, 0, 1)
         Next
+
+        fnt.Dispose()
     End Sub
 
     '---------------------------------------------------------------
@@ -842,8 +847,8 @@ Module modMain
             XmlMod.PutElement(sw, "M", "", resf(i).ToString("###0.0"), 2, 0)
             XmlMod.PutElement(sw, "at", "", resf(4 + i).ToString("####0"), 2, 0)
             XmlMod.PutElement(sw, "Q", "", resf(8 + i).ToString("###0.0"), 2, 0)
-            XmlMod.PutElement(sw, "上端配筋", "", bar_str(2 * i), 2, 0)
-            XmlMod.PutElement(sw, "下端配筋", "", bar_str(2 * i + 1), 2, 0)
+            XmlMod.PutElement(sw, "上端配筋", "", bar_str(i), 2, 0)
+            XmlMod.PutElement(sw, "下端配筋", "", bar_str(4 + i), 2, 0)
             XmlMod.PutElement(sw, "検定比", "", resf(16 + i).ToString("##0.00"), 2, 0)
             XmlMod.PutTagClose(sw, "Place", 1)
         Next
