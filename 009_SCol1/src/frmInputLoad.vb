@@ -151,6 +151,7 @@ Public Class frmInputLoad
         ' This exit comes after the clear, so a zero span or all-blank inputs leave an empty
         ' preview. It also guards every later division by m(0).
         If fSpan < 0.001 Or nc = 0 Then
+            f.Dispose() : g.Dispose()
             Exit Sub
         End If
         'パラメータが設定されているかどうか判定する。
@@ -380,6 +381,7 @@ Public Class frmInputLoad
         End Select
         ' The member line is drawn last so it lies over the load outline.
         Nline(g, x0, y0, x0, y0 + ll, 0, 0, 2)
+        f.Dispose() : g.Dispose()
     End Sub
 
     Private Sub DrawArrow(ByRef g As Graphics, ByVal x As Single, ByVal y As Single, _
