@@ -97,6 +97,13 @@ Partial Public Class frmMain
             ' DataToXml loads every record into the working variables, so the current record is
             ' loaded back afterwards.
             GetOneData(CurData - 1)
+            If DataToFile > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -595,6 +602,7 @@ Partial Public Class frmMain
             fs.Close()
             DataToXml = 1
         Catch ex As Exception
+            If fs IsNot Nothing Then fs.Close()
             ShowError(8)     ' 作成ファイルエラー
             DataToXml = 0
         End Try
@@ -606,8 +614,9 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim nCounter As Integer = 0
         ResetShapeIndex(shape_index)
+        Dim xml As XmlTextReader = Nothing
         Try
-            Dim xml As New XmlTextReader(aPath)
+            xml = New XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities named in the file are not fetched.
             xml.XmlResolver = Nothing
             Do While xml.Read()
@@ -626,6 +635,7 @@ Partial Public Class frmMain
             InitData(nCounter)
             xml.Close()
         Catch ex As Exception
+            If xml IsNot Nothing Then xml.Close()
             nCounter = 0
             ShowError(1)
         End Try
