@@ -404,7 +404,7 @@ L_ERR:
 
         ElseIf nkt = 11 Then
             ai(1) = 2 * (ai(1) + dst * dst * ai(0))
-            ai(3) = ai(3) / (0.1 * sp(1) + 0.1 * datf1(7) / 2)
+            ai(3) = ai(1) / (0.1 * sp(0) + 0.1 * datf1(7) / 2)
             ai(0) = 2 * ai(0) : ai(2) = 2 * ai(2) : ai(4) = 2 * ai(4)
         End If
 
@@ -467,7 +467,7 @@ L_ERR:
                     idv = 2 : resf(5) = dscto : resf(6) = dbn / ai(0) / dft1
                 End If
             Else
-                dst = ddav / 1.4142 : dscav = 0.1 * sp(0) / 1.4142 : dscto = ai(5) * 1.4142
+                dst = ddav / 1.4142 : dscav = 0.1 * sp(0) / 1.4142 : dscto = dscav - ai(5) * 1.4142
                 dscd = Math.Abs(dst / (ai(2) / dscav))
                 dscd = dscd + Math.Abs(dst / (ai(3) / dscto))
                 resf(5) = dscd / dft1
@@ -729,6 +729,7 @@ L_ERR:
                 Print_0(g, fnt, 0, 20 + chry, dat_name(wx))
             End If
         Next
+        fnt.Dispose()
     End Sub
 
     ''' <summary>
@@ -1022,6 +1023,7 @@ L_ERR:
             Next
         End If
 
+        fnt.Dispose()
     End Sub
 
     ''' <summary>
@@ -1064,6 +1066,7 @@ L_ERR:
         If dati3(4) = 0 Then
             ' The friction-face count is stored as opt(3) + 1, and ReadXml subtracts 1.
             buf2 = MakeStrProp("摩擦面", CStr(opt(3) + 1))
+            buf2 = buf2 + MakeStrProp("穴径", CStr(datf1(8)))
             buf = dati3(2) & "-" + blt_c(opt(4))
             PutElement(sw, "端部ボルト", buf2, buf, 1, 0)
         End If
@@ -1238,7 +1241,7 @@ L_ERR:
                         nBoth = GetIntAttr(reader, "Status")
                         ' An ID of 0 or above MAX_CYBEBEX_TYPE stops reading at once and leaves the
                         ' load empty.
-                        If nLoadIndex = 0 Or nLoadIndex > MAX_CYBEBEX_TYPE Then Exit Sub
+                        If nLoadIndex = 0 Or nLoadIndex > MAX_CYBEBEX_TYPE Then nLoadIndex = 0 : Exit Sub
                         nLoad = cybebex_list(nLoadIndex)
                     Case TAG_VAL
                         ' LoadName must come before the Val elements. A value whose name is not an
