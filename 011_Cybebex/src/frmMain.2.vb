@@ -909,9 +909,10 @@ Partial Public Class frmMain
         'Xml形式のファイルからデータを取り込む
         Dim n As Integer = 0
         Dim e As System.Exception
+        Dim xReader As XmlTextReader = Nothing
 
         Try
-            Dim xReader As XmlTextReader = New XmlTextReader(aPath)
+            xReader = New XmlTextReader(aPath)
             ' With no resolver, DTDs and external entities in the file are not fetched.
             xReader.XmlResolver = Nothing
 
@@ -936,6 +937,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             e = ex
+            If xReader IsNot Nothing Then xReader.Close()
             MessageBox.Show(e.Message)
             n = 0
             Call RCS8.ShowError(1)
