@@ -387,6 +387,9 @@ Module modMain
         cur_x = org_x : cur_y = org_y
         pr_gap = sep_2
 
+        pr_font1.Dispose()
+        pr_font2.Dispose()
+
     End Sub
 
     Public Sub WriteXml(ByVal sw As System.IO.StreamWriter)
@@ -556,7 +559,7 @@ Module modMain
                     Case TAG_LOAD_NAME
                         nLoadIndex = GetIntAttr(reader, "ID")
                         nBoth = GetIntAttr(reader, "Status")
-                        If nLoadIndex = 0 Or nLoadIndex > MAX_CYBEBEX_TYPE Then Return
+                        If nLoadIndex = 0 Or nLoadIndex > MAX_CYBEBEX_TYPE Then nLoadIndex = 0 : Return
                         nLoad = cybebex_list(nLoadIndex)
                     Case TAG_VAL
                         If nLoadIndex > 0 Then
