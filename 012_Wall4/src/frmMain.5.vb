@@ -118,6 +118,7 @@ Partial Public Class frmMain
         If aPath = "" Then aPath = CurPath
         If IsXml(aPath) = True Then
             iRet = DataToXml(aPath)
+            If iRet > 0 Then DataChanged = 0
             ' DataToXml loads every record into the working fields in turn. This reloads the
             ' record on screen afterwards.
             GetOneData(CurData - 1)
@@ -179,6 +180,7 @@ Partial Public Class frmMain
             Return bRet
         End If
 
+        n = -1
         Try
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
             FileGet(1, nCount)
@@ -189,6 +191,8 @@ Partial Public Class frmMain
                 ' 2006.04 Issue 9
                 FileGet(1, nCount1, -1)
                 FileGet(1, nCount1, -1)
+                n = Counter
+                tmpData = Data
                 Counter = nCount
                 ' Sizes Data to Counter + 1 slots before reading, matching the spare slot that
                 ' DataToFile writes.
@@ -214,6 +218,10 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            If n >= 0 Then
+                Counter = n
+                Data = tmpData
+            End If
             ShowError(1)
             Return 0
         End Try
@@ -394,6 +402,7 @@ Partial Public Class frmMain
 
             Return 1
         Catch ex As System.Exception
+            If Not fs Is Nothing Then fs.Close()
             ShowError(8)
             Return 0
         End Try
@@ -403,8 +412,12 @@ Partial Public Class frmMain
         Dim iCount As Integer = 0
         Dim reader As System.Xml.XmlTextReader
         Dim iRet As Integer
+        Dim tmpData() As OneData
+        Dim nOld As Integer
 
         Call GetBarMat(kei_mat)
+        tmpData = Data
+        nOld = Counter
 
         Try
             reader = New System.Xml.XmlTextReader(aPath)
@@ -430,8 +443,13 @@ Partial Public Class frmMain
             reader.Close()
         Catch ex As System.Exception
             iCount = 0
+            If Not reader Is Nothing Then reader.Close()
             ShowError(1)
         End Try
+        If iCount = 0 Then
+            Data = tmpData
+            Counter = nOld
+        End If
         ' Returns the number of records read. Callers treat 0, including an error, as a failed
         ' load.
         Return iCount
@@ -630,6 +648,7 @@ Partial Public Class frmMain
             iRet = ShowConfirm(1)
             If iRet = 0 Then
                 mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf iRet = -1 Then
                 e.Cancel = True
                 Exit Sub
@@ -731,6 +750,7 @@ Partial Public Class frmMain
             If IsXml(SaveFileDialog1.FileName) = True Then
                 ShowError(10) : Exit Sub
             End If
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
