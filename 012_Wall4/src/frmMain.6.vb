@@ -223,5 +223,6 @@ Partial Public Class frmMain
 		mnval(8, 0) = resf(52)
 		mnval(9, 0) = resf(53)
 		fm2.ShowDialog()
+		fm2.Dispose()
 	End Sub
 End Class
