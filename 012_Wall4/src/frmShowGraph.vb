@@ -130,6 +130,10 @@ Public Class frmShowGraph
             g.DrawString(s, fnt, brs, cx + 2, px(9, 1) - h \ 2)
         End If
 
+        pn.Dispose()
+        fnt.Dispose()
+        brs.Dispose()
+
     End Sub
 
     Private Sub LinkCopy_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkCopy.LinkClicked
@@ -143,6 +147,7 @@ Public Class frmShowGraph
         gr.Clear(Color.White)
 
         DrawGraph(gr)
+        gr.Dispose()
 
         imgdat = New DataObject()
         imgdat.SetData(bm)
