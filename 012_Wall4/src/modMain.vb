@@ -414,7 +414,7 @@ Module modMain
         ' Moments are taken about a point l0 from the compression edge. The triangular block acts
         ' xn/3 from that edge.
         m1 = n1 * (l0 - xn / 3) + at * st * (dt - l0)
-        n1 = 0.001 * n1 'kN
+        n1 = 0.001 * (n1 - at * st) 'kN
         m1 = 0.000001 * m1 'kN-m
     End Sub
 
@@ -711,6 +711,8 @@ Module modMain
         strs(0) += ", ps = " & (100 * resf(42)).ToString("#0.00") & "%"
         strs(0) += ", pw = " & (100 * resf(44)).ToString("#0.00") & "% )"
         Print_1(g, fb, 19, x + 2, strs(0))
+        fb.Dispose()
+        fh.Dispose()
     End Sub
 
     Public Sub WriteXml(ByVal sw As System.IO.StreamWriter)
@@ -755,13 +757,15 @@ Module modMain
         If dati(4) <= MAX_BAR_LIST Then x(dati(4)) = 1
 
         stp = MakeStrProp("ps", (100 * resf(41)).ToString("#0.00"))
-        st = "2-" & Trim(kei(dati(8))) & "@" & dati(9)
+        If dati(13) = 0 Then st = "2-" Else st = "1-"
+        st += Trim(kei(dati(8))) & "@" & dati(9)
         PutElement(sw, "壁横筋", stp, st, 1, 0)
 
         For i = 0 To 5
             If InStr(st, bar_d_c(i)) > 0 Then x(i) = 1
         Next i
-        st = "2-" & Trim(kei(dati(10))) & "@" & dati(11)
+        If dati(13) = 0 Then st = "2-" Else st = "1-"
+        st += Trim(kei(dati(10))) & "@" & dati(11)
         PutElement(sw, "壁縦筋", "", st, 1, 0)
 
         For i = 0 To 5
