@@ -500,6 +500,10 @@ Partial Public Class frmMain
             ' DataToXml loads every record into the working variables, and this restores the
             ' current one. When CurData is Counter + 1, this is the spare slot.
             GetOneData(CurData - 1)
+            If n = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then PutRecentFile(aPath) : RecentFile = aPath
+            End If
             Return n
         End If
         Try
@@ -744,14 +748,16 @@ Partial Public Class frmMain
     '       戻り値 : 1:成功、0:失敗
     ' ********************************************************
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim fos As System.IO.FileStream = Nothing
+        Dim wr As StreamWriter = Nothing
         Try
             '既存ファイル削除
             If System.IO.File.Exists(aPath) Then
                 System.IO.File.Delete(aPath)
             End If
             'ファイル書き込みストリームの初期化
-            Dim fos As System.IO.FileStream = System.IO.File.OpenWrite(aPath)
-            Dim wr As New StreamWriter(fos, System.Text.Encoding.UTF8)
+            fos = System.IO.File.OpenWrite(aPath)
+            wr = New StreamWriter(fos, System.Text.Encoding.UTF8)
             'サマリーの出力
             XmlMod.PutDeclare(wr)
             XmlMod.PutTagOpen(wr, XML_ROOT, "", -1)
@@ -770,6 +776,14 @@ Partial Public Class frmMain
             fos.Close()
             Return 1
         Catch ex As Exception
+            Try
+                If wr IsNot Nothing Then wr.Close()
+            Catch
+            End Try
+            Try
+                If fos IsNot Nothing Then fos.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -782,9 +796,12 @@ Partial Public Class frmMain
     ' ********************************************************
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim count As Integer = 0
+        Dim rd As System.Xml.XmlTextReader = Nothing
+        ' The cases held before, put back when the file gives none.
+        Dim oldData() As OneData = Data
         Try
             'ファイルの読込み
-            Dim rd As New System.Xml.XmlTextReader(aPath)
+            rd = New System.Xml.XmlTextReader(aPath)
             ' With no resolver, DTDs and external entities named in the file are not fetched.
             rd.XmlResolver = Nothing
 
@@ -804,11 +821,17 @@ Partial Public Class frmMain
             End While
             ' The loaded records replace the list. The InitData call below drops any older slots
             ' past count and adds the spare slot.
-            Counter = count
-            'データ追加処理
-            Call InitData(count)
+            If count > 0 Then
+                Counter = count
+                'データ追加処理
+                Call InitData(count)
+            Else
+                Data = oldData
+            End If
             rd.Close()
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Close()
+            Data = oldData
             count = 0
             ShowError(1)
         End Try
