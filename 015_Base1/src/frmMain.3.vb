@@ -133,6 +133,13 @@ Partial Public Class frmMain
 		If IsXml(aPath) = True Then
 			s_size = DataToXml(aPath)
 			GetOneData(CurData - 1)
+			If s_size = 1 Then
+				DataChanged = 0 '変更フラグOFF
+				If aPath <> RecentFile Then
+					PutRecentFile(aPath)
+					RecentFile = aPath
+				End If
+			End If
 			DataToFile = s_size
 			Exit Function
 		End If
@@ -554,9 +561,10 @@ Partial Public Class frmMain
 
 		s_cnt = 0
 		GetBarMat(kei_mat)
+		Dim reader As XmlTextReader = Nothing
 
 		Try
-			Dim reader As XmlTextReader = New XmlTextReader(aPath)
+			reader = New XmlTextReader(aPath)
 			' With no resolver, DTDs and external entities named in the file are not fetched.
 			reader.XmlResolver = Nothing
 
@@ -584,6 +592,7 @@ Partial Public Class frmMain
 			' just as an error does.
 			Return s_cnt
 		Catch ex As Exception
+			If reader IsNot Nothing Then reader.Close()
 			s_cnt = 0
 			ShowError(1)
 			Return s_cnt
@@ -652,7 +661,7 @@ Partial Public Class frmMain
 					' two columns. Filling the first column sets ie; filling the second, or the
 					' only one when pr_xn is 1, returns the next record index so printing
 					' continues on a new page.
-					If i < Counter And iw_y = pr_yn Then '改ページ
+					If i < ii And iw_y = pr_yn Then '改ページ
 						iw_y = 0
 						If pr_xn = 1 Or ie = 1 Then
 							PrintControl = i + 1 '現在ページ印刷終了,継続フラグセット
@@ -721,6 +730,7 @@ Partial Public Class frmMain
 		'テキスト
 		fFont = New Font("Tahoma", 8)
 		fMoji = fFont.Height / 2
+		fFont.Dispose()
 		' These are the widths left and right of the inner part, shifted by the offset, e.g. width
 		' 450, step 150 and offset 20 give 170 and 130.
 		iStr = CStr(CInt((iWidth - iStep) / 2 + iOffset))
@@ -747,6 +757,7 @@ Partial Public Class frmMain
 
 		g = picShape.CreateGraphics()
 		g.Clear(Color.WhiteSmoke)
+		g.Dispose()
 	End Sub
 
 #End Region
