@@ -1074,6 +1074,8 @@ pr_long1:
         PrintShape(g)
 
         pr_gap = wid1
+        mojifont1.Dispose()
+        mojifont2.Dispose()
     End Sub
 
     ''' <summary>
@@ -1106,6 +1108,7 @@ pr_long1:
 
         For i = 2 To 7
             If dat(i) < 0.001 Then
+                mojifont.Dispose()
                 Exit Sub
             End If
         Next i
@@ -1225,6 +1228,7 @@ pr_long1:
         PrintLine(g, px0 + lx + 54, py0 + 100, px0 + lx + 54, py0 + 100 - p0, 0, 0)
         PrintLine(g, px0 + lx + 46, py0 + 100, px0 + lx + 54, py0 + 100, 0, 0)
         PrintLine(g, px0 + lx + 46, py0 + 100 - p0, px0 + lx + 54, py0 + 100 - p0, 0, 0)
+        mojifont.Dispose()
     End Sub
 
     ''' <summary>
@@ -1357,7 +1361,7 @@ READ_RECORD:
                         Case "鉄筋材料"
                             For i = 0 To A_KEI_MAT
                                 s0 = GetStrAttr(reader, bar_d_c(i))
-                                For j = 0 To 2
+                                For j = 0 To 3
                                     If s0 = bar_m_c(j) Then
                                         kei_mat(i) = j
                                         Exit For
