@@ -214,7 +214,7 @@ Partial Public Class frmMain
                 For j = 0 To 2
                     swi1(j) = Data(tmp_c).dati(j)
                 Next j
-                For j = 0 To 2
+                For j = 0 To 4
                     swi2(j) = Data(tmp_c).opt1(j)
                 Next j
                 For j = 0 To 23
@@ -317,9 +317,9 @@ Partial Public Class frmMain
         ' read.
         GetBarMat(kei_mat)
 
-        Try
+        Dim rd As Xml.XmlTextReader = Nothing
 
-            Dim rd As Xml.XmlTextReader
+        Try
 
             rd = New Xml.XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities referenced by the file are not fetched.
@@ -350,6 +350,7 @@ Partial Public Class frmMain
             rd.Close()
 
         Catch ex As System.Exception
+            If rd IsNot Nothing Then rd.Close()
             dat_num = 0
             ShowError(1)
         End Try
@@ -470,7 +471,7 @@ Partial Public Class frmMain
 
         ' With positive inputs this check keeps narrowX and narrowY above zero, so the division
         ' for p_scale is defined. kei_t2 alone may be 0.
-        If leng1 = 0 Or leng2 = 0 Or kei_t1 = 0 Then Exit Sub
+        If leng1 = 0 Or leng2 = 0 Or kei_t1 = 0 Then fnt.Dispose() : Exit Sub
 
         pic_scale = 1.0
         mode2 = chkSimple.Checked
@@ -578,6 +579,7 @@ Partial Public Class frmMain
         pos_yt = (picShape.Height - 3 * fnt_h)
         Nline(g, pos_xt, pos_yt, pos_xt + 4 * fnt_h, pos_yt, 2, 0, 3)
         Nprint(g, pos_xt + 6 * fnt_h, pos_yt - fnt_h, "固定辺", 2, 0)
+        fnt.Dispose()
     End Sub
 
     Public Sub ClearShape()
@@ -585,6 +587,7 @@ Partial Public Class frmMain
 
         g = picShape.CreateGraphics()
         g.Clear(Drawing.Color.WhiteSmoke)
+        g.Dispose()
 
     End Sub
 
@@ -932,6 +935,10 @@ Partial Public Class frmMain
             ShowError(10)
             Exit Sub
         End If
+
+        If CurMode > 0 Then
+            PutCurData()
+        End If  '表示中の計画の更新
 
         ret = DataToOldFile(SaveFileDialog1.FileName)
         If ret > 0 Then
