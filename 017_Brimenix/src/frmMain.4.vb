@@ -202,7 +202,7 @@ Partial Public Class frmMain
                     FilePut(1, Data(i))
                 Next
                 '今回変更部分を出力
-                FilePut(1, Data(deleteDataForm.m_Select(Counter)))
+                FilePut(1, Data(Counter))
                 FileClose(1)
 
                 '変数初期化（削除の後処理）
