@@ -518,6 +518,7 @@ Module modMain
         pr_scale_y = pr_scale_x
         PrintShape(g)
         pr_gap = j
+        f1.Dispose()
         '
     End Sub
 
@@ -694,6 +695,7 @@ l3:         we += w5 / wa
         PrintLine(g, w1 + 7.0F + 7.0F, w9 - 2.0F * w16, w1 + 7.0F, w9 - w16, 0, 0)
         PrintLine(g, wb + 7.0F + 7.0F, wc - 2.0F * w16, wb + 7.0F, wc - w16, 0, 0)
         PrintLine(g, w1 + 7.0F + 7.0F, w9 - 2.0F * w16, wb + 7.0F + 7.0F, wc - 2.0F * w16, 0, 0)
+        f2.Dispose()
         '
     End Sub
 
@@ -719,7 +721,7 @@ l3:         we += w5 / wa
         '
         tmp = MakeStrProp("Y0", CStr(opt1(0))) + MakeStrProp("X1", CStr(opt1(1)))
         PutElement(sw, "拘束条件", tmp, "", 1, 0)
-        If dati(2) <= 1 Then
+        If dati(2) <= 1 Or dati(2) = 5 Then
             i = 0 : s = "片持ち版"
         ElseIf dati(2) = 2 Then
             i = 1 : s = "三辺固定"
@@ -735,6 +737,7 @@ l3:         we += w5 / wa
         Else
             i = 2 : s = "一方向版"
         End If
+        tmp = MakeStrProp("ID", CStr(i))
         PutElement(sw, "踊場の計算", tmp, s, 1, 0)
         ' The factor is written only when it exceeds 1.1; otherwise the element is empty.
         If datf(11) - 1.0# > 0.1 Then
@@ -767,10 +770,13 @@ l3:         we += w5 / wa
                         Case 2 : s = "D16"
                         Case 3 : s = "D19"
                         Case 4 : s = "D22"
+                        Case Else : s = bar_d_c(dati(1))
                     End Select
                     m(2) += s
                 ElseIf bar_pla(i) > 0 Then
                     m(2) = kei(bar_pla(8 + i)) & at_n(bar_pla(16 + i))
+                Else
+                    m(2) = ""
                 End If
                 m(3) = resf(1, i).ToString("####0")
                 m(5) = resf(4, i).ToString("##0.00")
@@ -892,9 +898,8 @@ l3:         we += w5 / wa
                     nBar = i : Exit For
                 End If
             Next
-            ' Needs four characters from the @. A shorter tail throws, which ReadXml catches,
-            ' returning 0.
-            tmp = strBar.Substring(j, 4)
+            ' The tail from the @ is trimmed before comparing with the trimmed pitch entries.
+            tmp = Trim(strBar.Substring(j))
             For i = 0 To 10
                 If tmp = Trim(at_n(i)) Then nPitch = i : Exit For
             Next
