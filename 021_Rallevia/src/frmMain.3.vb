@@ -434,7 +434,7 @@ Partial Public Class frmMain
             'データを書き込む
             For k As Integer = 0 To Counter - 1
                 'データを書き込む
-                For i = 0 To 28
+                For i = 0 To 30
                     datf(i) = Data(k).datf(i)
                 Next
                 For i = 12 To 18
@@ -636,10 +636,11 @@ Partial Public Class frmMain
    
         'バー径と鉄筋質量の読み込み
         RCS8.GetBarMat(kei_mat)
+        Dim reader As System.Xml.XmlTextReader = Nothing
 
         Try
 
-            Dim reader As New System.Xml.XmlTextReader(aPath)
+            reader = New System.Xml.XmlTextReader(aPath)
             ' With no resolver, external resources such as DTDs are not fetched.
             reader.XmlResolver = Nothing
 
@@ -668,6 +669,7 @@ Partial Public Class frmMain
             Return iTmpCou
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             iTmpCou = 0
             RCS8.ShowError(1)
             Return 0
