@@ -62,6 +62,7 @@ Partial Public Class frmMain
         Dim p As New Pen(Color.DarkBlue)
 
         Dim PaperScale As Single, XO As Single, YO As Single, X2 As Single, Y2 As Single, Xs As Single, Ys As Single
+        Try
 
 
         '文字の縦幅
@@ -230,7 +231,11 @@ Partial Public Class frmMain
             Nprint(g, X2, Y2, tj, 0, 0)
         End If
 
-
+        Finally
+            font.Dispose()
+            sb.Dispose()
+            p.Dispose()
+        End Try
     End Sub
 
     Private Sub ClearShape()
@@ -239,6 +244,7 @@ Partial Public Class frmMain
         ' This drawing is not kept. The next Paint event draws the shape again through DrawShape.
         g = Me.picShape.CreateGraphics()
         g.Clear(Color.WhiteSmoke)
+        g.Dispose()
     End Sub
 
     Private Sub picShape_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picShape.Paint
@@ -533,6 +539,9 @@ Partial Public Class frmMain
                 Call ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then
+                Call PutCurData()
+            End If
             If DataToOldFile(fname) > 0 Then
                 CurPath = fname
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
@@ -563,6 +572,7 @@ Partial Public Class frmMain
 
         previewf = New frmPreview
         If Counter = 0 Then
+            previewf.Dispose()
             Exit Sub
         End If
         If CurMode > 0 Then
