@@ -379,7 +379,7 @@ Module modMain
                         CalcKa3(datf0, ka1, ka2, rd)
                         res3(17) = rd
                     Else
-                        CalcKa2(0, 0, datf0, ka2, rd, omg)
+                        CalcKa2(0, 1, datf0, ka2, rd, omg)
                         If datf0(7) > 0.1 Then
                             If 100 * datf0(27) / Math.Tan(GtoR(datf0(16))) < datf0(7) + datf0(15) Then
                                 temp = datf0(16)
@@ -885,8 +885,10 @@ Module modMain
         If res1(25) < 1 / 6 Then
             res1(14) = res1(4) / t1 * (1 + 6 * res1(13) / t1)
             res1(15) = res1(4) / t1 * (1 - 6 * res1(13) / t1)
-        Else
+        ElseIf res1(13) > 0 Then
             res1(14) = 2 * res1(4) / (3 * res1(12))
+        Else
+            res1(15) = 2 * res1(4) / (3 * (t1 - res1(12)))
         End If
         res1(17) = RtoG(res1(17))
         If opt(15) = 0 Then
@@ -1124,7 +1126,7 @@ Module modMain
         For i = 0 To 3
             If bar_pla(i + 4) <= 0 Then
                 ' kei_ft has one row per kei entry and one column per load case.
-                ft(i) = kei_ft(opt(3 * i), l_case)
+                ft(i) = kei_ft(opt(1 + 3 * i), l_case)
             Else
                 ft(i) = kei_ft(bar_pla(i + 4), l_case)
             End If
@@ -1671,6 +1673,9 @@ Module modMain
             PrintShape_B(g, res, load_flg)
         End If
         RCS8.pr_gap = gap
+        fnt1.Dispose()
+        fnt2.Dispose()
+        fnt3.Dispose()
     End Sub
 
     ''' <summary>
@@ -2150,10 +2155,10 @@ Module modMain
                 slope = (ys - yy) / (pt(1, 0) - pt(0, 0))
             Else
                 RCS8.PrintLine(g, pt(0, 0), pt(0, 1) + yr, pt(0, 0), pt(0, 1) + yr + 20, 0, 0)
-                xx = 100 * res10(12) / sc
+                xx = 300 * res10(12) / sc
                 ys = 20
                 RCS8.PrintLine(g, pt(0, 0) + xx, pt(0, 1) + yr, pt(0, 0), pt(0, 1) + yr + 20, 0, 0)
-                slope = 20 / (100 * res10(12) / sc)
+                slope = 20 / (300 * res10(12) / sc)
             End If
             xx = pt(0, 0)
             hk = ys
@@ -2431,6 +2436,8 @@ Module modMain
             s(0) = "ΣQ =" & s(0) & " -" & s(1) & " -" & s(2) & " = " & s(3)
             RCS8.Print_1(g, fnt1, RCS8.Inc(y), x2, s(0))
         End If
+        fnt1.Dispose()
+        fnt2.Dispose()
     End Sub
 
     ''' <summary>
