@@ -385,6 +385,13 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             'XMLモード
             DataToFile = DataToXml(aPath)
+            If DataToFile > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath) '履歴に追加して
+                    RecentFile = aPath
+                End If
+            End If
             ' DataToXml loads each record into the working variables in turn. This reloads the
             ' current one afterwards.
             GetOneData(CurData - 1)
@@ -410,7 +417,7 @@ Partial Public Class frmMain
             FileClose(1)
             DataChanged = 0
 
-            ' The recent-file list is updated only after a successful binary write.
+            ' The recent-file list is updated only after a successful write.
             If aPath <> RecentFile Then
                 PutRecentFile(aPath) '履歴に追加して
                 RecentFile = aPath
@@ -787,6 +794,7 @@ Partial Public Class frmMain
             fs.Close()
             DataToXml = 1
         Catch ex As Exception
+            If fs IsNot Nothing Then fs.Close()
             ShowError(8)
             DataToXml = 0
             Exit Function
@@ -832,6 +840,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             ' On a read error the function returns 0. Records already stored stay in Data.
+            If tr IsNot Nothing Then tr.Close()
             i = 0
             ShowError(1)
         End Try
