@@ -514,6 +514,9 @@ Partial Public Class frmMain
                 Call SetTitleBar()
                 pr_caption = XML_ROOT
                 cboTitle.SelectedIndex = 0 'ファイル開いたら一番最初のデータを。
+            Else
+                DataChanged = 0
+                Call mnuNew_Click(sender, e)
             End If
         End If
     End Sub
