@@ -441,6 +441,13 @@ Partial Public Class frmMain
             DataToFile = DataToXml(aPath)
             ' This restores the working fields that DataToXml replaced while walking every record.
             Call GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -934,6 +941,11 @@ Partial Public Class frmMain
             DataToXml = 1
 
         Catch ex As System.Exception
+            Try
+                If Not sw Is Nothing Then sw.Close()
+                If Not ff Is Nothing Then ff.Close()
+            Catch
+            End Try
             ShowError(8)
             DataToXml = 0
         End Try
@@ -945,11 +957,12 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim i As Integer
         i = 0
+        Dim r As XmlTextReader = Nothing
 
         Call GetBarMat(kei_mat)
 
         Try
-            Dim r As New XmlTextReader(aPath)
+            r = New XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities in the file are not fetched.
             r.XmlResolver = Nothing
             While r.Read()
@@ -974,6 +987,9 @@ Partial Public Class frmMain
             r.Close()
             XmlToData = i
         Catch ex As System.Exception
+            If Not r Is Nothing Then
+                r.Close()
+            End If
             XmlToData = 0
             ShowError(1)
             Exit Function
