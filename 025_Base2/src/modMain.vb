@@ -431,7 +431,7 @@ Module modMain
                             value_fs = value_fs - 3.5 * value_c
                             value_d = value_d * 2 / 3
                         End If
-                        value_fs = value_fs - 10 * (datf(6) - datf(8))
+                        value_fs = value_fs - (datf(6) - datf(8))
                         If value_fs > 0.1 Then
                             resf(i, 13 + j * 2) = value_d * value_c / (4 * value_fs)
                         End If
@@ -683,6 +683,8 @@ Module modMain
         pr_gap = 0
         PrintShape(g)
         pr_gap = gp
+        ft.Dispose()
+        fx.Dispose()
 
     End Sub
 
@@ -707,7 +709,7 @@ Module modMain
         Next i
 
         ' Nothing is drawn without a width, both depths and at least one overhang.
-        If (fd(3) < 0.01) Or (fd(6) < 0.01) Or (fd(7) < 0.01) Or (fd(4) + fd(5) < 0.01) Then Exit Sub
+        If (fd(3) < 0.01) Or (fd(6) < 0.01) Or (fd(7) < 0.01) Or (fd(4) + fd(5) < 0.01) Then ft.Dispose() : Exit Sub
 
         ' Label widths are scaled from font size 1 to size 2 to centre the dimension text.
         gap_x = chrx * pr_font_size2 / pr_font_size1
@@ -813,6 +815,7 @@ Module modMain
         PrintLine(g, xs + lb + 54, ys + 100, xs + lb + 54, ys + 100 - y1, 0, 0)
         PrintLine(g, xs + lb + 46, ys + 100, xs + lb + 54, ys + 100, 0, 0)
         PrintLine(g, xs + lb + 46, ys + 100 - y1, xs + lb + 54, ys + 100 - y1, 0, 0)
+        ft.Dispose()
 
     End Sub
 
