@@ -165,6 +165,7 @@ Public Class frmInputLoad
         Dim g As Graphics
         g = picShape.CreateGraphics
         g.Clear(Color.White)
+        g.Dispose()
     End Sub
 
 
@@ -204,7 +205,7 @@ Public Class frmInputLoad
             End If
         Next i
         ' With no span or no nonzero value, the box is left blank after clearing.
-        If fSpan < 0.001 Or nn = 0 Then Exit Sub
+        If fSpan < 0.001 Or nn = 0 Then g.Dispose() : fnt.Dispose() : Exit Sub
 
         ' chrxg and chryg must be set before any DrawArrow, DrawW or DrawGuide call, because those
         ' routines position their text with them.
@@ -480,6 +481,8 @@ Public Class frmInputLoad
         If nLoad > 16 Then
             Nline(g, wp, hp - 8, wp, hp + 8, 0, 0, 2)
         End If
+        g.Dispose()
+        fnt.Dispose()
     End Sub
 
     ''' <summary>
