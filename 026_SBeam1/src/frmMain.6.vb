@@ -547,6 +547,7 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim f As FileStream = Nothing
 
         Try
             ' File.OpenWrite does not truncate an existing file, so a shorter new XML would leave
@@ -555,7 +556,7 @@ Partial Public Class frmMain
                 File.Delete(aPath)
             End If
             ' The file is written as UTF-8.
-            Dim f As FileStream = File.OpenWrite(aPath)
+            f = File.OpenWrite(aPath)
             Dim sw As New StreamWriter(f, UTF8Encoding.UTF8)
 
             PutDeclare(sw)
@@ -578,6 +579,7 @@ Partial Public Class frmMain
             Return 1
 
         Catch ex As Exception
+            If f IsNot Nothing Then f.Close()
             ShowError(8)
             Return 0
         End Try
@@ -588,8 +590,9 @@ Partial Public Class frmMain
 
         ResetShapeIndex(shape_index)
 
+        Dim r As XmlTextReader = Nothing
         Try
-            Dim r As New XmlTextReader(aPath)
+            r = New XmlTextReader(aPath)
             ' Without a resolver, external DTDs and entities are never fetched while reading.
             r.XmlResolver = Nothing
 
@@ -613,6 +616,7 @@ Partial Public Class frmMain
             r.Close()
         Catch ex As Exception
             ' Any exception gives a count of 0, even if some records were already stored.
+            If r IsNot Nothing Then r.Close()
             nCount = 0
             ShowError(1)
         End Try
