@@ -187,7 +187,7 @@ Public Class frmPrnStyle
         line_space = 1
         caption_style = 1
         line_width = 1
-        RCS8.pr_gap = 2
+        Dim gap_def As Integer = 2
         cybebex_form = 0
 
         cboFontName.SelectedIndex = pr_fname
@@ -200,7 +200,7 @@ Public Class frmPrnStyle
         txtDati3.Value = bottom_margin
         txtDati4.Value = section_space
         txtDati5.Value = RCS8.pr_page_num
-        txtDati6.Value = RCS8.pr_gap_def
+        txtDati6.Value = gap_def
 
         chkCentering.Checked = RCS8.IntToBool(centering)
         chkSection.Checked = RCS8.IntToBool(section_style)
