@@ -7,6 +7,6 @@ Public Class frmShowAllMemb
 
 
     Private Sub lvResult_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvResult.SelectedIndexChanged
-        btnSelect.Enabled = True
+        btnSelect.Enabled = lvResult.SelectedItems.Count > 0
     End Sub
 End Class
