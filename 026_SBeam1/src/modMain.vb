@@ -723,7 +723,7 @@ JumpHere:
             Else
                 i1 = 8
                 w2 = 0.1 * sp(0) / 1.4142
-                x1 = ai(5) * 1.4142
+                x1 = w2 - ai(5) * 1.4142
                 h1 = Math.Abs(wt * mo / (ai(2) / w2))
                 h1 = h1 + Math.Abs(wb * mo / (ai(3) / x1))
                 resf(6) = fc
@@ -750,7 +750,7 @@ JumpHere:
             End If
             If resf(7) < 0.001 Then 'モーメントが生じていない場合
                 i1 = 6
-                resf(8) = na / ai(0) / n1
+                resf(8) = -na / ai(0) / n1
             ElseIf ns <> 6 Then
                 x1 = wb * mo / ai(3) / n1 + wt * mo / ai(4) / n1
                 y1 = wb * mo / ai(3) / m1 + wt * mo / ai(4) / m1
@@ -1392,6 +1392,9 @@ JumpHere:
             pr_gap = wLeft
         End If
 
+        Font1.Dispose()
+        Font2.Dispose()
+        Font3.Dispose()
     End Sub
 
     Private Sub PrintLoad(ByVal g As System.Drawing.Graphics)
@@ -1433,6 +1436,7 @@ JumpHere:
                 Print_0(g, font2, 0, 20 + chry, dat_name(i))
             End If
         Next i
+        font2.Dispose()
     End Sub
 
     Public Sub WriteXml(ByVal sw As IO.StreamWriter)
@@ -1478,7 +1482,7 @@ JumpHere:
         End If
         PutElement(sw, "ボルト材料", prop, s, 1, 0)
 
-        prop = MakeStrProp("摩擦面", CStr(opt(3) + 1))
+        prop = MakeStrProp("摩擦面", CStr(opt(3) + 1)) & MakeStrProp("穴径", datf1(13).ToString("##0.0"))
         s = dati3(2) & "-" & blt_c(opt(4))
         PutElement(sw, "端部ボルト", prop, s, 1, 0)
 
@@ -1513,7 +1517,7 @@ JumpHere:
         PutElement(sw, "A", "", resf(16).ToString("#########.0"), 1, 0)
 
         PutElement(sw, "lb", "", datf1(1).ToString("##0.00"), 1, 0)
-        If datf1(1) > 0.1 Then
+        If datf1(1) > 0.1 And resf(17) > 0.001 Then
             PutElement(sw, "lb_i", "", (100 * datf1(1) / resf(17)).ToString("###0.0"), 1, 0)
         End If
 
