@@ -361,14 +361,16 @@ Partial Public Class MainForm
 
 
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim fs As FileStream = Nothing
+        Dim writer As StreamWriter = Nothing
         Try
             ' File.OpenWrite does not truncate an existing file. Deleting it first stops a shorter
             ' new document from leaving old bytes at its end.
             If File.Exists(aPath) Then
                 File.Delete(aPath)
             End If
-            Dim fs As FileStream = File.OpenWrite(aPath)
-            Dim writer As StreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
+            fs = File.OpenWrite(aPath)
+            writer = New StreamWriter(fs, System.Text.Encoding.UTF8)
 
             PutDeclare(writer)
             PutTagOpen(writer, XML_ROOT, "", -1)
@@ -381,6 +383,14 @@ Partial Public Class MainForm
             Return 1
 
         Catch ex As Exception
+            Try
+                If writer IsNot Nothing Then
+                    writer.Close()
+                ElseIf fs IsNot Nothing Then
+                    fs.Close()
+                End If
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -392,8 +402,9 @@ Partial Public Class MainForm
         ' Clearing first means any value the XML does not contain ends up as zero.
         SetDefault()
 
+        Dim reader As XmlTextReader = Nothing
         Try
-            Dim reader As XmlTextReader = New XmlTextReader(aPath)
+            reader = New XmlTextReader(aPath)
             ' Setting the resolver to Nothing stops the reader from fetching external DTDs or
             ' entities named in the file.
             reader.XmlResolver = Nothing
@@ -401,6 +412,7 @@ Partial Public Class MainForm
             reader.Close()
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             ReturnCode = 0
             ShowError(1)
 
@@ -486,6 +498,7 @@ Partial Public Class MainForm
             Select Case ShowConfirm(1)
                 Case 0              'はい
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1             'キャンセル
                     e.Cancel = True
                     Exit Sub
