@@ -59,8 +59,8 @@ Module modMain
         Dim l_d1(A_LD) As Integer
 
         ' Five rows of 14. DoCalc1 reads entry 14 * (9 - i) + (rc - 70) \ 10, where i is the
-        ' rounded L/d (5 to 9) and rc is the shaft diameter \ 10 (70 to 200). Row 0 is for i = 9
-        ' and row 4 for i = 5.
+        ' integer part of L/d (5 to 9) and rc is the shaft diameter \ 10 (70 to 200). Row 0 is
+        ' for i = 9 and row 4 for i = 5.
         l_d1(0) = 40
         l_d1(1) = 50
         l_d1(2) = 65
@@ -296,11 +296,11 @@ err_out:
             resf(k, 2) = datq(6) * (Math.PI * beta * beta / 4.0#) * datq(7)
             resf(k, 3) = resf(k, 0) + resf(k, 1) - resf(k, 2)
             resf(k, 4) = datq(7) / beta
-            ' CInt rounds to the nearest integer, so ll below lies between -0.5 and 0.5, and an
-            ' L/d of 9.6 gives i = 10 and no reduction.
-            i = CInt(resf(k, 4))
+            ' Int truncates to the integer part, so ll below lies between 0 and 1, and an
+            ' L/d of 9.6 gives i = 9 and a reduction stepped toward 10.
+            i = CInt(Int(resf(k, 4)))
             rc = dati(k, 0) \ 10
-            ' Shafts under 700 mm or a rounded L/d under 5 skip Ra1, Ra2 and the reductions, which
+            ' Shafts under 700 mm or an L/d under 5 skip Ra1, Ra2 and the reductions, which
             ' stay 0.
             If rc < 70 Or i < 5 Then GoTo l_100
             If rc > 150 And opt(0) = 1 Then GoTo l_100    '打込工法は150mm以下
@@ -343,7 +343,7 @@ l_20:
             '200mm以下 ra2=pai*Dl*10m * qd(表) / 20  2/3擁壁面 , ra2=pai*d*l*qd/3
             ' 1999から 30%追加
 l_50:
-            ' opt(4) = 2 turns the L/d reduction off. A rounded L/d of 10 or more needs none.
+            ' opt(4) = 2 turns the L/d reduction off. An L/d of 10 or more needs none.
             If opt(4) = 2 Or i >= 10 Then GoTo l_90
             ' Shafts above the table's last column use a flat rate per step below 10.
             If rc > 200 Then
@@ -718,6 +718,7 @@ err_out:
 
         Catch e As Exception
             FileClose(1)
+            rc = 0
         End Try
 
         Return rc
@@ -1015,6 +1016,7 @@ err_out:
             Next
         End If
 
+        pfont1.Dispose()
     End Sub
 
     '--------------------------------------------------------------------------.
