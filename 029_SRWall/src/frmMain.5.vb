@@ -31,6 +31,13 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             Dim ret As Integer = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If ret > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return ret
         End If
         Dim nn As Short
@@ -245,11 +252,12 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim fs As FileStream = Nothing
         Try
             ' File.OpenWrite does not truncate an existing file. Deleting it first keeps a shorter
             ' output from leaving old bytes after the closing root tag.
             If File.Exists(aPath) Then File.Delete(aPath)
-            Dim fs As FileStream = File.OpenWrite(aPath)
+            fs = File.OpenWrite(aPath)
             Dim sw As New StreamWriter(fs, System.Text.Encoding.UTF8)
             PutDeclare(sw)
             PutTagOpen(sw, XML_ROOT, "", -1)
@@ -267,6 +275,12 @@ Partial Public Class frmMain
             fs.Close()
             Return 1
         Catch ex As System.Exception
+            If fs IsNot Nothing Then
+                Try
+                    fs.Close()
+                Catch
+                End Try
+            End If
             ShowError(8)
             Return 0
         End Try
@@ -275,8 +289,9 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim cnt As Integer = 0
         GetBarMat(kei_mat)
+        Dim reader As XmlTextReader = Nothing
         Try
-            Dim reader As New XmlTextReader(aPath)
+            reader = New XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities are not fetched while reading.
             reader.XmlResolver = Nothing
             While reader.Read
@@ -299,6 +314,7 @@ Partial Public Class frmMain
             reader.Close()
         Catch ex As System.Exception
             cnt = 0
+            If reader IsNot Nothing Then reader.Close()
             ShowError(1)
         End Try
         Return cnt
@@ -477,6 +493,7 @@ Partial Public Class frmMain
             Select Case ShowConfirm(1)
                 Case 0
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True
             End Select
