@@ -108,7 +108,7 @@ Module modMain
             err_num = 4 '右柱断面
         ElseIf datf(18) < 0.1 Then
             err_num = 6 'コンクリート強度
-        ElseIf datf(7) + datf(9) > 1000.0 * datf(1) Then
+        ElseIf datf(7) + If(dati(25) = 1, datf(7), datf(9)) > 1000.0 * datf(1) Then
             err_num = 7 '柱断面
         ElseIf datf(6) < datf(37) Or (dati(25) = 0 And _
                             datf(8) < datf(38)) Then
@@ -613,6 +613,8 @@ Module modMain
                          mem(0) & mem(1))
 
         End If
+
+        s_font.Dispose()
 
     End Sub
 
