@@ -20,17 +20,19 @@ Public Class frmDefaultE
         'レジストリに書き込む
         Try
             Dim key As Microsoft.Win32.RegistryKey
-            key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Structure\RCS8\Startup", True)
+            key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Structure\RCS8\Startup")
             ' Values at or below 0.001 keep the old default. e_def changes only after its registry
             ' write succeeds.
             If e0 > 0.001 Then key.SetValue("DefPile1", e0) : e_def(0) = e0
             If e1 > 0.001 Then key.SetValue("DefPile2", e1) : e_def(1) = e1
             If e2 > 0.001 Then key.SetValue("DefPile3", e2) : e_def(2) = e2
             key.Close()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
-        ' btnOK has no DialogResult set, so this closes the dialog, even if saving failed.
+        ' btnOK has no DialogResult set, so this closes the dialog once saving succeeded.
         DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
