@@ -258,7 +258,7 @@ Partial Public Class frmMain
 
     'XMLデータを保存
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim file As FileStream
+        Dim file As FileStream = Nothing
         Dim xw As StreamWriter
         Dim i As Integer
 
@@ -288,6 +288,7 @@ Partial Public Class frmMain
             Return 1
 
         Catch ex As Exception
+            If file IsNot Nothing Then file.Close()
             ShowError(8)
             Return 0
 
@@ -297,7 +298,7 @@ Partial Public Class frmMain
 
     'XMLデータの読み込み
     Private Function XmlToData(ByVal aPath As String) As Integer
-        Dim xr As XmlTextReader
+        Dim xr As XmlTextReader = Nothing
         Dim i As Integer = 0
 
         '初期値の設定
@@ -305,6 +306,13 @@ Partial Public Class frmMain
         ResetShapeIndex(shape_index)
 
         Try
+            ' The whole file is read once first, so a malformed file fails before any record is
+            ' stored.
+            xr = New XmlTextReader(aPath)
+            xr.XmlResolver = Nothing
+            While xr.Read
+            End While
+            xr.Close()
             xr = New XmlTextReader(aPath)
             ' With no resolver, DTD references and external entities are not fetched.
             xr.XmlResolver = Nothing
@@ -327,6 +335,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             ' On any failure the whole load counts as failed, and Counter keeps its old value.
+            If xr IsNot Nothing Then xr.Close()
             i = 0
             ShowError(1)
         End Try
