@@ -25,6 +25,7 @@ Public Class frmShowGraph
         With f1
             Dt = .Height / pic_scale   '実寸長さ
         End With
+        f1.Dispose()
         vl = Dt / 2
 
         i = dsp_dir
@@ -237,6 +238,7 @@ Public Class frmShowGraph
         g.Clear(Color.White)
 
         Call DrawGraph(g)
+        g.Dispose()
         dobj = New DataObject
         'データの設定
         dobj.SetData(bmp)
