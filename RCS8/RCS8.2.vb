@@ -355,7 +355,7 @@ Partial Module RCS8
         End If
 
         For i = 0 To TotalUserShape - 1
-            If shape_list(nKind, 0) <= user_shape_list(i, 10) And user_shape_list(i, 10) <= shape_list(nKind, 1) Then
+            If shape_index(nKind, 0) <= user_shape_list(i, 10) And user_shape_list(i, 10) <= shape_index(nKind, 1) Then
                 nRet = 0
                 For j = 0 To 9
                     If s(j) <> user_shape_list(i, j) Then
@@ -363,7 +363,7 @@ Partial Module RCS8
                     End If
                 Next j
                 If nRet = 0 Then
-                    CheckUserShape = i
+                    CheckUserShape = user_shape_list(i, 10)
                     Exit Function
                 End If
             End If
@@ -393,7 +393,7 @@ Partial Module RCS8
         Else
             shape_list(nNum, 0) = s(0)
             shape_list(nNum, 1) = s(0)
-            shape_list(nNum, 2) = s(1)
+            shape_list(nNum, 2) = s(2)
         End If
 
         CheckUserShape = nNum
