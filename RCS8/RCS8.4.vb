@@ -210,8 +210,9 @@ Partial Module RCS8
 
     ' print information setup
     Public Sub SetPrnInfo(ByVal xn As Integer, ByVal yn As Integer)
-        ' Both indexes at 0 send cur_y back to the top but leave cur_x where it was.
+        ' Both indexes at 0 send cur_x and cur_y back to the first block position.
         If xn = 0 And yn = 0 Then
+            cur_x = origin_x
             cur_y = origin_y
         Else
             If yn = 0 Then
@@ -242,6 +243,7 @@ Partial Module RCS8
         fnt1 = New System.Drawing.Font(pr_font_name, 9)
 
         If pr_page_print = 0 Then
+            fnt1.Dispose()
             Return
         Else
             ' pr_page_num is the first printed number; pr_page_num = 5 with page_num = 1 prints
@@ -267,6 +269,7 @@ Partial Module RCS8
                 g.DrawString(mes, fnt1, System.Drawing.Brushes.Black, from_x, from_y)
             End If 'pdf
         End If
+        fnt1.Dispose()
 
     End Sub
 
@@ -277,9 +280,13 @@ Partial Module RCS8
             Exit Sub
         End If
         If pr_caption_style = 0 Then
-            Print_1(g, New Font(pr_font_name, pr_font_size1), 0, 0, Trim(pr_caption))
+            Using fnt As New Font(pr_font_name, pr_font_size1)
+                Print_1(g, fnt, 0, 0, Trim(pr_caption))
+            End Using
         Else
-            Print_1(g, New Font(PR_GOTHIC, pr_font_size1), 0, 0, Trim(pr_caption))
+            Using fnt As New Font(PR_GOTHIC, pr_font_size1)
+                Print_1(g, fnt, 0, 0, Trim(pr_caption))
+            End Using
         End If
         ' Everything printed relative to cur_y afterwards sits two character heights lower.
         cur_y = cur_y + chry * 2
@@ -288,9 +295,13 @@ Partial Module RCS8
     ' title printing
     Public Sub PrintTitle(ByVal g As Graphics, ByVal title As String, Optional ByVal y As Integer = 1)
         If pr_caption_style = 0 Then
-            Print_1(g, New Font(pr_font_name, pr_font_size1), y, 2, title)
+            Using fnt As New Font(pr_font_name, pr_font_size1)
+                Print_1(g, fnt, y, 2, title)
+            End Using
         Else
-            Print_1(g, New Font(PR_GOTHIC, pr_font_size1), y, 2, title)
+            Using fnt As New Font(PR_GOTHIC, pr_font_size1)
+                Print_1(g, fnt, y, 2, title)
+            End Using
         End If
     End Sub
 
@@ -363,6 +374,7 @@ Partial Module RCS8
             ' Boxes and lines are raised by pr_gap, but text and circles are not.
             g.DrawRectangle(p, CInt(cur_x + (pr_scale_x * x1)), CInt(cur_y + (pr_scale_y * y1)) - pr_gap, nX, nY)
         End If 'pdf
+        p.Dispose()
     End Sub
 
     Public Sub PrintLine(ByRef g As Graphics, ByVal x1 As Single, ByVal y1 As Single, _
@@ -557,11 +569,14 @@ Partial Module RCS8
         If nFont = 0 Then
             Dim f As New Font(USE_FONT, 8) '- Font information setup
             g.DrawString(buf, f, sb, pic_scale * x1, pic_scale * y1)
+            f.Dispose()
         Else
             Dim TheFont As System.Drawing.Font '- font information object
             TheFont = New Font("MS UI Gothic", 9)
             g.DrawString(buf, TheFont, sb, pic_scale * x1, pic_scale * y1)
+            TheFont.Dispose()
         End If
+        sb.Dispose()
 
     End Sub
 
