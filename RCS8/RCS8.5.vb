@@ -24,7 +24,7 @@ Partial Module RCS8
     ''' are drawn upward from y, toward smaller y.
     ''' </summary>
     Sub PrintLoadShape(ByRef g As Graphics, ByVal nLoad As Integer, ByVal parf() As Double, ByVal l As Single, ByVal x As Single, Optional ByVal y As Single = 70)
-        Dim fnt As New Font(pr_font_name, pr_font_size2)
+        Using fnt As New Font(pr_font_name, pr_font_size2)
         Dim xs, xs1, xe, ys, ye, chrxg, chryg As Single
         Dim buf As String
         Dim i, j As Integer
@@ -354,6 +354,7 @@ Partial Module RCS8
                 y = y + chryg + 4
             Next i
         End If
+        End Using
     End Sub
     ''' <summary>
     ''' In symbol mode this returns the letter s and ignores v. Otherwise it returns the value and
