@@ -509,8 +509,8 @@ Partial Module RCS8
             c0(1) = c0(1) - 0.0833 * w * awl * (al * al * al - 2 * d * d * al + d * d * d) / al
             c0(2) = c0(2) + 0.0833 * w * awl * (al * al * al - 2 * d * d * al + d * d * d) / al
             c0(3) = c0(3) + 0.0417 * w * awl * (3 * al * al - 4 * d * d)
-            c0(4) = c0(4) + 0.5 * w * awl * (al - awl)
-            c0(5) = c0(5) + 0.5 * w * awl * (al - awl)
+            c0(4) = c0(4) + 0.5 * w * awl * (al - d)
+            c0(5) = c0(5) + 0.5 * w * awl * (al - d)
         Else
             If (d > 0.001) Then _
                 ltyp_00(al, a, d, (al - a - d), 0, awl, w, 0, q0_flag, c0)
