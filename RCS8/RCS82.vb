@@ -152,7 +152,7 @@ Partial Module RCS8
         j = CInt(Int(t2 / 10.0 - 10))
 
         ' Ratios past the end of the table use its last entry with no interpolation.
-        If j >= num(bound) Then      'ÃÑ ÀÎµ¦½º°¡ ÃÖ´ë°ªÀ» ³ÑÀ¸¸é
+        If j >= num(bound) - 1 Then      'ÃÑ ÀÎµ¦½º°¡ ÃÖ´ë°ªÀ» ³ÑÀ¸¸é
             tmp = list(num(bound) - 1)
         Else 'ÃÑÀÎµ¦½º°¡ ÇØ´ç ÅÃ¾÷ÀÇ ÃÖ´ë°ªÀ» ³ÑÁö¾ÊÀ¸¸é j, j+1 À» »ç¿ëÇÏ¿© Àß¶ó¼­ °è»ê
             ' When both entries are zero, tmp stays 0 and the result is 0.
