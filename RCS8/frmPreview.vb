@@ -25,13 +25,13 @@ Public Class frmPreview
 
             PrintPreviewControl1.StartPage = page_num
             ' With no pr_page_count, max_page only rises to the highest page reached. Otherwise it
-            ' grows by one on every page change.
+            ' is the zero-based index of the last page.
             If (RCS8.pr_page_count = 0) Then
                 If (RCS8.max_page < page_num) Then
                     RCS8.max_page = page_num
                 End If
             Else
-                RCS8.max_page = RCS8.max_page + 1
+                RCS8.max_page = RCS8.pr_page_count - 1
             End If
 
             If page_num = 0 Then
