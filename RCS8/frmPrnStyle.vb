@@ -237,7 +237,7 @@ Public Class frmPrnStyle
         'ページ番号初期値
         txtDati5.Value = pr_page_num
         '罫線と文字の間隔
-        txtDati6.Value = pr_gap_def
+        txtDati6.Value = pr_gap
         '左右中央揃え
         chkCentering.Checked = IntToBool(centering)
         '段組
