@@ -172,6 +172,13 @@ Partial Public Class frmMain
 
         If IsXml(aPath) Then
             fn = DataToXml(aPath)
+            If fn > 0 Then
+                DataChanged = False
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             ' DataToXml loads every record into the working fields, so the current case is
             ' reloaded afterwards.
             GetOneData(CurData - 1)
@@ -589,8 +596,8 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim myFileStream As System.IO.FileStream
-        Dim myWriter As System.IO.StreamWriter
+        Dim myFileStream As System.IO.FileStream = Nothing
+        Dim myWriter As System.IO.StreamWriter = Nothing
 
         Try
             ' File.OpenWrite does not truncate, so a shorter new file would keep the old trailing
@@ -623,6 +630,11 @@ Partial Public Class frmMain
             DataToXml = 1
 
         Catch e As Exception
+            Try
+                If myWriter IsNot Nothing Then myWriter.Close()
+                If myFileStream IsNot Nothing Then myFileStream.Close()
+            Catch
+            End Try
             ShowError(8)
             DataToXml = False
         End Try
@@ -632,9 +644,10 @@ Partial Public Class frmMain
         Dim n As Integer = 0
 
         ResetShapeIndex(shape_index)
+        Dim myReader As Xml.XmlTextReader = Nothing
 
         Try
-            Dim myReader As Xml.XmlTextReader = New Xml.XmlTextReader(aPath)
+            myReader = New Xml.XmlTextReader(aPath)
             ' No external resources are resolved while reading.
             myReader.XmlResolver = Nothing
 
@@ -657,6 +670,7 @@ Partial Public Class frmMain
             myReader.Close()
         Catch e As Exception
             ' The caller treats 0 as a failed load. A file with no records gives 0 as well.
+            If myReader IsNot Nothing Then myReader.Close()
             n = 0
             ShowError(1)
         End Try
@@ -791,6 +805,7 @@ Partial Public Class frmMain
         dati1(nTarget) = 0
         dati1(5 + nTarget) = 0
         dati2(nTarget) = 0
+        dat_name(nTarget) = ""
         For j As Integer = 0 To 4
             datf2(nTarget, j) = 0
         Next
