@@ -662,6 +662,8 @@ Partial Public Class frmMain
 				buf = "  1 / 9999"
 			ElseIf AllResult(mi).res2 > 0.1# Then
 				buf = "  1 / " & AllResult(mi).res2.ToString("#####0")
+			Else
+				buf = ""
 			End If
 			Item.SubItems.Add(buf)
 
