@@ -377,7 +377,7 @@ Module modMain
                                 jbi(idat) = 0
                             Next
                             Call CalcDivMoment(nLoad(iLoad), def, k, jbi)
-                            If dati2(iLoad) = 1 Then
+                            If dati2(iLoad + 2) = 1 Then
                                 For idat = 0 To k
                                     jbi(idat) = 2 * jbi(idat)
                                 Next
@@ -835,6 +835,7 @@ Module modMain
         cur_x = sx
         cur_y = sy
         pr_gap = m
+        f.Dispose()
     End Sub
 
     Private Sub PrintLoad(ByVal g As Graphics, ByVal nFlag As Integer)
