@@ -173,10 +173,11 @@ Public Class frmHiBar
             strVal2 = ""
             For i = 0 To 5
                 GetSubString(strData, " ", strVal1, strVal2, nPos)
-                If nPos < 0 Or strVal1 = "" Then Exit Sub
+                If (nPos < 0 And i < 5) Or strVal1 = "" Then Exit For
                 txtBar(i).Text = strVal1
                 strData = strVal2
             Next
+            objReg.Close()
 
         Catch
         End Try
