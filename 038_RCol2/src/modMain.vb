@@ -254,7 +254,7 @@ Module modMain
         ci1 = CSng((1 - 20.0 * bsi1) * hi1)
         If ci1 < 0 Then ci1 = 0
 
-        cx1 = CSng(1 - dati(5) / (2.0 * dc) - ft1 / (4.0 * dc))
+        cx1 = CSng(1 - dati(3) / (2.0 * dc) - ft1 / (4.0 * dc))
 
         ' tanθ is 0.9D/(2H) when H/D exceeds 1.5, otherwise (√(H² + D²) − H)/D.
         If H0 / d > 1.5 Then
@@ -323,7 +323,7 @@ Module modMain
         ' compression-side force.
         resf(58) = datf(3) - Math.Abs(datf(4))
         resf(59) = datf(3) + Math.Abs(datf(5))
-        ra = resf(58) / (w * d)
+        ra = 1000 * resf(58) / (w * d)
         vu = CSng(0.33 * System.Math.Sqrt(datf(9)))
 
         If 1 + ra > 0.1 Then
@@ -567,7 +567,8 @@ Module modMain
         Else
             wst(2) = " ( k1 = 1/3 )"
         End If
-        Print_2(g, f, 15, 4, "圧縮側の制限値", 22, wst(0) + wst(1))
+        Print_2(g, f, 15, 4, "圧縮側の制限値", 22, wst(0) + wst(1) + wst(2))
+        f.Dispose()
     End Sub
 
     ''' <summary>
