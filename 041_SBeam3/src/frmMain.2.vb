@@ -291,10 +291,10 @@ Partial Public Class frmMain
             opt(5) = opt(0)
         End If
         'H形鋼等のウェブ
-        If dati(11) = 1 Or dati(12) = 1 Then
-            dati(2) = dati(0)
-        ElseIf dati(11) = 2 Or dati(12) = 2 Then
+        If dati(11) = 2 Or dati(12) = 2 Then
             dati(1) = dati(0)
+            dati(2) = dati(0)
+        ElseIf dati(11) = 1 Or dati(12) = 1 Then
             dati(2) = dati(0)
         End If
         'H形鋼等のフランジ
