@@ -146,6 +146,13 @@ Partial Public Class frmMain
         If aPath = "" Then aPath = CurPath
         If IsXml(aPath) = True Then
             DataToFile = DataToXml(aPath)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             ' DataToXml loads every record into the working fields in turn, and this line restores
             ' the current one.
             GetOneData(CurData - 1)
@@ -491,6 +498,10 @@ Partial Public Class frmMain
             bStream.Close()
             Return 1
         Catch ex As Exception
+            Try
+                If bStream IsNot Nothing Then bStream.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -500,8 +511,9 @@ Partial Public Class frmMain
 
         n = 0
         ResetShapeIndex(shape_index)
+        Dim tr As System.Xml.XmlTextReader = Nothing
         Try
-            Dim tr As New System.Xml.XmlTextReader(aPath)
+            tr = New System.Xml.XmlTextReader(aPath)
             ' Leaves external DTDs and entities unresolved while reading.
             tr.XmlResolver = Nothing
             Do While tr.Read()
@@ -524,6 +536,7 @@ Partial Public Class frmMain
             InitData(n)
             tr.Close()
         Catch ex As Exception
+            If tr IsNot Nothing Then tr.Close()
             n = 0
             ShowError(1)
         End Try
@@ -626,7 +639,7 @@ Partial Public Class frmMain
                     ' A column holds pr_yn records. When a column fills and there is one column
                     ' per page, or the second column is full, the function returns the 1-based
                     ' record that starts the next page. It returns 0 once all flagged records fit.
-                    If i < Counter And tn2 = pr_yn Then
+                    If i < cp3 And tn2 = pr_yn Then
                         tn2 = 0
                         If pr_xn = 1 Or tp2 = 1 Then
                             Return i + 1
