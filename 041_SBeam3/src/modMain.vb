@@ -155,7 +155,7 @@ Module modMain
                 resf(3) = y
                 resf(7) = resf(8) - ep2 * datf1(2)
                 resf(11) = Math.Abs(y) + resf(7)
-                resf(15) = Math.Abs(resf(16) - x * (datf1(11) + datf1(12)) / datf1(0))
+                resf(15) = Math.Abs(resf(13) - x * (datf1(11) + datf1(12)) / datf1(0))
                 resf(19) = resf(15) + ep2
             End If
             '-----------------------------------------------------
@@ -251,6 +251,7 @@ Module modMain
             Dim sig(8) As Double
             Dim e1(2) As Double, e2(2) As Double
             Dim hs1 As Double
+            Dim hwb(2) As Double
             For i = 0 To 2
                 Dim snum As Integer = dati(i)
                 ' Kind 5 is passed to the Fb and Ze branches as kind 0.
@@ -310,6 +311,7 @@ Module modMain
                         resf(41 + i \ 2) = 1.5 * hs1
                     End If
                 End If
+                hwb(i) = sp(0) - 2.0# * sp(3)
                 ' spc keeps the centre section. The joint correction after the loop works on it,
                 ' because joints are checked with the centre section.
                 If i = 1 Then
@@ -373,7 +375,7 @@ Module modMain
                 End If
                 '
                 '面外座屈時の有効長さ算定
-                If i = 1 And snum < 4 Then
+                If i = 1 Then
                     ' fc is worked out only for a centre section that is not kind 4, and only when
                     ' an axial force is given. The second length defaults to the span.
                     If Math.Abs(datf1(17)) + Math.Abs(datf1(18)) > 0.001 And dati(i) <> 4 Then
@@ -547,7 +549,7 @@ Module modMain
                         L3 = datf1(14)
                     ElseIf (i = 0 Or i = 4) And opt(8) = 1 Then
                         Dim Asm As Double
-                        Asm = sp(0) - 2.0# * sp(3)
+                        Asm = hwb(i \ 2)
                         If Asm > 70.0# Then
                             L3 = (Asm - 70.0#) / Asm
                         End If
@@ -1235,6 +1237,11 @@ Module modMain
                             opt(7) = GetIntAttr(reader, "ID")
                         Case "継手部の断面欠損"
                             datf1(16) = GetFloatAttr(reader, "穴径")
+                            If GetIntAttr(reader, "ID") < 0 Then
+                                dati(10) = 1
+                            Else
+                                dati(10) = 0
+                            End If
                         Case "Place"
                             na = GetStrAttr(reader, "Name")
                             ' Joint places map to -1, so their values are ignored and DoCalc
@@ -1268,6 +1275,10 @@ Module modMain
                             opt(4) = GetListIndex(data, blt_c, 4)
                         Case "軸力"
                             datf1(17) = StrToFloat(data)
+                        Case "NL"
+                            datf1(17) = StrToFloat(data)
+                        Case "NS"
+                            datf1(18) = StrToFloat(data) - datf1(17)
                         Case "部材"
                             If po = -1 Then
                                 Exit Select
