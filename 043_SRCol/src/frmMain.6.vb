@@ -209,6 +209,13 @@ Partial Public Class frmMain
             ' DataToXml leaves the globals holding the last record. Reloading CurData-1 restores
             ' the one on screen.
             GetOneData(CurData - 1)   'xml化に必要なCurData分をdataから取得する
+            If ret = 1 Then
+                DataChanged = 0 '変更フラグをクリア
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return ret
         End If
         Try
@@ -594,6 +601,10 @@ Partial Public Class frmMain
             fs.Close()
             DataToXml = 1
         Catch ex As Exception
+            Try
+                If fs IsNot Nothing Then fs.Close()
+            Catch
+            End Try
             ShowError(8)
             DataToXml = 0
         End Try
@@ -641,6 +652,7 @@ Partial Public Class frmMain
             reader.Close()
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             i = 0
             ShowError(1)
         End Try
@@ -825,10 +837,12 @@ Partial Public Class frmMain
         Dim pc As Integer = 0
 
         max = 0
-        ' pr_flag is indexed 1 to Counter while Data is 0-based, hence GetOneData(i - 1).
+        ' pr_flag is indexed 1 to Counter while Data is 0-based, hence GetOneData(i - 1). max is
+        ' the last flagged record that is printed, that is, with err_num 0.
         For i = 1 To Counter
             If pr_flag(i) = 1 Then
-                max = i
+                Call GetOneData(i - 1)
+                If modMain.err_num = 0 Then max = i
             End If
         Next
         For i = data_no To max
@@ -840,7 +854,7 @@ Partial Public Class frmMain
                     Call modMain.PrintData(g)
                     pc += 1
                     '    　 改ページの判定
-                    If i < Counter And pc = pr_yn Then
+                    If i < max And pc = pr_yn Then
                         pc = 0
                         If pr_xn = 1 Or lc = 1 Then
                             ' This returns the record number to resume from on the next page; 0
