@@ -152,8 +152,13 @@ Partial Public Class frmMain
       End If
 
       ' ImportText returns the number of cases read, and this becomes the new count directly.
+      ' It has already replaced Data, so a failed or empty import starts a new data set.
       Counter = ImportText(OpenFileDialog2.FileName)
-      If Counter <= 0 Then Exit Sub
+      If Counter <= 0 Then
+        DataChanged = 0
+        Call mnuNew_Click(sender, e)
+        Exit Sub
+      End If
 
       cboTitle.Tag = 0
       cboTitle.Items.Clear()
