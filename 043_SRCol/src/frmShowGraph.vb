@@ -53,6 +53,7 @@ Public Class frmShowGraph
         End If
 
         nht = f.Height / pic_scale
+        f.Dispose()
         ' Half the text height, used as the character width when placing labels.
         dex = nht / 2
         idr = dsp_dir
@@ -428,6 +429,7 @@ Public Class frmShowGraph
         ' A new Bitmap is transparent. Clearing to white matches picGraph's BackColor.
         g.Clear(Color.White)
         DrawGraph(g)
+        g.Dispose()
 
         obj = New DataObject
         obj.SetData(tmpPict)
