@@ -378,7 +378,7 @@ Partial Public Class frmMain
 		If optQs3.Checked Then
 			bTmp = False
 		Else
-			bTmp = True
+			bTmp = chkTanki.Checked
 		End If
 		lblQs0.Enabled = bTmp
 		lblQs1.Enabled = bTmp
@@ -846,6 +846,9 @@ Partial Public Class frmMain
             '結果を返す
             DataToXml = 1
         Catch ex As Exception
+            If fsTmp IsNot Nothing Then
+                fsTmp.Close()
+            End If
             ShowError(8)
             DataToXml = 0
         End Try
