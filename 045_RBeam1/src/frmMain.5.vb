@@ -220,6 +220,9 @@ Partial Public Class frmMain
 				For j = 0 To 37
 					df(j) = CSng(Data(i).datf(j))
 				Next 
+				For j = 0 To 2
+					df(j * 10 + 2) = df(j * 10 + 2) / 10
+				Next 
 				For j = 0 To 26
 					di(j) = CShort(Data(i).dati(j))
 				Next 
@@ -309,8 +312,9 @@ Partial Public Class frmMain
 		
 		RCS8.GetBarMat(modMain.kei_mat)
 		
+		Dim txtXml As XmlTextReader = Nothing
 		Try
-			Dim txtXml As New XmlTextReader(aPath)
+			txtXml = New XmlTextReader(aPath)
 			txtXml.XmlResolver = Nothing
 			
 			While (txtXml.Read())
@@ -337,6 +341,9 @@ Partial Public Class frmMain
 			
 			txtXml.Close()
 		Catch e As Exception
+			If txtXml IsNot Nothing Then
+				txtXml.Close()
+			End If
 			i = 0
 			ShowError(1)
 		End Try
@@ -813,6 +820,9 @@ Partial Public Class frmMain
 			If IsXml(SaveFileDialog1.FileName) Then
 				ShowError(10)
 			Else
+				If CurMode > 0 Then
+					PutCurData()
+				End If
 				cnt = DataToOldFile(SaveFileDialog1.FileName)
 				If cnt > 0 Then
 					CurPath = SaveFileDialog1.FileName
@@ -924,6 +934,7 @@ Partial Public Class frmMain
 		frmP = New frmPreview
 		
 		If Counter = 0 Then
+			frmP.Dispose()
 			Exit Sub
 		End If
 		
