@@ -459,16 +459,18 @@ Public Class frmShowBar
             If y0 - 4 >= y - 300 Then
                 RCS8.Nprint(g, x0 + 2, y0 - 4, ns, 0, 0)
             Else
-                RCS8.Nprint(g, x0 + 2, y0 - 300, ns, 0, 0)
+                RCS8.Nprint(g, x0 + 2, y - 300, ns, 0, 0)
             End If
         Next
 
-        If Ma > 0.001 And Ma < utm * 300.0# * n Then
+        If Ma > 0.001 And Ma < utm * 30.0# Then
             ' The axis labels show 0.1*j, so 10*Ma puts the design moment on the same scale as the
             ' gridlines.
             y0 = 10.0# * Ma / utm
             RCS8.Nline(g, x, y - y0, x + 270, y - y0, 12, 0, 1)
         End If
+
+        fnt.Dispose()
 
     End Sub
 
@@ -483,6 +485,7 @@ Public Class frmShowBar
         ' A new Bitmap is transparent, so it is filled white to match the on-screen box.
         g.Clear(Color.White)
         ShowGraph(g)
+        g.Dispose()
         Dim d As IDataObject = New DataObject()
         d.SetData(bmp)
         ' True keeps the image on the clipboard after the program exits.
@@ -515,6 +518,7 @@ Public Class frmShowBar
 
         g = picGraph.CreateGraphics()
         g.Clear(Color.White)
+        g.Dispose()
         ' Refresh raises Paint, which redraws the graph through ShowGraph.
         picGraph.Refresh()
     End Sub
