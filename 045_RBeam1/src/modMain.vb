@@ -653,13 +653,13 @@ Next_k1:
             ' Spacing from the stirrup count: s = n·a/(b·pw).
             d1 = dati(i * 6 + 4) * temp(1) / (dt(i, 0) * stress_sum(2))
             ' CInt rounds half to even. Counting down from opt(2) in steps of 25, the first step
-            ' not above the needed value (times 10) is used, but never below opt(1). E.g. a need
+            ' not above the needed value is used, but never below opt(1). E.g. a need
             ' of 160 with opt(1) 100 and opt(2) 200 gives 150. When the need is below opt(1) the
             ' spacing stays 0, and the pw and capacity steps below skip the position.
-            If CInt(d1 * 10) >= opt(1) Then
+            If CInt(d1) >= opt(1) Then
                 tmp = opt(2)
                 While tmp > opt(1)
-                    If tmp <= CInt(d1 * 10) Then Exit While
+                    If tmp <= CInt(d1) Then Exit While
                     tmp = tmp - 25
                 End While
                 dati(i * 6 + 5) = tmp
@@ -716,7 +716,7 @@ Next_i9:
         '========================================
         'X筋を入れた時に必要なpw
         '========================================
-        If dati(20) > 0 Then
+        If dati(20) > 0 And opt(7) = 0 Then
             ' This is the tension steel area at the left end. The right end is added only when
             ' ud(2) is 1; otherwise the left area is doubled.
             d1 = resf(2) * (dt(0, 0) * (dt(0, 1) - dt(0, 2)))
@@ -1451,6 +1451,7 @@ Next_i:
         RCS8.PrintLine(g, 25 * RCS8.chrx, RCS8.line_h, 25 * RCS8.chrx, (RCS8.pr_yw - 1) * RCS8.line_h, 0, 1)
         RCS8.PrintLine(g, 38 * RCS8.chrx, RCS8.line_h, 38 * RCS8.chrx, (RCS8.pr_yw - 1) * RCS8.line_h, 0, 1)
         RCS8.PrintLine(g, 51 * RCS8.chrx, RCS8.line_h, 51 * RCS8.chrx, (RCS8.pr_yw - 1) * RCS8.line_h, 0, 1)
+        t_font.Dispose()
     End Sub
 
     '応力と検定比の表示
