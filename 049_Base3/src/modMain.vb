@@ -849,7 +849,7 @@ Module modMain
             Print_1(g, bar_kei, xls + 3, dy + 2, " M     at")
             Print_1(g, bar_kei, xls + 4, dy + 2, " Q")
             Print_1(g, bar_kei, xls + 5, dy + 2, "τ     fs")
-            If dati2(13) = 0 Then
+            If dati2(12) = 0 Then
                 Print_1(g, bar_kei, xls + 6, dy + 2, "τa1   fa")
             Else
                 Print_1(g, bar_kei, xls + 6, dy + 2, "τa2  0.8fa")
@@ -946,6 +946,8 @@ Module modMain
         i0 = pr_gap : pr_gap = 0
         PrintShape(g)
         pr_gap = i0
+        bar_kei.Dispose()
+        bar_kei_big.Dispose()
     End Sub
     '/////////////////////////////////////
     Private Sub PrintShape(ByVal g As System.Drawing.Graphics)
@@ -1009,7 +1011,7 @@ Module modMain
                 L1y = 2.0 * h(6) + 2.0 * h(7)
         End Select
         ' Stops before dividing by a zero scale.
-        If L1x < 0.001 Or L1y < 0.001 Then Exit Sub
+        If L1x < 0.001 Or L1y < 0.001 Then bar_kei.Dispose() : Exit Sub
         ' The scale maps the longer plan side to 100 units. A depth that would exceed 50 units
         ' enlarges the scale instead. Example: 3000 mm wide (300 after the 0.1 factor) gives 3 per
         ' unit.
@@ -1247,6 +1249,7 @@ Module modMain
         For i = 1 To nyp - 1
             PrintLine(g, curx - 10, cpy(i), curx + L1i + 10, cpy(i), 2, 0)
         Next
+        bar_kei.Dispose()
     End Sub
 
     '  //////////////////////////////////////////////////////////////
@@ -1402,7 +1405,7 @@ Module modMain
                         Case "鉄筋材料"
                             For in1 = 0 To A_KEI_MAT
                                 buf = GetStrAttr(reader, bar_d_c(in1))
-                                For in2 = 0 To 2
+                                For in2 = 0 To 3
                                     ' kei_mat keeps its previous value when the attribute matches
                                     ' none of the compared symbols.
                                     If buf = bar_m_c(in2) Then kei_mat(in1) = in2 : Exit For
