@@ -639,6 +639,7 @@ Module modMain
         Call RCS8.Print_2(g, fnt, 13, 2, _
                 "短期変位", 12, line)
 
+        fnt.Dispose()
     End Sub
 
     Public Sub WriteXml(ByVal sw As System.IO.StreamWriter)
@@ -787,6 +788,8 @@ Module modMain
                                 datf1(3) = RCS8.StrToFloat(tValue)
                             Case "風圧力"
                                 datf1(4) = RCS8.StrToFloat(tValue)
+                            Case "lb"
+                                datf1(1) = RCS8.StrToFloat(tValue)
                         End Select
                     Case System.Xml.XmlNodeType.EndElement
                         ' Returns 1 only on the closing Record tag. It returns 0 at end of stream
