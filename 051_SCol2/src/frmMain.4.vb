@@ -171,6 +171,10 @@ Partial Public Class frmMain
             fst.Close()
             DataToXml = 1
         Catch er
+            Try
+                If fst IsNot Nothing Then fst.Close()
+            Catch
+            End Try
             ShowError(8)
             DataToXml = 0
         End Try
@@ -212,6 +216,7 @@ Partial Public Class frmMain
             InitData(i)
             xtr.Close()
         Catch ex
+            If xtr IsNot Nothing Then xtr.Close()
             i = 0
             ShowError(1)
         End Try
@@ -322,9 +327,13 @@ Partial Public Class frmMain
         n4 = 0
         n3 = 0
         ' pr_flag is 1-based: pr_flag(i) refers to Data(i - 1), and index 0 is unused. n5 becomes
-        ' the last flagged case; if none is flagged it stays 0 and nothing is printed.
+        ' the last flagged case that calculated successfully; if there is none it stays 0 and
+        ' nothing is printed.
         For i As Integer = 1 To Counter
-            If pr_flag(i) = 1 Then n5 = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then n5 = i
+            End If
         Next i
         ' n2 is the 1-based case where this page starts. n3 counts cases in the current column,
         ' and n4 is 0 for the first column and 1 for the second.
@@ -343,7 +352,7 @@ Partial Public Class frmMain
                     ' page 1 prints cases 1 to 6 and returns 7, then page 2 prints 7 to 10 and
                     ' returns 0. If the page fills on the last case, 0 is returned rather than
                     ' starting an empty page.
-                    If i < Counter And n3 = pr_yn Then
+                    If i < n5 And n3 = pr_yn Then
                         n3 = 0
                         If pr_xn = 1 Or n4 = 1 Then
                             Return i + 1
@@ -656,6 +665,9 @@ Partial Public Class frmMain
                 Call SetTitleBar()
                 pr_caption = XML_ROOT
                 cboTitle.SelectedIndex = 0
+            Else
+                DataChanged = 0
+                Call mnuNew_Click(sender, e)
             End If
         End If
     End Sub
