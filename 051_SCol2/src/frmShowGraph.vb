@@ -29,6 +29,7 @@ Public Class frmShowGraph
         Dim x1, y1, x2, y2, y3 As Single   'ｶｰｿﾙ座標
 
         Font_H = fp.Height / pic_scale
+        fp.Dispose()
         Font_W1 = Font_H / 2
 
         x1 = 70
@@ -108,7 +109,7 @@ Public Class frmShowGraph
         buf = QA.ToString("#####0")
         Nprint(g, x1 - (Len(buf) + 1) * Font_W1, p(3, 1) - Font_H / 2, buf, 0, 0)
         '横軸の目盛（Y方向）
-        Nprint(g, p(1, 0), y1 - Font_H, n_y.ToString("#####0"), 0, 0)
+        Nprint(g, p(1, 0), y1 - Font_H, Mu_max.ToString("#####0"), 0, 0)
 
         '――― 耐力線の描画 ―――
         Nline(g, p(0, 0), p(0, 1), p(1, 0), p(1, 1), 9, 0, 1)
@@ -199,6 +200,7 @@ Public Class frmShowGraph
         '印刷する図を描く
         gr.Clear(Color.White)
         DrawGraph(gr)
+        gr.Dispose()
 
         'コピー      
         dataO = New DataObject()
