@@ -1042,6 +1042,7 @@ Module modMain
         Call PrintLine(g, 58 * chrx, line_h, 58 * chrx, (pr_yw - 1) * line_h, 0, 1)
         Call PrintLine(g, 15 * chrx, line_h, 15 * chrx, (pr_yw - 1) * line_h, 0, 1)
         Call PrintLine(g, 31 * chrx, 2 * line_h, 31 * chrx, (pr_yw - 1) * line_h, 0, 1)
+        prn_font.Dispose()
     End Sub
 
     '
