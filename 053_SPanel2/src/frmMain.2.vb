@@ -195,7 +195,7 @@ Partial Public Class frmMain
                 'OK
             ElseIf 5 <= i And i <= 9 And opt(1) = 0 Then
                 'OK
-            ElseIf 14 <= i And opt(3) = 0 Then
+            ElseIf 15 <= i And opt(3) = 0 Then
                 'OK
             Else
                 datf2(i) = RCS8.StrToFloat(txtDatf2(i).Text)
@@ -357,9 +357,9 @@ Partial Public Class frmMain
             End If
         End If
 
-        ' This loop runs after the chkUp lines, so all four boxes end up following chkColMy alone.
+        ' All four boxes follow chkColMy, and the upper column boxes 2 and 3 also need chkUp.
         For i = 0 To 3
-            txtDatf1(i).Enabled = chkColMy.Checked
+            txtDatf1(i).Enabled = chkColMy.Checked And (i < 2 Or chkUp.Checked)
         Next i
 
     End Sub
