@@ -36,8 +36,15 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             DataToFile = DataToXml(aPath)
             ' DataToXml loads every case into the working fields in turn, so this reloads the
-            ' current one. This path leaves DataChanged and the recent-file entry as they were.
+            ' current one.
             Call GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    Call PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -358,6 +365,10 @@ Partial Public Class frmMain
             DataToXml = 1
 
         Catch ex As Exception
+            Try
+                If str IsNot Nothing Then str.Close()
+            Catch
+            End Try
             Call ShowError(8)
             DataToXml = 0
         End Try
@@ -368,9 +379,10 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim i As Integer = 0
         Dim r As Integer
+        Dim rt As System.Xml.XmlTextReader = Nothing
 
         Try
-            Dim rt As New System.Xml.XmlTextReader(aPath)
+            rt = New System.Xml.XmlTextReader(aPath)
             ' With no resolver, DTDs and external entities named in the file are not fetched.
             rt.XmlResolver = Nothing
 
@@ -399,6 +411,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' The return value is the number of cases. A result of 0, whether from an error or
             ' from a file with no usable Record, makes mnuOpen treat the open as failed.
+            If rt IsNot Nothing Then rt.Close()
             i = 0
             Call ShowError(1)
         End Try
@@ -591,12 +604,14 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim ret As Integer
 
-        ' The question is asked only when there are cases. A ShowConfirm result of 0 saves, -1
+        ' The question is asked only when there are cases. A ShowConfirm result of 0 saves and
+        ' keeps the form open if the data is still unsaved, -1
         ' cancels closing, and anything else closes without saving.
         If Counter > 0 And DataChanged > 0 Then
             ret = ShowConfirm(1)
             If ret = 0 Then
                 Call mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ret = -1 Then
                 e.Cancel = True
                 Exit Sub
