@@ -382,7 +382,7 @@ LAST:
             pma = q * fu
 
             If (nd <= pma) Then
-                If (nd / pma <= 2.0 * h1 * (b1 - t) / q) Then
+                If (nd / pma <= 2.0 * h1 * (b1 - 2.0 * ea) / (2.0 * q)) Then
                     mp = fu * a1
                 Else
                     mp = fu * a1 * 1.14 * (1.0 - nd / pma)
@@ -546,6 +546,7 @@ LAST:
         End If
 
   Call RCS8.Print_1(g, f, 5, 2, c(0) & c(1) & c(2))
+  f.Dispose()
 
     End Sub
 
