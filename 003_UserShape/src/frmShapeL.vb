@@ -49,7 +49,7 @@ Public Class frmShapeL
             shape(i) = StrToFloat(txtDatf(i).Text)
 
             ' Only r (index 3) may be zero.
-            If shape(i) < 0.001 And i <> 3 Then
+            If (shape(i) < 0.001 And i <> 3) Or shape(i) < 0 Then
                 ShowError(7)
                 Exit Sub
             End If
