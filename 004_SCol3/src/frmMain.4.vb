@@ -928,6 +928,13 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             nXmlRet = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If nXmlRet > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return nXmlRet
         End If
 
