@@ -516,11 +516,12 @@ Partial Public Class frmMain
         Dim ret As Integer
 
         If Counter > 0 And DataChanged > 0 Then
-            ' 0 saves before closing and -1 cancels the close; any other value closes without
-            ' saving.
+            ' 0 saves before closing, and a save that is cancelled or fails cancels the close; -1
+            ' cancels the close; any other value closes without saving.
             ret = ShowConfirm(1)
             If ret = 0 Then
                 mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ret = -1 Then
                 e.Cancel = True
                 Return
