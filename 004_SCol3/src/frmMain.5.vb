@@ -690,10 +690,10 @@ Partial Public Class frmMain
         (ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles mnuPreview.Click
 
-        Dim frm As New frmPreview
         Dim i As Integer
 
         If Counter = 0 Then Return
+        Dim frm As New frmPreview
 
         'データが修正されていたら更新する
         If CurMode > 0 Then PutCurData()
@@ -830,9 +830,8 @@ Partial Public Class frmMain
      (ByVal sender As Object, ByVal e As System.EventArgs) _
      Handles mnuCopyData.Click
 
-        Dim frm As New frmCopyData
-
         If Counter = 0 Then Return
+        Dim frm As New frmCopyData
 
         frm.m_Count = Counter
         ReDim frm.m_Title(Counter)
@@ -858,9 +857,8 @@ Partial Public Class frmMain
         Dim d_title As String
         Dim i, j As Integer
 
-        Dim frm As New frmSelectData
-
         If Counter = 0 Then Return
+        Dim frm As New frmSelectData
 
         frm.m_Job = 1
         frm.m_Count = Counter
@@ -926,9 +924,8 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim d_title As String
 
-        Dim frm As New frmSortData
-
         If Counter = 0 Then Return
+        Dim frm As New frmSortData
 
         frm.m_Count = Counter
         ReDim frm.m_Title(Counter)
