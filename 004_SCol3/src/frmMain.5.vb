@@ -352,9 +352,10 @@ Partial Public Class frmMain
         end_num = 0
         'データ数分だけ印刷を繰り返し
         Dim j As Integer = 0
-        ' j is the last flagged record, so the loop stops there instead of at Counter.
+        ' j is the last flagged record that is printed (err_num 0), so the loop stops there
+        ' instead of at Counter.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then j = i
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then j = i
         Next
 
         ' Records whose err_num is not 0 are skipped and take no space on the page.
@@ -367,8 +368,8 @@ Partial Public Class frmMain
                     end_num = end_num + 1
 
                     '1ページに印字する数のチェック→2段目より
-                    If i < Counter And end_num = pr_yn Then
-                        ' The check on i < Counter means a column filled by the last record does
+                    If i < j And end_num = pr_yn Then
+                        ' The check on i < j means a column filled by the last printed record does
                         ' not start a new page.
                         end_num = 0
                         'Ｘ方向１列印字だったら→即終了
