@@ -1005,6 +1005,8 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim j As Integer
         Dim dimf() As Double
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Try
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read, OpenShare.Default)
@@ -1056,8 +1058,11 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-            ' File number 1 is closed on every path, including after an exception.
+            ' File number 1 is closed on every path, including after an exception, and the cases
+            ' held before the failed read are kept.
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             nRet = 0
         End Try

@@ -41,6 +41,8 @@ Partial Public Class frmMain
         Dim ri1, ri2 As Short
         Dim num As Integer
         Dim datf(4) As Double
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Try
             SetDefault()
@@ -103,6 +105,8 @@ Partial Public Class frmMain
             OldFileToData = 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             OldFileToData = 0
         End Try
@@ -263,6 +267,8 @@ Partial Public Class frmMain
         cnt = 0
         ResetShapeIndex(shape_index)
         Dim reader As XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         Try
             reader = New XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities are not fetched while reading.
@@ -295,7 +301,12 @@ Partial Public Class frmMain
             ShowError(1)
         End Try
 
-        ' Zero means either a read error or a file with no accepted records.
+        ' Zero means either a read error or a file with no accepted records. The cases held
+        ' before are kept then.
+        If cnt = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return cnt
     End Function
 
