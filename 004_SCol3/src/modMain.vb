@@ -794,6 +794,7 @@ Exit_DoCalc:
             RCS8.Print_1(g, fn, RCS8.Inc(htext), 4, sect(0) & sect(1))
         End If
 
+        fn.Dispose()
     End Sub
 
     Public Sub WriteXml(ByVal sw As StreamWriter)
