@@ -583,9 +583,9 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
         Dim i As Integer
-        Dim sw As StreamWriter
+        Dim sw As StreamWriter = Nothing
 
         Try
             If File.Exists(aPath) = True Then
@@ -607,6 +607,12 @@ Partial Public Class frmMain
             fs.Close()
             Return 1
         Catch ex As System.Exception
+            Try
+                If sw IsNot Nothing Then sw.Close()
+            Catch
+            Finally
+                If fs IsNot Nothing Then fs.Close()
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -614,7 +620,7 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
-        Dim reader As System.Xml.XmlTextReader
+        Dim reader As System.Xml.XmlTextReader = Nothing
 
         ResetShapeIndex(shape_index)
         Try
@@ -636,6 +642,7 @@ Partial Public Class frmMain
             InitData(iCount)
             reader.Close()
         Catch ex As System.Exception
+            If reader IsNot Nothing Then reader.Close()
             iCount = 0
             ShowError(1)
         End Try
