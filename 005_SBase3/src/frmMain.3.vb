@@ -539,6 +539,8 @@ Partial Public Class frmMain
         Dim nCount, nCount1 As Int16
         Dim i, j As Integer
         Dim dimf(4) As Double
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
@@ -577,6 +579,8 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -621,6 +625,8 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
         Dim reader As System.Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         ResetShapeIndex(shape_index)
         Try
@@ -646,6 +652,11 @@ Partial Public Class frmMain
             iCount = 0
             ShowError(1)
         End Try
+        ' A failed read, or a file with no case, keeps the cases held before.
+        If iCount = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return iCount
     End Function
 #End Region
