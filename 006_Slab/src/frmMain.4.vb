@@ -193,11 +193,12 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         '強制終了前の処理
         If Counter > 0 And DataChanged > 0 Then
-            ' 0 saves and then closes, -1 cancels the close, and any other answer closes without
-            ' saving.
+            ' 0 saves and then closes (a save that is cancelled or fails cancels the close), -1
+            ' cancels the close, and any other answer closes without saving.
             Select Case ShowConfirm(1)
                 Case 0
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True : Exit Sub
             End Select
