@@ -995,8 +995,9 @@ Partial Public Class frmMain
         End If
 
         '最後となるデータを見つける
+        ' Only calculated cases are printed, so the last one counts.
         For n = 1 To Counter
-            If pr_flag(n) = 1 Then
+            If pr_flag(n) = 1 And Data(n - 1).err_num = 0 Then
                 last_data = n      '最後のデータ位置
             End If
         Next
