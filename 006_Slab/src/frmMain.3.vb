@@ -624,6 +624,8 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim dum, cat As Short
         Dim n As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Const LEGACY_DATAID_1 As Short = 1610
         Const LEGACY_DATAID_2 As Short = 1701
@@ -688,6 +690,8 @@ Partial Public Class frmMain
                 End If
             Catch
                 FileClose(1)
+                Data = oldData
+                Counter = oldCounter
                 ShowError(1)
                 FileToData = 0
             End Try
@@ -701,6 +705,8 @@ Partial Public Class frmMain
         Dim cnt, dum As Short
         Dim ver As Byte
         Dim temp As Single
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Try
             ' SetDefault fills the fields the legacy format lacks.
@@ -816,6 +822,8 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -828,6 +836,8 @@ Partial Public Class frmMain
         Dim titleBytes() As Byte = {}
         Dim bpath As FileStream = New FileStream(aPath, FileMode.Open, FileAccess.Read)
         Dim r As BinaryReader = New BinaryReader(bpath)
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Try
             Call SetDefault()
@@ -883,6 +893,8 @@ Partial Public Class frmMain
         Catch ex As Exception
             r.Close()
             bpath.Close()
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -892,6 +904,8 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim n As Integer = 0
         Dim xr As Xml.XmlTextReader
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Call GetBarMat(kei_mat)
         Try
@@ -932,6 +946,11 @@ Partial Public Class frmMain
             ShowError(1)
         End Try
 
+        ' A failed read, or a file with no case, keeps the cases held before.
+        If n = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return n
     End Function
 
