@@ -938,11 +938,11 @@ Module modMain
                         Case "コンクリート材料"
                             datf(11) = XmlMod.GetFloatAttr(reader, "γ")
                         Case "鉄筋材料"
-                            ' Only SD295, SD345 and SD390 are matched. A missing or other value
-                            ' leaves kei_mat(i) unchanged.
+                            ' SD295 to SD490 are matched. A missing or other value leaves
+                            ' kei_mat(i) unchanged.
                             For i = 0 To A_KEI_MAT
                                 strVal = XmlMod.GetStrAttr(reader, bar_d_c(i))
-                                For j = 0 To 2
+                                For j = 0 To 3
                                     If strVal = bar_m_c(j) Then
                                         kei_mat(i) = j
                                         Exit For
