@@ -328,8 +328,9 @@ Partial Public Class frmMain
         Dim cnt As Integer = 0
 
         ResetShapeIndex(shape_index)
+        Dim reader As XmlTextReader = Nothing
         Try
-            Dim reader As New XmlTextReader(aPath)
+            reader = New XmlTextReader(aPath)
             reader.XmlResolver = Nothing
             While reader.Read
                 If reader.NodeType = XmlNodeType.Element AndAlso reader.Name = "Record" Then
@@ -345,6 +346,7 @@ Partial Public Class frmMain
             Counter = cnt
             InitData(cnt)
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             cnt = 0
             ShowError(1)
         End Try
