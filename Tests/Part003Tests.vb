@@ -85,6 +85,18 @@ Public Class Part003Tests
     End Sub
 
     <Fact>
+    Public Sub ADamagedTableIsReadAsEmpty()
+        ' The H count 25 runs past the 21 rows the list holds, so the read fails partway.
+        Dim b As New List(Of Byte)(BitConverter.GetBytes(810))
+        For k As Integer = 0 To 31 : b.AddRange(BitConverter.GetBytes(If(k = 0, 133, If(k = 1, 25, 0)))) : Next
+        For k As Integer = 1 To 25 : For Each v As String In H : b.AddRange(BitConverter.GetBytes(CSng(v))) : Next : Next
+        IO.File.WriteAllBytes(IO.Path.Combine(dir, "RCS8.tbl"), b.ToArray())
+        Start()
+        Assert.Equal({"0", "0"}, {f.lblSumH.Text, CStr(f.ListBoxH.Items.Count)})
+        Assert.Equal(0, BitConverter.ToInt32(IO.File.ReadAllBytes(IO.Path.Combine(dir, "RCS8.tbl")), 8))
+    End Sub
+
+    <Fact>
     Public Sub AddAppendsEveryRowAndStopsAtTheLimit()
         Start()
         Dim caption As String = ""
