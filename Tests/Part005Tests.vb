@@ -80,6 +80,20 @@ Public Class Part005Tests
     End Sub
 
     <Fact>
+    Public Sub PlateMomentFallsToZeroAsNReachesTheBearingLimit()
+        Dim f = StartMain()
+        ' Above the plate's bearing 400･400･14 = 2240 kN the bolt moment 23.9 falls linearly to 0
+        ' at 2240 + 318.9/2: N 2300 gives 23.9･99.5/159.5 = 14.9, N 2399 gives 0.1.
+        Fill(f, "N", "600")
+        f.txtDatf12.Text = "2300"
+        f.btnCalc.PerformClick()
+        Assert.Equal("15", f.lblResf5.Text)
+        f.txtDatf12.Text = "2399"
+        f.btnCalc.PerformClick()
+        Assert.Equal("0", f.lblResf5.Text)
+    End Sub
+
+    <Fact>
     Public Sub EachBadInputShowsItsMessage()
         Dim f = StartMain()
         Dim bad As New List(Of KeyValuePair(Of String, Action)) From {
