@@ -165,6 +165,34 @@ Public Class Part006Tests
     End Sub
 
     <Fact>
+    Public Sub XmlKeepsTheBarsOfEachPlace()
+        Dim f As frmMain = Start()
+        Fill(f, "A")
+        ' Short centre (bottom) D13@150, long end (top) D16@200.
+        f.cboBarKei1.SelectedIndex = 2 : f.cboBarPitch1.SelectedIndex = 4
+        f.cboBarKei2.SelectedIndex = 4 : f.cboBarPitch2.SelectedIndex = 6
+        f.btnPutData.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        SaveNewOpen(f, Path.Combine(Dir, "slab006bars.xml"))
+        Assert.Equal({2, 4, 4, 6}, {f.cboBarKei1.SelectedIndex, f.cboBarPitch1.SelectedIndex, f.cboBarKei2.SelectedIndex, f.cboBarPitch2.SelectedIndex})
+        Finish(f)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesHeld()
+        Dim f As frmMain = StartWithCases("A", "B")
+        Dim fn As String = Path.Combine(Dir, "slab006bad.xml")
+        File.WriteAllText(fn, "<スラブの設計><Record><Name>X</Name></Record><Rec")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, fn, f.mnuOpen)
+        Assert.Equal({"現在のデータを破棄してもよろしいですか？", "ファイルの読み込み時にエラーが発生しました"}, Messages.ToArray())
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal({"A", "B", "新しいデータ"}, Titles(f))
+        Assert.Equal({"B", "5"}, {f.txtTitle.Text, f.txtDatf0.Text})
+        Finish(f)
+    End Sub
+
+    <Fact>
     Public Sub SaveInTheOldFormatAndOpenAgain()
         Dim f As frmMain = StartWithCases("A")
         Dim fn As String = Path.Combine(Dir, "slab006old.R01")
