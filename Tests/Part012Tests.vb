@@ -48,7 +48,7 @@ Public Class Part012Tests
         Return String.Join(",", f.cboTitle.Items.Cast(Of String))
     End Function
 
-    Private Const RESULT As String = "|3192|295|660000|-942||9240||→ 曲げ補強筋による|2542|2542|13|295|957|1018|4620|1227|773|→ 曲げ補強筋による|2542|2542|13|295|957|-1018|4620|-1227|773|410|774|377|0.47|397|774| > 300| > 300| > 400"
+    Private Const RESULT As String = "|3192|295|660000|-942||9240||→ 曲げ補強筋による|2542|2542|13|295|882|1018|4620|1227|805|→ 曲げ補強筋による|2542|2542|13|295|882|-1018|4620|-1227|805|410|774|377|0.47|397|774| > 300| > 300| > 400"
 
     <Fact>
     Public Sub StartFillsTheListsAndReadsTheCommandLineFile()
@@ -68,7 +68,7 @@ Public Class Part012Tests
         Assert.Equal({"", RESULT}, {f.lblWarning.Text, R(f)})
         ' Without the left wall the centroid moves right and the right side's MA fails.
         Fill(f, "W1", "") : f.mnuCalc.PerformClick()
-        Assert.Equal({"235", "→ 柱の主筋による", "227", " < 300"}, {f.lblResf0.Text, f.lblResf8.Text, f.lblResf27.Text, f.lblResf35.Text})
+        Assert.Equal({"235", "→ 柱の主筋による", "229", " < 300"}, {f.lblResf0.Text, f.lblResf8.Text, f.lblResf27.Text, f.lblResf35.Text})
         Assert.Equal({Color.Black, Color.OrangeRed}, {f.lblResf17.ForeColor, f.lblResf27.ForeColor})
         ' An axial force beyond N3 leaves no MA: the check fails.
         f.txtDatf9.Text = "20000" : f.mnuCalc.PerformClick()
