@@ -700,6 +700,8 @@ L_ERR:
             cur_x = temp_x : cur_y = temp_y
             pr_gap = gap_save
         End If
+        font1.Dispose()
+        font2.Dispose()
     End Sub
 
     Private Sub PrintLoad(ByVal g As Graphics)
