@@ -147,9 +147,13 @@ Partial Public Class frmMain
         Dim nID As Short
         Dim fID As Short = 2610
         Dim awID As Short = 2702
+        ' A failed read puts back the cases held before it.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
+            If FileToData = 0 Then Data = oldData : Counter = oldCounter
             DataChanged = 0
             Exit Function
         End If
@@ -210,6 +214,7 @@ Partial Public Class frmMain
                     DataChanged = 0
                     FileToData = 1
                 Else
+                    Data = oldData : Counter = oldCounter
                     FileToData = 0
                 End If
                 Exit Function
@@ -220,6 +225,7 @@ Partial Public Class frmMain
                     DataChanged = 0
                     FileToData = 1
                 Else
+                    Data = oldData : Counter = oldCounter
                     FileToData = 0
                 End If
                 Exit Function
@@ -229,6 +235,7 @@ Partial Public Class frmMain
             FileToData = 0
         Catch ex As Exception
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)     ' ファイル読み込みエラー
             FileToData = 0
         End Try
