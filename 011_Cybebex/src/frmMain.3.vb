@@ -189,6 +189,7 @@ Partial Public Class frmMain
         dati1(nTarget) = 0
         dati1(8 + nTarget) = 0
         dati2(nTarget) = 0
+        dat_name(nTarget) = ""
         For i = 0 To 4
             datf2(nTarget, i) = 0
         Next i
