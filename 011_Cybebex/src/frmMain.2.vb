@@ -554,6 +554,13 @@ Partial Public Class frmMain
             ' DataToXml loads each record into the working fields. This restores the current one,
             ' which in add mode is the spare slot at index Counter.
             Call GetOneData(CurData - 1)
+            If result > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return result
         End If
 
