@@ -874,6 +874,7 @@ Partial Public Class frmMain
     Private Function DataToXml(ByVal aPath As String) As Integer
         'データをXml形式で書き込む
         Dim Result As Integer
+        Dim fs As FileStream = Nothing
 
         Try
             ' File.OpenWrite does not truncate, so a shorter document would leave old bytes at the
@@ -882,7 +883,7 @@ Partial Public Class frmMain
                 System.IO.File.Delete(aPath)
             End If
 
-            Dim fs As FileStream = System.IO.File.OpenWrite(aPath)
+            fs = System.IO.File.OpenWrite(aPath)
             Dim sw As StreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
 
             Call XmlMod.PutDeclare(sw)
@@ -905,6 +906,7 @@ Partial Public Class frmMain
 
         Catch ex As System.Exception
             Dim e As System.Exception = ex
+            If fs IsNot Nothing Then fs.Close()
             Call RCS8.ShowError(8)
             Result = 0
         End Try
