@@ -613,9 +613,13 @@ Partial Public Class frmMain
         Dim vCybebex16 As Short = 1715
         Dim vCybebex17 As Short = 1815
         Dim vCybebex17u As Short = 1915
+        ' A failed read puts back the cases held before it.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If RCS8.IsXml(aPath) = True Then  'XMLである場合
             result = XmlToData(aPath)
+            If result = 0 Then Data = oldData : Counter = oldCounter
             DataChanged = 0
             Return result
         End If
@@ -664,6 +668,7 @@ Partial Public Class frmMain
             result = 0
         End Try
 
+        If result = 0 Then Data = oldData : Counter = oldCounter
         Return result
     End Function
 
