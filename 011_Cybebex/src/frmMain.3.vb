@@ -495,6 +495,7 @@ Partial Public Class frmMain
             If kind = 0 Then
                 '***** 上書き保存 *****
                 Call mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf kind = -1 Then
                 e.Cancel = True
                 Exit Sub
