@@ -675,6 +675,9 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
+            '***** データをセーブ *****
+            If CurMode > 0 Then Call PutCurData()
+
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
