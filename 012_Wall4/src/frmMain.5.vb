@@ -118,7 +118,13 @@ Partial Public Class frmMain
         If aPath = "" Then aPath = CurPath
         If IsXml(aPath) = True Then
             iRet = DataToXml(aPath)
-            If iRet > 0 Then DataChanged = 0
+            If iRet > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             ' DataToXml loads every record into the working fields in turn. This reloads the
             ' record on screen afterwards.
             GetOneData(CurData - 1)
