@@ -240,6 +240,7 @@ Partial Public Class frmMain
         Dim fTemp As Single
         Dim i As Integer
         Dim j As Integer
+        Dim tmpData() As OneData = Data
 
         Try
             ' Fields absent from the legacy layout (dati 25 to 27, hi_bar unless present) keep the
@@ -302,6 +303,7 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = tmpData
             ShowError(1)
             Return 0
         End Try
