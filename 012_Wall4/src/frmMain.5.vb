@@ -510,9 +510,9 @@ Partial Public Class frmMain
         n = 0
         j = 0
         ' pr_flag is 1-based while Data is 0-based, hence GetOneData(i - 1). e_dat is the last
-        ' flagged record.
+        ' flagged record calculated without error.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then e_dat = i
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then e_dat = i
         Next
 
         For i = nodata To e_dat
@@ -527,7 +527,7 @@ Partial Public Class frmMain
                     ' for the second. With pr_yn = 3 and pr_xn = 2, the sixth record fills the
                     ' page and 7 is returned as the first record of the next page. After the last
                     ' record nothing is returned early, so 0 ends printing.
-                    If i < Counter And j = pr_yn Then
+                    If i < e_dat And j = pr_yn Then
                         j = 0
                         If pr_xn = 1 Or n = 1 Then
                             Return i + 1
