@@ -206,6 +206,20 @@ Public Class Part012Tests
     End Sub
 
     <Fact>
+    Public Sub ExitStaysWhenTheSaveItAsksForFails()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p012gone")).FullName
+        Dim f = StartMain()
+        Fill(f, "W1", "1000") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, Path.Combine(dir, "a.R24"), f.btnSave)
+        Fill(f, "W2", "") : f.btnPutData.PerformClick()
+        ' Its folder is gone, so saving first (No: do not leave unsaved) fails and the cases stay.
+        Directory.Delete(dir, True)
+        MessageAnswer = DialogResult.No
+        f.mnuExit.PerformClick()
+        Assert.Equal({"ファイルの書き込み時にエラーが発生しました", "True", "W1,W2,新しいデータ"}, {Messages.Last(), f.Visible.ToString(), Titles(f)})
+    End Sub
+
+    <Fact>
     Public Sub BarMaterialAndHighStrengthHoopComeBackFromTheirDialogs()
         Dim f = StartMain()
         Fill(f, "W1", "1000")
