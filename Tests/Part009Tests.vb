@@ -145,6 +145,36 @@ Public Class Part009Tests
     End Sub
 
     <Fact>
+    Public Sub PairedTeesTakeTheirDoubledInertiaOverTheOuterFibre()
+        Dim f = StartMain()
+        f.txtDatf10.Text = "4" : f.txtDatf11.Text = "4" : f.txtDatf12.Text = "4"
+        f.chkStress.Checked = True : f.chkZakutsu1.Checked = False : f.txtDatf13.Text = "6" : f.txtDatf14.Text = "3"
+        f.cboShape.SelectedIndex = 11
+        f.txtDatf30.Text = "100" : f.txtDatf31.Text = "200" : f.txtDatf32.Text = "8" : f.txtDatf33.Text = "12"
+        f.txtDatf16.Text = "1000" : f.txtDatf17.Text = "10"
+        f.btnCalc.PerformClick()
+        ' One CT-100x200x8x12: A = 31.04 cm2, centroid 1.734 cm from the flange face, I = 184.4 cm4.
+        ' Flanges 10 mm apart: 2 x (184.4 + 2.234^2 x 31.04) = 678.6 cm4 over 10.5 cm gives Z = 64.6 cm3;
+        ' M = 6 kNm with fb = ft = 156.7 N/mm2: 600 / 64.6 / 15.67 = 0.59.
+        Assert.Equal("156.667 0.59", f.lblResf3.Text & " " & f.lblResf5.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AngleBendingRatioIsTheSameWithAndWithoutAxialForce()
+        Dim f = StartMain()
+        PutCase(f, "", False)
+        f.cboShape.SelectedIndex = 6
+        f.cboMemb.SelectedIndex = f.cboMemb.Items.IndexOf("L- 100 x 100 x 10")
+        f.btnCalc.PerformClick()
+        Dim withN As String = f.lblResf5.Text
+        f.txtDatf15.Text = "0" : f.btnCalc.PerformClick()
+        ' M = 6 kNm splits onto the principal axes, both checked at a leg tip: Iu = 278 cm4 with
+        ' 10/1.414 = 7.07 cm, Iv = 72 cm4 with 7.07 - 2.82 x 1.414 = 3.08 cm;
+        ' 424.3 x (7.07/278 + 3.08/72) = 29.0 kN/cm2 over ft 15.67 gives 1.85, with N = 10 kN or without.
+        Assert.Equal({"L- 100 x 100 x 10", "1.85", "1.85"}, {f.cboMemb.Text, withN, f.lblResf5.Text})
+    End Sub
+
+    <Fact>
     Public Sub AllSizesTableChoosesTheSize()
         Dim f = StartMain()
         PutCase(f, "", False)
@@ -281,6 +311,21 @@ Public Class Part009Tests
         Dim img As New Bitmap(pc.GetPreviewPageInfo()(0).Image)
         Dim ink = Enumerable.Range(0, img.Height \ 6).Sum(Function(y) Enumerable.Range(0, img.Width \ 2).Count(Function(x) img.GetPixel(2 * x, 2 * y).GetBrightness() < 0.5))
         Assert.True(ink > 1000, "ink " & ink)
+    End Sub
+
+    <Fact>
+    Public Sub ExitStaysWhenTheSaveItAsksForFails()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p009gone")).FullName
+        Dim f = StartMain()
+        PutCase(f, "A")
+        FileDialog(f.SaveFileDialog1, Path.Combine(dir, "a.s02"), f.btnSave)
+        PutCase(f, "B")
+        ' Its folder is gone, so saving first (No: do not leave unsaved) fails and the cases stay.
+        Directory.Delete(dir, True)
+        MessageAnswer = DialogResult.No
+        f.mnuExit.PerformClick()
+        Assert.Equal("ファイルの書き込み時にエラーが発生しました True A,B,新しいデータ", Messages.Last() & " " & f.Visible & " " & Titles(f))
+        MessageAnswer = DialogResult.Yes
     End Sub
 
     <Fact>
