@@ -272,4 +272,18 @@ Public Class Part008Tests
         Assert.True(g.IsDisposed)
     End Sub
 
+    <Fact>
+    Public Sub ExitStaysWhenTheSaveItAsksForFails()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p008gone")).FullName
+        Dim f = StartMain()
+        Put(f, "A")
+        FileDialog(Dlg(f, "SaveFileDialog1"), Path.Combine(dir, "a.S06"), f.btnSave)
+        Put(f, "B")
+        ' Its folder is gone, so saving first (No: do not leave unsaved) fails and the cases stay.
+        Directory.Delete(dir, True)
+        MessageAnswer = DialogResult.No
+        f.mnuExit.PerformClick()
+        Assert.Equal("ファイルの書き込み時にエラーが発生しました|True|A,B,新しいデータ", Messages.Last() & "|" & f.Visible & "|" & Titles(f))
+    End Sub
+
 End Class
