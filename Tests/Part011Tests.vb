@@ -231,6 +231,21 @@ Public Class Part011Tests
     End Sub
 
     <Fact>
+    Public Sub ExitStaysWhenTheSaveItAsksForFails()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p011gone")).FullName
+        Dim f = StartMain()
+        PutCase(f, "A")
+        FileDialog(f.SaveFileDialog1, Path.Combine(dir, "a.R15"), f.btnSave)
+        PutCase(f, "B")
+        ' Its folder is gone, so saving first (No: do not leave unsaved) fails and the cases stay.
+        Directory.Delete(dir, True)
+        MessageAnswer = DialogResult.No
+        f.mnuExit.PerformClick()
+        Assert.Equal("ファイルの書き込み時にエラーが発生しました True A,B,新しいデータ", Messages.Last() & " " & f.Visible & " " & Titles(f))
+        MessageAnswer = DialogResult.Yes
+    End Sub
+
+    <Fact>
     Public Sub ExitAsksAndStoresTheLoadDialogView()
         Dim f = StartMain()
         PutCase(f, "A")
