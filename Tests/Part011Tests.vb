@@ -190,6 +190,20 @@ Public Class Part011Tests
     End Sub
 
     <Fact>
+    Public Sub OldFormatSaveTakesTheEditOnScreen()
+        Dim old As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p011old")).FullName, "o.r15")
+        File.Delete(old)
+        Dim f = StartMain()
+        PutCase(f, "甲")
+        f.cboTitle.SelectedIndex = 0
+        f.txtTitle.Text = "丙" : f.txtDatf10.Text = "8"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal("丙,新しいデータ 8", Titles(g) & " " & g.txtDatf10.Text)
+    End Sub
+
+    <Fact>
     Public Sub PrintStyleIsStoredAndThePreviewPrintsItsPages()
         Dim f = StartMain()
         PutCase(f, "A")
