@@ -188,6 +188,20 @@ Public Class Part012Tests
     End Sub
 
     <Fact>
+    Public Sub OldFormatSaveTakesTheEditOnScreen()
+        Dim old As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p012old")).FullName, "o.R24")
+        File.Delete(old)
+        Dim f = StartMain()
+        Fill(f, "W1", "1000") : f.btnPutData.PerformClick()
+        f.cboTitle.SelectedIndex = 0
+        f.txtTitle.Text = "W1x" : f.txtDatf2.Text = "800"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal({"W1x,新しいデータ", "800"}, {Titles(g), g.txtDatf2.Text})
+    End Sub
+
+    <Fact>
     Public Sub NewAndExitAskBeforeDroppingChanges()
         Dim f = StartMain()
         Fill(f, "W1", "1000") : f.btnPutData.PerformClick()
