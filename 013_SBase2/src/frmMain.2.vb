@@ -550,6 +550,9 @@ Partial Public Class frmMain
         Else
             Dim num As Short
             Dim i As Integer
+            ' The cases held before, put back when the read fails.
+            Dim oldCount As Integer = Counter
+            Dim oldData() As OneData = Data
             Try
                 FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
                 'データ数、バージョンを取得
@@ -595,6 +598,8 @@ Partial Public Class frmMain
                 End If
             Catch
                 FileClose(1)
+                Counter = oldCount
+                Data = oldData
                 ShowError(1)
                 Return 0
             End Try
@@ -615,6 +620,8 @@ Partial Public Class frmMain
         Dim num2 As Byte
         Dim prm As Single
         Dim odati() As Double
+        ' The cases held before, put back when the read fails.
+        Dim oldData() As OneData = Data
         Try
             ReDim odati(4)
             ' Called once for the whole file, so fields outside the legacy layout are not reset
@@ -668,6 +675,7 @@ Partial Public Class frmMain
             OldFileToData = 1
         Catch
             FileClose(1)
+            Data = oldData
             ShowError(1)
             Return 0
         End Try
