@@ -160,11 +160,11 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Msg As Integer
         If Counter > 0 And DataChanged > 0 Then
-            ' 0 saves before closing, -1 keeps the form open, and any other answer closes without
-            ' saving.
+            ' 0 saves before closing (a save cancelled or failed keeps the form open), -1 keeps the
+            ' form open, and any other answer closes without saving.
             Msg = ShowConfirm(1)
             Select Case Msg
-                Case 0 : Call mnuSave_Click(sender, e)
+                Case 0 : Call mnuSave_Click(sender, e) : If DataChanged > 0 Then e.Cancel = True
                 Case -1 : e.Cancel = True
             End Select
         End If
