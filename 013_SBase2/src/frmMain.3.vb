@@ -272,6 +272,7 @@ Partial Public Class frmMain
             If IsXml(SaveFileDialog1.FileName) Then
                 Call ShowError(10)
             Else
+                If CurMode > 0 Then Call PutCurData()
                 Dim ret As Integer = DataToOldFile(SaveFileDialog1.FileName)
                 If ret > 0 Then
                     CurPath = SaveFileDialog1.FileName
