@@ -63,7 +63,7 @@ Partial Public Class frmMain
                     ' printing continues in the second block. With pr_yn = 3, pr_xn = 2 and seven
                     ' marked cases from 1, page 1 prints cases 1 to 6 and returns 7 as the start
                     ' of the next page.
-                    If ii < Counter And prt_cnt = pr_yn Then
+                    If ii < i And prt_cnt = pr_yn Then
                         prt_cnt = 0
                         If pr_xn = 1 Or pr_cnt = 1 Then
                             Return ii + 1
