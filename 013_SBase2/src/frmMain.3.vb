@@ -445,7 +445,7 @@ Partial Public Class frmMain
                         FilePut(1, Data(i))
                     End If
                 Next
-                FilePut(1, Data(dialog1.m_Select(Counter)))
+                FilePut(1, Data(Counter))
                 FileClose(1)
                 Counter = n
                 FileOpen(1, t_f_nam, OpenMode.Binary, OpenAccess.Read)
