@@ -173,6 +173,7 @@ Module modMain
         s(0) = resf(19).ToString("#####0") & "kN" & If(resf(19) > resf(18), " > ", " < ") & "sQ = " _
             & resf(18).ToString("#####0") & ", " & method_c(dati(11))
         RCS8.Print_3(g, f, RCS8.Inc(xp), 2, "→", 5, "ベース下面のせん断耐力", 30, s(0))
+        f.Dispose()
     End Sub
 
     ' *********************************************************
