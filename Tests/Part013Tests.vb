@@ -189,6 +189,41 @@ Public Class Part013Tests
     End Sub
 
     <Fact>
+    Public Sub AnOpenThatFailsPartwayKeepsTheCasesHeld()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p013files")).FullName
+        Dim xml = Path.Combine(dir, "b.xml"), bad = Path.Combine(dir, "bad.xml")
+        Dim f = StartMain()
+        Fill(f, "C1") : f.btnPutData.PerformClick()
+        Fill(f, "C2", "400") : f.btnPutData.PerformClick()
+        Fill(f, "C3", "300") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The file's first case renamed, then a broken tag.
+        Dim t = File.ReadAllText(xml)
+        File.WriteAllText(bad, t.Substring(0, t.IndexOf("</Record>") + 9).Replace("C1", "X1") & "<<")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+        f.cboTitle.SelectedIndex = 2
+        Assert.Equal({"C3", "300", "3 / 3"}, {f.txtTitle.Text, f.txtDatf2.Text, f.lblDataNum.Text})
+        f.cboTitle.SelectedIndex = 0
+        Assert.Equal("C1", f.txtTitle.Text)
+    End Sub
+
+    <Fact>
+    Public Sub OldFormatSaveAsKeepsTheShownEdits()
+        Dim old = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p013files")).FullName, "e.S13")
+        File.Delete(old)
+        Dim f = StartMain()
+        Fill(f, "C1") : f.btnPutData.PerformClick()
+        f.cboTitle.SelectedIndex = 0
+        f.txtDatf2.Text = "250"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, old, f.btnOpen)
+        Assert.Equal({"C1", "250"}, {f.txtTitle.Text, f.txtDatf2.Text})
+    End Sub
+
+    <Fact>
     Public Sub NewAndExitAskBeforeDroppingChanges()
         Dim f = StartMain()
         Fill(f, "C1") : f.btnPutData.PerformClick()
