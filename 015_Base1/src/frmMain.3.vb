@@ -507,6 +507,8 @@ Partial Public Class frmMain
 	'Returns:1:Success, 0:Error
 	Private Function DataToXml(ByVal aPath As String) As Integer
 		Dim i As Integer
+		Dim stream As IO.FileStream = Nothing
+		Dim writer As IO.StreamWriter = Nothing
 		Try
 
 			' File.OpenWrite does not truncate, so without the delete an existing longer file
@@ -516,8 +518,8 @@ Partial Public Class frmMain
 			End If
 
 			' FileStream に書き込む
-			Dim stream As IO.FileStream = IO.File.OpenWrite(aPath)
-			Dim writer As IO.StreamWriter = New IO.StreamWriter(stream, System.Text.Encoding.UTF8)
+			stream = IO.File.OpenWrite(aPath)
+			writer = New IO.StreamWriter(stream, System.Text.Encoding.UTF8)
 
 			'XMLファイル作成
 			PutDeclare(writer)
@@ -547,6 +549,11 @@ Partial Public Class frmMain
 			Return 1
 
 		Catch ex As Exception
+			Try
+				If writer IsNot Nothing Then writer.Close()
+				If stream IsNot Nothing Then stream.Close()
+			Catch
+			End Try
 			'ファイルを開くのに失敗したとき
 			ShowError(8)
 			Return 0
