@@ -188,9 +188,13 @@ Partial Public Class frmMain
 		Dim oldfile2 As Short = 1710 'Oldファイル2
 		Dim oldfile3 As Short = 1810 'Oldファイル3
 		Dim newfile As Short = 1910 '新ファイル
+		' The cases held before, put back when the read fails.
+		Dim oldCount As Integer = Counter
+		Dim oldData() As OneData = Data
 
 		If IsXml(aPath) = True Then
 			FileToData = XmlToData(aPath)
+			If FileToData = 0 Then Counter = oldCount : Data = oldData
 			DataChanged = 0 '変更フラグOFF
 			Exit Function
 		End If
@@ -240,6 +244,7 @@ Partial Public Class frmMain
 			ShowError(1)
 			FileToData = 0 'ERROR
 		End Try
+		If FileToData = 0 Then Counter = oldCount : Data = oldData
 	End Function
 
 	'旧データファイル
