@@ -884,10 +884,12 @@ Partial Public Class frmMain
 
 		'ファイル保存確認
 		If Counter > 0 And DataChanged > 0 Then
-			' 0 saves first, -1 keeps the form open, and any other answer closes without saving.
+			' 0 saves first (a save cancelled or failed keeps the form open), -1 keeps the form open,
+			' and any other answer closes without saving.
 			i = ShowConfirm(1)
 			If i = 0 Then
 				mnuSave_Click(sender, e)
+				If DataChanged > 0 Then e.Cancel = True
 			ElseIf i = -1 Then
 				e.Cancel = True
 				Exit Sub
