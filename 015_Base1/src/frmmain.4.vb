@@ -151,6 +151,7 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
