@@ -321,7 +321,7 @@ Partial Public Class frmMain
                         FilePut(1, Data(i))
                     End If
                 Next
-                FilePut(1, Data(frm.m_Select(Counter)))
+                FilePut(1, Data(Counter))
                 FileClose(1)
                 ' Counter changes only after writing, so the write loop still covers every old
                 ' entry.
