@@ -767,6 +767,13 @@ Partial Public Class frmMain
             ' 全表示がなされたとき用---------------------
             GetOneData(CurData - 1)
             '-------------------------------------------
+            If ret = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return ret
         End If
 
