@@ -826,12 +826,16 @@ Partial Public Class frmMain
         Dim Kokusai_S As Short = 1713
         Dim Kokusai_H As Short = 1813
         Dim Kokusai_Y As Short = 1913
+        ' The cases held before, put back when the read fails.
+        Dim oldCount As Integer = Counter
+        Dim oldData() As OneData = Data
 
         '外部ファイルの読込
 
         ' XMLファイルからの読込-----------------------------------
         If IsXml(aPath) = True Then
             ret = XmlToData(aPath)
+            If ret = 0 Then Counter = oldCount : Data = oldData
             ' DataChanged is reset even when XmlToData returns 0.
             DataChanged = 0
             Return ret
@@ -867,6 +871,7 @@ Partial Public Class frmMain
                     FileToData = 1
 
                 Else
+                    Data = oldData
                     FileToData = 0
                 End If
 
@@ -878,6 +883,8 @@ Partial Public Class frmMain
             End If
         Catch ex As Exception
             FileClose(1)
+            Counter = oldCount
+            Data = oldData
             ShowError(1)
             FileToData = 0
         End Try
