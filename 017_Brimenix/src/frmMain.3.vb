@@ -266,8 +266,8 @@ Partial Public Class frmMain
     '  XMLファイルへのデータの出力
     '-------------------------------------------------------
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim fs As FileStream
-        Dim sw As StreamWriter
+        Dim fs As FileStream = Nothing
+        Dim sw As StreamWriter = Nothing
         Dim i As Integer
 
         Try
@@ -302,6 +302,11 @@ Partial Public Class frmMain
             Return 1
 
         Catch ex As System.Exception
+            Try
+                If sw IsNot Nothing Then sw.Close()
+                If fs IsNot Nothing Then fs.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
