@@ -439,7 +439,7 @@ Partial Public Class frmMain
                     i_row = i_row + 1
 
                     '次のページへ
-                    If data_num < Counter And i_row = pr_yn Then
+                    If data_num < end_data And i_row = pr_yn Then
                         i_row = 0
                         If pr_xn = 1 Or i_col = 1 Then
                             Return data_num + 1
