@@ -780,12 +780,13 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim ret As Integer
 
-        ' If ShowConfirm(1) returns 0 the data is saved first, -1 cancels the close, and any other
-        ' value closes without saving.
+        ' If ShowConfirm(1) returns 0 the data is saved first (a save cancelled or failed cancels
+        ' the close), -1 cancels the close, and any other value closes without saving.
         If Counter > 0 And DataChanged > 0 Then
             ret = ShowConfirm(1)
             If ret = 0 Then
                 mnuSave_Click(sender, e)         '保存して終了
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ret = -1 Then
                 e.Cancel = True : Exit Sub                        '終了中止
             End If
