@@ -891,9 +891,9 @@ l3:         we += w5 / wa
         nBar = 0 : nPitch = -1
         j = strBar.LastIndexOf("@")
         If j > 0 Then
-            tmp = strBar.Substring(0, j)
+            tmp = Trim(strBar.Substring(0, j))
             For i = 0 To 8
-                ' kei entries are space-padded, so they are trimmed before comparing.
+                ' kei entries are space-padded, so both sides are trimmed before comparing.
                 If tmp = Trim(kei(i)) Then
                     nBar = i : Exit For
                 End If
