@@ -828,6 +828,15 @@ l3:         we += w5 / wa
                         Case "拘束条件"
                             opt1(0) = GetIntAttr(reader, "Y0")
                             opt1(1) = GetIntAttr(reader, "X1")
+                        Case "コンクリート材料"
+                            opt1(4) = GetIntAttr(reader, "ID")
+                        Case "鉄筋材料"
+                            For i = 0 To 5
+                                s2 = GetStrAttr(reader, bar_d_c(i))
+                                For k = 0 To 3
+                                    If s2 = bar_m_c(k) Then kei_mat(i) = k
+                                Next
+                            Next
                         Case "Place"
                             For i = 0 To 7
                                 If GetStrAttr(reader, "Name") = ss(i) Then
@@ -865,7 +874,13 @@ l3:         we += w5 / wa
                             datf(A_KEI_MAT) = StrToFloat(s2)
                         Case "固定度"
                             datf(12) = StrToFloat(s2)
+                        Case "段床の応力割増し"
+                            datf(11) = StrToFloat(s2)
+                        Case "コンクリート材料"
+                            datf(14) = StrToFloat(s2)
                         Case "配筋"
+                            ' A place designed by bar count holds "n-Dxx", the count and size of dati(0) and dati(1).
+                            If InStr(s2, "-") > 1 Then SetBarData1(s2, bar_d_c, 4, dati(0), k, dati(1))
                             ' Only size and pitch are set; the flag in opt2(3·j_n) is left as is.
                             SetBarList(s2, i, k)
                             opt2(1 + 3 * j_n) = i
