@@ -228,6 +228,51 @@ Public Class Part017Tests
     End Sub
 
     <Fact>
+    Public Sub OldFormatKeepsTheOptionsAndTheShownEdits()
+        Dim p = Path.Combine(Path.GetTempPath(), "p017e.old")
+        File.Delete(p)
+        Dim f = StartMain()
+        Fill(f, "S1", "2400") : f.chkBarY.Checked = True : f.chkGamma.Checked = True
+        f.btnPutData.PerformClick()
+        f.cboTitle.SelectedIndex = 0
+        f.txtDatf0.Text = "2700"
+        FileDialog(f.SaveFileDialog1, p, f.mnuNameOld)
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, p, f.mnuOpen)
+        MessageAnswer = DialogResult.OK
+        Assert.Equal({"2700", "True", "True"}, {f.txtDatf0.Text, f.chkBarY.Checked.ToString(), f.chkGamma.Checked.ToString()})
+    End Sub
+
+    <Fact>
+    Public Sub XmlKeepsTheBarsMaterialsAndConcrete()
+        Dim p = Path.Combine(Path.GetTempPath(), "p017b.xml")
+        File.Delete(p)
+        Dim f = StartMain()
+        Fill(f, "S1", "2400")
+        ' D10 and D13 in SD345, Fc 24, a factor 1.5 on the flight, two D13 a tread, D13 at 75 in the landing.
+        WhenShown(Of frmBarMat)(Sub(d)
+                                    d.cboMat(0).SelectedIndex = 1 : d.cboMat(1).SelectedIndex = 1
+                                    d.btnOK.PerformClick()
+                                End Sub)
+        ClickLink(f.LinkBarMat)
+        f.txtFc.Text = "24" : f.txtDatf11.Text = "1.5" : f.txtDati.Value = 2 : f.cboBar.SelectedIndex = 1
+        f.cboBarKei5.SelectedIndex = 2 : f.cboBarPitch5.SelectedIndex = 1
+        f.btnPutData.PerformClick()
+        f.cboTitle.SelectedIndex = 0
+        Dim shown = R(f)
+        Assert.Contains("   D13@75 ", shown)
+        FileDialog(f.SaveFileDialog1, p, f.mnuName)
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, p, f.mnuOpen)
+        MessageAnswer = DialogResult.OK
+        Assert.Equal({"24", "1.5", "2", "1", "2", "1"}, {f.txtFc.Text, f.txtDatf11.Text, CStr(f.txtDati.Value), CStr(f.cboBar.SelectedIndex),
+                     CStr(f.cboBarKei5.SelectedIndex), CStr(f.cboBarPitch5.SelectedIndex)})
+        ' SD345 comes back too: the results are those of the case saved.
+        f.btnCalc.PerformClick()
+        Assert.Equal(shown, R(f))
+    End Sub
+
+    <Fact>
     Public Sub PreviewShowsTheReportAndPrintingIsRefused()
         Dim f = StartMain()
         Fill(f, "S1", "2400") : f.btnPutData.PerformClick()
