@@ -151,6 +151,30 @@ Public Class Part015Tests
     End Sub
 
     <Fact>
+    Public Sub XmlKeepsTheFourthBarGrade()
+        Dim p = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p015files")).FullName, "m.xml")
+        File.Delete(p)
+        Dim f = StartMain()
+        Fill(f, "A", "1000") : f.txtDati0.Value = 10 : f.txtDati1.Value = 10
+        WhenShown(Of frmBarMat)(Sub(d)
+                                    d.cboMat(3).SelectedIndex = 3
+                                    d.btnOK.PerformClick()
+                                End Sub)
+        ClickLink(f.LinkBarMat)
+        f.btnPutData.PerformClick()
+        f.cboTitle.SelectedIndex = 0
+        Dim shown = R(f)
+        Assert.NotEqual(RESULT, shown)
+        FileDialog(f.SaveFileDialog1, p, f.mnuName)
+        ' Opened where the default materials stand (D19 as SD345).
+        Registry.CurrentUser.DeleteSubKeyTree(KEY_BARMAT, False)
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, p, f.mnuOpen)
+        f.btnCalc.PerformClick()
+        Assert.Equal(shown, R(f))
+    End Sub
+
+    <Fact>
     Public Sub DataCasesArePutShownCopiedDeletedAndSorted()
         Dim f = StartMain()
         Fill(f, "C1", "1000") : f.btnPutData.PerformClick()
