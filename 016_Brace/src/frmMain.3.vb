@@ -453,9 +453,9 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
         Dim i As Integer
-        Dim sw As StreamWriter
+        Dim sw As StreamWriter = Nothing
 
         Try
             If File.Exists(aPath) = True Then
@@ -477,6 +477,11 @@ Partial Public Class frmMain
             fs.Close()
             Return 1
         Catch ex As System.Exception
+            Try
+                If sw IsNot Nothing Then sw.Close()
+                If fs IsNot Nothing Then fs.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
