@@ -489,7 +489,7 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
-        Dim reader As System.Xml.XmlTextReader
+        Dim reader As System.Xml.XmlTextReader = Nothing
 
         ResetShapeIndex(shape_index)
         Try
@@ -511,6 +511,7 @@ Partial Public Class frmMain
             InitData(iCount)
             reader.Close()
         Catch ex As System.Exception
+            If reader IsNot Nothing Then reader.Close()
             iCount = 0
             ShowError(1)
         End Try
