@@ -409,9 +409,13 @@ Partial Public Class frmMain
         Dim nCount, nCount1 As Int16
         Dim i, j As Integer
         Dim s(9) As Integer
+        ' The cases held before, put back when the read fails.
+        Dim oldCount As Integer = Counter
+        Dim oldData() As OneData = Data
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
+            If FileToData = 0 Then Counter = oldCount : Data = oldData
             DataChanged = 0
             Exit Function
         End If
@@ -447,6 +451,8 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Counter = oldCount
+            Data = oldData
             ShowError(1)
             Return 0
         End Try
