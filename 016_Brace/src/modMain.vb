@@ -406,6 +406,7 @@ Module modMain
         strng = strng & ", A5 = " & resf(16).ToString("######0") & "mm2 )"
 
         Print_2(g, fmsz, 13, 4, "5.溶接部", n1, strng)
+        fmsz.Dispose()
     End Sub
 
     Sub WriteXml(ByVal sw As System.IO.StreamWriter)
