@@ -21,6 +21,13 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             Dim sts As Integer = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If sts = 1 Then
+                DataChanged = 0
+                If Not aPath = RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return sts
         End If
 
