@@ -243,7 +243,7 @@ Partial Public Class frmMain
 
     'XMLデータを保存
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim xw As StreamWriter
+        Dim xw As StreamWriter = Nothing
         Dim i As Integer
 
         Try
@@ -260,6 +260,10 @@ Partial Public Class frmMain
             xw.Close()
             Return 1
         Catch ex As Exception
+            Try
+                If xw IsNot Nothing Then xw.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
