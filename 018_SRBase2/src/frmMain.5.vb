@@ -271,7 +271,7 @@ Partial Public Class frmMain
 
     'XMLデータの読み込み
     Private Function XmlToData(ByVal aPath As String) As Integer
-        Dim xr As XmlTextReader
+        Dim xr As XmlTextReader = Nothing
         Dim i As Integer = 0
 
         GetBarMat(kei_mat)
@@ -294,6 +294,7 @@ Partial Public Class frmMain
             InitData(i)
             xr.Close()
         Catch ex As Exception
+            If xr IsNot Nothing Then xr.Close()
             i = 0
             ShowError(1)
         End Try
