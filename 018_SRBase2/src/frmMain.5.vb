@@ -62,9 +62,13 @@ Partial Public Class frmMain
         Dim nCode As Short
         Dim i, j, k As Integer
         Dim sr(4) As Double
+        ' The cases held before, put back when the read fails.
+        Dim oldCount As Integer = Counter
+        Dim oldData() As OneData = Data
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
+            If FileToData = 0 Then Counter = oldCount : Data = oldData
             DataChanged = 0
             Exit Function
         End If
@@ -104,6 +108,7 @@ Partial Public Class frmMain
                     DataChanged = 0
                     Return 1
                 End If
+                Data = oldData
                 Return 0
             Else
                 FileClose(1)
@@ -112,6 +117,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Counter = oldCount
+            Data = oldData
             ShowError(1)
             Return 0
         End Try
