@@ -354,7 +354,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     ld = ld + 1
-                    If i < Counter And ld = pr_yn Then
+                    If i < k And ld = pr_yn Then
                         ld = 0
                         If (pr_xn = 1 Or give_up = 1) Then
                             Return i + 1
