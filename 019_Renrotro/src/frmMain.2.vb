@@ -90,6 +90,7 @@ Partial Public Class frmMain
         Print_4(g, f, 9, 2, lblSvf11.Text, 22, txtDatf5.Text, 30, Label9.Text, 38, txtDatf6.Text)
         If chkAlpha.Checked Then Print_1(g, f, 10, 22, chkAlpha.Text)
         Print_2(g, f, 11, 2, Label11.Text, 22, cboSteelMat.Text)
+        f.Dispose()
 
         '印刷終了
         pr_page_count = 0
