@@ -300,7 +300,7 @@ Partial Public Class frmMain
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
         Dim Dialog1 As frmPreview
         Dialog1 = New frmPreview
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then Dialog1.Dispose() : Exit Sub
 
         If CurMode > 0 Then Call PutCurData()
 
