@@ -180,7 +180,7 @@ Partial Public Class frmMain
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
         Dim frm As New frmPreview
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frm.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
 
         pr_page_count = 1
