@@ -972,7 +972,7 @@ Partial Public Class frmMain
 
         Dim ret As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then f.Dispose() : Exit Sub
         If CurMode > 0 Then
             PutCurData()    '最後に表示していたデータを書込み
         End If
