@@ -112,7 +112,7 @@ Partial Public Class frmMain
                         FilePut(1, Data(i))
                     End If
                 Next i
-                FilePut(1, Data(dlg.m_Select(Counter)))
+                FilePut(1, Data(Counter))
                 ' The file must be closed before it is opened again for reading.
                 FileClose(1)
                 ' Counter is set first so that only the kept records are read back.
