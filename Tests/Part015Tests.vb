@@ -175,6 +175,24 @@ Public Class Part015Tests
     End Sub
 
     <Fact>
+    Public Sub AnOpenThatFailsPartwayKeepsTheCasesHeld()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p015files")).FullName
+        Dim xml = Path.Combine(dir, "b.xml"), bad = Path.Combine(dir, "bad.xml")
+        Dim f = StartMain()
+        Fill(f, "C1", "1000") : f.btnPutData.PerformClick()
+        Fill(f, "C2", "2000") : f.btnPutData.PerformClick()
+        Fill(f, "C3", "3000") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The file's first case, then a broken tag.
+        Dim t = File.ReadAllText(xml)
+        File.WriteAllText(bad, t.Substring(0, t.IndexOf("</Record>") + 9) & "<<")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        f.cboTitle.SelectedIndex = 2
+        Assert.Equal({"C3", "3000"}, {f.txtTitle.Text, f.txtDatf0.Text})
+    End Sub
+
+    <Fact>
     Public Sub DataCasesArePutShownCopiedDeletedAndSorted()
         Dim f = StartMain()
         Fill(f, "C1", "1000") : f.btnPutData.PerformClick()
