@@ -163,6 +163,22 @@ Public Class Part016Tests
     End Sub
 
     <Fact>
+    Public Sub AnOpenThatFailsPartwayKeepsTheCasesHeld()
+        Dim p = Path.Combine(Path.GetTempPath(), "p016b.xml"), bad = Path.Combine(Path.GetTempPath(), "p016bad.xml")
+        Dim f = StartMain()
+        Fill(f, "B1", "40") : f.btnPutData.PerformClick()
+        Fill(f, "B2", "50") : f.btnPutData.PerformClick()
+        Fill(f, "B3", "40") : f.btnPutData.PerformClick()
+        Assert.Equal(1, f.DataToFile(p))
+        ' The file's first case, then a broken tag.
+        Dim t = File.ReadAllText(p)
+        File.WriteAllText(bad, t.Substring(0, t.IndexOf("</Record>") + 9) & "<<")
+        f.OpenFile(bad)
+        f.cboTitle.SelectedIndex = 2
+        Assert.Equal("B3", f.txtTitle.Text)
+    End Sub
+
+    <Fact>
     Public Sub PreviewDrawsEachCaseAndPrintingIsRefused()
         Dim f = StartMain()
         Fill(f, "B1", "40") : f.btnPutData.PerformClick()
