@@ -228,6 +228,25 @@ Public Class Part017Tests
     End Sub
 
     <Fact>
+    Public Sub AnOpenThatFailsPartwayKeepsTheCasesHeld()
+        Dim p = Path.Combine(Path.GetTempPath(), "p017c.xml"), bad = Path.Combine(Path.GetTempPath(), "p017bad.xml")
+        File.Delete(p)
+        Dim f = StartMain()
+        Fill(f, "S1", "2400") : f.btnPutData.PerformClick()
+        Fill(f, "S2", "2700") : f.btnPutData.PerformClick()
+        Fill(f, "S3", "3000") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, p, f.mnuName)
+        ' The file's first case, then a broken tag.
+        Dim t = File.ReadAllText(p)
+        File.WriteAllText(bad, t.Substring(0, t.IndexOf("</Record>") + 9) & "<<")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.OK
+        f.cboTitle.SelectedIndex = 2
+        Assert.Equal({"S3", "3000"}, {f.txtTitle.Text, f.txtDatf0.Text})
+    End Sub
+
+    <Fact>
     Public Sub OldFormatKeepsTheOptionsAndTheShownEdits()
         Dim p = Path.Combine(Path.GetTempPath(), "p017e.old")
         File.Delete(p)
