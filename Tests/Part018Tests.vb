@@ -242,6 +242,36 @@ Public Class Part018Tests
         Assert.Equal("丙,乙乙,甲甲甲,新しいデータ", Titles(h))
     End Sub
 
+    <Fact>
+    Public Sub AnOpenThatFailsPartwayKeepsTheCasesHeld()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p018")).FullName
+        Dim xml = Path.Combine(dir, "b.xml"), bad = Path.Combine(dir, "bad.xml")
+        Dim f = StartMain()
+        Put(f, "甲", "乙乙", "丙丙丙")
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The file's first case, then a broken tag.
+        Dim t = File.ReadAllText(xml)
+        File.WriteAllText(bad, t.Substring(0, t.IndexOf("</Record>") + 9) & "<<")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        f.cboTitle.SelectedIndex = 2
+        Assert.Equal("丙丙丙|300", f.txtTitle.Text & "|" & f.txtDatf110.Text)
+    End Sub
+
+    <Fact>
+    Public Sub OldFormatSaveAsKeepsTheShownEdits()
+        Dim old = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p018")).FullName, "e.P04")
+        File.Delete(old)
+        Dim f = StartMain()
+        Put(f, "甲")
+        f.cboTitle.SelectedIndex = 0
+        f.txtDatf110.Text = "250"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, old, f.btnOpen)
+        Assert.Equal("甲|250", f.txtTitle.Text & "|" & f.txtDatf110.Text)
+    End Sub
+
     ' Dark pixels of the first page the report draws for the cases the last preview marked.
     Private Function Ink(ByVal f As frmMain) As Integer
         Dim pc As New PreviewPrintController
