@@ -1984,6 +1984,8 @@ Module modMain
             txt = res10(15).ToString("#####0")
             RCS8.Print_0(g, fnt2, pt(1, 0) + cw, pt(1, 1) + yr, txt)
         End If
+        fnt1.Dispose()
+        fnt2.Dispose()
     End Sub
 
     ''' <summary>
@@ -2175,6 +2177,7 @@ Module modMain
             txt = res10(15).ToString("####0")
             RCS8.Print_0(g, fnt, pt(1, 0) + cw, pt(1, 1) + yr, txt)
         End If
+        fnt.Dispose()
     End Sub
 
     ''' <summary>
