@@ -2803,12 +2803,17 @@ Module modMain
                         ' 2 inside the front passive soil, −1 at top level. The end tags reset it.
                         Case "すべり止め突起"
                             grp = 1
-                            ' ReadXml only sets opt(15), opt(16) and opt(17) and never clears
-                            ' them, so a record without them keeps the values already present.
+                            ' ReadXml only sets opt(13), opt(15), opt(16) and opt(17) and never
+                            ' clears them, so a record without them keeps the values already
+                            ' present.
                             opt(16) = 1
                         Case "前面土の受動土圧"
                             grp = 2
                             opt(17) = 1
+                        Case "前面土の重量"
+                            opt(13) = 1
+                        Case "コンクリート材料"
+                            datf(20) = XmlMod.GetFloatAttr(reader, "γ")
                         Case "土圧係数の計算"
                             ' Only the normal record (state 0) carries the method chosen for the
                             ' normal case.
