@@ -107,6 +107,13 @@ Partial Public Class frmMain
             ' DataToXml loads every record into the working variables in turn, so the current
             ' record is loaded again here.
             GetOneData(CurData - 1)
+            If i > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    Call RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return i
         End If
 
@@ -134,7 +141,7 @@ Partial Public Class frmMain
 
             '終了
             FileClose(1)
-            ' Only a completed binary write clears the changed flag and updates the recent file.
+            ' Only a completed write clears the changed flag and updates the recent file.
             DataChanged = 0
             If aPath <> RecentFile Then
                 Call RCS8.PutRecentFile(aPath)
