@@ -604,6 +604,7 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim fs As System.IO.FileStream = Nothing
         Try
 
             ' File.OpenWrite does not truncate, so without this delete a shorter XML would leave
@@ -612,7 +613,7 @@ Partial Public Class frmMain
                 System.IO.File.Delete(aPath)
             End If
 
-            Dim fs = System.IO.File.OpenWrite(aPath)
+            fs = System.IO.File.OpenWrite(aPath)
             Dim writer = New System.IO.StreamWriter(fs, System.Text.Encoding.UTF8)
             XmlMod.PutDeclare(writer)
             XmlMod.PutTagOpen(writer, XML_ROOT, "", -1)
@@ -632,6 +633,7 @@ Partial Public Class frmMain
 
             Return 1
         Catch ex As Exception
+            If fs IsNot Nothing Then fs.Close()
             RCS8.ShowError(8)
             Return 0
         End Try
