@@ -245,6 +245,10 @@ Partial Public Class frmMain
                 ' This selection is made with Tag = 1, unlike the one above, and moves to the
                 ' first loaded case.
                 cboTitle.SelectedIndex = 0
+            Else
+                ' A failed read leaves no case, as at any other start.
+                Counter = 0
+                InitData(0)
             End If
         End If
     End Sub

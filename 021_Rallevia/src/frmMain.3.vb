@@ -175,7 +175,7 @@ Partial Public Class frmMain
         Dim idat1 As Short, idat2 As Short
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
             Exit Function
         End If
 

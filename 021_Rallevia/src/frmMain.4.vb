@@ -459,6 +459,9 @@ Partial Public Class frmMain
                     Exit Sub
                 End If
             End If
+            ' A failed read gives back the cases that were open before.
+            Dim oldData() As OneData = Data
+            Dim oldCounter As Integer = Counter
             If FileToData(OpenFileDialog1.FileName) > 0 Then
                 cboTitle.Tag = 0
                 cboTitle.Items.Clear()
@@ -481,6 +484,9 @@ Partial Public Class frmMain
                 ' first case. CurData and CurMode must already point at the new-entry slot before
                 ' it does.
                 cboTitle.SelectedIndex = 0
+            Else
+                Data = oldData
+                Counter = oldCounter
             End If
         End If
     End Sub
