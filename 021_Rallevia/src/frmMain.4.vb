@@ -401,11 +401,13 @@ Partial Public Class frmMain
         Dim Res As Integer
 
         ' The prompt appears only when cases exist and something changed. ShowConfirm(1) returns 0
-        ' to save and -1 to cancel the close, and any other value closes without saving.
+        ' to save and -1 to cancel the close, and any other value closes without saving. A save
+        ' that is cancelled or fails cancels the close too.
         If (Counter > 0 And DataChanged > 0) Then
             Res = ShowConfirm(1)
             If Res = 0 Then
                 Call mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf Res = -1 Then
                 'cancel
                 e.Cancel = True
