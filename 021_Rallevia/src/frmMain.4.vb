@@ -706,6 +706,7 @@ Partial Public Class frmMain
 
         selectf = New frmCopyData
         If Counter = 0 Then
+            selectf.Dispose()
             Exit Sub
         End If
         selectf.m_Count = Counter
@@ -730,6 +731,7 @@ Partial Public Class frmMain
 
         selectf = New frmSelectData
         If Counter = 0 Then
+            selectf.Dispose()
             Exit Sub
         End If
         selectf.m_Job = 1
@@ -800,6 +802,7 @@ Partial Public Class frmMain
 
         sortf = New frmSortData
         If Counter = 0 Then
+            sortf.Dispose()
             Exit Sub
         End If
         sortf.m_Count = Counter
