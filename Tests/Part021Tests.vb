@@ -109,6 +109,45 @@ Public Class Part021Tests
     End Sub
 
     <Fact>
+    Public Sub TheSeismicStemTakesTheSeismicWedge()
+        Dim f = StartMain()
+        ' 試行くさび法 under a 10° slope raised 2 m, 設計震度 0.2.
+        Fill(f, "W") : f.cboKa.SelectedIndex = 3 : f.txtDatf16.Text = "10" : f.txtDatf25.Text = "2"
+        f.chkOpt0.Checked = True : f.txtDatf19.Text = "0.2"
+        f.btnCalc.PerformClick()
+        Assert.Equal({"", "25.9"}, {f.lblWarning.Text, Res(f, 17)(0)})
+        f.radResult1.Checked = True
+        ' The stem's wedge is taken with θ = atan 0.2 and δ = φ/2 as the stability one is: M at the
+        ' base 51.7 kN.m (the normal wedge plus the stem's inertia would give 35.2).
+        Assert.Equal({"0.55", "51.7", "573"}, Res(f, 13, 17, 31))
+    End Sub
+
+    <Fact>
+    Public Sub AGravityWallLeaningOnItsHeelBearsAtTheHeel()
+        Dim f = StartMain()
+        ' 重力式, クーロン: H1 200, T1 1000, T2 10 with a vertical back. PV acts at the heel, so the
+        ' resultant lies d = 0.67 m from the toe, e = -0.17 m past the middle third.
+        Fill(f, "G", "200") : f.radStyle1.Checked = True : f.cboKa.SelectedIndex = 1
+        f.txtDatf5.Text = "" : f.txtDatf8.Text = "1000" : f.txtDatf9.Text = "10"
+        f.btnCalc.PerformClick()
+        ' The triangle stands on the heel: σmax = 2V / (3 (L - d)) = 2 × 2.4 / (3 × 0.33) = 5.
+        Assert.Equal({"", "0.67", "-0.17", "5", "> 1/6"}, {f.lblWarning.Text, Res(f, 10)(0), Res(f, 11)(0), Res(f, 14)(0), Res(f, 35)(0)})
+    End Sub
+
+    <Fact>
+    Public Sub TheFirstCalculationTakesTheChosenBarsAllowableStress()
+        ' As in a new process: no bar chosen by an earlier calculation (and none left for the
+        ' next test).
+        For i As Integer = 0 To 11 : modMain.bar_pla(i) = 0 : Next
+        Dim f = StartMain()
+        Fill(f, "A") : f.cboBarKei0.SelectedIndex = 6
+        f.btnCalc.PerformClick()
+        For i As Integer = 0 To 11 : modMain.bar_pla(i) = 0 : Next
+        ' D19 is SD345: at = 27e6 / (215 × 0.875 × 350) = 410 mm2 (SD295's 195 would give 452).
+        Assert.Equal({"27.0", "410", "D19@200", "0.29"}, Res(f, 17, 31, 21, 25))
+    End Sub
+
+    <Fact>
     Public Sub OptionsEnableTheirInputsAndEmptyPartsTakeTheirTwins()
         Dim f = StartMain()
         f.cboKa.SelectedIndex = 0
@@ -202,6 +241,46 @@ Public Class Part021Tests
         Assert.Equal(1914, BitConverter.ToInt16(File.ReadAllBytes(old), 2))
         Assert.Equal({"A2", "B", "新しいデータ"}, Titles(f))
         Assert.Equal({"3000", "28.8", "0.96"}, {f.txtDatf4.Text, Res(f, 0)(0), Res(f, 25)(0)})
+    End Sub
+
+    <Fact>
+    Public Sub TheOldFormatGetsTheEditsOfTheCaseShown()
+        Dim f = StartWithCases("A", "B")
+        f.btnBefore.PerformClick()
+        f.txtDatf4.Text = "4200"
+        SaveNewOpen(f, Path.Combine(Dir, "wall021edit.R14"), f.mnuNameOld)
+        f.btnNext.PerformClick()
+        Assert.Equal({"B", "4200"}, {f.txtTitle.Text, f.txtDatf4.Text})
+    End Sub
+
+    <Fact>
+    Public Sub XmlKeepsTheFrontSoilAndTheConcreteWeight()
+        Dim f = StartMain()
+        Fill(f, "F") : f.chkOpt2.Checked = True : f.txtGamma.Text = "23"
+        f.btnPutData.PerformClick()
+        f.btnBefore.PerformClick()
+        Dim shown = Res(f, Enumerable.Range(0, 36).ToArray())
+        SaveNewOpen(f, Path.Combine(Dir, "wall021soil.xml"), f.mnuName)
+        Assert.Equal({"True", "23"}, {CStr(f.chkOpt2.Checked), f.txtGamma.Text})
+        ' XML keeps the inputs only; calculated again they give what was shown before the save,
+        ' W1 = 23 × 3 × 0.4 = 27.6 among them.
+        f.btnCalc.PerformClick()
+        Assert.Equal("27.6", shown(0))
+        Assert.Equal(shown, Res(f, Enumerable.Range(0, 36).ToArray()))
+    End Sub
+
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesOpen()
+        Dim fn As String = Path.Combine(Dir, "wall021cut.xml")
+        ' The file breaks off after its first record.
+        File.WriteAllText(fn, "<?xml version=""1.0"" encoding=""utf-8""?><擁壁の設計><Record><Name>X</Name><H1>2000</H1></Record><Rec")
+        Dim f = StartWithCases("A", "B")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, fn, f.btnOpen)
+        Assert.Equal({"現在のデータを破棄してもよろしいですか？", "ファイルの読み込み時にエラーが発生しました"}, Messages)
+        Assert.Equal({"A", "B", "新しいデータ"}, Titles(f))
+        f.btnBefore.PerformClick()
+        Assert.Equal({"B", "3500", "2 / 2"}, {f.txtTitle.Text, f.txtDatf4.Text, f.lblDataNum.Text})
     End Sub
 
     <Fact>
