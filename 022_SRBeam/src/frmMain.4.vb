@@ -252,6 +252,10 @@ Partial Public Class frmMain
 				
 				cboTitle.SelectedIndex = 0
 				
+			Else
+				' A failed read may have left part of the file in the cases and the shape list, so
+				' the program starts empty, as at any other start.
+				Call mnuNew_Click(sender, e)
 			End If
 		End If
 		

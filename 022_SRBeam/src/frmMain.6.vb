@@ -385,8 +385,9 @@ Partial Public Class frmMain
                 If RCS8.ShowConfirm(2) = 0 Then Exit Sub
             End If
 
-            ' Only a read that returns a count above 0 replaces the list. Otherwise the combo and
-            ' path stay as they were.
+            ' Only a read that returns a count above 0 replaces the list. Otherwise the program
+            ' starts empty, since a failed read may have left part of the file in the cases and
+            ' the shape list.
             If FileToData(OpenFileDialog1.FileName) > 0 Then
 
                 cboTitle.Tag = 0
@@ -415,6 +416,9 @@ Partial Public Class frmMain
                 Call SetTitleBar()
                 pr_caption = XML_ROOT
                 cboTitle.SelectedIndex = 0 'ファイル開いたら一番最初のデータを。
+            Else
+                DataChanged = 0
+                Call mnuNew_Click(sender, e)
             End If
         End If
     End Sub
@@ -561,6 +565,9 @@ Partial Public Class frmMain
                 Call SetTitleBar()
                 pr_caption = XML_ROOT
                 cboTitle.SelectedIndex = 0 'ファイル開いたら一番最初のデータを。
+            Else
+                DataChanged = 0
+                Call mnuNew_Click(sender, e)
             End If
         End If
     End Sub
