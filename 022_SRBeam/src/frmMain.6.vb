@@ -467,6 +467,8 @@ Partial Public Class frmMain
                 Call ShowError(10)
                 Exit Sub
             End If
+            ' Stores edits of the registered case on screen before writing.
+            If CurMode > 0 Then Call PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
