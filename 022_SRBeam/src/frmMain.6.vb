@@ -324,10 +324,12 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Counter > 0 And DataChanged > 0 Then
             ' 0 saves and closes, -1 cancels the close, and any other answer closes without
-            ' saving. The question is asked only when there are cases and unsaved changes.
+            ' saving. The question is asked only when there are cases and unsaved changes. A save
+            ' that is cancelled or fails cancels the close too.
             Select Case RCS8.ShowConfirm(1)
                 Case 0
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True
                     Exit Sub
