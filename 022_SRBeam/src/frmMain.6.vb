@@ -599,7 +599,7 @@ Partial Public Class frmMain
         Dim dlg As New frmPreview
         Dim i, r As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         ' Stores edits of a registered case shown on screen, so the preview matches the controls.
         If CurMode > 0 Then Call PutCurData()
@@ -737,7 +737,7 @@ Partial Public Class frmMain
         Dim dlg As New frmCopyData
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Count = Counter
         ReDim dlg.m_Title(Counter)
@@ -765,7 +765,7 @@ Partial Public Class frmMain
         Dim i, r As Integer
         Dim fn As String
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Job = 1
         dlg.m_Count = Counter
@@ -840,7 +840,7 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim fn As String
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Count = Counter
         ReDim dlg.m_Title(Counter)
