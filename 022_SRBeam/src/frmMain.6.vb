@@ -148,10 +148,13 @@ Partial Public Class frmMain
         c_count = 0
         p_count = 0
 
-        ' x1 ends as the highest flagged case number. With no flag set it stays 0 and the loop
-        ' below prints nothing.
+        ' x1 ends as the highest flagged case number that has a result to print. With none it
+        ' stays 0 and the loop below prints nothing.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then x1 = i
+            If pr_flag(i) = 1 Then
+                Call GetOneData(i - 1)
+                If err_num = 0 Then x1 = i
+            End If
         Next
 
         ' Each call prints one page. It starts at case c_total, the 1-based case number held in
@@ -169,11 +172,11 @@ Partial Public Class frmMain
 
                     p_count = p_count + 1
 
-                    ' A page break happens only while later cases exist. c_count is only ever 0 or
+                    ' A page break happens only while later cases to print exist. c_count is 0 or
                     ' 1, so a page holds at most two columns of pr_yn cases. With pr_xn = 2 and
                     ' pr_yn = 3, cases 1 to 3 fill the first column, cases 4 to 6 the second, and
                     ' the call returns 7.
-                    If i < Counter And p_count = RCS8.pr_yn Then
+                    If i < x1 And p_count = RCS8.pr_yn Then
                         p_count = 0
                         If RCS8.pr_xn = 1 Or c_count = 1 Then
                             Return i + 1
