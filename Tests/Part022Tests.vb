@@ -230,6 +230,37 @@ Public Class Part022Tests
     End Sub
 
     <Fact>
+    Public Sub TheOldFormatGetsTheEditsOfTheCaseShown()
+        Dim old = Path.Combine(Path.GetTempPath(), "p022edit.P01")
+        Dim f = StartMain()
+        Put(f, "甲", "乙乙")
+        f.btnBefore.PerformClick()
+        f.txtDatf16.Text = "250"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        g.btnNext.PerformClick()
+        Assert.Equal("乙乙|250", g.txtTitle.Text & "|" & g.txtDatf16.Text)
+    End Sub
+
+    ' A read that fails partway has already put part of the file in the cases, so the program
+    ' starts empty instead of listing cases that are gone.
+    <Fact>
+    Public Sub AFailedImportOrOpenStartsEmpty()
+        Dim txt = Path.Combine(Path.GetTempPath(), "p022cut.txt"), xml = Path.Combine(Path.GetTempPath(), "p022cut.xml")
+        File.WriteAllLines(txt, {"G1", "150 100 180 120 130 8"})
+        File.WriteAllText(xml, "<?xml version=""1.0""?><R><Record><Name>S1</Name><L>8</L></Record><Rec")
+        Dim f = StartMain()
+        Put(f, "A", "B")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました|新しいデータ|1 / 0", Messages.Last() & "|" & Titles(f) & "|" & f.lblDataNum.Text)
+        Put(f, "C")
+        FileDialog(f.OpenFileDialog1, xml, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました|新しいデータ|1 / 0", Messages.Last() & "|" & Titles(f) & "|" & f.lblDataNum.Text)
+    End Sub
+
+    <Fact>
     Public Sub StressesAreImportedFromTextAndXml()
         Dim txt = Path.Combine(Path.GetTempPath(), "p022.txt"), xml = Path.Combine(Path.GetTempPath(), "p022s.xml")
         File.WriteAllLines(txt, {"G1", "150 100 180 120 130 8", "300 0 280 100 100", "G2", "250,0,0,90,90,6", "200 0 200 80"})
