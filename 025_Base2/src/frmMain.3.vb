@@ -247,6 +247,9 @@ Partial Public Class frmMain
                 If ShowConfirm(2) = 0 Then Exit Sub
             End If
 
+            ' A failed read gives back the cases that were open before.
+            Dim oldData() As OneData = Data
+            Dim oldCounter As Integer = Counter
             If FileToData(OpenFileDialog1.FileName) > 0 Then
                 cboTitle.Tag = 0
                 cboTitle.Items.Clear()
@@ -270,6 +273,9 @@ Partial Public Class frmMain
                 ' Tag is 1 again here, so this change runs the selection handler and shows the
                 ' first case.
                 cboTitle.SelectedIndex = 0
+            Else
+                Data = oldData
+                Counter = oldCounter
             End If
         End If
 

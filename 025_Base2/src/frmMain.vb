@@ -221,6 +221,10 @@ Partial Public Class frmMain
 
                 'タイトルコンボボックスに先頭のデータを表示する
                 cboTitle.SelectedIndex = 0
+            Else
+                ' A failed read leaves no case, as at any other start.
+                Counter = 0
+                InitData(0)
             End If
         End If
     End Sub
