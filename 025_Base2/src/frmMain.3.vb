@@ -194,9 +194,10 @@ Partial Public Class frmMain
         If Counter > 0 And DataChanged > 0 Then
             ans = ShowConfirm(1)
             ' 0 saves before closing, -1 cancels the close, and any other answer closes without
-            ' saving.
+            ' saving. A save that is cancelled or fails cancels the close too.
             If ans = 0 Then
                 mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ans = -1 Then
                 e.Cancel = True
                 Return
