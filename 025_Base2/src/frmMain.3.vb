@@ -343,7 +343,7 @@ Partial Public Class frmMain
         Dim ans As Integer
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frm.Dispose() : Exit Sub
 
         ' Edits to a stored case are kept before printing reads Data.
         If CurMode > 0 Then PutCurData()
@@ -446,7 +446,7 @@ Partial Public Class frmMain
         Dim dlg As New frmCopyData
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Count = Counter
         ReDim dlg.m_Title(Counter)
@@ -469,7 +469,7 @@ Partial Public Class frmMain
         Dim j As Integer
         Dim tmp As String
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Job = 1
         dlg.m_Count = Counter
@@ -530,7 +530,7 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim tmp As String
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Count = Counter
         ReDim dlg.m_Title(Counter)
