@@ -45,10 +45,14 @@ Partial Public Class frmMain
         Dim CX As Integer = 0
         Dim CY As Integer = 0
 
-        ' k is the last flagged case, so the loop ends there rather than at Counter.
+        ' k is the last flagged case with a result to print, so the loop ends there rather than
+        ' at Counter.
         k = 0
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then k = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then k = i
+            End If
         Next i
 
         ' Returns the 1-based case number to start the next page with, or 0 when no case is left.
@@ -63,9 +67,9 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     CY = CY + 1
-                    ' The i < Counter test stops a page break after the last case, so no blank
-                    ' trailing page is asked for.
-                    If i < Counter And CY = pr_yn Then
+                    ' The i < k test stops a page break after the last case to print, so no
+                    ' blank trailing page is asked for.
+                    If i < k And CY = pr_yn Then
                         CY = 0
                         If pr_xn = 1 Or CX = 1 Then Return (i + 1)
                         CX = 1
