@@ -90,6 +90,16 @@ Public Class Part025Tests
     End Sub
 
     <Fact>
+    Public Sub TheAverageBondStressTakesTheLengthPastD()
+        Dim f = StartMain()
+        Fill(f, "A", "320") : f.txtDatf4.Text = "1000" : f.txtDatf5.Text = "1000" : f.chkFuchaku.Checked = True
+        f.btnCalc.PerformClick()
+        ' The bars run 1000 - 70 = 930 mm past the critical section, d = 420 of it unusable:
+        ' τa = ft db / (4 l) = 195 x 13 / (4 x 510) = 1.24 on both sides, over 0.8fa.
+        Assert.Equal({"1.24", "1.24", "0.76"}, {f.lblResf8.Text, f.lblResf16.Text, f.lblResf9.Text})
+    End Sub
+
+    <Fact>
     Public Sub EachBadInputAndEachWarningShowsItsMessage()
         Dim f = StartMain()
         Dim bad As (Action, String)() = {(Sub() f.txtDatf2.Text = "", "Lの値に誤りがある"), (Sub() f.txtDatf3.Text = "", "B0の値に誤りがある"),
@@ -217,6 +227,37 @@ Public Class Part025Tests
         h = StartMain()
         FileDialog(h.OpenFileDialog1, bin, h.btnOpen)
         Assert.Equal("甲2", h.cboTitle.Items(0))
+    End Sub
+
+    <Fact>
+    Public Sub TheOldFormatGetsTheEditsOfTheCaseShown()
+        Dim old = Path.Combine(Path.GetTempPath(), "p025edit.R11")
+        Dim f = StartMain()
+        Fill(f, "甲", "320") : f.btnPutData.PerformClick()
+        Fill(f, "乙", "400") : f.btnPutData.PerformClick()
+        f.btnBefore.PerformClick()
+        f.txtDatf0.Text = "450"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        g.btnNext.PerformClick()
+        Assert.Equal({"乙", "450"}, {g.txtTitle.Text, g.txtDatf0.Text})
+    End Sub
+
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesOpen()
+        Dim xml = Path.Combine(Path.GetTempPath(), "p025cut.xml")
+        ' The file breaks off after its first record.
+        File.WriteAllText(xml, "<?xml version=""1.0"" encoding=""utf-8""?><連続基礎の設計><Record><Name>X</Name><NL>100</NL></Record><Rec")
+        Dim f = StartMain()
+        Fill(f, "甲", "320") : f.btnPutData.PerformClick()
+        Fill(f, "乙", "400") : f.btnPutData.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, xml, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+        Assert.Equal({"甲", "乙", "新しいデータ"}, f.cboTitle.Items.Cast(Of String))
+        f.btnBefore.PerformClick()
+        Assert.Equal({"乙", "400", "2 / 2"}, {f.txtTitle.Text, f.txtDatf0.Text, f.lblDataNum.Text})
     End Sub
 
     <Fact>
