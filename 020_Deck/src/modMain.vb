@@ -724,6 +724,8 @@ Module modMain
         Call PrintShape(g)
         cur_y = y
         pr_gap = moji_drop
+        font_1.Dispose()
+        font_m.Dispose()
 
 	End Sub
 	
@@ -881,6 +883,7 @@ Module modMain
 			Call PrintLine(g, dy - 12, yl(0), dy - 12, hcd, 0, 0)
 			
 		End If
+		font_s.Dispose()
 		
 	End Sub
 	
