@@ -377,6 +377,10 @@ Partial Public Class frmMain
             End Using
             If CurData <= Counter Then GetOneData(CurData - 1)
             DataChanged = 0
+            If aPath <> RecentFile Then
+                PutRecentFile(aPath)
+                RecentFile = aPath
+            End If
             Return 1
         Catch ex As Exception
             ShowError(8)
