@@ -395,6 +395,9 @@ Partial Public Class frmMain
 
     '開いたファイルのデータを表示する
     Friend Sub OpenFile(ByVal aPath As String)
+        ' A failed read gives back the cases that were open before.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         If FileToData(aPath) > 0 Then
             AfterEdit()
             DataChanged = 0
@@ -402,6 +405,9 @@ Partial Public Class frmMain
             CurName = Path.GetFileNameWithoutExtension(aPath)
             SetTitleBar()
             If Counter > 0 Then cboTitle.SelectedIndex = 0
+        Else
+            Data = oldData
+            Counter = oldCounter
         End If
     End Sub
 #End Region
