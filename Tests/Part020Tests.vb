@@ -187,6 +187,21 @@ Public Class Part020Tests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesOpen()
+        Dim xml = Path.Combine(dir, "cut.xml")
+        ' The file breaks off after its first record.
+        File.WriteAllText(xml, "<?xml version=""1.0"" encoding=""utf-8""?><デッキ床の設計><Record><Name>X</Name></Record><Rec")
+        Dim f = StartMain()
+        Fill(f, "甲") : f.btnPutData.PerformClick()
+        Fill(f, "乙") : f.btnPutData.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, xml, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました 甲,乙,新しいデータ", Messages.Last() & " " & Titles(f))
+        f.btnBefore.PerformClick()
+        Assert.Equal("乙 2 / 2 " & OK, String.Join(" ", f.txtTitle.Text, f.lblDataNum.Text, R(f)))
+    End Sub
+
     ' 構造スラブ also carries its topping S and γ in the dead load: they go through the XML file.
     <Fact>
     Public Sub XmlKeepsTheToppingOfAStructuralSlab()
