@@ -174,6 +174,21 @@ Public Class Part023Tests
     End Sub
 
     <Fact>
+    Public Sub AFailedOpenKeepsTheCasesOpen()
+        Dim xml = Path.Combine(Path.GetTempPath(), "p023cut.xml")
+        ' The file breaks off after its first record.
+        File.WriteAllText(xml, "<?xml version=""1.0"" encoding=""utf-8""?><場所打ち杭の設計><Record><Name>X</Name></Record><Rec")
+        Dim f = StartMain()
+        Fill(f, "P1", "1500") : f.btnPutData.PerformClick()
+        Fill(f, "P2", "1000") : f.btnPutData.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, xml, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました P1,P2,新しいデータ", Messages.Last() & " " & Titles(f))
+        f.btnBefore.PerformClick()
+        Assert.Equal("P2 1000 2 / 2", String.Join(" ", f.txtTitle.Text, f.txtDatf3.Text, f.lblDataNum.Text))
+    End Sub
+
+    <Fact>
     Public Sub PreviewShowsTheReportAndPrintingIsRefused()
         Dim f = StartMain()
         Fill(f, "P1", "1500") : f.btnPutData.PerformClick()
