@@ -1,5 +1,5 @@
 ''' <summary>
-''' L / d 低減値の登録: the user's 5 x 14 L/d table (rows for the rounded L/d 9 to 5, columns for
+''' L / d 低減値の登録: the user's 5 x 14 L/d table (rows for L/d 9 to 5, columns for
 ''' the shaft diameter 700 to 2000 mm) that SetUserLd reads when cboOpt4 is 登録値. OK writes it as
 ''' section CONTENTS_ID of the user file, in the header-and-block layout of 003_UserShape's RCS8.tbl.
 ''' </summary>
