@@ -632,7 +632,13 @@ Partial Public Class MainForm
 		End If
 
 		If IsXml(aPath) Then
-			Return DataToXml(aPath)
+			If DataToXml(aPath) = 0 Then Return 0
+			DataChanged = 0
+			If aPath <> RecentFile Then
+				PutRecentFile(aPath)
+				RecentFile = aPath
+			End If
+			Return 1
 		End If
 
 		Try
