@@ -605,6 +605,7 @@ Partial Public Class MainForm
 
         If err_num <> 0 Then
             RCS8.ShowWarning(6)
+            frm.Dispose()
             Exit Sub
         End If
 
