@@ -825,6 +825,13 @@ Set_Membs:
             ' The controls' data is reloaded from the buffer after the XML export.
             i = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If (i > 0) Then
+                DataChanged = 0
+                If (aPath <> RecentFile) Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return i
         End If
 
