@@ -150,6 +150,7 @@ Partial Public Class frmMain
             Select Case ShowConfirm(1)
                 Case 0 '保存する
                     mnuSave_Click(sender, e)
+                    If (DataChanged > 0) Then e.Cancel = True
                 Case -1 '保存キャンセル
                     e.Cancel = True
                     Exit Sub
