@@ -312,6 +312,11 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
+        If (CurMode > 0) Then
+            ' 表示されているデータを更新
+            PutCurData()
+        End If
+
         If (DataToOldFile(SaveFileDialog1.FileName) <= 0) Then Exit Sub
 
         ' タイトルバーにデータ名を表示
