@@ -353,7 +353,7 @@ Partial Public Class frmMain
         Dim flag As Integer
         Dim i As Integer
 
-        If (Counter = 0) Then Exit Sub
+        If (Counter = 0) Then tmpForm.Dispose() : Exit Sub
 
         If (CurMode > 0) Then
             ' 表示されているデータを更新
@@ -487,7 +487,7 @@ Partial Public Class frmMain
         Dim i As Integer
 
         ' データがない場合
-        If (Counter = 0) Then Exit Sub
+        If (Counter = 0) Then tmpForm.Dispose() : Exit Sub
 
         tmpForm.m_Count = Counter
         ReDim tmpForm.m_Title(Counter)
@@ -517,7 +517,7 @@ Partial Public Class frmMain
         Dim num As Integer
 
         ' データがない場合
-        If (Counter = 0) Then Exit Sub
+        If (Counter = 0) Then tmpForm.Dispose() : Exit Sub
 
         tmpForm.m_Job = 1
         tmpForm.m_Count = Counter
@@ -600,7 +600,7 @@ Partial Public Class frmMain
         Dim FilePath As String
 
         ' データがない場合
-        If (Counter = 0) Then Exit Sub
+        If (Counter = 0) Then tmpForm.Dispose() : Exit Sub
 
         tmpForm.m_Count = Counter
         ReDim tmpForm.m_Title(Counter)
