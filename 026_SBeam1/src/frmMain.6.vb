@@ -22,10 +22,18 @@ Partial Public Class frmMain
         Dim chk_id3 As Short = 2901     '古いバージョン…Ver7.0可変用
         Dim chk_id4 As Short = 3001     'ToolsVerup2008必須
         Dim lp As Integer
+        ' A failed load puts back the cases held before it, so that Counter, Data and the title
+        ' list still agree. The loaders replace Data by ReDim Preserve, so oldData stays intact.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             lp = XmlToData(aPath)
-            DataChanged = 0
+            If lp > 0 Then
+                DataChanged = 0
+            Else
+                Data = oldData : Counter = oldCounter
+            End If
             Return lp
         End If
         Try
@@ -50,6 +58,7 @@ Partial Public Class frmMain
                         DataChanged = 0
                         Return 1
                     Else
+                        Data = oldData : Counter = oldCounter
                         Return 0
                     End If
                 ElseIf chk = GetDataID(2, 1) + 100 Then
@@ -57,6 +66,7 @@ Partial Public Class frmMain
                         DataChanged = 0
                         Return 1
                     Else
+                        Data = oldData : Counter = oldCounter
                         Return 0
                     End If
                 Else
@@ -116,6 +126,7 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
