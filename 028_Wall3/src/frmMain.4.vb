@@ -363,6 +363,13 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             iRet = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If iRet > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return iRet
         End If
         Try
