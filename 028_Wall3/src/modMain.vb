@@ -634,6 +634,7 @@ rewrite_f:
         ss(0) = ss(0) & ", pw = " & (100.0R * resf(42)).ToString("#0.00") & "% )"
         Print_1(g, font1, 15.0#, s2 + 2.0#, ss(0))
 
+        font1.Dispose()
     End Sub
     '*****************************************
     '
