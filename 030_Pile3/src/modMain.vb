@@ -883,6 +883,8 @@ NEXT_Renamed:
         s(0) = "単位  杭径：mm, M0･Mmax：kN･m, lm：m, y0：mm, Qd：kN, τ：N/mm2"
         Call RCS8.Print_1(g, ifnt, r2 + 0.5, 4, s(0))
 
+        ifnt.Dispose()
+        ifnt2.Dispose()
     End Sub
 
     '===============================
