@@ -512,6 +512,7 @@ Module modMain
         RCS8.Print_1(g, pr_ft1, 13, 4, "( " + ss(0) + ss(1) + ss(2) + ss(3) + ss(4) + " )")
         ss(0) = "せん断ひび割れ強度 Vc = " + resf(55).ToString("#####0") + "kN"
         RCS8.Print_1(g, pr_ft1, 14, 4, ss(0))
+        pr_ft1.Dispose()
     End Sub
 
     Public Sub WriteXml(ByVal sw As StreamWriter)
