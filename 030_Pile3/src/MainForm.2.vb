@@ -390,7 +390,13 @@ Partial Public Class MainForm
 
         'xmlファイルで保存
         If IsXml(aPath) = True Then
-            Return DataToXml(aPath)
+            If DataToXml(aPath) = 0 Then Return 0
+            DataChanged = 0
+            If aPath <> RecentFile Then
+                PutRecentFile(aPath)
+                RecentFile = aPath
+            End If
+            Return 1
         End If
 
         Try
