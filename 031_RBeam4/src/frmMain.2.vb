@@ -476,10 +476,18 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim nCount, nCount1 As Int16
         Dim i As Integer
+        ' A failed load puts back the cases held before it, so that Counter, Data and the title
+        ' list still agree. The loaders replace Data by ReDim Preserve, so oldData stays intact.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then
+                DataChanged = 0
+            Else
+                Data = oldData : Counter = oldCounter
+            End If
             Exit Function
         End If
         Try
@@ -503,6 +511,7 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
