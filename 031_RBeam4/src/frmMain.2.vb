@@ -594,8 +594,13 @@ Partial Public Class frmMain
 
         n = 0
         j = 0
+        ' e_dat is the last flagged case that was calculated, so a full page is followed by
+        ' another only when something is left to print on it.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then e_dat = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then e_dat = i
+            End If
         Next
         For i = nodata To e_dat
             If pr_flag(i) = 1 Then
@@ -603,7 +608,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     j += 1
-                    If i < Counter And j = pr_yn Then
+                    If i < e_dat And j = pr_yn Then
                         j = 0
                         If pr_xn = 1 Or n = 1 Then
                             Return i + 1
