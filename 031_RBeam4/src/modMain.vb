@@ -699,6 +699,8 @@ Module modMain
                             dati(10) = XmlMod.GetIntAttr(reader, "ID")
                         Case "付着破壊の考慮"
                             dati(11) = XmlMod.GetIntAttr(reader, "ID")
+                        Case "スタラップ筋材料"
+                            datf(5) = XmlMod.GetFloatAttr(reader, "かぶり厚")
                     End Select
                 ElseIf reader.NodeType = XmlNodeType.Text Then
                     s = reader.Value
