@@ -612,7 +612,7 @@ Partial Public Class frmMain
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
         Dim frmPrev As New frmPreview
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frmPrev.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1
@@ -706,7 +706,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub mnuCopyData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopyData.Click
         Dim frm As New frmCopyData
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frm.Dispose() : Exit Sub
         frm.m_Count = Counter
         ReDim frm.m_Title(Counter)
         For i As Integer = 0 To Counter - 1
@@ -724,7 +724,7 @@ Partial Public Class frmMain
         Dim name As String
         Dim cnt As Integer
         Dim frm As New frmSelectData
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frm.Dispose() : Exit Sub
         frm.m_Job = 1
         frm.m_Count = Counter
         ReDim frm.m_Title(Counter)

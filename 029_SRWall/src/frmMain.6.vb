@@ -37,7 +37,7 @@ Partial Public Class frmMain
         Dim mySort As frmSortData
 
         mySort = New frmSortData
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then mySort.Dispose() : Exit Sub
 
         mySort.m_Count = Counter
         ReDim mySort.m_Title(Counter)
