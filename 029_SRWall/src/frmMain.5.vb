@@ -592,6 +592,7 @@ Partial Public Class frmMain
                 ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = Path.GetFileNameWithoutExtension(CurPath)
