@@ -363,19 +363,22 @@ Partial Public Class frmMain
         x_cnt = 0
         y_cnt = 0
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then j = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then j = i
+            End If
         Next i
-        ' j is the last flagged index. Example: with pr_yn = 3 and pr_xn = 2, a page holds six
-        ' records in two columns. After the sixth, i + 1 is returned.
+        ' j is the last flagged index that was calculated. Example: with pr_yn = 3 and pr_xn = 2,
+        ' a page holds six records in two columns. After the sixth, i + 1 is returned.
         For i = data_cnt To j
             If pr_flag(i) = 1 Then
                 GetOneData(i - 1)
                 If err_num = 0 Then
                     PrintData(g)
                     y_cnt += 1
-                    ' The last record never starts a new page, so no empty trailing page is
-                    ' produced.
-                    If i < Counter And y_cnt = pr_yn Then
+                    ' The last record to print never starts a new page, so no empty trailing
+                    ' page is produced.
+                    If i < j And y_cnt = pr_yn Then
                         y_cnt = 0
                         If pr_xn = 1 Or x_cnt = 1 Then
                             Return i + 1
