@@ -75,9 +75,17 @@ Partial Public Class frmMain
         Dim flag_a = CShort(3610)
         Dim flag_b = CShort(3510)
         Dim flag_c = CShort(3706)
+        ' A failed load puts back the cases held before it, so that Counter, Data and the title
+        ' list still agree. The loaders replace Data by ReDim Preserve, so oldData stays intact.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         If IsXml(aPath) Then
             Dim ret As Integer = XmlToData(aPath)
-            DataChanged = 0
+            If ret > 0 Then
+                DataChanged = 0
+            Else
+                Data = oldData : Counter = oldCounter
+            End If
             Return ret
         End If
         Try
@@ -107,6 +115,8 @@ Partial Public Class frmMain
                 If OldFileToData(aPath) > 0 Then
                     DataChanged = 0
                     FileToData = 1
+                Else
+                    Data = oldData : Counter = oldCounter
                 End If
             Else
                 FileClose(1)
@@ -123,6 +133,7 @@ Partial Public Class frmMain
             Return FileToData
         Catch
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
