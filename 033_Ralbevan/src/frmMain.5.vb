@@ -164,14 +164,24 @@ Partial Public Class frmMain
 
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim recCount, datatype As Short
-        If IsXml(aPath) Then Return XmlToData(aPath)
+        ' A failed read puts back the cases held before it (the readers replace Data by
+        ' ReDim Preserve), so that Counter, Data and the title list still agree.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
+        If IsXml(aPath) Then
+            FileToData = XmlToData(aPath)
+            If FileToData = 0 Then Data = oldData : Counter = oldCounter
+            Return FileToData
+        End If
         Try
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
             FileGet(1, recCount)
             FileGet(1, datatype)
             If datatype = 1905 Then
                 FileClose(1)
-                Return OldFileToData(aPath)
+                FileToData = OldFileToData(aPath)
+                If FileToData = 0 Then Data = oldData : Counter = oldCounter
+                Return FileToData
             ElseIf datatype <> GetDataID(JOB_ID1, JOB_ID2) Then
                 FileClose(1)
                 ShowError(2)
@@ -191,6 +201,7 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
