@@ -298,6 +298,10 @@ Partial Public Class frmMain
             ret = ShowConfirm(1)
             If ret = 0 Then
                 mnuSave_Click(sender, e)
+                If DataChanged > 0 Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
             ElseIf ret < 0 Then
                 e.Cancel = True
                 Exit Sub
