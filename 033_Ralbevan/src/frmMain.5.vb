@@ -67,8 +67,13 @@ Partial Public Class frmMain
         cur_y = origin_y
         PrintPageNum(g, pr_page_count)
         If pr_page_count = 1 Then PrintCaption(g)
+        ' i2 is the last flagged case that was calculated, so a full page is followed by another
+        ' only when something is left to print on it.
         For i As Integer = 1 To Counter
-            If pr_flag(i) = 1 Then i2 = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then i2 = i
+            End If
         Next
         For i As Integer = pr_data_count To i2
             If pr_flag(i) = 1 Then
@@ -76,7 +81,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     i3 += 1
-                    If i < Counter And i3 = pr_yn Then
+                    If i < i2 And i3 = pr_yn Then
                         i3 = 0
                         If pr_xn = 1 Or i4 = 1 Then Return i + 1
                         i4 = 1
