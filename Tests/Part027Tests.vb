@@ -118,9 +118,10 @@ Public Class Part027Tests
         Dim f = StartMain() : CastInPlace(f)
         f.btnCalc.PerformClick()
         Assert.Equal(CAST, Rows(f.lvPile1))
-        ' A bulb of 2000: R1 on its area with β 0.94, Ra2 250 per m2 of it, and the 2000 column.
+        ' A bulb of 2000: R1 on its area with β 0.94; its L/d of 4.7 is below the table's 5, so
+        ' the reduction, Ra1 and Ra2 stay blank.
         Add(Of frmPileData1)(f, {"1500", "2000", "0.8", ""}) : f.mnuCalc.PerformClick()
-        Assert.Equal(CAST & " | 1500,2000,0.80,5906,572,247,6231,4.7,933,4984,5537,", Rows(f.lvPile1))
+        Assert.Equal(CAST & " | 1500,2000,0.80,5906,572,247,6231,4.7,,,,", Rows(f.lvPile1))
         ' RALBEVAN B driven, 400 with 1 joint: Ra1 by class, 5 % less per joint; Ra2 by diameter.
         f.cboOpt0.SelectedIndex = 2 : f.cboOpt2.SelectedIndex = 1 : f.txtDatq7.Text = "10"
         Add(Of frmPileData2)(f, {"400", "1", ""}) : f.btnCalc1.PerformClick()
