@@ -133,6 +133,16 @@ Public Class Part027Tests
     End Sub
 
     <Fact>
+    Public Sub AFractionalLdTakesItsShareOfTheStepToTheNextRow()
+        Dim f = StartMain()
+        ' L 9.6 m on d 1000: L/d 9.6 lies 0.6 of the way from row 9 (80) to no reduction at 10.
+        Fill(f, "40", "1", "10", "8", "50", "4", "20", "9.6")
+        Add(Of frmPileData1)(f, {"1000", "", "1", ""})
+        f.btnCalc.PerformClick()
+        Assert.Equal("9.6,32,1801,1968", String.Join(",", Rows(f.lvPile1).Split(","c).Skip(7).Take(4)))
+    End Sub
+
+    <Fact>
     Public Sub EachBadInputShowsItsMessage()
         Dim f = StartMain()
         Dim bad As New Dictionary(Of String, Action) From {
@@ -250,5 +260,20 @@ Public Class Part027Tests
         Assert.False(f.IsDisposed)
         MessageAnswer = DialogResult.Yes : f.mnuExit.PerformClick()
         Assert.Equal("True データの保存を行わずに終了してもよろしいですか？", f.IsDisposed & " " & Messages(0))
+    End Sub
+
+    <Fact>
+    Public Sub ExitStaysOpenUntilTheSaveChosenThereIsWritten()
+        Dim f = StartMain() : CastInPlace(f) : f.txtDatq0.Text = "61" : f.btnCalc.PerformClick()
+        Dim xml As String = Path.Combine(dir, "exit.xml")
+        ' Save chosen (No) while an input error keeps the data from being saved: nothing is written
+        ' and the form stays.
+        MessageAnswer = DialogResult.No
+        FileDialog(f.SaveFileDialog1, xml, f.mnuExit)
+        Assert.Equal("False False", f.IsDisposed & " " & File.Exists(xml))
+        ' Calculated, the XML written at the close lets it close.
+        f.txtDatq0.Text = "40" : f.btnCalc.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuExit)
+        Assert.Equal("True True", f.IsDisposed & " " & File.Exists(xml))
     End Sub
 End Class
