@@ -145,6 +145,49 @@ Public Class Part026Tests
     End Sub
 
     <Fact>
+    Public Sub AnAngleKeepsItsBendingRatioUnderAxialCompression()
+        Dim f = StartMain()
+        PutCase(f, "", False)
+        f.cboShape.SelectedIndex = 6 : f.cboMemb.SelectedIndex = f.cboMemb.Items.Count - 1
+        f.btnCalc.PerformClick()
+        Dim bending As String = f.lblResf6.Text
+        ' The bending ratio of an angle uses the same fibre distances with or without N.
+        f.txtDatf15.Text = "10" : f.btnCalc.PerformClick()
+        Assert.Equal(bending & " True", f.lblResf6.Text & " " & (f.lblResf7.Text <> ""))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TensionWithoutMomentGivesAPositiveRatio()
+        Dim f = StartMain()
+        f.txtDatf10.Text = "6" : f.chkJiju.Checked = False : f.chkStress.Checked = True
+        f.txtDatf13.Text = "0" : f.txtDatf14.Text = "0" : f.txtDatf15.Text = "-100"
+        f.cboMemb.SelectedIndex = 1
+        f.btnCalc.PerformClick()
+        Assert.Equal("", f.lblWarning.Text)
+        Assert.True(Double.Parse(f.lblResf7.Text) > 0, f.lblResf7.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AllSizesTableRefusesToChooseWithNoRowSelected()
+        Dim f = StartMain()
+        PutCase(f, "", False)
+        Dim memb As Integer = f.cboMemb.SelectedIndex
+        Dim seen As String = ""
+        WhenShown(Of SBeam1.frmShowAllMemb)(Sub(d)
+                                                d.lvResult.Items(2).Selected = True
+                                                d.lvResult.Items(2).Selected = False
+                                                seen = d.btnSelect.Enabled.ToString()
+                                                d.btnSelect.PerformClick()
+                                                If d.Visible Then d.btnClose.PerformClick()
+                                            End Sub)
+        Click(f.LinkAllMemb)
+        Assert.Equal("False " & memb, seen & " " & f.cboMemb.SelectedIndex)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub DataCasesAreStoredBrowsedCopiedDeletedAndSorted()
         Dim f = StartMain()
         PutCase(f, "A") : PutCase(f, "B") : PutCase(f, "C")
@@ -233,6 +276,39 @@ Public Class Part026Tests
             Assert.Empty(Messages)
             g.Dispose()
         Next
+    End Sub
+
+    <Fact>
+    Public Sub OldFormatSaveKeepsTheEditOfTheCaseOnScreen()
+        Dim old As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p026old")).FullName, "o.s01")
+        File.Delete(old)
+        Dim f = StartMain()
+        PutCase(f, "甲") : PutCase(f, "乙")
+        f.cboTitle.SelectedIndex = 0 : f.txtTitle.Text = "丙"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        f.Dispose()
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal("丙,乙,新しいデータ", Titles(g))
+        g.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesHeldBefore()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p026bad")).FullName
+        Dim xml As String = Path.Combine(dir, "a.xml"), bad As String = Path.Combine(dir, "bad.xml")
+        File.Delete(xml)
+        Dim f = StartMain()
+        PutCase(f, "甲") : PutCase(f, "乙")
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The first record is whole; the file breaks after it.
+        Dim text As String = File.ReadAllText(xml)
+        File.WriteAllText(bad, text.Substring(0, text.IndexOf("</Record>") + 9) & "</wrong>")
+        FileDialog(f.OpenFileDialog1, bad, f.btnOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal("甲,乙,新しいデータ 乙 a - 小梁の設計", Titles(f) & " " & f.txtTitle.Text & " " & f.Text)
+        f.Dispose()
     End Sub
 
     <Fact>
