@@ -124,6 +124,17 @@ Public Class Part029Tests
     End Sub
 
     <Fact>
+    Public Sub TheSpanCheckTakesTheRightColumnAsTheLeftWhenTheyAreTheSame()
+        Dim f = StartMain() : Fill(f, "S") : f.chkSameCol.Checked = True
+        ' Two 600 deep columns fit a 1.4 m span, whatever the unused right depth says...
+        f.txtDatf11.Text = "1.4" : f.txtDatf19.Text = "900" : f.btnCalc.PerformClick()
+        Assert.Equal("|True", f.lblWarning.Text & "|" & (f.lblResf0.Text <> ""))
+        ' ...and do not fit 1 m, even with the right depth left empty.
+        f.txtDatf11.Text = "1" : f.txtDatf19.Text = "" : f.btnCalc.PerformClick()
+        Assert.Equal("柱せいの合計がスパン長を超える|" & NONE, f.lblWarning.Text & "|" & R(f))
+    End Sub
+
+    <Fact>
     Public Sub EachBadInputShowsItsMessage()
         Dim f = StartMain()
         Dim bad As New Dictionary(Of String, Action) From {
@@ -193,6 +204,31 @@ Public Class Part029Tests
             Assert.Equal(RESULT.Replace("750", "150"), R(g))
             Assert.Empty(Messages)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub OldFormatSaveKeepsTheEditOfTheCaseOnScreen()
+        Dim old As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p029")).FullName, "edit.P06")
+        File.Delete(old) : Dim f = StartMain() : Put(f, "A", "BB")
+        f.cboTitle.SelectedIndex = 0 : f.txtTitle.Text = "C"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain() : FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal("C,BB,新しいデータ", Titles(g))
+    End Sub
+
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesHeldBefore()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p029")).FullName
+        Dim xml = Path.Combine(dir, "whole.xml"), bad = Path.Combine(dir, "bad.xml")
+        File.Delete(xml) : Dim f = StartMain() : Put(f, "A", "BB")
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The first record is whole; the file breaks after it.
+        Dim text As String = File.ReadAllText(xml)
+        File.WriteAllText(bad, text.Substring(0, text.IndexOf("</Record>") + 9) & "</wrong>")
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal("A,BB,新しいデータ|BB|200", Titles(f) & "|" & f.txtTitle.Text & "|" & f.txtDatf110.Text)
     End Sub
 
     <Fact>
