@@ -212,6 +212,36 @@ Public Class Part031Tests
     End Sub
 
     <Fact>
+    Public Sub XmlKeepsTheCover()
+        Dim p = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p031x")).FullName, "cover.xml")
+        File.Delete(p)
+        Dim f = StartMain()
+        Fill(f, "G1", "400") : f.txtDatf5.Text = "50" : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, p, f.mnuName)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, p, g.btnOpen)
+        Assert.Equal("G1 50", g.txtTitle.Text & " " & g.txtDatf5.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesHeldBefore()
+        Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p031x")).FullName
+        Dim xml = Path.Combine(dir, "whole.xml"), bad = Path.Combine(dir, "bad.xml")
+        File.Delete(xml)
+        Dim f = StartMain()
+        Fill(f, "G1", "400") : f.btnPutData.PerformClick()
+        Fill(f, "G2", "500") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The first record is whole; the file breaks after it.
+        Dim text As String = File.ReadAllText(xml)
+        File.WriteAllText(bad, text.Substring(0, text.IndexOf("</Record>") + 9) & "</wrong>")
+        FileDialog(f.OpenFileDialog1, bad, f.btnOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal("G1,G2,新しいデータ|G2|500", String.Join(",", f.cboTitle.Items.Cast(Of String)) & "|" & f.txtTitle.Text & "|" & f.txtDatf0.Text)
+    End Sub
+
+    <Fact>
     Public Sub PreviewShowsTheReportAndPrintingIsRefused()
         Dim f = StartMain()
         Fill(f, "G1", "400") : f.btnPutData.PerformClick()
