@@ -153,6 +153,24 @@ Public Class Part028Tests
     End Sub
 
     <Fact>
+    Public Sub AFailedOpenKeepsTheCasesHeldBefore()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p028bad")).FullName
+        Dim xml As String = Path.Combine(dir, "whole.xml"), bad As String = Path.Combine(dir, "bad.xml")
+        File.Delete(xml)
+        Dim f = StartMain()
+        Fill(f, "W1", "1000", "500") : f.btnPutData.PerformClick()
+        Fill(f, "W2", "", "800") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The first record is whole; the file breaks after it.
+        Dim text As String = File.ReadAllText(xml)
+        File.WriteAllText(bad, text.Substring(0, text.IndexOf("</Record>") + 9) & "</wrong>")
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal({"W1,W2,新しいデータ", "W2", "800"}, {Titles(f), f.txtTitle.Text, f.txtDatf3.Text})
+    End Sub
+
+    <Fact>
     Public Sub SingleWallBarsComeBackFromTheXmlFile()
         Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p028single")).FullName, "s.xml")
         Dim f = StartMain()
