@@ -168,6 +168,23 @@ Public Class Part033Tests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesHeldBefore()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p033bad")).FullName
+        Dim xml = Path.Combine(dir, "whole.xml"), bad = Path.Combine(dir, "bad.xml")
+        File.Delete(xml)
+        Dim f = StartMain()
+        Fill(f, "P1") : f.btnPutData.PerformClick() : Fill(f, "P2", "200") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        ' The first record is whole; the file breaks after it.
+        Dim text As String = File.ReadAllText(xml)
+        File.WriteAllText(bad, text.Substring(0, text.IndexOf("</Record>") + 9) & "</wrong>")
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal("P1,P2,新しいデータ P2 200", Titles(f) & " " & f.txtTitle.Text & " " & f.txtDatf8.Text)
+    End Sub
+
     ' A 030_Pile3 .R07 file: two piles 500 x 80 and 450 x 70 (dati(i, 0/1)), Q res2(i,5), M0/Mmax res2(i,7/8).
     Private Function Pile3File(ByVal kind As Integer) As String
         Dim p As String = Path.Combine(Path.GetTempPath(), "p033pile3.R07")
