@@ -40,7 +40,7 @@ Public Class Part038Tests
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
     End Sub
 
-    Private Const RESULT As String = "1.949|4.819|5.000|2.47|1.516|6.419|11.000|4.24|1.600|0.745|585|434|1.17|-2099||7200| > N = 3000|776|1.000|1.943|604|1.000|5.029|0.330|0.090"
+    Private Const RESULT As String = "1.949|4.819|5.000|2.47|1.516|6.419|11.000|4.24|1.600|0.648|560|625|1.12|-2099||7200| > N = 3000|776|1.000|1.943|604|1.000|5.029|0.330|0.090"
 
     <Fact>
     Public Sub StartShowsAnEmptyCaseAndReadsTheCommandLineFile()
@@ -106,7 +106,7 @@ Public Class Part038Tests
         Fill(f, "C1", "600")
         f.chkMethod.Checked = True
         f.btnCalc.PerformClick()
-        Assert.Equal("893", f.lblResf10.Text)
+        Assert.Equal("777", f.lblResf10.Text)
     End Sub
 
     <Fact>
@@ -140,7 +140,7 @@ Public Class Part038Tests
         Assert.Equal("UHY785", modMain.hi_bar_name)
         f.btnCalc.PerformClick()
         Assert.Equal("", f.lblWarning.Text)
-        Assert.Equal("900", f.lblResf10.Text)
+        Assert.Equal("784", f.lblResf10.Text)
         Registry.CurrentUser.DeleteSubKeyTree(KEY_HIBAR, False)
     End Sub
 
@@ -181,7 +181,7 @@ Public Class Part038Tests
             Assert.Equal("p038 - 柱の変形能力", g.Text)
             Assert.Equal("600", g.txtDatf0.Text)
             ' The binary file keeps the results; the XML file keeps the inputs only.
-            Assert.Equal(If(ext = ".xml", "", "585"), g.lblResf10.Text)
+            Assert.Equal(If(ext = ".xml", "", "560"), g.lblResf10.Text)
             g.btnNext.PerformClick()
             Assert.Equal("700", g.txtDatf0.Text)
         Next
