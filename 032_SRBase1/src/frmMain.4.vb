@@ -635,6 +635,13 @@ Partial Public Class frmMain
             Dim sts As Integer
             sts = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If sts > 0 Then
+                DataChanged = 0
+                If Not aPath = RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return sts
         End If
 
