@@ -534,11 +534,12 @@ Partial Public Class frmMain
 
     Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Counter > 0 And DataChanged > 0 Then
-            ' 0 saves and then closes, -1 keeps the form open, and any other answer closes without
-            ' saving.
+            ' 0 saves and then closes (the form stays open when the save is cancelled or fails),
+            ' -1 keeps the form open, and any other answer closes without saving.
             Select Case ShowConfirm(1)
                 Case 0
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True
                     Exit Sub
