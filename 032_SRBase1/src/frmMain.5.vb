@@ -411,8 +411,8 @@ Partial Public Class frmMain
                     ' After pr_yn records, a single-column layout (pr_xn = 1) ends the page.
                     ' Otherwise a second column of pr_yn follows first. For example, with pr_xn =
                     ' 2 and pr_yn = 3, page 1 holds records 1 to 6 and returns 7. No break is made
-                    ' after the last record.
-                    If i < Counter And ld = pr_yn Then
+                    ' after the last flagged record.
+                    If i < k And ld = pr_yn Then
                         ld = 0
                         If (pr_xn = 1 Or give_up = 1) Then
                             Return i + 1
