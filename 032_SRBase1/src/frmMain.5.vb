@@ -659,6 +659,9 @@ Partial Public Class frmMain
                 ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then
+                PutCurData()
+            End If
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = IO.Path.GetFileNameWithoutExtension(CurPath)
