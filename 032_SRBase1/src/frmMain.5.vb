@@ -684,7 +684,7 @@ Partial Public Class frmMain
         Dim f As New frmPreview
         Dim i, j As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then f.Dispose() : Exit Sub
 
         '未書き込みデータがあれば
         If CurMode > 0 Then PutCurData()
