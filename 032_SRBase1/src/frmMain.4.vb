@@ -696,6 +696,8 @@ Partial Public Class frmMain
         Dim sr() As Double
         Dim iArr() As Integer
         Dim noArr() As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -772,6 +774,9 @@ Partial Public Class frmMain
             ReDim noArr(0)
             noArr(0) = 1
             FileClose(noArr)
+            ' A failed read keeps the cases that were loaded before.
+            Data = oldData
+            Counter = oldCounter
 
             ' Open and read failures report error 1; an unknown data ID reports error 2.
             ShowError(1)
