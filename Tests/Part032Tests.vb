@@ -366,4 +366,34 @@ Public Class Part032Tests
         g.mnuExit.PerformClick()
         Assert.True(g.IsDisposed)
     End Sub
+
+    ' A damaged file of each format fails to open and leaves the cases loaded before as they were.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesLoaded()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "p032bad")
+        Directory.CreateDirectory(dir)
+        Dim bin = Path.Combine(dir, "b.P03"), old = Path.Combine(dir, "o.P03"), xml = Path.Combine(dir, "a.xml")
+        Dim f = StartMain()
+        Put(f, "Z", "ZZ")
+        FileDialog(f.SaveFileDialog1, bin, f.btnSave)
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        For Each p In {bin, old}
+            Dim b = File.ReadAllBytes(p)
+            File.WriteAllBytes(p, b.Take(b.Length - 10).ToArray())
+        Next
+        Dim x = File.ReadAllText(xml)
+        File.WriteAllText(xml, x.Substring(0, x.LastIndexOf("<Record")) & "</Record>")
+        Dim g = StartMain()
+        Put(g, "A", "BB", "CCC")
+        MessageAnswer = DialogResult.Yes
+        For Each p In {bin, old, xml}
+            FileDialog(g.OpenFileDialog1, p, g.btnOpen)
+            Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            g.cboTitle.SelectedIndex = 2
+            Assert.Equal("A,BB,CCC,新しいデータ|CCC|300", Titles(g) & "|" & g.txtTitle.Text & "|" & g.txtDatf110.Text)
+            g.cboTitle.SelectedIndex = 0
+            Assert.Equal("A|100", g.txtTitle.Text & "|" & g.txtDatf110.Text)
+        Next
+    End Sub
 End Class
