@@ -396,4 +396,19 @@ Public Class Part032Tests
             Assert.Equal("A|100", g.txtTitle.Text & "|" & g.txtDatf110.Text)
         Next
     End Sub
+
+    ' The edit of a stored case still on screen goes into an old-format file too.
+    <Fact>
+    Public Sub SaveInTheOldFormatKeepsTheShownEdit()
+        Dim p As String = Path.Combine(Path.GetTempPath(), "p032edit.P03")
+        File.Delete(p)
+        Dim f = StartMain()
+        Put(f, "A", "BB")
+        f.cboTitle.SelectedIndex = 0
+        f.txtDatf110.Text = "400"
+        FileDialog(f.SaveFileDialog1, p, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, p, g.btnOpen)
+        Assert.Equal("A,BB,新しいデータ|A|400", Titles(g) & "|" & g.txtTitle.Text & "|" & g.txtDatf110.Text)
+    End Sub
 End Class
