@@ -226,6 +226,8 @@ Partial Public Class frmMain
         Dim nDataSubVersion As Short = 2703
         Dim n As Integer
         Dim i As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -299,6 +301,9 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            ' A failed read keeps the cases that were loaded before.
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = False
         End Try
@@ -315,6 +320,7 @@ Partial Public Class frmMain
         Dim nMag As Short
         Dim nTmp As Short
         Dim end_n As Integer
+        Dim oldData() As OneData = Data
 
         Try
             Call SetDefault()
@@ -436,6 +442,9 @@ Partial Public Class frmMain
             OldFileToData = 1
         Catch
             FileClose(1)
+            ' Counter is set only after the last case, so putting the old array back keeps the
+            ' cases loaded before.
+            Data = oldData
 
             ShowError(1)
             OldFileToData = False
@@ -645,6 +654,7 @@ Partial Public Class frmMain
 
         ResetShapeIndex(shape_index)
         Dim myReader As Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
 
         Try
             myReader = New Xml.XmlTextReader(aPath)
@@ -664,13 +674,18 @@ Partial Public Class frmMain
                     End If
                 End If
             End While
-            Counter = n
-            ' Keeps the spare slot past the last case, as in the other loaders.
-            InitData(n)
+            ' A file with no records leaves the cases loaded before.
+            If n > 0 Then
+                Counter = n
+                ' Keeps the spare slot past the last case, as in the other loaders.
+                InitData(n)
+            End If
             myReader.Close()
         Catch e As Exception
             ' The caller treats 0 as a failed load. A file with no records gives 0 as well.
             If myReader IsNot Nothing Then myReader.Close()
+            ' Counter keeps its value, so the old array goes back with it.
+            Data = oldData
             n = 0
             ShowError(1)
         End Try
