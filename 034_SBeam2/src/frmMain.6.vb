@@ -183,6 +183,7 @@ Partial Public Class frmMain
 			ret = ShowConfirm(1)
 			If ret = 0 Then
 				mnuSave_Click(sender, e)
+				If DataChanged > 0 Then e.Cancel = True
 			ElseIf ret = Not 0 Then
 				e.Cancel = True
 				Exit Sub
