@@ -320,6 +320,9 @@ Partial Public Class frmMain
 				ShowError(10)
 				Exit Sub
 			End If
+			If CurMode > 0 Then
+				PutCurData()
+			End If
 			ret = DataToOldFile(SaveFileDialog1.FileName)
 			If ret > 0 Then
 				CurPath = SaveFileDialog1.FileName
