@@ -348,6 +348,7 @@ Partial Public Class frmMain
 		Dim ret As Integer
 
 		If Counter = 0 Then
+			Dialog.Dispose()
 			Exit Sub
 		End If
 
