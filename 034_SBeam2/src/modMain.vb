@@ -874,6 +874,7 @@ Module modMain
                 Call Print_0(g, f, 0, 20 + chry, dat_name(k))
             End If
         Next
+        f.Dispose()
     End Sub
 
     Public Sub WriteXml(ByVal sw As StreamWriter)
