@@ -108,6 +108,18 @@ Public Class Part034Tests
         Assert.Equal("Lの値に誤りがある ", f.lblWarning.Text & " " & f.lblResf0.Text)
     End Sub
 
+    ' With the maximum-value option the weak-axis moment is read at the strong axis's critical
+    ' point; a two-sided weak-axis load doubles it, whatever the strong-axis load is.
+    <Fact>
+    Public Sub TwoSidedWeakAxisLoadDoublesItsMomentAtTheCriticalPoint()
+        StartMain()
+        f.txtDatf10.Text = "6" : f.chkJiju.Checked = False : f.radM1.Checked = True
+        EditLoad(0, 4, New String() {"3", "1"})
+        EditLoad(2, 4, New String() {"3", "1"}, True)
+        f.btnCalc.PerformClick()
+        Assert.Equal(" 13.5 27.0", f.lblWarning.Text & " " & f.lblResf7.Text & " " & f.lblResf1.Text)
+    End Sub
+
     <Fact>
     Public Sub AllMembersTableChoosesTheMember()
         StartMain()
