@@ -206,6 +206,35 @@ Public Class Part034Tests
         Next
     End Sub
 
+    ' A damaged file of each format fails to open and leaves the cases loaded before as they were.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesLoaded()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p034bad")).FullName
+        Dim bin As String = Path.Combine(dir, "a.s03"), xml As String = Path.Combine(dir, "a.xml"), old As String = Path.Combine(dir, "o.s03")
+        StartMain()
+        PutCase("Z") : PutCase("ZZ")
+        FileDialog(f.SaveFileDialog1, bin, f.btnSave)
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        For Each p In {bin, old}
+            Dim b = File.ReadAllBytes(p)
+            File.WriteAllBytes(p, b.Take(b.Length - 10).ToArray())
+        Next
+        Dim x = File.ReadAllText(xml)
+        File.WriteAllText(xml, x.Substring(0, x.LastIndexOf("<Record")) & "</Record>")
+        f.Dispose()
+        StartMain()
+        PutCase("A") : PutCase("B") : PutCase("C")
+        For Each p In {bin, old, xml}
+            FileDialog(f.OpenFileDialog1, p, f.btnOpen)
+            Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            f.cboTitle.SelectedIndex = 2
+            Assert.Equal("A,B,C,新しいデータ C", Titles() & " " & f.txtTitle.Text)
+            f.cboTitle.SelectedIndex = 0
+            Assert.Equal("A", f.txtTitle.Text)
+        Next
+    End Sub
+
     <Fact>
     Public Sub PreviewPrintsThePagesAndPrintingIsRefused()
         StartMain()
