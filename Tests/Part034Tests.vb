@@ -235,6 +235,22 @@ Public Class Part034Tests
         Next
     End Sub
 
+    ' The edit of a stored case still on screen goes into an old-format file too.
+    <Fact>
+    Public Sub SaveInTheOldFormatKeepsTheShownEdit()
+        Dim p As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p034edit")).FullName, "o.s03")
+        File.Delete(p)
+        StartMain()
+        PutCase("A") : PutCase("B")
+        f.cboTitle.SelectedIndex = 0
+        f.txtDatf10.Text = "8"
+        FileDialog(f.SaveFileDialog1, p, f.mnuNameOld)
+        f.Dispose()
+        StartMain()
+        FileDialog(f.OpenFileDialog1, p, f.btnOpen)
+        Assert.Equal("A,B,新しいデータ A 8", Titles() & " " & f.txtTitle.Text & " " & f.txtDatf10.Text)
+    End Sub
+
     <Fact>
     Public Sub PreviewPrintsThePagesAndPrintingIsRefused()
         StartMain()
