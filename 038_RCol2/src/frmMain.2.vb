@@ -479,6 +479,8 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim nCount, nCount1 As Int16
         Dim i As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
@@ -506,6 +508,9 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            ' A failed read keeps the cases that were loaded before.
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -545,6 +550,7 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
         Dim reader As System.Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
 
         GetBarMat(kei_mat)
         Try
@@ -560,11 +566,16 @@ Partial Public Class frmMain
                     End If
                 End If
             Loop
-            Counter = iCount
-            InitData(iCount)
+            ' A file with no records leaves the cases loaded before.
+            If iCount > 0 Then
+                Counter = iCount
+                InitData(iCount)
+            End If
             reader.Close()
         Catch ex As System.Exception
             If reader IsNot Nothing Then reader.Close()
+            ' Counter keeps its value, so the old array goes back with it.
+            Data = oldData
             iCount = 0
             ShowError(1)
         End Try
