@@ -688,7 +688,7 @@ Partial Public Class frmMain
         Dim bRet As Integer = 0
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then FormPreview.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1
