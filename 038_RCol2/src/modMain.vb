@@ -779,6 +779,8 @@ Module modMain
                             dati(7) = GetIntAttr(reader, "ID")
                         Case "付着破壊の考慮"
                             dati(10) = GetIntAttr(reader, "ID")
+                        Case "フープ筋材料"
+                            datf(7) = GetFloatAttr(reader, "かぶり厚")
                     End Select
 
                 ElseIf reader.NodeType = XmlNodeType.Text Then
