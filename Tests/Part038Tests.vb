@@ -195,6 +195,17 @@ Public Class Part038Tests
     End Sub
 
     <Fact>
+    Public Sub XmlFileKeepsTheCover()
+        Dim f = StartMain()
+        Fill(f, "C1", "600") : f.txtDatf7.Text = "50" : f.btnPutData.PerformClick()
+        Dim p = Path.Combine(Path.GetTempPath(), "p038cover.xml")
+        Assert.Equal(1, f.DataToFile(p))
+        Dim g = StartMain()
+        g.OpenFile(p)
+        Assert.Equal("C1 50", g.txtTitle.Text & " " & g.txtDatf7.Text)
+    End Sub
+
+    <Fact>
     Public Sub PreviewShowsTheReportAndPrintingIsRefused()
         Dim f = StartMain()
         Fill(f, "C1", "600") : f.btnPutData.PerformClick()
