@@ -205,6 +205,32 @@ Public Class Part038Tests
         Assert.Equal("C1 50", g.txtTitle.Text & " " & g.txtDatf7.Text)
     End Sub
 
+    ' A damaged file of each format fails to open and leaves the cases loaded before as they were.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesLoaded()
+        Dim f = StartMain()
+        Fill(f, "Z", "600") : f.btnPutData.PerformClick()
+        Fill(f, "ZZ", "700") : f.btnPutData.PerformClick()
+        Dim bin = Path.Combine(Path.GetTempPath(), "p038bad.R21"), xml = Path.Combine(Path.GetTempPath(), "p038bad.xml")
+        Assert.Equal(2, f.DataToFile(bin) + f.DataToFile(xml))
+        Dim b = File.ReadAllBytes(bin)
+        File.WriteAllBytes(bin, b.Take(b.Length - 10).ToArray())
+        Dim x = File.ReadAllText(xml)
+        File.WriteAllText(xml, x.Substring(0, x.LastIndexOf("<Record")) & "</Record>")
+        Dim g = StartMain()
+        For Each t In {"A", "B", "C"}
+            Fill(g, t, "600") : g.btnPutData.PerformClick()
+        Next
+        For Each p In {bin, xml}
+            g.OpenFile(p)
+            Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            g.cboTitle.SelectedIndex = 2
+            Assert.Equal("A,B,C,新しいデータ C", String.Join(",", g.cboTitle.Items.Cast(Of String)) & " " & g.txtTitle.Text)
+            g.cboTitle.SelectedIndex = 0
+            Assert.Equal("A", g.txtTitle.Text)
+        Next
+    End Sub
+
     <Fact>
     Public Sub PreviewShowsTheReportAndPrintingIsRefused()
         Dim f = StartMain()
