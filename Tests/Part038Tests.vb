@@ -144,6 +144,29 @@ Public Class Part038Tests
         Registry.CurrentUser.DeleteSubKeyTree(KEY_HIBAR, False)
     End Sub
 
+    ' A saved high-strength bar taken from the dialog's list fills all six values, the last too.
+    <Fact>
+    Public Sub ASavedHighStrengthBarFillsAllSixValues()
+        Dim f = StartMain()
+        WhenShown(Of frmHiBar)(Sub(d)
+                                   d.txtBarName.Text = "UHY785" : d.txtBar0.Text = "13" : d.txtBar1.Text = "1.267"
+                                   d.txtBar2.Text = "390" : d.txtBar3.Text = "785" : d.txtBar5.Text = "2.5"
+                                   d.btnOk.PerformClick()
+                               End Sub)
+        ClickLink(f.LinkHiBar)
+        Dim seen As String = ""
+        WhenShown(Of frmHiBar)(Sub(d)
+                                   d.txtBar3.Text = "" : d.txtBar5.Text = "9"
+                                   d.ListBox1.SelectedIndex = 0
+                                   ClickLink(d.LinkUse)
+                                   seen = d.txtBarName.Text & " " & d.txtBar3.Text & " " & d.txtBar5.Text
+                                   d.btnCancel.PerformClick()
+                               End Sub)
+        ClickLink(f.LinkHiBar)
+        Assert.Equal("UHY785 785 2.5", seen)
+        Registry.CurrentUser.DeleteSubKeyTree(KEY_HIBAR, False)
+    End Sub
+
     <Fact>
     Public Sub PutCaseComesBackUnchanged()
         Dim f = StartMain()
