@@ -1018,6 +1018,7 @@ Module modMain
         For i = 1 To 4
             PrintLine(g, (15 + 13 * i) * chrx, 3.0# * line_h, (15 + 13 * i) * chrx, 13.0# * line_h, 0, 1)
         Next i
+        pfont.Dispose()
     End Sub
 
     Public Sub WriteXml(ByVal sw As System.IO.StreamWriter)
