@@ -120,6 +120,7 @@ Partial Public Class frmMain
         SaveFileDialog1.FilterIndex = 1
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             If IsXml(SaveFileDialog1.FileName) Then ShowError(10) : Exit Sub
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = IO.Path.GetFileNameWithoutExtension(CurPath)
