@@ -164,7 +164,7 @@ Partial Public Class frmMain
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
         Dim fm As New frmPreview
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then fm.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1 : pr_data_count = 1
         ReDim pr_flag(Counter)
