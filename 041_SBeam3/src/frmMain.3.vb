@@ -190,6 +190,8 @@ Partial Public Class frmMain
         Dim t As Int16, n As Int16, n_old1 As Int16 = &HA32, n_old2 As Int16 = &HA91
         Dim i As Integer, j As Integer 'for loop
         Dim k As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
@@ -254,6 +256,9 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            ' A failed read keeps the cases that were loaded before.
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
@@ -264,6 +269,7 @@ Partial Public Class frmMain
         Dim i, j, k As Integer
         Dim nmax As Int16
         Dim n As Int16
+        Dim oldData() As OneData = Data
 
         Try
             Dim reinfo(4) As Double
@@ -350,6 +356,9 @@ Partial Public Class frmMain
             OldFileToData = 1
         Catch
             FileClose(1)
+            ' Counter is set only after the last record, so putting the old array back keeps the
+            ' cases loaded before.
+            Data = oldData
             ShowError(1)
             OldFileToData = 0
         End Try
@@ -512,6 +521,7 @@ Partial Public Class frmMain
         n = 0
         ResetShapeIndex(shape_index)
         Dim tr As System.Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
         Try
             tr = New System.Xml.XmlTextReader(aPath)
             ' Leaves external DTDs and entities unresolved while reading.
@@ -530,13 +540,16 @@ Partial Public Class frmMain
                     End If
                 End If
             Loop
-            ' The spare slot is created after the records. On an exception Counter keeps its old
-            ' value and 0 is returned.
-            Counter = n
-            InitData(n)
+            ' The spare slot is created after the records. On an exception, or with no records,
+            ' Counter and Data keep their old cases and 0 is returned.
+            If n > 0 Then
+                Counter = n
+                InitData(n)
+            End If
             tr.Close()
         Catch ex As Exception
             If tr IsNot Nothing Then tr.Close()
+            Data = oldData
             n = 0
             ShowError(1)
         End Try
@@ -571,6 +584,7 @@ Partial Public Class frmMain
         Dim line1, line2 As String
         Dim dat1(5), dat2(5) As Double
         Dim n, m As Integer, fileNo As Integer = 2
+        Dim oldData() As OneData = Data
         n = 0
         Dim x_index(5), y_index(5) As Integer
         x_index(0) = 6 : x_index(1) = 7 : x_index(2) = 8
@@ -601,12 +615,13 @@ Partial Public Class frmMain
             Loop
         Catch
             ShowError(1)
+            Data = oldData
             n = 0
         Finally
             FileClose(fileNo)
         End Try
-        ' Adds the spare slot. After a failure it shrinks Data to a single empty element.
-        InitData(n)
+        ' Adds the spare slot. After a failure, or with no records, Data keeps the old cases.
+        If n > 0 Then InitData(n)
         Return n
     End Function
 

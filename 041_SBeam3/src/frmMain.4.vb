@@ -136,8 +136,8 @@ Partial Public Class frmMain
             If DataChanged > 0 Then
                 If ShowConfirm(2) = 0 Then Exit Sub
             End If
-            Counter = ImportText(OpenFileDialog2.FileName)
-            If Counter > 0 Then ShowFileData("")
+            Dim n As Integer = ImportText(OpenFileDialog2.FileName)
+            If n > 0 Then Counter = n : ShowFileData("")
         End If
     End Sub
 
