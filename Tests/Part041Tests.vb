@@ -92,6 +92,41 @@ Public Class Part041Tests
         Assert.Equal("0.36|1.50|0.26|0.23", R(f, 20, 21, 25, 26))
     End Sub
 
+    ' Unequal end shears: the shear falls linearly from QL at the left end to -QR at the right, so
+    ' the right joint (6.8 m) carries |100 - 6.8 x 150 / 8| = 27.5 kN against 77.5 at the left.
+    <Fact>
+    Public Sub EndShearsOfTwoSizesGiveEachJointItsShear()
+        Dim f = StartMain()
+        Fill(f, "G1") : f.txtDatf112.Text = "50" : f.mnuCalc.PerformClick()
+        Assert.Equal(" 0.26| 0.17| 0.06| 0.13", R(f, 12, 13, 14, 15))
+    End Sub
+
+    ' With scallops each end's shear area is cut by its own web: H-390 at the right end gives 100
+    ' / (90.45 x 35.8) / (288 / 358) = 0.38 and leaves the left end at 0.26.
+    <Fact>
+    Public Sub EachEndShearRatioUsesItsOwnWeb()
+        Dim f = StartMain()
+        Fill(f, "G1") : f.cboMem2.SelectedIndex = f.cboMem2.FindStringExact("H- 390 x 300 x 10 x 16") : f.mnuCalc.PerformClick()
+        Assert.Equal(" 0.26| 0.38", R(f, 12, 15))
+    End Sub
+
+    ' 2C sections throughout: the centre's doubled properties give the deflection, about 3.8 mm x
+    ' 68900 / (2 x 1690) cm4 against the H-488 beam.
+    <Fact>
+    Public Sub TwoChannelBeamShowsItsDeflection()
+        Dim f = StartMain()
+        Fill(f, "G1") : f.cboShape0.SelectedIndex = 4 : f.cboMem0.SelectedIndex = f.cboMem0.Items.Count - 1 : f.mnuCalc.PerformClick()
+        Assert.Equal("|2C- 250 x 75 x 25 x 4.5|77.0  →  1/104", f.lblWarning.Text & "|" & f.cboMem0.Text & "|" & R(f, 27))
+    End Sub
+
+    ' All sizes equal: the centre takes the left end's shape too, whatever its own shape box shows.
+    <Fact>
+    Public Sub EqualSizesGiveEverySectionTheLeftEndShape()
+        Dim f = StartMain()
+        Fill(f, "G1") : f.radShape1.Checked = True : f.radSize2.Checked = True : f.cboShape1.SelectedIndex = 3 : f.mnuCalc.PerformClick()
+        Assert.Equal("|" & RESULT, f.lblWarning.Text & "|" & R(f))
+    End Sub
+
     <Fact>
     Public Sub EachBadInputShowsItsMessage()
         Dim f = StartMain()
@@ -177,6 +212,18 @@ Public Class Part041Tests
         h.txtTitle.Text = "丙" : h.mnuSave.PerformClick()
         h = StartMain(dir)
         Assert.Equal("丙,乙乙,甲甲甲,新しいデータ", Titles(h))
+    End Sub
+
+    ' An XML file keeps the joints' section loss turned off and the axial forces.
+    <Fact>
+    Public Sub XmlFileKeepsJointLossAndAxialForces()
+        Dim xml = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p041x")).FullName, "a.xml")
+        Dim f = StartMain()
+        Fill(f, "G1") : f.chkJoint.Checked = False : f.txtSvf14.Text = "300" : f.txtSvf15.Text = "100" : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, xml, g.mnuOpen)
+        Assert.Equal("G1|False|300|100", String.Join("|", g.txtTitle.Text, g.chkJoint.Checked, g.txtSvf14.Text, g.txtSvf15.Text))
     End Sub
 
     <Fact>
