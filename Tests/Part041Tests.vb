@@ -244,6 +244,52 @@ Public Class Part041Tests
         Assert.Equal("A,新しいデータ|無題 - 大梁の設計|A|100", String.Join("|", Titles(f), f.Text, f.txtTitle.Text, f.txtDatf16.Text))
     End Sub
 
+    ' A damaged file of each format, or a text import cut short, fails and leaves the cases loaded
+    ' before as they were.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesLoaded()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p041bad")).FullName
+        Dim bin = Path.Combine(dir, "b.S05"), old = Path.Combine(dir, "o.S05"), xml = Path.Combine(dir, "a.xml"), txt = Path.Combine(dir, "s.txt")
+        Dim f = StartMain()
+        Put(f, "Z", "ZZ")
+        FileDialog(f.SaveFileDialog1, bin, f.btnSave)
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        For Each p In {bin, old}
+            Dim b = File.ReadAllBytes(p)
+            File.WriteAllBytes(p, b.Take(b.Length - 10).ToArray())
+        Next
+        Dim x = File.ReadAllText(xml)
+        File.WriteAllText(xml, x.Substring(0, x.LastIndexOf("<Record")) & "</Record>")
+        File.WriteAllLines(txt, {"G1", "150 120 180 90 110 8", "300 0 280", "G2", "250,0,0,80,80,6"})
+        Dim g = StartMain()
+        Put(g, "A", "BB", "CCC")
+        MessageAnswer = DialogResult.Yes
+        For Each p In {bin, old, xml, txt}
+            FileDialog(If(p = txt, g.OpenFileDialog2, g.OpenFileDialog1), p, If(p = txt, g.mnuImportText, g.btnOpen))
+            Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            g.cboTitle.SelectedIndex = 2
+            Assert.Equal("A,BB,CCC,新しいデータ|CCC|300", Titles(g) & "|" & g.txtTitle.Text & "|" & g.txtDatf16.Text)
+            g.cboTitle.SelectedIndex = 0
+            Assert.Equal("A|100", g.txtTitle.Text & "|" & g.txtDatf16.Text)
+        Next
+    End Sub
+
+    ' The edit of a stored case still on screen goes into an old-format file too.
+    <Fact>
+    Public Sub SaveInTheOldFormatKeepsTheShownEdit()
+        Dim p As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p041edit")).FullName, "o.S05")
+        File.Delete(p)
+        Dim f = StartMain()
+        Put(f, "A", "BB")
+        f.cboTitle.SelectedIndex = 0
+        f.txtDatf16.Text = "400"
+        FileDialog(f.SaveFileDialog1, p, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, p, g.btnOpen)
+        Assert.Equal("A,BB,新しいデータ|A|400", Titles(g) & "|" & g.txtTitle.Text & "|" & g.txtDatf16.Text)
+    End Sub
+
     ' Dark pixels of the first page the report draws for the cases the last preview marked.
     Private Function Ink(ByVal f As frmMain) As Integer
         Dim pc As New PreviewPrintController
