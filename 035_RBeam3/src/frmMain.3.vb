@@ -264,10 +264,11 @@ Partial Public Class frmMain
     ''' </summary>
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim cnt As Integer = 0
+        Dim reader As XmlTextReader = Nothing
 
         GetBarMat(kei_mat)
         Try
-            Dim reader As New XmlTextReader(aPath)
+            reader = New XmlTextReader(aPath)
             reader.XmlResolver = Nothing
             While reader.Read()
                 If reader.NodeType = XmlNodeType.Element AndAlso reader.Name = "Record" Then
@@ -283,6 +284,7 @@ Partial Public Class frmMain
             Counter = cnt
             InitData(cnt)
         Catch
+            If reader IsNot Nothing Then reader.Close()
             cnt = 0
             ShowError(1)
         End Try
