@@ -276,8 +276,9 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim cnt As Integer = 0
+        Dim reader As System.Xml.XmlTextReader = Nothing
         Try
-            Dim reader As New System.Xml.XmlTextReader(aPath)
+            reader = New System.Xml.XmlTextReader(aPath)
             reader.XmlResolver = Nothing
             While reader.Read
                 If reader.NodeType = System.Xml.XmlNodeType.Element AndAlso reader.Name = "Record" Then
@@ -293,6 +294,7 @@ Partial Public Class frmMain
             InitData(cnt)
             reader.Close()
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             cnt = 0
             ShowError(1)
         End Try
