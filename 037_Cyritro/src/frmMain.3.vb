@@ -239,6 +239,8 @@ Partial Public Class frmMain
         Dim nCount As Short
         Dim nID As Short
         Dim nRet As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             nRet = XmlToData(aPath)
@@ -268,6 +270,9 @@ Partial Public Class frmMain
             End If
         Catch ex As Exception
             FileClose(1)
+            ' A failed read keeps the cases that were there before.
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             nRet = 0
         End Try
