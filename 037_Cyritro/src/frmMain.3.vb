@@ -408,7 +408,7 @@ Partial Public Class frmMain
                 GetOneData(i - 1)
                 PrintData(g)
                 end_num += 1
-                If i < Counter And end_num = pr_yn Then
+                If i < j And end_num = pr_yn Then
                     end_num = 0
                     If pr_xn = 1 Or final_num = 1 Then Return i + 1
                     final_num = 1
