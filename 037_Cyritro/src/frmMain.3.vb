@@ -450,6 +450,7 @@ Partial Public Class frmMain
         Next i
         Print_2(g, fn, 11, 2, "λy ≦ " & FloatToStr(svf(2), 0) & " + 20n (400N級)", 40, "λy ≦ " & FloatToStr(svf(3), 0) & " + 20n (490N級)")
         Print_2(g, fn, 12, 2, "応力割増率 400N級 " & FloatToStr(svf(0), 2), 40, "490N級 " & FloatToStr(svf(1), 2))
+        fn.Dispose()
     End Sub
 
     Private Sub mnuPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrint.Click, mnuPrintData.Click, btnPrint.Click
