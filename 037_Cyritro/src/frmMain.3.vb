@@ -461,7 +461,7 @@ Partial Public Class frmMain
         Dim frm As New frmPreview
         Dim ret As Integer = 0
 
-        If Counter = 0 Then Return
+        If Counter = 0 Then frm.Dispose() : Return
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1
