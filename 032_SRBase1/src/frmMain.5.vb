@@ -333,8 +333,11 @@ Partial Public Class frmMain
                     End If
                 End If
             End While
-            Counter = i
-            InitData(i)
+            ' A file with no records leaves the cases loaded before.
+            If i > 0 Then
+                Counter = i
+                InitData(i)
+            End If
             xr.Close()
 
         Catch ex As Exception
