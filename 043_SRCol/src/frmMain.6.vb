@@ -261,6 +261,9 @@ Partial Public Class frmMain
         Dim OLD_ID As Short = 3610 'COL8	<03.08.18>
         Dim HUKU_ID As Short = 3510   'HUKU_ID	'<03.08.18>
         Dim KABE_ID As Short = 3702   'KABE_ID
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         '   xmlか調べる
         If IsXml(aPath) Then
@@ -316,6 +319,8 @@ Partial Public Class frmMain
                     DataChanged = 0        '変更フラグをクリア
                     FileToData = 1
                 Else
+                    Data = oldData
+                    Counter = oldCounter
                     FileToData = 0
                 End If
 
@@ -327,6 +332,8 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
@@ -621,6 +628,8 @@ Partial Public Class frmMain
 
         Dim i As Integer
         Dim reader As XmlTextReader
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         i = 0
         ' SetDefault does not reset kei_mat. Each record starts from these values, or from what
@@ -656,6 +665,11 @@ Partial Public Class frmMain
             i = 0
             ShowError(1)
         End Try
+        ' A failed or empty load puts back the records and count it found, which the list shows.
+        If i = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return i
 
     End Function
