@@ -135,6 +135,9 @@ Partial Public Class frmMain
         Exit Sub
       End If
 
+      If CurMode > 0 Then
+        PutCurData()
+      End If
       If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
         CurPath = SaveFileDialog1.FileName
         CurName = Path.GetFileNameWithoutExtension(CurPath)
