@@ -1022,11 +1022,12 @@ Partial Public Class frmMain
         Dim YN As Integer
 
         If Counter > 0 And DataChanged > 0 Then
-            ' ShowConfirm returns 0 to save and -1 to cancel closing; any other value closes
-            ' without saving.
+            ' ShowConfirm returns 0 to save (a cancelled or failed save keeps the window open)
+            ' and -1 to cancel closing; any other value closes without saving.
             YN = ShowConfirm(1)
             If YN = 0 Then
                 Call mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf YN = -1 Then
                 e.Cancel = True
             End If
