@@ -867,6 +867,9 @@ Partial Public Class frmMain
         Dim recCount As Short
         Dim datatype As Short
         Dim i As Integer
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -903,6 +906,8 @@ Partial Public Class frmMain
                     DataChanged = 0   ' ここで初期化
                     FileToData = 1
                 Else
+                    Data = oldData
+                    Counter = oldCounter
                     FileToData = 0
                 End If
             Else
@@ -913,6 +918,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             'ファイルの読み込みに失敗しました。
             ShowError(1)
             FileToData = 0

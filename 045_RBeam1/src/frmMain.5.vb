@@ -308,6 +308,8 @@ Partial Public Class frmMain
 	Private Function XmlToData(ByVal aPath As String) As Integer
 		
 		Dim i As Integer
+		Dim oldData() As OneData = Data
+		Dim oldCounter As Integer = Counter
 		i = 0
 		
 		RCS8.GetBarMat(modMain.kei_mat)
@@ -347,6 +349,11 @@ Partial Public Class frmMain
 			i = 0
 			ShowError(1)
 		End Try
+		' A failed or empty load puts back the records and count it found, which the list shows.
+		If i = 0 Then
+			Data = oldData
+			Counter = oldCounter
+		End If
 		
 		XmlToData = i
 		
@@ -844,7 +851,8 @@ Partial Public Class frmMain
 					Exit Sub
 				End If
 			End If
-			' Counter is taken straight from the result, so a failed import leaves 0 records.
+			' Counter is taken straight from the result. ImportText has already replaced Data, so a
+			' failed or empty import starts a new data set.
 			Counter = ImportText(OpenFileDialog2.FileName)
 			
 			If Counter > 0 Then
@@ -870,6 +878,9 @@ Partial Public Class frmMain
 				pr_caption = "大梁の設計"
 				
 				cboTitle.SelectedIndex = 0
+			Else
+				DataChanged = 0
+				mnuNew_Click(sender, e)
 			End If
 		End If
 	End Sub
