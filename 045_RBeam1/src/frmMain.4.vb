@@ -782,6 +782,15 @@ Partial Public Class frmMain
             DataToFile = DataToXml(aPath)
             ' 戻す
             Call GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                'データ未変更
+                DataChanged = 0
+                '直近で使用したファイルの記録
+                If aPath <> RecentFile Then
+                    Call RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
