@@ -689,10 +689,12 @@ Partial Public Class frmMain
 		
 		If Counter > 0 And DataChanged > 0 Then
 			result = ShowConfirm(1)
-			' A result of 0 saves, -1 cancels the close, and any other result closes without
-			' saving. In the other handlers, ShowConfirm(2) = 0 means stop.
+			' A result of 0 saves (a cancelled or failed save keeps the window open), -1 cancels
+			' the close, and any other result closes without saving. In the other handlers,
+			' ShowConfirm(2) = 0 means stop.
 			If result = 0 Then
 				mnuSave_Click(sender, e)
+				If DataChanged > 0 Then e.Cancel = True
 			ElseIf result = -1 Then 
 				e.Cancel = True
 				Exit Sub
