@@ -499,10 +499,11 @@ Partial Public Class frmMain
 		End If
 		
 		' pr_flag runs from 1 to Counter, and GetOneData takes the 0-based index i - 1. The last
-		' flagged record found here bounds the print loop.
+		' flagged record that is printed (err_num 0) found here bounds the print loop.
 		For i = 1 To Counter
 			If (pr_flag(i) = 1) Then
-				i2 = i
+				GetOneData(i - 1)
+				If err_num = 0 Then i2 = i
 			End If
 		Next i
 		
@@ -520,9 +521,9 @@ Partial Public Class frmMain
 					i3 = i3 + 1
 					' A column holds pr_yn records. With pr_xn = 1 one column fills a page;
 					' otherwise a second column is used first. For example, with pr_yn = 3 and
-					' pr_xn = 2, records 1 to 6 fill page 1 and 7 is returned. The i < Counter
+					' pr_xn = 2, records 1 to 6 fill page 1 and 7 is returned. The i < i2
 					' test stops a new page being requested when the last record fills one.
-					If i < Counter And i3 = pr_yn Then
+					If i < i2 And i3 = pr_yn Then
 						i3 = 0
 
 						If pr_xn = 1 Or i4 = 1 Then
