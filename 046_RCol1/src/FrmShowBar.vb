@@ -303,6 +303,7 @@ Public Class frmShowBar
 
         En = GetN(datf(28))
         dy = flh.Height / pic_scale
+        flh.Dispose()
         dm = dy / 2.0#
         B = datf(section * 14)
         D = datf(section * 14 + 1)
@@ -603,6 +604,7 @@ Public Class frmShowBar
 
         En = GetN(datf(28))
         dy = flh.Height / pic_scale
+        flh.Dispose()
         dm = dy / 2.0#
         D = datf(section * 14 + 1)
         u1 = resf(42 + section)
@@ -872,6 +874,7 @@ Public Class frmShowBar
         Else
             ShowGraph_1(g)
         End If
+        g.Dispose()
         cb_data = New DataObject
         cb_data.SetData(img)
         ' Passing True keeps the image on the clipboard after the program exits.
@@ -898,6 +901,7 @@ Public Class frmShowBar
         ShowQ()
         Dim g As Graphics = picGraph.CreateGraphics
         g.Clear(Color.White)
+        g.Dispose()
         ' Refresh raises Paint, which redraws the chart for the new settings.
         picGraph.Refresh()
     End Sub

@@ -1491,6 +1491,7 @@ term:
         RCS8.PrintLine(g, RCS8.chrx * 12.0, RCS8.line_h, RCS8.chrx * 12, RCS8.line_h * (RCS8.pr_yw - 1), 0, 1)
         RCS8.PrintLine(g, RCS8.chrx * 25.0, RCS8.line_h, RCS8.chrx * 25, RCS8.line_h * (RCS8.pr_yw - 1), 0, 1)
         RCS8.PrintLine(g, RCS8.chrx * 38.0, RCS8.line_h, RCS8.chrx * 38, RCS8.line_h * (RCS8.pr_yw - 1), 0, 1)
+        pf.Dispose()
 
     End Sub
 
