@@ -525,8 +525,9 @@ Partial Public Class frmMain
         Dim i As Integer = 0
 
         RCS8.GetBarMat(kei_mat)
+        Dim txtXml As XmlTextReader = Nothing
         Try
-            Dim txtXml As New XmlTextReader(aPath)
+            txtXml = New XmlTextReader(aPath)
             txtXml.XmlResolver = Nothing
             While (txtXml.Read())
                 If txtXml.NodeType = XmlNodeType.Element AndAlso txtXml.Name = "Record" Then
@@ -542,6 +543,7 @@ Partial Public Class frmMain
             InitData(i)
             txtXml.Close()
         Catch e As Exception
+            If txtXml IsNot Nothing Then txtXml.Close()
             i = 0
             ShowError(1)
         End Try
