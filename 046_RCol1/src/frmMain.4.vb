@@ -486,6 +486,9 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim recCount As Short
         Dim datatype As Short
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -515,6 +518,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
@@ -523,6 +528,8 @@ Partial Public Class frmMain
     'XMLファイルを読み込む
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim i As Integer = 0
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         RCS8.GetBarMat(kei_mat)
         Dim txtXml As XmlTextReader = Nothing
@@ -547,6 +554,11 @@ Partial Public Class frmMain
             i = 0
             ShowError(1)
         End Try
+        ' A failed or empty load puts back the records and count it found, which the list shows.
+        If i = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         XmlToData = i
     End Function
 

@@ -220,9 +220,13 @@ Partial Public Class frmMain
             If DataChanged > 0 Then
                 If ShowConfirm(2) = 0 Then Exit Sub
             End If
+            ' ImportText has already replaced Data, so a failed or empty import starts a new data set.
             Counter = ImportText(OpenFileDialog2.FileName)
             If Counter > 0 Then
                 ShowLoaded("")
+            Else
+                DataChanged = 0
+                mnuNew_Click(sender, e)
             End If
         End If
     End Sub
