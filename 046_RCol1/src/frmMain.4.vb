@@ -655,8 +655,12 @@ Partial Public Class frmMain
             PrintCaption(g)
         End If
 
+        ' i2 is the last flagged case that is printed (err_num 0).
         For i = 1 To Counter
-            If (pr_flag(i) = 1) Then i2 = i
+            If (pr_flag(i) = 1) Then
+                GetOneData(i - 1)
+                If err_num = 0 Then i2 = i
+            End If
         Next i
 
         For i = data_print To i2
@@ -665,7 +669,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     i3 = i3 + 1
-                    If i < Counter And i3 = pr_yn Then
+                    If i < i2 And i3 = pr_yn Then
                         i3 = 0
                         If pr_xn = 1 Or i4 = 1 Then
                             PrintControl = i + 1
