@@ -609,7 +609,7 @@ Module modMain
 
         ' The right-hand table needs results that DoCalc fills only when there is an opening with
         ' reinforcement.
-        If (dati(21) = 0) Or (dati(24) = 0) Then Exit Sub
+        If (dati(21) = 0) Or (dati(24) = 0) Then pr_font1.Dispose() : Exit Sub
         y = 64
         RCS8.PrintLine(g, (y - 1) * RCS8.chrx, RCS8.line_h, (y - 1) * RCS8.chrx, 17 * RCS8.line_h, 0, 1)
         RCS8.PrintLine(g, (y - 1) * RCS8.chrx, 2 * RCS8.line_h, RCS8.pr_xw * RCS8.chrx, 2 * RCS8.line_h, 0, 1)
@@ -705,6 +705,7 @@ Module modMain
         a(1) = a(1) + "抵抗力 " + resf(64).ToString("#####0")
         RCS8.Print_1(g, pr_font1, 16, y + 2, a(0) + a(1))
 
+        pr_font1.Dispose()
     End Sub
 
     '   出力 xml データの作成
