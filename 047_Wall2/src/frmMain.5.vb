@@ -438,6 +438,10 @@ Partial Public Class frmMain
             GetOneData(CurData - 1)
             Return 1
         Catch
+            Try
+                If sw IsNot Nothing Then sw.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
