@@ -471,6 +471,7 @@ Partial Public Class frmMain
             InitData(iCount)
             reader.Close()
         Catch
+            If reader IsNot Nothing Then reader.Close()
             iCount = 0
             ShowError(1)
         End Try
