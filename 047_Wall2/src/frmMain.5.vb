@@ -392,6 +392,9 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim nCount, nCount1 As Int16
         Dim i As Integer
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then Return XmlToData(aPath)
         Try
@@ -414,6 +417,8 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -452,6 +457,8 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
         Dim reader As System.Xml.XmlTextReader
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         GetBarMat(kei_mat)
         Try
@@ -475,6 +482,11 @@ Partial Public Class frmMain
             iCount = 0
             ShowError(1)
         End Try
+        ' A failed or empty load puts back the records and count it found, which the list shows.
+        If iCount = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return iCount
     End Function
 
