@@ -566,17 +566,23 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim j As Integer = 0
         Dim n As Integer = 0
+        Dim last As Integer = 0
 
         cur_x = origin_x
         cur_y = origin_y
         PrintPageNum(g, pr_page_count)
         If pr_page_count = 1 Then PrintCaption(g)
+        ' last is the last calculated case, the last one printed.
+        For i = 1 To Counter
+            GetOneData(i - 1)
+            If err_num = 0 Then last = i
+        Next i
         For i = pr_data_count To Counter
             GetOneData(i - 1)
             If err_num = 0 Then
                 PrintData(g)
                 j += 1
-                If i < Counter And j = pr_yn Then
+                If i < last And j = pr_yn Then
                     j = 0
                     If pr_xn = 1 Or n = 1 Then Return i + 1
                     n = 1
