@@ -531,6 +531,10 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             s_size = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If s_size = 1 And aPath <> RecentFile Then
+                PutRecentFile(aPath)
+                RecentFile = aPath
+            End If
             Return s_size
         End If
 
