@@ -606,11 +606,12 @@ Partial Public Class frmMain
     'Returns:1:Success, 0:Error
     Private Function DataToXml(ByVal aPath As String) As Integer
         Dim i As Integer
+        Dim stream As FileStream = Nothing
         Try
             If File.Exists(aPath) Then
                 File.Delete(aPath)
             End If
-            Dim stream As FileStream = File.OpenWrite(aPath)
+            stream = File.OpenWrite(aPath)
             Dim writer As StreamWriter = New StreamWriter(stream, System.Text.Encoding.UTF8)
 
             PutDeclare(writer)
@@ -628,6 +629,10 @@ Partial Public Class frmMain
             DataChanged = 0 '変更フラグOFF
             Return 1
         Catch ex As Exception
+            Try
+                If stream IsNot Nothing Then stream.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
