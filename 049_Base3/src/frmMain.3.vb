@@ -644,8 +644,9 @@ Partial Public Class frmMain
         Dim s_cnt As Integer = 0
 
         GetBarMat(kei_mat)
+        Dim reader As XmlTextReader = Nothing
         Try
-            Dim reader As XmlTextReader = New XmlTextReader(aPath)
+            reader = New XmlTextReader(aPath)
             reader.XmlResolver = Nothing
             Do While (reader.Read())
                 If reader.NodeType = XmlNodeType.Element Then
@@ -667,6 +668,7 @@ Partial Public Class frmMain
             reader.Close()
             Return s_cnt
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             ShowError(1)
             Return 0
         End Try
