@@ -568,6 +568,9 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim i As Integer
         Dim tmp_intw, tmp_intw2 As Short
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
@@ -597,6 +600,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0 'ERROR
         End Try
@@ -642,6 +647,8 @@ Partial Public Class frmMain
     'Returns:Counter:Success, 0:Error
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim s_cnt As Integer = 0
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         GetBarMat(kei_mat)
         Dim reader As XmlTextReader = Nothing
@@ -666,9 +673,16 @@ Partial Public Class frmMain
             Counter = s_cnt
             InitData(s_cnt)
             reader.Close()
+            ' A file without records keeps the records and count it found, which the list shows.
+            If s_cnt = 0 Then
+                Data = oldData
+                Counter = oldCounter
+            End If
             Return s_cnt
         Catch ex As Exception
             If reader IsNot Nothing Then reader.Close()
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
