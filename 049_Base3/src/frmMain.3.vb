@@ -727,7 +727,8 @@ Partial Public Class frmMain
         ii = 0
         For i = 1 To Counter
             If pr_flag(i) = 1 Then
-                ii = i
+                GetOneData(i - 1)
+                If err_num = 0 Then ii = i '印刷する最後のデータ
             End If
         Next
         For i = start_num To ii
@@ -736,7 +737,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g) 'データ印字
                     iw_y = iw_y + 1
-                    If i < Counter And iw_y = pr_yn Then '改ページ
+                    If i < ii And iw_y = pr_yn Then '改ページ
                         iw_y = 0
                         If pr_xn = 1 Or ie = 1 Then
                             Return i + 1 '現在ページ印刷終了,継続フラグセット
