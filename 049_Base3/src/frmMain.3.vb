@@ -293,7 +293,7 @@ Partial Public Class frmMain
         dati2(7) = BoolToInt(chkWeight1.Checked)                   '基礎自重を自動計算しない
         dati2(8) = BoolToInt(chkWeight2.Checked)                   '応力計算時に自重を引かない
         dati2(9) = cboXY.SelectedIndex                             '二軸曲げの取扱い
-        ' 付着の検討方法: CalcMatはdati2(12)、PrintDataはdati2(13)を読む
+        ' 付着の検討方法: CalcMatとPrintDataはdati2(12)、ShowResultはdati2(13)を読む
         dati2(12) = BoolToInt(chkFuchaku.Checked)
         dati2(13) = dati2(12)
         If dati2(5) > 0 Then
