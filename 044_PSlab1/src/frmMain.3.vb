@@ -382,6 +382,7 @@ Partial Public Class frmMain
         Print_3(g, fnt, 7, 2, chkHoko.Text & "：" & IIf(dati(3) <> 0, "○", "－"), _
                 26, chkTeigen.Text & "：" & IIf(dati(4) <> 0, "○", "－"), _
                 60, chkDirect.Text & "：" & IIf(dati(5) <> 0, "○", "－"))
+        fnt.Dispose()
     End Sub
 
 #End Region
