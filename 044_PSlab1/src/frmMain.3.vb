@@ -185,7 +185,7 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim n As Integer = 0
-        Dim xr As XmlTextReader
+        Dim xr As XmlTextReader = Nothing
 
         Try
             xr = New XmlTextReader(aPath)
@@ -204,6 +204,7 @@ Partial Public Class frmMain
             Call InitData(n)
             xr.Close()
         Catch ex As Exception
+            If xr IsNot Nothing Then xr.Close()
             n = 0
             ShowError(1)
         End Try
