@@ -618,8 +618,9 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim n As Integer = 0
+        Dim myReader As Xml.XmlTextReader = Nothing
         Try
-            Dim myReader As New Xml.XmlTextReader(aPath)
+            myReader = New Xml.XmlTextReader(aPath)
             myReader.XmlResolver = Nothing
             While myReader.Read
                 If myReader.NodeType = Xml.XmlNodeType.Element AndAlso myReader.Name = "Record" Then
@@ -640,6 +641,7 @@ Partial Public Class frmMain
             InitData(n)
             myReader.Close()
         Catch e As Exception
+            If myReader IsNot Nothing Then myReader.Close()
             n = 0
             ShowError(1)
         End Try
