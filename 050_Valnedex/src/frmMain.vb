@@ -562,6 +562,9 @@ Partial Public Class frmMain
         Dim nCount As Short
         Dim nMag As Short
         Dim n As Integer
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -590,6 +593,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
@@ -619,6 +624,8 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim n As Integer = 0
         Dim myReader As Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         Try
             myReader = New Xml.XmlTextReader(aPath)
             myReader.XmlResolver = Nothing
@@ -645,6 +652,11 @@ Partial Public Class frmMain
             n = 0
             ShowError(1)
         End Try
+        ' A failed or empty load puts back the records and count it found, which the list shows.
+        If n = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         XmlToData = n
     End Function
 
