@@ -702,8 +702,8 @@ Module modMain
         Call XmlMod.PutElement(sw, "fb", "", resf(5).ToString("#####0"), 1, 0)
         Call XmlMod.PutElement(sw, "仕上材の重量", "", datf1(3).ToString("###0.00"), 1, 0)
 
-        ' Status is 1 when self-weight is included (dati(1)=0) and 0 when it is not. ReadXml does
-        ' not read it back.
+        ' Status is 1 when self-weight is included (dati(1)=0) and 0 when it is not. ReadXml reads
+        ' it back.
         Data = XmlMod.MakeStrProp("Status", (dati(1) + 1) Mod 2)
         Call XmlMod.PutElement(sw, "長期荷重", Data, (resf(23) + resf(6)).ToString("###0.00"), 1, 0)
         Call XmlMod.PutElement(sw, "風圧力", "", datf1(4).ToString("###0.00"), 1, 0)
@@ -750,6 +750,8 @@ Module modMain
                                 opt(1) = XmlMod.GetIntAttr(reader, "ID")
                             Case "端部ボルト"
                                 opt(3) = XmlMod.GetIntAttr(reader, "摩擦面") - 1
+                            Case "長期荷重"
+                                If XmlMod.GetStrAttr(reader, "Status") <> "" Then dati(1) = (XmlMod.GetIntAttr(reader, "Status") + 1) Mod 2
                         End Select
                     Case System.Xml.XmlNodeType.Text
                         tValue = reader.Value
