@@ -363,4 +363,59 @@ Public Class Part043Tests
         g.mnuExit.PerformClick()
         Assert.True(g.IsDisposed)
     End Sub
+
+    ' A text file cut short fails the import after ImportText has replaced the cases: a new data
+    ' set follows, not a list of cases that are gone.
+    <Fact>
+    Public Sub AFailedImportStartsANewDataSet()
+        Dim txt = Path.Combine(dir, "cut.txt")
+        File.WriteAllLines(txt, {"C1", "1500 50 -80 30 1400 40 20 20"})
+        Dim f = StartMain()
+        Put(f, "A", "BB")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました|新しいデータ|1 / 0", Messages.Last() & "|" & Titles(f) & "|" & f.lblDataNum.Text)
+    End Sub
+
+    ' An XML file broken after its first record fails to open; the cases on screen stay whole.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCases()
+        Dim bad = Path.Combine(dir, "bad.xml")
+        File.WriteAllText(bad, "<?xml version=""1.0""?><柱の設計><Record><Name>Z</Name></Record><X a=1/></柱の設計>")
+        Dim f = StartMain()
+        Put(f, "A", "BB")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal("A,BB,新しいデータ|BB|200", Titles(f) & "|" & f.txtTitle.Text & "|" & f.txtDatf18.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsInTheOldFormatKeepsTheEditOnScreen()
+        Dim old = Path.Combine(dir, "edit.P02")
+        File.Delete(old)
+        Dim f = StartMain()
+        Put(f, "A", "BB")
+        f.cboTitle.SelectedIndex = 0
+        f.txtTitle.Text = "A2"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal("A2,BB,新しいデータ", Titles(g))
+    End Sub
+
+    ' Save on exit into a folder that is gone: the save fails and the window stays with its cases.
+    <Fact>
+    Public Sub ExitStaysWhenTheSaveFails()
+        Dim gone = Directory.CreateDirectory(Path.Combine(dir, "gone")).FullName
+        Dim f = StartMain()
+        Put(f, "A")
+        FileDialog(f.SaveFileDialog1, Path.Combine(gone, "c.P02"), f.mnuName)
+        Put(f, "BB")
+        Directory.Delete(gone, True)
+        MessageAnswer = DialogResult.No
+        f.mnuExit.PerformClick()
+        Assert.Equal("ファイルの書き込み時にエラーが発生しました|False|A,BB,新しいデータ", Messages.Last() & "|" & f.IsDisposed & "|" & Titles(f))
+    End Sub
 End Class
