@@ -338,4 +338,61 @@ Public Class Part045Tests
         Assert.True(Ink(pc.GetPreviewPageInfo()(0).Image) > 1000)
     End Sub
 
+    ' The old format holds dt at a tenth and is written by save-as as it stands on screen.
+    <Fact>
+    Public Sub OldFormatKeepsTheEnteredDtAndTheEditOnScreen()
+        Dim old = Path.Combine(Path.GetTempPath(), "p045dt.R02")
+        File.Delete(old)
+        Dim f = StartMain()
+        Fill(f, "C1", "150") : f.chkDt.Checked = True : f.txtDt0.Text = "70" : f.txtDt1.Text = "75" : f.txtDt2.Text = "80"
+        f.btnPutData.PerformClick()
+        f.cboTitle.SelectedIndex = 0 : f.txtTitle.Text = "C1x"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal("C1x,新しいデータ 70 75 80", String.Join(" ", Titles(g), g.txtDt0.Text, g.txtDt1.Text, g.txtDt2.Text))
+    End Sub
+
+    ' Spacings left 0 are designed in mm against the @100 .. @200 limits: QL 340 at the ends needs
+    ' closer stirrups there.
+    <Fact>
+    Public Sub StirrupSpacingFollowsTheNeededPw()
+        Dim f = StartMain()
+        Fill(f, "G1", "150")
+        f.txtDatf12.Text = "340" : f.txtDatf13.Text = "340"
+        ClickLink(f.LinkCalcBar)
+        Assert.Equal("5,0,2,0,2,175,2,0,3,0,2,200,5,0,2,0,2,175", Texts(f, "txtDati", 18))
+    End Sub
+
+    ' A broken XML file leaves the cases on screen whole; a text file cut short starts a new set.
+    <Fact>
+    Public Sub AFailedOpenOrImportLeavesNoStaleCases()
+        Dim bad = Path.Combine(Path.GetTempPath(), "p045bad.xml"), txt = Path.Combine(Path.GetTempPath(), "p045cut.txt")
+        File.WriteAllText(bad, "<?xml version=""1.0""?><梁の設計><Record><Name>Z</Name></Record><X a=1/></梁の設計>")
+        File.WriteAllLines(txt, {"G1", "150 100 150 100 100 6"})
+        Dim f = StartMain()
+        Fill(f, "C1", "150") : f.btnPutData.PerformClick()
+        Fill(f, "C2", "250") : f.btnPutData.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました C1,C2,新しいデータ 250", String.Join(" ", Messages.Last(), Titles(f), f.txtDatf6.Text))
+        FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
+        Assert.Equal("新しいデータ 1 / 0", Titles(f) & " " & f.lblDataNum.Text)
+    End Sub
+
+    ' Save on exit into a folder that is gone: the save fails and the window stays with its cases.
+    <Fact>
+    Public Sub ExitStaysWhenTheSaveFails()
+        Dim gone = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p045gone")).FullName
+        Dim f = StartMain()
+        Fill(f, "C1", "150") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, Path.Combine(gone, "c.R02"), f.mnuName)
+        Fill(f, "C2", "250") : f.btnPutData.PerformClick()
+        Directory.Delete(gone, True)
+        MessageAnswer = DialogResult.No
+        f.mnuExit.PerformClick()
+        Assert.Equal("ファイルの書き込み時にエラーが発生しました False C1,C2,新しいデータ", String.Join(" ", Messages.Last(), f.IsDisposed, Titles(f)))
+    End Sub
+
 End Class
