@@ -261,4 +261,21 @@ Public Class Part046Tests
         Dim b As New Bitmap(pc.GetPreviewPageInfo()(0).Image)
         Assert.True(Enumerable.Range(0, b.Width \ 4).Count(Function(x) Enumerable.Range(0, b.Height \ 4).Any(Function(y) b.GetPixel(4 * x, 4 * y).GetBrightness() < 0.5)) > 50)
     End Sub
+
+    ' A broken XML file leaves the cases on screen whole; a text file cut short starts a new set.
+    <Fact>
+    Public Sub AFailedOpenOrImportLeavesNoStaleCases()
+        Dim bad = Path.Combine(Path.GetTempPath(), "p046bad.xml"), txt = Path.Combine(Path.GetTempPath(), "p046cut.txt")
+        File.WriteAllText(bad, "<?xml version=""1.0""?><柱の設計><Record><Name>Z</Name></Record><X a=1/></柱の設計>")
+        File.WriteAllLines(txt, {"K1", "1500 -50 40 30 1400 20 -35 25"})
+        Dim f = StartMain()
+        Fill(f, "C1", "1500") : f.btnPutData.PerformClick()
+        Fill(f, "C2", "2500") : f.btnPutData.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました C1,C2,新しいデータ 2500", String.Join(" ", Messages.Last(), Titles(f), f.txtDatf4.Text))
+        FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
+        Assert.Equal("新しいデータ 1 / 0", Titles(f) & " " & f.lblDataNum.Text)
+    End Sub
 End Class
