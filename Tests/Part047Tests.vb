@@ -243,4 +243,17 @@ Public Class Part047Tests
         Assert.True(ink > 1000, "ink " & ink)
     End Sub
 
+    ' An XML file broken after its first record fails to open; the cases on screen stay whole.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCases()
+        Dim bad As String = Path.Combine(Path.GetTempPath(), "p047bad.xml")
+        File.WriteAllText(bad, "<?xml version=""1.0""?><耐震壁の設計><Record><Name>Z</Name></Record><X a=1/></耐震壁の設計>")
+        Dim f = StartMain()
+        Fill(f, "W1") : f.btnPutData.PerformClick()
+        Fill(f, "W2") : f.txtDatf0.Text = "180" : f.btnPutData.PerformClick()
+        FileDialog(f.OpenFileDialog1, bad, f.btnOpen)
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal({"ファイルの読み込み時にエラーが発生しました", "W1,W2,新しいデータ", "180"}, {Messages.Last(), Titles(f), f.txtDatf0.Text})
+    End Sub
+
 End Class
