@@ -276,4 +276,38 @@ Public Class Part049Tests
         Assert.True(ink > 1000, "ink " & ink)
     End Sub
 
+    ' D19 at SD490 goes to the XML file as its symbol and comes back as the fourth grade.
+    <Fact>
+    Public Sub XmlKeepsTheFourthBarGrade()
+        Dim xml = Path.Combine(Path.GetTempPath(), "p049sd490.xml")
+        Dim f = StartMain()
+        Fill(f, "C1", "2000") : f.txtDati0.Value = 16 : f.txtDati1.Value = 11
+        WhenShown(Of frmBarMat)(Sub(d)
+                                    d.cboMat(3).SelectedIndex = 3
+                                    d.btnOK.PerformClick()
+                                End Sub)
+        ClickLink(f.LinkBarMat)
+        f.btnCalc.PerformClick()
+        Dim before As String = R(f)
+        f.btnPutData.PerformClick()
+        Assert.Equal(1, f.DataToFile(xml))
+        Dim g = StartMain()
+        g.OpenFile(xml)
+        g.btnCalc.PerformClick()
+        Assert.Equal("3 " & before, modMain.kei_mat(3) & " " & R(g))
+    End Sub
+
+    ' An XML file broken after its first record fails to open; the cases on screen stay whole.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCases()
+        Dim bad = Path.Combine(Path.GetTempPath(), "p049bad.xml")
+        File.WriteAllText(bad, "<?xml version=""1.0""?><杭基礎の設計><Record><Name>Z</Name></Record><X a=1/></杭基礎の設計>")
+        Dim f = StartMain()
+        Fill(f, "C1", "2000") : f.btnPutData.PerformClick()
+        Fill(f, "C2", "3000") : f.btnPutData.PerformClick()
+        f.OpenFile(bad)
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal({"ファイルの読み込み時にエラーが発生しました", "C1,C2,新しいデータ", "3000"}, {Messages.Last(), String.Join(",", f.cboTitle.Items.Cast(Of String)), f.txtDatf1.Text})
+    End Sub
+
 End Class
