@@ -113,4 +113,33 @@ Public Class Part050Tests
         f.mnuPrint.PerformClick() : f.mnuPrintData.PerformClick() : f.btnPrint.PerformClick()
         Assert.Equal(Enumerable.Repeat("体験版では印刷は行えません", 4), Messages)
     End Sub
+
+    ' lb comes back from the XML file, and the fb it gives with it.
+    <Fact>
+    Public Sub XmlKeepsTheUnbracedLength()
+        Dim xml As String = Path.Combine(Path.GetTempPath(), "p050lb.xml")
+        StartMain()
+        Fill("A") : f.txtDatf11.Text = "2.5"
+        f.btnCalc.PerformClick()
+        Dim before As String = f.txtDatf11.Text & " " & f.lblResf11.Text
+        f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        f.Dispose() : StartMain()
+        FileDialog(f.OpenFileDialog1, xml, f.btnOpen)
+        f.btnCalc.PerformClick()
+        Assert.Equal(before, f.txtDatf11.Text & " " & f.lblResf11.Text)
+    End Sub
+
+    ' A case saved without the self-weight comes back without it.
+    <Fact>
+    Public Sub XmlKeepsTheSelfWeightChoice()
+        Dim xml As String = Path.Combine(Path.GetTempPath(), "p050jiju.xml")
+        StartMain()
+        Fill("A") : f.chkJiju.Checked = False
+        f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        f.Dispose() : StartMain()
+        FileDialog(f.OpenFileDialog1, xml, f.btnOpen)
+        Assert.False(f.chkJiju.Checked)
+    End Sub
 End Class
