@@ -93,6 +93,7 @@ Partial Module RCS8
 
         '--- printing position information
         chry = fnt1.GetHeight(g)
+        fnt1.Dispose()
         ' A character cell is taken as half the line height, and pr_xw counts these cells; with
         ' chry = 16, a block with pr_xw = 80 is 640 units wide.
         chrx = chry / 2
@@ -393,6 +394,7 @@ Partial Module RCS8
             g.DrawLine(p, CInt(cur_x + (pr_scale_x * x1)), CInt(cur_y + (pr_scale_y * y1)) - pr_gap, _
                                              CInt(cur_x + (pr_scale_x * x2)), CInt(cur_y + (pr_scale_y * y2)) - pr_gap)
         End If 'pdf
+        p.Dispose()
     End Sub
 
     Public Sub PrintCircle(ByRef g As Graphics, ByVal x0 As Single, ByVal y0 As Single, ByVal r As Single, Optional ByVal nWidth As Integer = 1)
@@ -414,6 +416,7 @@ Partial Module RCS8
         If _pdf = 0 Then
             g.DrawEllipse(p, CInt(cur_x + px), CInt(cur_y + py), nX, nY)
         End If 'pdf
+        p.Dispose()
 
     End Sub
 
@@ -433,6 +436,7 @@ Partial Module RCS8
             ' No pr_gap shift here either.
             g.FillEllipse(sb, cur_x + px, cur_y + py, nX, nY)
         End If 'pdf
+        sb.Dispose()
 
     End Sub
 
@@ -455,6 +459,7 @@ Partial Module RCS8
         p.Width = nWidth
         '-- drawing line
         g.DrawLine(p, pic_scale * x1, pic_scale * y1, pic_scale * x2, pic_scale * y2)
+        p.Dispose()
 
     End Sub
 
@@ -473,6 +478,7 @@ Partial Module RCS8
 
         '-- drawing box
         g.DrawRectangle(p, pic_scale * x1, pic_scale * y1, nX, nY)
+        p.Dispose()
 
     End Sub
 
@@ -491,6 +497,7 @@ Partial Module RCS8
 
         '-- drawing box
         g.FillRectangle(sb, pic_scale * x1, pic_scale * y1, nX, nY)
+        sb.Dispose()
 
     End Sub
 
@@ -511,6 +518,7 @@ Partial Module RCS8
         nX = nR : nY = nR
 
         g.DrawEllipse(p, px, py, nX, nY)
+        p.Dispose()
 
     End Sub
 
@@ -531,6 +539,7 @@ Partial Module RCS8
         nX = nR : nY = nR
 
         g.FillEllipse(sb, px, py, nX, nY)
+        sb.Dispose()
 
     End Sub
 
@@ -555,6 +564,7 @@ Partial Module RCS8
         ' angle1 is the start angle and angle2 the sweep, both in degrees clockwise from the
         ' x-axis.
         g.DrawArc(p, px, py, nR, nX, angle1, angle2)
+        p.Dispose()
 
     End Sub
 
