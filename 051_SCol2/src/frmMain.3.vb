@@ -651,6 +651,13 @@ Partial Public Class frmMain
             Dim buf As Integer
             buf = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If buf > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return buf
         End If
 
@@ -676,7 +683,7 @@ Partial Public Class frmMain
             FilePut(1, Data)
 
             FileClose(1)
-            ' DataChanged is cleared only after a complete binary write. On failure it keeps its
+            ' DataChanged is cleared only after a complete write. On failure it keeps its
             ' value.
             DataChanged = 0
             If aPath <> RecentFile Then
