@@ -492,6 +492,7 @@ Partial Public Class frmMain
             Select Case ShowConfirm(1)
                 Case 0
                     Call mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True
                     Exit Sub
