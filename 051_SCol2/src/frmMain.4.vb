@@ -625,6 +625,9 @@ Partial Public Class frmMain
                 ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then
+                Call PutCurData()
+            End If
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then '書き込めたとき
                 CurPath = SaveFileDialog1.FileName
                 CurName = Path.GetFileNameWithoutExtension(CurPath)
