@@ -709,6 +709,8 @@ Partial Public Class frmMain
         Dim shCount As Short, shKey As Short
         Dim shOld1 As Short = 2610
         Dim shOld2 As Short = 2707
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             Dim buf As Integer
@@ -788,6 +790,8 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             RCS8.ShowError(1)
             FileToData = 0
 
@@ -802,6 +806,7 @@ Partial Public Class frmMain
         Dim mzB_box As Byte
         Dim mzS_box As Single
         Dim mzA_A(4) As Double
+        Dim oldData() As OneData = Data
 
         Try
             ' The old layout has no dati(13) to dati(25) or opt(1) to opt(4). Those fields keep
@@ -891,6 +896,7 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
             RCS8.ShowError(1)
             OldFileToData = 0
 

@@ -189,6 +189,7 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim xtr As XmlTextReader
         Dim ex As Exception
+        Dim oldData() As OneData = Data
         i = 0
         ResetShapeIndex(shape_index)
         Try
@@ -208,15 +209,18 @@ Partial Public Class frmMain
                     End If
                 End If
             Loop
-            ' Counter is set only after the whole file has been read. On an earlier exception the
-            ' function returns 0 and Counter is not changed here.
-            Counter = i
-            ' The slot right after the last case is the one the new-data entry edits, so it is
-            ' initialised here.
-            InitData(i)
+            ' Counter is set only after the whole file has been read, and only when it held a case.
+            ' Otherwise, as on an earlier exception, the function returns 0 and the old cases stay.
+            If i > 0 Then
+                Counter = i
+                ' The slot right after the last case is the one the new-data entry edits, so it is
+                ' initialised here.
+                InitData(i)
+            End If
             xtr.Close()
         Catch ex
             If xtr IsNot Nothing Then xtr.Close()
+            Data = oldData
             i = 0
             ShowError(1)
         End Try
