@@ -94,6 +94,8 @@ Partial Public Class frmMain
         Dim nID As Short
         Dim cData As System.Array
         Dim NewID, OldID As Short
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         ' These are the IDs of the two old formats. DataToOldFile writes 2719, so its files come
         ' back through OldFileToData with ver 1.
@@ -157,6 +159,8 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             Call ShowError(1)
             FileToData = 0
         End Try
@@ -171,6 +175,7 @@ Partial Public Class frmMain
         Dim nTemp As Short
         Dim i As Integer
         Dim Value As Single
+        Dim oldData() As OneData = Data
 
         Try
             ReDim tmpValue(4)
@@ -226,6 +231,7 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
             Call ShowError(1)
             OldFileToData = 0
 
@@ -380,6 +386,7 @@ Partial Public Class frmMain
         Dim i As Integer = 0
         Dim r As Integer
         Dim rt As System.Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
 
         Try
             rt = New System.Xml.XmlTextReader(aPath)
@@ -404,14 +411,18 @@ Partial Public Class frmMain
                 End If
             Loop
 
-            Counter = i
-            Call InitData(i)
+            ' A file with no usable Record leaves the old cases as they were.
+            If i > 0 Then
+                Counter = i
+                Call InitData(i)
+            End If
             rt.Close()
 
         Catch ex As Exception
             ' The return value is the number of cases. A result of 0, whether from an error or
             ' from a file with no usable Record, makes mnuOpen treat the open as failed.
             If rt IsNot Nothing Then rt.Close()
+            Data = oldData
             i = 0
             Call ShowError(1)
         End Try
