@@ -478,8 +478,12 @@ Partial Public Class frmMain
 
         '最後のデータ番号を探す
         For i = 1 To Counter
-            ' nEnd stays 0 when no case is flagged, and then nothing is printed.
-            If pr_flag(i) = 1 Then nEnd = i
+            ' nEnd is the last flagged case that calculated successfully; it stays 0 when there
+            ' is none, and then nothing is printed.
+            If pr_flag(i) = 1 Then
+                Call GetOneData(i - 1)
+                If err_num = 0 Then nEnd = i
+            End If
         Next
 
         For i = nCount To nEnd 'スタートと終了データは常に計算していること
@@ -492,7 +496,7 @@ Partial Public Class frmMain
                     pr_y = pr_y + 1
 
                     '行が満杯ならば
-                    If i < Counter And pr_y = pr_yn Then
+                    If i < nEnd And pr_y = pr_yn Then
                         pr_y = 0
 
                         '縦一列のみならば終了
