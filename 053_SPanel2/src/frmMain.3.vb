@@ -756,6 +756,9 @@ Partial Public Class frmMain
                 Call ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then
+                Call PutCurData() '現在のコントロールの値をデータに代入
+            End If
             ret = DataToOldFile(SaveFileDialog1.FileName)
             If ret > 0 Then
                 ' CurPath now names the old-format file, and a later plain Save rewrites it in the
