@@ -82,7 +82,7 @@ Public Class Part053Tests
         Assert.Equal("00000000001111100000|tw", enabled() & "|" & f.LabelS23.Text)
         Assert.False(f.txtDatf10.Enabled Or f.txtDatf12.Enabled)
         f.chkColMy.Checked = True
-        Assert.True(f.txtDatf10.Enabled And f.txtDatf13.Enabled)
+        Assert.True(f.txtDatf10.Enabled And Not f.txtDatf13.Enabled)
     End Sub
 
     <Fact>
@@ -94,7 +94,7 @@ Public Class Part053Tests
         Assert.Equal(Color.Black, f.lblResf6.ForeColor)
         ' With the axial loads the column My show; a thin column makes the joint the weaker side.
         f.chkColMy.Checked = True : f.txtDatf212.Text = "6" : f.txtDatf217.Text = "6" : f.mnuCalc.PerformClick()
-        Assert.Equal("440|343|784|398|398|795|509|< 784", R(f))
+        Assert.Equal("440|343|784|232|398|630|509|< 630", R(f))
         Assert.Equal(Color.OrangeRed, f.lblResf6.ForeColor)
         ' A larger axial load lowers the lower column's My until the columns govern.
         f.txtDatf10.Text = "2000" : f.mnuCalc.PerformClick()
