@@ -101,6 +101,21 @@ Public Class Part053Tests
         Assert.Equal("440|343|784|85|398|482|509|> 482", R(f))
     End Sub
 
+    ' An H column with no upper column: the lower column's fillet radius (the fifth box) counts.
+    ' H-400x200x8x13 (SS400), N 200 below: My 279 kN･m with r 16, 270 with none.
+    <Fact>
+    Public Sub LowerColumnRadiusCountsWithoutAnUpperColumn()
+        Dim f = StartMain()
+        Dim my As New List(Of String)
+        For Each fillet In {"16", "0"}
+            Fill(f, "H") : f.cboShape.SelectedIndex = 0 : f.cboSteelMat1.SelectedIndex = 0 : f.chkUp.Checked = False : f.chkColMy.Checked = True
+            For Each b In {({10, 400}), ({11, 200}), ({12, 8}), ({13, 13})} : Box(f, b(0)).Text = CStr(b(1)) : Next
+            Box(f, 14).Text = fillet : f.txtDatf10.Text = "200" : f.txtDatf11.Text = "0" : f.btnCalc.PerformClick()
+            my.Add(f.lblResf3.Text)
+        Next
+        Assert.Equal({"279", "270"}, my)
+    End Sub
+
     <Fact>
     Public Sub EachBadInputShowsItsMessage()
         Dim f = StartMain()
@@ -220,6 +235,19 @@ Public Class Part053Tests
         f.btnPreview.PerformClick() : Assert.True(pages >= 1)
         Messages.Clear() : f.mnuPrint.PerformClick() : f.mnuPrintData.PerformClick() : f.btnPrint.PerformClick()
         Assert.Equal(Enumerable.Repeat("体験版では印刷は行えません", 3), Messages)
+    End Sub
+
+    ' Asked on closing, No saves; cancelling that save keeps the window and the cases.
+    <Fact>
+    Public Sub ClosingStaysOpenWhenTheSaveIsCancelled()
+        Dim f = StartMain() : Put(f, "A")
+        MessageAnswer = DialogResult.No
+        WhenShown(Of Form)(Sub(x)
+                               GetType(UiTestHelper).GetMethod("WaitForFolderListing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {f.SaveFileDialog1})
+                               x.DialogResult = DialogResult.Cancel
+                           End Sub)
+        f.mnuExit.PerformClick()
+        Assert.Equal("False|A,新しいデータ", f.IsDisposed & "|" & Titles(f))
     End Sub
 
     <Fact>
