@@ -202,6 +202,30 @@ Public Class Part051Tests
         Assert.Equal("甲,乙乙,新しいデータ|無題 - 柱の設計", Titles(h) & "|" & h.Text)
     End Sub
 
+    ' A text file whose last case lacks its second line: the import fails and leaves an empty
+    ' list, not the old titles over no cases.
+    <Fact>
+    Public Sub FailedTextImportLeavesNoStaleCases()
+        Dim txt = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p051bad")).FullName, "b.txt")
+        File.WriteAllLines(txt, {"T1", "1 2 3 4 5 6 7 8", "9 10 11 12 13 14 15 16", "T2", "1 1 1 1 1 1 1 1"}, Text.Encoding.GetEncoding(932))
+        Dim f = StartMain() : Put(f, "A", "BB")
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました|新しいデータ|1 / 0", Messages.Last() & "|" & Titles(f) & "|" & f.lblDataNum.Text)
+    End Sub
+
+    ' The shown case's edit goes into the old-format file too.
+    <Fact>
+    Public Sub OldFormatSaveKeepsTheEditOfTheShownCase()
+        Dim old = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p051old")).FullName, "o.S07")
+        File.Delete(old)
+        Dim f = StartMain() : Put(f, "A", "BB")
+        f.cboTitle.SelectedIndex = 0 : f.txtDatf13.Text = "250"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain() : FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal("A|250", g.txtTitle.Text & "|" & g.txtDatf13.Text)
+    End Sub
+
     <Fact>
     Public Sub CommandLineFileIsOpenedAtStart()
         Dim cmd As String = GetCmdLine()
