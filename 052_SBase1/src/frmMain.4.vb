@@ -13,6 +13,13 @@ Partial Public Class frmMain
         If RCS8.IsXml(aPath) Then
             DataToFile = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
