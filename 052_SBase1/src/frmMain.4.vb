@@ -167,7 +167,10 @@ Partial Public Class frmMain
         If RCS8.pr_page_count = 1 Then RCS8.PrintCaption(g)
 
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then nEnd = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then nEnd = i
+            End If
         Next
         For i = RCS8.pr_data_count To nEnd
             If pr_flag(i) = 1 Then
@@ -176,7 +179,7 @@ Partial Public Class frmMain
                     PrintData(g)
                     pr_y += 1
                     '行が満杯ならば
-                    If i < Counter And pr_y = RCS8.pr_yn Then
+                    If i < nEnd And pr_y = RCS8.pr_yn Then
                         pr_y = 0
                         If RCS8.pr_xn = 1 Or pr_x = 1 Then Return i + 1
                         pr_x = 1
