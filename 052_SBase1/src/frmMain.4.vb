@@ -56,6 +56,8 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim nLen, nID As Short
         Dim cData As System.Array
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -86,6 +88,8 @@ Partial Public Class frmMain
             FileToData = 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             RCS8.ShowError(1)
             FileToData = 0
         End Try
@@ -117,6 +121,7 @@ Partial Public Class frmMain
     '--- XMLからのデータ読込み（結果は計算しなおす） ---
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim i As Integer = 0
+        Dim oldData() As OneData = Data
 
         Try
             Using rt As New System.Xml.XmlTextReader(aPath)
@@ -133,9 +138,13 @@ Partial Public Class frmMain
                     End If
                 Loop
             End Using
-            Counter = i
-            InitData(i)
+            ' A file with no usable Record leaves the old cases as they were.
+            If i > 0 Then
+                Counter = i
+                InitData(i)
+            End If
         Catch
+            Data = oldData
             i = 0
             RCS8.ShowError(1)
         End Try
