@@ -923,6 +923,7 @@ Module modMain
         PrintShape(g)
         RCS8.cur_y = y1
         RCS8.pr_gap = save_gap
+        w_font.Dispose()
 
     End Sub
 
@@ -1085,6 +1086,7 @@ Module modMain
                 RCS8.Print_2(g, w_font, RCS8.Inc(x0), x1, s(0), x1 + 10, s(1))
             End If
         End If
+        w_font.Dispose()
 
     End Sub
 
@@ -1269,6 +1271,7 @@ Module modMain
                 RCS8.PrintLine(g, x01 - 12, y01 + x_1, x01 - 12, y01 + x_1 + ch, 0, 0)
             End If
         End If
+        w_font.Dispose()
 
     End Sub
 
