@@ -326,6 +326,7 @@ Partial Public Class frmMain
             InitData(n)
             xr.Close()
         Catch ex As Exception
+            If xr IsNot Nothing Then xr.Close()
             n = 0
             ShowError(1)
         End Try
