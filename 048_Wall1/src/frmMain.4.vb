@@ -273,6 +273,7 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim dum, cat As Short
         Dim n As Integer
+        Dim oldCounter As Integer = Counter
 
         DataChanged = 0
         If IsXml(aPath) Then Return XmlToData(aPath)
@@ -298,6 +299,7 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
