@@ -41,4 +41,14 @@ Public Class PlateTests
         Assert.Equal(1, RCS8.PlateStr(14, 4.0, 3.6, 10.0, ts))
     End Sub
 
+    ' RCS8.PlateDisp (006's deflection): its tables end at ly/lx = 2.0 (bound 3: 0.0300), and a
+    ' ratio just past that row takes the last row, as a longer slab does.
+    <Fact>
+    Public Sub DeflectionJustPastTheLastRowTakesTheLastRow()
+        Dim d As Double = RCS8.PlateDisp(3, 4.0, 8.2, 200.0, 10.0, 25.0)
+        Assert.Equal(0.03 * 10 * 256 / (25000 * 0.008) * 1000, d, 3)
+        Assert.Equal(d, RCS8.PlateDisp(3, 4.0, 8.0, 200.0, 10.0, 25.0), 3)
+        Assert.Equal(d, RCS8.PlateDisp(3, 4.0, 9.0, 200.0, 10.0, 25.0), 3)
+    End Sub
+
 End Class
