@@ -71,4 +71,21 @@ Public Class ShapeTests
         Assert.Equal(0.0, sp(0))
     End Sub
 
+    ' A data file's user sections go through CheckUserShape when it opens (009, 016, 034, 041): a
+    ' second case with the same channel gets the row the first one added, and an angle's row holds
+    ' leg, leg and thickness as SetShapeData stores them.
+    <Fact>
+    Public Sub CheckUserShapeReusesItsRowAndStoresLikeTheTable()
+        RCS8.UserFileName = TempTable()
+        RCS8.SetShapeData(shape_index, shape_list, user_shape_list)
+        Dim c() As Integer = {120, 60, 50, 80, 1584, 348, 556, 58, 132, 19}
+        Dim row As Integer = RCS8.CheckUserShape(0, c, shape_index, user_shape_list, shape_list)
+        Assert.Equal(RCS8.NUM_W_LIST2 + 1, row)
+        Assert.Equal(row, RCS8.CheckUserShape(0, c, shape_index, user_shape_list, shape_list))
+        Assert.Equal(row, shape_index(3, 1))
+        Dim a() As Integer = {65, 65, 6, 7527, 291, 291, 0, 0, 0, 0}
+        row = RCS8.CheckUserShape(RCS8.NUM_L_LIST1, a, shape_index, user_shape_list, shape_list)
+        Assert.Equal({CDbl(RCS8.NUM_L_LIST2 + 1), 65, 65, 6}, {row, shape_list(row, 0), shape_list(row, 1), shape_list(row, 2)})
+    End Sub
+
 End Class
