@@ -149,6 +149,7 @@ Partial Module RCS8
 
         'µÎÇÏÁß¿¡ ÀÇÇÑ ÂÑ±â°ª
         t2 = 100 * (ly / lx + 0.00001)
+        If t2 < 100 Then t2 = 100
         j = CInt(Int(t2 / 10.0 - 10))
 
         ' Ratios past the end of the table use its last entry with no interpolation.
