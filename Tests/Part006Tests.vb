@@ -69,6 +69,21 @@ Public Class Part006Tests
         Finish(f)
     End Sub
 
+    ' ly up to 1% under lx passes the check and is taken as square: the shears and the
+    ' deflection read the first column of their tables.
+    <Fact>
+    Public Sub ASlabJustUnderSquareIsCalculatedAsSquare()
+        Dim f As frmMain = Start()
+        Fill(f, "A", "4", "4")
+        f.btnCalc.PerformClick()
+        Dim square() As String = {f.lblResf8.Text, f.lblResf10.Text, f.lblResf35.Text}
+        Fill(f, "A", "4", "3.98")
+        f.btnCalc.PerformClick()
+        Assert.Equal("", f.lblWarning.Text)
+        Assert.Equal(square, {f.lblResf8.Text, f.lblResf10.Text, f.lblResf35.Text})
+        Finish(f)
+    End Sub
+
     <Fact>
     Public Sub CalculateShowsResultsAndErrors()
         Dim f As frmMain = Start()
