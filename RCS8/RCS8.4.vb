@@ -93,6 +93,7 @@ Partial Module RCS8
 
         '--- printing position information
         chry = fnt1.GetHeight(g)
+        fnt1.Dispose()
         ' A character cell is taken as half the line height, and pr_xw counts these cells; with
         ' chry = 16, a block with pr_xw = 80 is 640 units wide.
         chrx = chry / 2
@@ -210,8 +211,9 @@ Partial Module RCS8
 
     ' print information setup
     Public Sub SetPrnInfo(ByVal xn As Integer, ByVal yn As Integer)
-        ' Both indexes at 0 send cur_y back to the top but leave cur_x where it was.
+        ' Both indexes at 0 send cur_x and cur_y back to the first block position.
         If xn = 0 And yn = 0 Then
+            cur_x = origin_x
             cur_y = origin_y
         Else
             If yn = 0 Then
@@ -242,6 +244,7 @@ Partial Module RCS8
         fnt1 = New System.Drawing.Font(pr_font_name, 9)
 
         If pr_page_print = 0 Then
+            fnt1.Dispose()
             Return
         Else
             ' pr_page_num is the first printed number; pr_page_num = 5 with page_num = 1 prints
@@ -267,6 +270,7 @@ Partial Module RCS8
                 g.DrawString(mes, fnt1, System.Drawing.Brushes.Black, from_x, from_y)
             End If 'pdf
         End If
+        fnt1.Dispose()
 
     End Sub
 
@@ -277,9 +281,13 @@ Partial Module RCS8
             Exit Sub
         End If
         If pr_caption_style = 0 Then
-            Print_1(g, New Font(pr_font_name, pr_font_size1), 0, 0, Trim(pr_caption))
+            Using fnt As New Font(pr_font_name, pr_font_size1)
+                Print_1(g, fnt, 0, 0, Trim(pr_caption))
+            End Using
         Else
-            Print_1(g, New Font(PR_GOTHIC, pr_font_size1), 0, 0, Trim(pr_caption))
+            Using fnt As New Font(PR_GOTHIC, pr_font_size1)
+                Print_1(g, fnt, 0, 0, Trim(pr_caption))
+            End Using
         End If
         ' Everything printed relative to cur_y afterwards sits two character heights lower.
         cur_y = cur_y + chry * 2
@@ -288,9 +296,13 @@ Partial Module RCS8
     ' title printing
     Public Sub PrintTitle(ByVal g As Graphics, ByVal title As String, Optional ByVal y As Integer = 1)
         If pr_caption_style = 0 Then
-            Print_1(g, New Font(pr_font_name, pr_font_size1), y, 2, title)
+            Using fnt As New Font(pr_font_name, pr_font_size1)
+                Print_1(g, fnt, y, 2, title)
+            End Using
         Else
-            Print_1(g, New Font(PR_GOTHIC, pr_font_size1), y, 2, title)
+            Using fnt As New Font(PR_GOTHIC, pr_font_size1)
+                Print_1(g, fnt, y, 2, title)
+            End Using
         End If
     End Sub
 
@@ -363,6 +375,7 @@ Partial Module RCS8
             ' Boxes and lines are raised by pr_gap, but text and circles are not.
             g.DrawRectangle(p, CInt(cur_x + (pr_scale_x * x1)), CInt(cur_y + (pr_scale_y * y1)) - pr_gap, nX, nY)
         End If 'pdf
+        p.Dispose()
     End Sub
 
     Public Sub PrintLine(ByRef g As Graphics, ByVal x1 As Single, ByVal y1 As Single, _
@@ -381,6 +394,7 @@ Partial Module RCS8
             g.DrawLine(p, CInt(cur_x + (pr_scale_x * x1)), CInt(cur_y + (pr_scale_y * y1)) - pr_gap, _
                                              CInt(cur_x + (pr_scale_x * x2)), CInt(cur_y + (pr_scale_y * y2)) - pr_gap)
         End If 'pdf
+        p.Dispose()
     End Sub
 
     Public Sub PrintCircle(ByRef g As Graphics, ByVal x0 As Single, ByVal y0 As Single, ByVal r As Single, Optional ByVal nWidth As Integer = 1)
@@ -402,6 +416,7 @@ Partial Module RCS8
         If _pdf = 0 Then
             g.DrawEllipse(p, CInt(cur_x + px), CInt(cur_y + py), nX, nY)
         End If 'pdf
+        p.Dispose()
 
     End Sub
 
@@ -421,6 +436,7 @@ Partial Module RCS8
             ' No pr_gap shift here either.
             g.FillEllipse(sb, cur_x + px, cur_y + py, nX, nY)
         End If 'pdf
+        sb.Dispose()
 
     End Sub
 
@@ -443,6 +459,7 @@ Partial Module RCS8
         p.Width = nWidth
         '-- drawing line
         g.DrawLine(p, pic_scale * x1, pic_scale * y1, pic_scale * x2, pic_scale * y2)
+        p.Dispose()
 
     End Sub
 
@@ -461,6 +478,7 @@ Partial Module RCS8
 
         '-- drawing box
         g.DrawRectangle(p, pic_scale * x1, pic_scale * y1, nX, nY)
+        p.Dispose()
 
     End Sub
 
@@ -479,6 +497,7 @@ Partial Module RCS8
 
         '-- drawing box
         g.FillRectangle(sb, pic_scale * x1, pic_scale * y1, nX, nY)
+        sb.Dispose()
 
     End Sub
 
@@ -499,6 +518,7 @@ Partial Module RCS8
         nX = nR : nY = nR
 
         g.DrawEllipse(p, px, py, nX, nY)
+        p.Dispose()
 
     End Sub
 
@@ -519,6 +539,7 @@ Partial Module RCS8
         nX = nR : nY = nR
 
         g.FillEllipse(sb, px, py, nX, nY)
+        sb.Dispose()
 
     End Sub
 
@@ -543,6 +564,7 @@ Partial Module RCS8
         ' angle1 is the start angle and angle2 the sweep, both in degrees clockwise from the
         ' x-axis.
         g.DrawArc(p, px, py, nR, nX, angle1, angle2)
+        p.Dispose()
 
     End Sub
 
@@ -557,11 +579,14 @@ Partial Module RCS8
         If nFont = 0 Then
             Dim f As New Font(USE_FONT, 8) '- Font information setup
             g.DrawString(buf, f, sb, pic_scale * x1, pic_scale * y1)
+            f.Dispose()
         Else
             Dim TheFont As System.Drawing.Font '- font information object
             TheFont = New Font("MS UI Gothic", 9)
             g.DrawString(buf, TheFont, sb, pic_scale * x1, pic_scale * y1)
+            TheFont.Dispose()
         End If
+        sb.Dispose()
 
     End Sub
 

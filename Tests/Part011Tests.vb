@@ -190,6 +190,20 @@ Public Class Part011Tests
     End Sub
 
     <Fact>
+    Public Sub OldFormatSaveTakesTheEditOnScreen()
+        Dim old As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p011old")).FullName, "o.r15")
+        File.Delete(old)
+        Dim f = StartMain()
+        PutCase(f, "甲")
+        f.cboTitle.SelectedIndex = 0
+        f.txtTitle.Text = "丙" : f.txtDatf10.Text = "8"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal("丙,新しいデータ 8", Titles(g) & " " & g.txtDatf10.Text)
+    End Sub
+
+    <Fact>
     Public Sub PrintStyleIsStoredAndThePreviewPrintsItsPages()
         Dim f = StartMain()
         PutCase(f, "A")
@@ -228,6 +242,21 @@ Public Class Part011Tests
         Dim img As New Bitmap(pc.GetPreviewPageInfo()(0).Image)
         Dim ink = Enumerable.Range(0, img.Height \ 6).Sum(Function(y) Enumerable.Range(0, img.Width \ 2).Count(Function(x) img.GetPixel(2 * x, 2 * y).GetBrightness() < 0.5))
         Assert.True(ink > 300, "ink " & ink)
+    End Sub
+
+    <Fact>
+    Public Sub ExitStaysWhenTheSaveItAsksForFails()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p011gone")).FullName
+        Dim f = StartMain()
+        PutCase(f, "A")
+        FileDialog(f.SaveFileDialog1, Path.Combine(dir, "a.R15"), f.btnSave)
+        PutCase(f, "B")
+        ' Its folder is gone, so saving first (No: do not leave unsaved) fails and the cases stay.
+        Directory.Delete(dir, True)
+        MessageAnswer = DialogResult.No
+        f.mnuExit.PerformClick()
+        Assert.Equal("ファイルの書き込み時にエラーが発生しました True A,B,新しいデータ", Messages.Last() & " " & f.Visible & " " & Titles(f))
+        MessageAnswer = DialogResult.Yes
     End Sub
 
     <Fact>

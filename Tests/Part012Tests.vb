@@ -48,7 +48,7 @@ Public Class Part012Tests
         Return String.Join(",", f.cboTitle.Items.Cast(Of String))
     End Function
 
-    Private Const RESULT As String = "|3192|295|660000|-942||9240||→ 曲げ補強筋による|2542|2542|13|295|957|1018|4620|1227|773|→ 曲げ補強筋による|2542|2542|13|295|957|-1018|4620|-1227|773|410|774|377|0.47|397|774| > 300| > 300| > 400"
+    Private Const RESULT As String = "|3192|295|660000|-942||9240||→ 曲げ補強筋による|2542|2542|13|295|882|1018|4620|1227|805|→ 曲げ補強筋による|2542|2542|13|295|882|-1018|4620|-1227|805|410|774|377|0.47|397|774| > 300| > 300| > 400"
 
     <Fact>
     Public Sub StartFillsTheListsAndReadsTheCommandLineFile()
@@ -68,7 +68,7 @@ Public Class Part012Tests
         Assert.Equal({"", RESULT}, {f.lblWarning.Text, R(f)})
         ' Without the left wall the centroid moves right and the right side's MA fails.
         Fill(f, "W1", "") : f.mnuCalc.PerformClick()
-        Assert.Equal({"235", "→ 柱の主筋による", "227", " < 300"}, {f.lblResf0.Text, f.lblResf8.Text, f.lblResf27.Text, f.lblResf35.Text})
+        Assert.Equal({"235", "→ 柱の主筋による", "229", " < 300"}, {f.lblResf0.Text, f.lblResf8.Text, f.lblResf27.Text, f.lblResf35.Text})
         Assert.Equal({Color.Black, Color.OrangeRed}, {f.lblResf17.ForeColor, f.lblResf27.ForeColor})
         ' An axial force beyond N3 leaves no MA: the check fails.
         f.txtDatf9.Text = "20000" : f.mnuCalc.PerformClick()
@@ -188,6 +188,20 @@ Public Class Part012Tests
     End Sub
 
     <Fact>
+    Public Sub OldFormatSaveTakesTheEditOnScreen()
+        Dim old As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p012old")).FullName, "o.R24")
+        File.Delete(old)
+        Dim f = StartMain()
+        Fill(f, "W1", "1000") : f.btnPutData.PerformClick()
+        f.cboTitle.SelectedIndex = 0
+        f.txtTitle.Text = "W1x" : f.txtDatf2.Text = "800"
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, old, g.btnOpen)
+        Assert.Equal({"W1x,新しいデータ", "800"}, {Titles(g), g.txtDatf2.Text})
+    End Sub
+
+    <Fact>
     Public Sub NewAndExitAskBeforeDroppingChanges()
         Dim f = StartMain()
         Fill(f, "W1", "1000") : f.btnPutData.PerformClick()
@@ -203,6 +217,20 @@ Public Class Part012Tests
         Fill(f, "W1", "1000") : f.btnPutData.PerformClick()
         f.mnuExit.PerformClick()
         Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ExitStaysWhenTheSaveItAsksForFails()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p012gone")).FullName
+        Dim f = StartMain()
+        Fill(f, "W1", "1000") : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, Path.Combine(dir, "a.R24"), f.btnSave)
+        Fill(f, "W2", "") : f.btnPutData.PerformClick()
+        ' Its folder is gone, so saving first (No: do not leave unsaved) fails and the cases stay.
+        Directory.Delete(dir, True)
+        MessageAnswer = DialogResult.No
+        f.mnuExit.PerformClick()
+        Assert.Equal({"ファイルの書き込み時にエラーが発生しました", "True", "W1,W2,新しいデータ"}, {Messages.Last(), f.Visible.ToString(), Titles(f)})
     End Sub
 
     <Fact>

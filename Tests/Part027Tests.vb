@@ -118,9 +118,10 @@ Public Class Part027Tests
         Dim f = StartMain() : CastInPlace(f)
         f.btnCalc.PerformClick()
         Assert.Equal(CAST, Rows(f.lvPile1))
-        ' A bulb of 2000: R1 on its area with β 0.94, Ra2 250 per m2 of it, and the 2000 column.
+        ' A bulb of 2000: R1 on its area with β 0.94; its L/d of 4.7 is below the table's 5, so
+        ' the reduction, Ra1 and Ra2 stay blank.
         Add(Of frmPileData1)(f, {"1500", "2000", "0.8", ""}) : f.mnuCalc.PerformClick()
-        Assert.Equal(CAST & " | 1500,2000,0.80,5906,572,247,6231,4.7,933,4984,5537,", Rows(f.lvPile1))
+        Assert.Equal(CAST & " | 1500,2000,0.80,5906,572,247,6231,4.7,,,,", Rows(f.lvPile1))
         ' RALBEVAN B driven, 400 with 1 joint: Ra1 by class, 5 % less per joint; Ra2 by diameter.
         f.cboOpt0.SelectedIndex = 2 : f.cboOpt2.SelectedIndex = 1 : f.txtDatq7.Text = "10"
         Add(Of frmPileData2)(f, {"400", "1", ""}) : f.btnCalc1.PerformClick()
@@ -129,6 +130,16 @@ Public Class Part027Tests
         f.cboOpt0.SelectedIndex = 4 : f.txtDatq8.Text = "3"
         Add(Of frmPileData3)(f, {"500", "10", "", ""}) : f.btnCalc.PerformClick()
         Assert.Equal("500.0,10.0,,393,191,583,20,,,1929,,", Rows(f.lvPile3))
+    End Sub
+
+    <Fact>
+    Public Sub AFractionalLdTakesItsShareOfTheStepToTheNextRow()
+        Dim f = StartMain()
+        ' L 9.6 m on d 1000: L/d 9.6 lies 0.6 of the way from row 9 (80) to no reduction at 10.
+        Fill(f, "40", "1", "10", "8", "50", "4", "20", "9.6")
+        Add(Of frmPileData1)(f, {"1000", "", "1", ""})
+        f.btnCalc.PerformClick()
+        Assert.Equal("9.6,32,1801,1968", String.Join(",", Rows(f.lvPile1).Split(","c).Skip(7).Take(4)))
     End Sub
 
     <Fact>
@@ -249,5 +260,20 @@ Public Class Part027Tests
         Assert.False(f.IsDisposed)
         MessageAnswer = DialogResult.Yes : f.mnuExit.PerformClick()
         Assert.Equal("True データの保存を行わずに終了してもよろしいですか？", f.IsDisposed & " " & Messages(0))
+    End Sub
+
+    <Fact>
+    Public Sub ExitStaysOpenUntilTheSaveChosenThereIsWritten()
+        Dim f = StartMain() : CastInPlace(f) : f.txtDatq0.Text = "61" : f.btnCalc.PerformClick()
+        Dim xml As String = Path.Combine(dir, "exit.xml")
+        ' Save chosen (No) while an input error keeps the data from being saved: nothing is written
+        ' and the form stays.
+        MessageAnswer = DialogResult.No
+        FileDialog(f.SaveFileDialog1, xml, f.mnuExit)
+        Assert.Equal("False False", f.IsDisposed & " " & File.Exists(xml))
+        ' Calculated, the XML written at the close lets it close.
+        f.txtDatq0.Text = "40" : f.btnCalc.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuExit)
+        Assert.Equal("True True", f.IsDisposed & " " & File.Exists(xml))
     End Sub
 End Class

@@ -108,6 +108,18 @@ Public Class Part034Tests
         Assert.Equal("Lの値に誤りがある ", f.lblWarning.Text & " " & f.lblResf0.Text)
     End Sub
 
+    ' With the maximum-value option the weak-axis moment is read at the strong axis's critical
+    ' point; a two-sided weak-axis load doubles it, whatever the strong-axis load is.
+    <Fact>
+    Public Sub TwoSidedWeakAxisLoadDoublesItsMomentAtTheCriticalPoint()
+        StartMain()
+        f.txtDatf10.Text = "6" : f.chkJiju.Checked = False : f.radM1.Checked = True
+        EditLoad(0, 4, New String() {"3", "1"})
+        EditLoad(2, 4, New String() {"3", "1"}, True)
+        f.btnCalc.PerformClick()
+        Assert.Equal(" 13.5 27.0", f.lblWarning.Text & " " & f.lblResf7.Text & " " & f.lblResf1.Text)
+    End Sub
+
     <Fact>
     Public Sub AllMembersTableChoosesTheMember()
         StartMain()
@@ -192,6 +204,51 @@ Public Class Part034Tests
             Assert.Equal("甲,乙,新しいデータ 甲 6 A 3.00 m", String.Join(" ", Titles(), f.txtTitle.Text, f.txtDatf10.Text, f.lblInp10_0.Text, f.lblInp20_0.Text))
             Assert.Empty(Messages)
         Next
+    End Sub
+
+    ' A damaged file of each format fails to open and leaves the cases loaded before as they were.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesLoaded()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p034bad")).FullName
+        Dim bin As String = Path.Combine(dir, "a.s03"), xml As String = Path.Combine(dir, "a.xml"), old As String = Path.Combine(dir, "o.s03")
+        StartMain()
+        PutCase("Z") : PutCase("ZZ")
+        FileDialog(f.SaveFileDialog1, bin, f.btnSave)
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        For Each p In {bin, old}
+            Dim b = File.ReadAllBytes(p)
+            File.WriteAllBytes(p, b.Take(b.Length - 10).ToArray())
+        Next
+        Dim x = File.ReadAllText(xml)
+        File.WriteAllText(xml, x.Substring(0, x.LastIndexOf("<Record")) & "</Record>")
+        f.Dispose()
+        StartMain()
+        PutCase("A") : PutCase("B") : PutCase("C")
+        For Each p In {bin, old, xml}
+            FileDialog(f.OpenFileDialog1, p, f.btnOpen)
+            Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            f.cboTitle.SelectedIndex = 2
+            Assert.Equal("A,B,C,新しいデータ C", Titles() & " " & f.txtTitle.Text)
+            f.cboTitle.SelectedIndex = 0
+            Assert.Equal("A", f.txtTitle.Text)
+        Next
+    End Sub
+
+    ' The edit of a stored case still on screen goes into an old-format file too.
+    <Fact>
+    Public Sub SaveInTheOldFormatKeepsTheShownEdit()
+        Dim p As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p034edit")).FullName, "o.s03")
+        File.Delete(p)
+        StartMain()
+        PutCase("A") : PutCase("B")
+        f.cboTitle.SelectedIndex = 0
+        f.txtDatf10.Text = "8"
+        FileDialog(f.SaveFileDialog1, p, f.mnuNameOld)
+        f.Dispose()
+        StartMain()
+        FileDialog(f.OpenFileDialog1, p, f.btnOpen)
+        Assert.Equal("A,B,新しいデータ A 8", Titles() & " " & f.txtTitle.Text & " " & f.txtDatf10.Text)
     End Sub
 
     <Fact>

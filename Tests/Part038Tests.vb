@@ -40,7 +40,7 @@ Public Class Part038Tests
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
     End Sub
 
-    Private Const RESULT As String = "1.949|4.819|5.000|2.47|1.516|6.419|11.000|4.24|1.600|0.745|585|434|1.17|-2099||7200| > N = 3000|776|1.000|1.943|604|1.000|5.029|0.330|0.090"
+    Private Const RESULT As String = "1.949|4.819|5.000|2.47|1.516|6.419|11.000|4.24|1.600|0.648|560|625|1.12|-2099||7200| > N = 3000|776|1.000|1.943|604|1.000|5.029|0.330|0.090"
 
     <Fact>
     Public Sub StartShowsAnEmptyCaseAndReadsTheCommandLineFile()
@@ -106,7 +106,7 @@ Public Class Part038Tests
         Fill(f, "C1", "600")
         f.chkMethod.Checked = True
         f.btnCalc.PerformClick()
-        Assert.Equal("893", f.lblResf10.Text)
+        Assert.Equal("777", f.lblResf10.Text)
     End Sub
 
     <Fact>
@@ -140,7 +140,30 @@ Public Class Part038Tests
         Assert.Equal("UHY785", modMain.hi_bar_name)
         f.btnCalc.PerformClick()
         Assert.Equal("", f.lblWarning.Text)
-        Assert.Equal("900", f.lblResf10.Text)
+        Assert.Equal("784", f.lblResf10.Text)
+        Registry.CurrentUser.DeleteSubKeyTree(KEY_HIBAR, False)
+    End Sub
+
+    ' A saved high-strength bar taken from the dialog's list fills all six values, the last too.
+    <Fact>
+    Public Sub ASavedHighStrengthBarFillsAllSixValues()
+        Dim f = StartMain()
+        WhenShown(Of frmHiBar)(Sub(d)
+                                   d.txtBarName.Text = "UHY785" : d.txtBar0.Text = "13" : d.txtBar1.Text = "1.267"
+                                   d.txtBar2.Text = "390" : d.txtBar3.Text = "785" : d.txtBar5.Text = "2.5"
+                                   d.btnOk.PerformClick()
+                               End Sub)
+        ClickLink(f.LinkHiBar)
+        Dim seen As String = ""
+        WhenShown(Of frmHiBar)(Sub(d)
+                                   d.txtBar3.Text = "" : d.txtBar5.Text = "9"
+                                   d.ListBox1.SelectedIndex = 0
+                                   ClickLink(d.LinkUse)
+                                   seen = d.txtBarName.Text & " " & d.txtBar3.Text & " " & d.txtBar5.Text
+                                   d.btnCancel.PerformClick()
+                               End Sub)
+        ClickLink(f.LinkHiBar)
+        Assert.Equal("UHY785 785 2.5", seen)
         Registry.CurrentUser.DeleteSubKeyTree(KEY_HIBAR, False)
     End Sub
 
@@ -181,7 +204,7 @@ Public Class Part038Tests
             Assert.Equal("p038 - 柱の変形能力", g.Text)
             Assert.Equal("600", g.txtDatf0.Text)
             ' The binary file keeps the results; the XML file keeps the inputs only.
-            Assert.Equal(If(ext = ".xml", "", "585"), g.lblResf10.Text)
+            Assert.Equal(If(ext = ".xml", "", "560"), g.lblResf10.Text)
             g.btnNext.PerformClick()
             Assert.Equal("700", g.txtDatf0.Text)
         Next
@@ -192,6 +215,43 @@ Public Class Part038Tests
         h = StartMain()
         h.OpenFile(Path.Combine(Path.GetTempPath(), "p038.R21"))
         Assert.Equal("C1x", h.txtTitle.Text)
+    End Sub
+
+    <Fact>
+    Public Sub XmlFileKeepsTheCover()
+        Dim f = StartMain()
+        Fill(f, "C1", "600") : f.txtDatf7.Text = "50" : f.btnPutData.PerformClick()
+        Dim p = Path.Combine(Path.GetTempPath(), "p038cover.xml")
+        Assert.Equal(1, f.DataToFile(p))
+        Dim g = StartMain()
+        g.OpenFile(p)
+        Assert.Equal("C1 50", g.txtTitle.Text & " " & g.txtDatf7.Text)
+    End Sub
+
+    ' A damaged file of each format fails to open and leaves the cases loaded before as they were.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesLoaded()
+        Dim f = StartMain()
+        Fill(f, "Z", "600") : f.btnPutData.PerformClick()
+        Fill(f, "ZZ", "700") : f.btnPutData.PerformClick()
+        Dim bin = Path.Combine(Path.GetTempPath(), "p038bad.R21"), xml = Path.Combine(Path.GetTempPath(), "p038bad.xml")
+        Assert.Equal(2, f.DataToFile(bin) + f.DataToFile(xml))
+        Dim b = File.ReadAllBytes(bin)
+        File.WriteAllBytes(bin, b.Take(b.Length - 10).ToArray())
+        Dim x = File.ReadAllText(xml)
+        File.WriteAllText(xml, x.Substring(0, x.LastIndexOf("<Record")) & "</Record>")
+        Dim g = StartMain()
+        For Each t In {"A", "B", "C"}
+            Fill(g, t, "600") : g.btnPutData.PerformClick()
+        Next
+        For Each p In {bin, xml}
+            g.OpenFile(p)
+            Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            g.cboTitle.SelectedIndex = 2
+            Assert.Equal("A,B,C,新しいデータ C", String.Join(",", g.cboTitle.Items.Cast(Of String)) & " " & g.txtTitle.Text)
+            g.cboTitle.SelectedIndex = 0
+            Assert.Equal("A", g.txtTitle.Text)
+        Next
     End Sub
 
     <Fact>

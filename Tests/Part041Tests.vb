@@ -92,6 +92,41 @@ Public Class Part041Tests
         Assert.Equal("0.36|1.50|0.26|0.23", R(f, 20, 21, 25, 26))
     End Sub
 
+    ' Unequal end shears: the shear falls linearly from QL at the left end to -QR at the right, so
+    ' the right joint (6.8 m) carries |100 - 6.8 x 150 / 8| = 27.5 kN against 77.5 at the left.
+    <Fact>
+    Public Sub EndShearsOfTwoSizesGiveEachJointItsShear()
+        Dim f = StartMain()
+        Fill(f, "G1") : f.txtDatf112.Text = "50" : f.mnuCalc.PerformClick()
+        Assert.Equal(" 0.26| 0.17| 0.06| 0.13", R(f, 12, 13, 14, 15))
+    End Sub
+
+    ' With scallops each end's shear area is cut by its own web: H-390 at the right end gives 100
+    ' / (90.45 x 35.8) / (288 / 358) = 0.38 and leaves the left end at 0.26.
+    <Fact>
+    Public Sub EachEndShearRatioUsesItsOwnWeb()
+        Dim f = StartMain()
+        Fill(f, "G1") : f.cboMem2.SelectedIndex = f.cboMem2.FindStringExact("H- 390 x 300 x 10 x 16") : f.mnuCalc.PerformClick()
+        Assert.Equal(" 0.26| 0.38", R(f, 12, 15))
+    End Sub
+
+    ' 2C sections throughout: the centre's doubled properties give the deflection, about 3.8 mm x
+    ' 68900 / (2 x 1690) cm4 against the H-488 beam.
+    <Fact>
+    Public Sub TwoChannelBeamShowsItsDeflection()
+        Dim f = StartMain()
+        Fill(f, "G1") : f.cboShape0.SelectedIndex = 4 : f.cboMem0.SelectedIndex = f.cboMem0.Items.Count - 1 : f.mnuCalc.PerformClick()
+        Assert.Equal("|2C- 250 x 75 x 25 x 4.5|77.0  →  1/104", f.lblWarning.Text & "|" & f.cboMem0.Text & "|" & R(f, 27))
+    End Sub
+
+    ' All sizes equal: the centre takes the left end's shape too, whatever its own shape box shows.
+    <Fact>
+    Public Sub EqualSizesGiveEverySectionTheLeftEndShape()
+        Dim f = StartMain()
+        Fill(f, "G1") : f.radShape1.Checked = True : f.radSize2.Checked = True : f.cboShape1.SelectedIndex = 3 : f.mnuCalc.PerformClick()
+        Assert.Equal("|" & RESULT, f.lblWarning.Text & "|" & R(f))
+    End Sub
+
     <Fact>
     Public Sub EachBadInputShowsItsMessage()
         Dim f = StartMain()
@@ -179,6 +214,18 @@ Public Class Part041Tests
         Assert.Equal("丙,乙乙,甲甲甲,新しいデータ", Titles(h))
     End Sub
 
+    ' An XML file keeps the joints' section loss turned off and the axial forces.
+    <Fact>
+    Public Sub XmlFileKeepsJointLossAndAxialForces()
+        Dim xml = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p041x")).FullName, "a.xml")
+        Dim f = StartMain()
+        Fill(f, "G1") : f.chkJoint.Checked = False : f.txtSvf14.Text = "300" : f.txtSvf15.Text = "100" : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, xml, g.mnuOpen)
+        Assert.Equal("G1|False|300|100", String.Join("|", g.txtTitle.Text, g.chkJoint.Checked, g.txtSvf14.Text, g.txtSvf15.Text))
+    End Sub
+
     <Fact>
     Public Sub StressesAreImportedFromTextAndXml()
         Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p041i")).FullName
@@ -195,6 +242,52 @@ Public Class Part041Tests
         Assert.Equal("G2|250|6|200", String.Join("|", f.txtTitle.Text, f.txtDatf16.Text, f.txtDatf10.Text, f.txtDatf19.Text))
         FileDialog(f.OpenFileDialog2, xml, f.mnuImportXml)
         Assert.Equal("A,新しいデータ|無題 - 大梁の設計|A|100", String.Join("|", Titles(f), f.Text, f.txtTitle.Text, f.txtDatf16.Text))
+    End Sub
+
+    ' A damaged file of each format, or a text import cut short, fails and leaves the cases loaded
+    ' before as they were.
+    <Fact>
+    Public Sub AFailedOpenKeepsTheCasesLoaded()
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p041bad")).FullName
+        Dim bin = Path.Combine(dir, "b.S05"), old = Path.Combine(dir, "o.S05"), xml = Path.Combine(dir, "a.xml"), txt = Path.Combine(dir, "s.txt")
+        Dim f = StartMain()
+        Put(f, "Z", "ZZ")
+        FileDialog(f.SaveFileDialog1, bin, f.btnSave)
+        FileDialog(f.SaveFileDialog1, old, f.mnuNameOld)
+        FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        For Each p In {bin, old}
+            Dim b = File.ReadAllBytes(p)
+            File.WriteAllBytes(p, b.Take(b.Length - 10).ToArray())
+        Next
+        Dim x = File.ReadAllText(xml)
+        File.WriteAllText(xml, x.Substring(0, x.LastIndexOf("<Record")) & "</Record>")
+        File.WriteAllLines(txt, {"G1", "150 120 180 90 110 8", "300 0 280", "G2", "250,0,0,80,80,6"})
+        Dim g = StartMain()
+        Put(g, "A", "BB", "CCC")
+        MessageAnswer = DialogResult.Yes
+        For Each p In {bin, old, xml, txt}
+            FileDialog(If(p = txt, g.OpenFileDialog2, g.OpenFileDialog1), p, If(p = txt, g.mnuImportText, g.btnOpen))
+            Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            g.cboTitle.SelectedIndex = 2
+            Assert.Equal("A,BB,CCC,新しいデータ|CCC|300", Titles(g) & "|" & g.txtTitle.Text & "|" & g.txtDatf16.Text)
+            g.cboTitle.SelectedIndex = 0
+            Assert.Equal("A|100", g.txtTitle.Text & "|" & g.txtDatf16.Text)
+        Next
+    End Sub
+
+    ' The edit of a stored case still on screen goes into an old-format file too.
+    <Fact>
+    Public Sub SaveInTheOldFormatKeepsTheShownEdit()
+        Dim p As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p041edit")).FullName, "o.S05")
+        File.Delete(p)
+        Dim f = StartMain()
+        Put(f, "A", "BB")
+        f.cboTitle.SelectedIndex = 0
+        f.txtDatf16.Text = "400"
+        FileDialog(f.SaveFileDialog1, p, f.mnuNameOld)
+        Dim g = StartMain()
+        FileDialog(g.OpenFileDialog1, p, g.btnOpen)
+        Assert.Equal("A,BB,新しいデータ|A|400", Titles(g) & "|" & g.txtTitle.Text & "|" & g.txtDatf16.Text)
     End Sub
 
     ' Dark pixels of the first page the report draws for the cases the last preview marked.

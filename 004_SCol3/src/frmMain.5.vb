@@ -41,6 +41,8 @@ Partial Public Class frmMain
         Dim ri1, ri2 As Short
         Dim num As Integer
         Dim datf(4) As Double
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Try
             SetDefault()
@@ -103,6 +105,8 @@ Partial Public Class frmMain
             OldFileToData = 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             OldFileToData = 0
         End Try
@@ -216,16 +220,17 @@ Partial Public Class frmMain
     ''' <remarks></remarks>
     Private Function DataToXml(ByVal aPath As String) As Integer
         Dim i As Integer
+        Dim fs As FileStream = Nothing
+        Dim sw As StreamWriter = Nothing
 
         Try
-            Dim fs As FileStream
             ' File.OpenWrite does not truncate, so without the delete a shorter file would keep
             ' trailing bytes from the old one.
             If File.Exists(aPath) Then
                 File.Delete(aPath)
             End If
             fs = File.OpenWrite(aPath)
-            Dim sw As StreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
+            sw = New StreamWriter(fs, System.Text.Encoding.UTF8)
 
             PutDeclare(sw)
             PutTagOpen(sw, XML_ROOT, "", -1)
@@ -244,6 +249,12 @@ Partial Public Class frmMain
 
             Return 1
         Catch e As Exception
+            Try
+                If sw IsNot Nothing Then sw.Close()
+            Catch
+            Finally
+                If fs IsNot Nothing Then fs.Close()
+            End Try
             ShowError(8)
             DataToXml = 0
         End Try
@@ -255,8 +266,10 @@ Partial Public Class frmMain
 
         cnt = 0
         ResetShapeIndex(shape_index)
+        Dim reader As XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         Try
-            Dim reader As XmlTextReader
             reader = New XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities are not fetched while reading.
             reader.XmlResolver = Nothing
@@ -283,11 +296,17 @@ Partial Public Class frmMain
             reader.Close()
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             cnt = 0
             ShowError(1)
         End Try
 
-        ' Zero means either a read error or a file with no accepted records.
+        ' Zero means either a read error or a file with no accepted records. The cases held
+        ' before are kept then.
+        If cnt = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return cnt
     End Function
 
@@ -344,9 +363,10 @@ Partial Public Class frmMain
         end_num = 0
         'データ数分だけ印刷を繰り返し
         Dim j As Integer = 0
-        ' j is the last flagged record, so the loop stops there instead of at Counter.
+        ' j is the last flagged record that is printed (err_num 0), so the loop stops there
+        ' instead of at Counter.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then j = i
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then j = i
         Next
 
         ' Records whose err_num is not 0 are skipped and take no space on the page.
@@ -359,8 +379,8 @@ Partial Public Class frmMain
                     end_num = end_num + 1
 
                     '1ページに印字する数のチェック→2段目より
-                    If i < Counter And end_num = pr_yn Then
-                        ' The check on i < Counter means a column filled by the last record does
+                    If i < j And end_num = pr_yn Then
+                        ' The check on i < j means a column filled by the last printed record does
                         ' not start a new page.
                         end_num = 0
                         'Ｘ方向１列印字だったら→即終了
@@ -508,11 +528,12 @@ Partial Public Class frmMain
         Dim ret As Integer
 
         If Counter > 0 And DataChanged > 0 Then
-            ' 0 saves before closing and -1 cancels the close; any other value closes without
-            ' saving.
+            ' 0 saves before closing, and a save that is cancelled or fails cancels the close; -1
+            ' cancels the close; any other value closes without saving.
             ret = ShowConfirm(1)
             If ret = 0 Then
                 mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ret = -1 Then
                 e.Cancel = True
                 Return
@@ -650,6 +671,7 @@ Partial Public Class frmMain
                 ShowError(10)
                 Return
             End If
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
@@ -680,10 +702,10 @@ Partial Public Class frmMain
         (ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles mnuPreview.Click
 
-        Dim frm As New frmPreview
         Dim i As Integer
 
         If Counter = 0 Then Return
+        Dim frm As New frmPreview
 
         'データが修正されていたら更新する
         If CurMode > 0 Then PutCurData()
@@ -820,9 +842,8 @@ Partial Public Class frmMain
      (ByVal sender As Object, ByVal e As System.EventArgs) _
      Handles mnuCopyData.Click
 
-        Dim frm As New frmCopyData
-
         If Counter = 0 Then Return
+        Dim frm As New frmCopyData
 
         frm.m_Count = Counter
         ReDim frm.m_Title(Counter)
@@ -848,9 +869,8 @@ Partial Public Class frmMain
         Dim d_title As String
         Dim i, j As Integer
 
-        Dim frm As New frmSelectData
-
         If Counter = 0 Then Return
+        Dim frm As New frmSelectData
 
         frm.m_Job = 1
         frm.m_Count = Counter
@@ -916,9 +936,8 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim d_title As String
 
-        Dim frm As New frmSortData
-
         If Counter = 0 Then Return
+        Dim frm As New frmSortData
 
         frm.m_Count = Counter
         ReDim frm.m_Title(Counter)

@@ -502,6 +502,13 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             DataToFile = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If DataToFile > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
         Try
@@ -532,6 +539,8 @@ Partial Public Class frmMain
         Dim nCount, nCount1 As Int16
         Dim i, j As Integer
         Dim dimf(4) As Double
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
@@ -570,15 +579,17 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
         Dim i As Integer
-        Dim sw As StreamWriter
+        Dim sw As StreamWriter = Nothing
 
         Try
             If File.Exists(aPath) = True Then
@@ -600,6 +611,12 @@ Partial Public Class frmMain
             fs.Close()
             Return 1
         Catch ex As System.Exception
+            Try
+                If sw IsNot Nothing Then sw.Close()
+            Catch
+            Finally
+                If fs IsNot Nothing Then fs.Close()
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -607,7 +624,9 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
-        Dim reader As System.Xml.XmlTextReader
+        Dim reader As System.Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         ResetShapeIndex(shape_index)
         Try
@@ -629,9 +648,15 @@ Partial Public Class frmMain
             InitData(iCount)
             reader.Close()
         Catch ex As System.Exception
+            If reader IsNot Nothing Then reader.Close()
             iCount = 0
             ShowError(1)
         End Try
+        ' A failed read, or a file with no case, keeps the cases held before.
+        If iCount = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return iCount
     End Function
 #End Region
@@ -652,8 +677,9 @@ Partial Public Class frmMain
 
         n = 0
         j = 0
+        ' e_dat is the last case printed: flagged and calculated.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then e_dat = i
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then e_dat = i
         Next
         For i = nodata To e_dat
             If pr_flag(i) = 1 Then
@@ -661,7 +687,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     j += 1
-                    If i < Counter And j = pr_yn Then
+                    If i < e_dat And j = pr_yn Then
                         j = 0
                         If pr_xn = 1 Or n = 1 Then
                             Return i + 1
@@ -737,11 +763,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click, btnPreview.Click
-        Dim FormPreview As New frmPreview
         Dim bRet As Integer = 0
         Dim i As Integer
 
         If Counter = 0 Then Exit Sub
+        Dim FormPreview As New frmPreview
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1

@@ -417,6 +417,15 @@ Partial Public Class frmMain
             Call GetOneData(CurData - 1)
 
             '計算結果はクリアされない
+            If nw > 0 Then
+                DataChanged = 0
+
+                '最近使ったファイル
+                If aPath <> RecentFile Then
+                    Call PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return nw
         Else
             Try
@@ -604,6 +613,9 @@ Partial Public Class frmMain
             bpath.Close()
             Return 1
         Catch ex As Exception
+            If bpath IsNot Nothing Then
+                bpath.Close()
+            End If
             ShowError(8)
             Return 0
         End Try
@@ -612,6 +624,8 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim dum, cat As Short
         Dim n As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Const LEGACY_DATAID_1 As Short = 1610
         Const LEGACY_DATAID_2 As Short = 1701
@@ -676,6 +690,8 @@ Partial Public Class frmMain
                 End If
             Catch
                 FileClose(1)
+                Data = oldData
+                Counter = oldCounter
                 ShowError(1)
                 FileToData = 0
             End Try
@@ -689,6 +705,8 @@ Partial Public Class frmMain
         Dim cnt, dum As Short
         Dim ver As Byte
         Dim temp As Single
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Try
             ' SetDefault fills the fields the legacy format lacks.
@@ -804,6 +822,8 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -816,6 +836,8 @@ Partial Public Class frmMain
         Dim titleBytes() As Byte = {}
         Dim bpath As FileStream = New FileStream(aPath, FileMode.Open, FileAccess.Read)
         Dim r As BinaryReader = New BinaryReader(bpath)
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Try
             Call SetDefault()
@@ -871,6 +893,8 @@ Partial Public Class frmMain
         Catch ex As Exception
             r.Close()
             bpath.Close()
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -880,6 +904,8 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim n As Integer = 0
         Dim xr As Xml.XmlTextReader
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         Call GetBarMat(kei_mat)
         Try
@@ -913,10 +939,18 @@ Partial Public Class frmMain
             xr.Close()
 
         Catch ex As Exception
+            If xr IsNot Nothing Then
+                xr.Close()
+            End If
             n = 0
             ShowError(1)
         End Try
 
+        ' A failed read, or a file with no case, keeps the cases held before.
+        If n = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return n
     End Function
 
@@ -980,8 +1014,9 @@ Partial Public Class frmMain
         End If
 
         '最後となるデータを見つける
+        ' Only calculated cases are printed, so the last one counts.
         For n = 1 To Counter
-            If pr_flag(n) = 1 Then
+            If pr_flag(n) = 1 And Data(n - 1).err_num = 0 Then
                 last_data = n      '最後のデータ位置
             End If
         Next
@@ -1002,7 +1037,7 @@ Partial Public Class frmMain
                     ' A column holds pr_yn cases. With pr_xn = 1 a page ends after one column,
                     ' otherwise after the second. E.g. pr_xn = 2 and pr_yn = 3 give six cases a
                     ' page, and the next page starts at n + 1.
-                    If n < Counter And out_count = pr_yn Then   'データのある最後のデータではない場合
+                    If n < last_data And out_count = pr_yn Then   'データのある最後のデータではない場合
                         '１枚出力
                         out_count = 0
                         If pr_xn = 1 Or ukeyn = 1 Then

@@ -193,11 +193,12 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         '強制終了前の処理
         If Counter > 0 And DataChanged > 0 Then
-            ' 0 saves and then closes, -1 cancels the close, and any other answer closes without
-            ' saving.
+            ' 0 saves and then closes (a save that is cancelled or fails cancels the close), -1
+            ' cancels the close, and any other answer closes without saving.
             Select Case ShowConfirm(1)
                 Case 0
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True : Exit Sub
             End Select
@@ -292,6 +293,7 @@ Partial Public Class frmMain
                 ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
@@ -319,8 +321,8 @@ Partial Public Class frmMain
         Dim frmPreview As frmPreview
         Dim i As Integer, answer As Integer
 
-        frmPreview = New frmPreview
         If Counter = 0 Then Exit Sub
+        frmPreview = New frmPreview
         If CurMode > 0 Then PutCurData()
         'ページ数　データ数カウントの初期化
         pr_page_count = 1 : pr_data_count = 1
@@ -432,8 +434,8 @@ Partial Public Class frmMain
         Dim frmCopy As frmCopyData
         Dim i As Integer
 
-        frmCopy = New frmCopyData
         If Counter = 0 Then Exit Sub
+        frmCopy = New frmCopyData
         frmCopy.m_Count = Counter
         ReDim frmCopy.m_Title(Counter)
         For i = 0 To Counter - 1
@@ -454,8 +456,8 @@ Partial Public Class frmMain
         Dim i As Integer, j As Integer
         Dim fn As String
 
-        frmSelect = New frmSelectData
         If Counter = 0 Then Exit Sub
+        frmSelect = New frmSelectData
         frmSelect.m_Job = 1
         frmSelect.m_Count = Counter : ReDim frmSelect.m_Title(Counter) : ReDim frmSelect.m_Select(Counter)
         For i = 0 To Counter - 1
@@ -505,8 +507,8 @@ Partial Public Class frmMain
         Dim frmSort As frmSortData
         Dim i As Integer, fn As String
 
-        frmSort = New frmSortData
         If Counter = 0 Then Exit Sub
+        frmSort = New frmSortData
         frmSort.m_Count = Counter : ReDim frmSort.m_Title(Counter) : ReDim frmSort.m_Sort(Counter)
         For i = 0 To Counter - 1
             frmSort.m_Title(i) = Data(i).title

@@ -97,6 +97,13 @@ Partial Public Class frmMain
             ' DataToXml loads every record into the working variables, so the current record is
             ' loaded back afterwards.
             GetOneData(CurData - 1)
+            If DataToFile > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -140,9 +147,13 @@ Partial Public Class frmMain
         Dim nID As Short
         Dim fID As Short = 2610
         Dim awID As Short = 2702
+        ' A failed read puts back the cases held before it.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
+            If FileToData = 0 Then Data = oldData : Counter = oldCounter
             DataChanged = 0
             Exit Function
         End If
@@ -203,6 +214,7 @@ Partial Public Class frmMain
                     DataChanged = 0
                     FileToData = 1
                 Else
+                    Data = oldData : Counter = oldCounter
                     FileToData = 0
                 End If
                 Exit Function
@@ -213,6 +225,7 @@ Partial Public Class frmMain
                     DataChanged = 0
                     FileToData = 1
                 Else
+                    Data = oldData : Counter = oldCounter
                     FileToData = 0
                 End If
                 Exit Function
@@ -222,6 +235,7 @@ Partial Public Class frmMain
             FileToData = 0
         Catch ex As Exception
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)     ' ファイル読み込みエラー
             FileToData = 0
         End Try
@@ -595,6 +609,7 @@ Partial Public Class frmMain
             fs.Close()
             DataToXml = 1
         Catch ex As Exception
+            If fs IsNot Nothing Then fs.Close()
             ShowError(8)     ' 作成ファイルエラー
             DataToXml = 0
         End Try
@@ -606,8 +621,9 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim nCounter As Integer = 0
         ResetShapeIndex(shape_index)
+        Dim xml As XmlTextReader = Nothing
         Try
-            Dim xml As New XmlTextReader(aPath)
+            xml = New XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities named in the file are not fetched.
             xml.XmlResolver = Nothing
             Do While xml.Read()
@@ -626,6 +642,7 @@ Partial Public Class frmMain
             InitData(nCounter)
             xml.Close()
         Catch ex As Exception
+            If xml IsNot Nothing Then xml.Close()
             nCounter = 0
             ShowError(1)
         End Try
@@ -764,6 +781,7 @@ Partial Public Class frmMain
         dati1(nTarget) = 0
         dati1(5 + nTarget) = 0
         dati2(nTarget) = 0
+        dat_name(nTarget) = ""
         For i = 0 To 4
             datf2(nTarget, i) = 0
         Next

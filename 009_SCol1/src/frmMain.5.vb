@@ -132,6 +132,7 @@ Partial Public Class frmMain
             ret = ShowConfirm(1)
             If ret = 0 Then
                 mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ret = -1 Then
                 e.Cancel = True
                 Exit Sub
@@ -255,6 +256,9 @@ Partial Public Class frmMain
             If IsXml(SaveFileDialog1.FileName) Then
                 ShowError(10)
                 Exit Sub
+            End If
+            If CurMode > 0 Then
+                PutCurData()
             End If
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName

@@ -554,6 +554,13 @@ Partial Public Class frmMain
             ' DataToXml loads each record into the working fields. This restores the current one,
             ' which in add mode is the spare slot at index Counter.
             Call GetOneData(CurData - 1)
+            If result > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return result
         End If
 
@@ -606,9 +613,13 @@ Partial Public Class frmMain
         Dim vCybebex16 As Short = 1715
         Dim vCybebex17 As Short = 1815
         Dim vCybebex17u As Short = 1915
+        ' A failed read puts back the cases held before it.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If RCS8.IsXml(aPath) = True Then  'XMLである場合
             result = XmlToData(aPath)
+            If result = 0 Then Data = oldData : Counter = oldCounter
             DataChanged = 0
             Return result
         End If
@@ -657,6 +668,7 @@ Partial Public Class frmMain
             result = 0
         End Try
 
+        If result = 0 Then Data = oldData : Counter = oldCounter
         Return result
     End Function
 
@@ -867,6 +879,7 @@ Partial Public Class frmMain
     Private Function DataToXml(ByVal aPath As String) As Integer
         'データをXml形式で書き込む
         Dim Result As Integer
+        Dim fs As FileStream = Nothing
 
         Try
             ' File.OpenWrite does not truncate, so a shorter document would leave old bytes at the
@@ -875,7 +888,7 @@ Partial Public Class frmMain
                 System.IO.File.Delete(aPath)
             End If
 
-            Dim fs As FileStream = System.IO.File.OpenWrite(aPath)
+            fs = System.IO.File.OpenWrite(aPath)
             Dim sw As StreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
 
             Call XmlMod.PutDeclare(sw)
@@ -898,6 +911,7 @@ Partial Public Class frmMain
 
         Catch ex As System.Exception
             Dim e As System.Exception = ex
+            If fs IsNot Nothing Then fs.Close()
             Call RCS8.ShowError(8)
             Result = 0
         End Try
@@ -909,9 +923,10 @@ Partial Public Class frmMain
         'Xml形式のファイルからデータを取り込む
         Dim n As Integer = 0
         Dim e As System.Exception
+        Dim xReader As XmlTextReader = Nothing
 
         Try
-            Dim xReader As XmlTextReader = New XmlTextReader(aPath)
+            xReader = New XmlTextReader(aPath)
             ' With no resolver, DTDs and external entities in the file are not fetched.
             xReader.XmlResolver = Nothing
 
@@ -936,6 +951,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             e = ex
+            If xReader IsNot Nothing Then xReader.Close()
             MessageBox.Show(e.Message)
             n = 0
             Call RCS8.ShowError(1)

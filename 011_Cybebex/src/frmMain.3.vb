@@ -189,6 +189,7 @@ Partial Public Class frmMain
         dati1(nTarget) = 0
         dati1(8 + nTarget) = 0
         dati2(nTarget) = 0
+        dat_name(nTarget) = ""
         For i = 0 To 4
             datf2(nTarget, i) = 0
         Next i
@@ -494,6 +495,7 @@ Partial Public Class frmMain
             If kind = 0 Then
                 '***** 上書き保存 *****
                 Call mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf kind = -1 Then
                 e.Cancel = True
                 Exit Sub
@@ -672,6 +674,9 @@ Partial Public Class frmMain
                 Call ShowError(10)
                 Exit Sub
             End If
+
+            '***** データをセーブ *****
+            If CurMode > 0 Then Call PutCurData()
 
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName

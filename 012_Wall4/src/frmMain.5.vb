@@ -118,6 +118,13 @@ Partial Public Class frmMain
         If aPath = "" Then aPath = CurPath
         If IsXml(aPath) = True Then
             iRet = DataToXml(aPath)
+            If iRet > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             ' DataToXml loads every record into the working fields in turn. This reloads the
             ' record on screen afterwards.
             GetOneData(CurData - 1)
@@ -179,6 +186,7 @@ Partial Public Class frmMain
             Return bRet
         End If
 
+        n = -1
         Try
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
             FileGet(1, nCount)
@@ -189,6 +197,8 @@ Partial Public Class frmMain
                 ' 2006.04 Issue 9
                 FileGet(1, nCount1, -1)
                 FileGet(1, nCount1, -1)
+                n = Counter
+                tmpData = Data
                 Counter = nCount
                 ' Sizes Data to Counter + 1 slots before reading, matching the spare slot that
                 ' DataToFile writes.
@@ -214,6 +224,10 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            If n >= 0 Then
+                Counter = n
+                Data = tmpData
+            End If
             ShowError(1)
             Return 0
         End Try
@@ -226,6 +240,7 @@ Partial Public Class frmMain
         Dim fTemp As Single
         Dim i As Integer
         Dim j As Integer
+        Dim tmpData() As OneData = Data
 
         Try
             ' Fields absent from the legacy layout (dati 25 to 27, hi_bar unless present) keep the
@@ -288,6 +303,7 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = tmpData
             ShowError(1)
             Return 0
         End Try
@@ -394,6 +410,7 @@ Partial Public Class frmMain
 
             Return 1
         Catch ex As System.Exception
+            If Not fs Is Nothing Then fs.Close()
             ShowError(8)
             Return 0
         End Try
@@ -403,8 +420,12 @@ Partial Public Class frmMain
         Dim iCount As Integer = 0
         Dim reader As System.Xml.XmlTextReader
         Dim iRet As Integer
+        Dim tmpData() As OneData
+        Dim nOld As Integer
 
         Call GetBarMat(kei_mat)
+        tmpData = Data
+        nOld = Counter
 
         Try
             reader = New System.Xml.XmlTextReader(aPath)
@@ -430,8 +451,13 @@ Partial Public Class frmMain
             reader.Close()
         Catch ex As System.Exception
             iCount = 0
+            If Not reader Is Nothing Then reader.Close()
             ShowError(1)
         End Try
+        If iCount = 0 Then
+            Data = tmpData
+            Counter = nOld
+        End If
         ' Returns the number of records read. Callers treat 0, including an error, as a failed
         ' load.
         Return iCount
@@ -484,9 +510,9 @@ Partial Public Class frmMain
         n = 0
         j = 0
         ' pr_flag is 1-based while Data is 0-based, hence GetOneData(i - 1). e_dat is the last
-        ' flagged record.
+        ' flagged record calculated without error.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then e_dat = i
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then e_dat = i
         Next
 
         For i = nodata To e_dat
@@ -501,7 +527,7 @@ Partial Public Class frmMain
                     ' for the second. With pr_yn = 3 and pr_xn = 2, the sixth record fills the
                     ' page and 7 is returned as the first record of the next page. After the last
                     ' record nothing is returned early, so 0 ends printing.
-                    If i < Counter And j = pr_yn Then
+                    If i < e_dat And j = pr_yn Then
                         j = 0
                         If pr_xn = 1 Or n = 1 Then
                             Return i + 1
@@ -630,6 +656,7 @@ Partial Public Class frmMain
             iRet = ShowConfirm(1)
             If iRet = 0 Then
                 mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf iRet = -1 Then
                 e.Cancel = True
                 Exit Sub
@@ -731,6 +758,7 @@ Partial Public Class frmMain
             If IsXml(SaveFileDialog1.FileName) = True Then
                 ShowError(10) : Exit Sub
             End If
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)

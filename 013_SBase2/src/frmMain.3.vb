@@ -63,7 +63,7 @@ Partial Public Class frmMain
                     ' printing continues in the second block. With pr_yn = 3, pr_xn = 2 and seven
                     ' marked cases from 1, page 1 prints cases 1 to 6 and returns 7 as the start
                     ' of the next page.
-                    If ii < Counter And prt_cnt = pr_yn Then
+                    If ii < i And prt_cnt = pr_yn Then
                         prt_cnt = 0
                         If pr_xn = 1 Or pr_cnt = 1 Then
                             Return ii + 1
@@ -160,11 +160,11 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Msg As Integer
         If Counter > 0 And DataChanged > 0 Then
-            ' 0 saves before closing, -1 keeps the form open, and any other answer closes without
-            ' saving.
+            ' 0 saves before closing (a save cancelled or failed keeps the form open), -1 keeps the
+            ' form open, and any other answer closes without saving.
             Msg = ShowConfirm(1)
             Select Case Msg
-                Case 0 : Call mnuSave_Click(sender, e)
+                Case 0 : Call mnuSave_Click(sender, e) : If DataChanged > 0 Then e.Cancel = True
                 Case -1 : e.Cancel = True
             End Select
         End If
@@ -272,6 +272,7 @@ Partial Public Class frmMain
             If IsXml(SaveFileDialog1.FileName) Then
                 Call ShowError(10)
             Else
+                If CurMode > 0 Then Call PutCurData()
                 Dim ret As Integer = DataToOldFile(SaveFileDialog1.FileName)
                 If ret > 0 Then
                     CurPath = SaveFileDialog1.FileName
@@ -299,7 +300,7 @@ Partial Public Class frmMain
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
         Dim Dialog1 As frmPreview
         Dialog1 = New frmPreview
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then Dialog1.Dispose() : Exit Sub
 
         If CurMode > 0 Then Call PutCurData()
 
@@ -444,7 +445,7 @@ Partial Public Class frmMain
                         FilePut(1, Data(i))
                     End If
                 Next
-                FilePut(1, Data(dialog1.m_Select(Counter)))
+                FilePut(1, Data(Counter))
                 FileClose(1)
                 Counter = n
                 FileOpen(1, t_f_nam, OpenMode.Binary, OpenAccess.Read)

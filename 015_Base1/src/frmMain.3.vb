@@ -133,6 +133,13 @@ Partial Public Class frmMain
 		If IsXml(aPath) = True Then
 			s_size = DataToXml(aPath)
 			GetOneData(CurData - 1)
+			If s_size = 1 Then
+				DataChanged = 0 '変更フラグOFF
+				If aPath <> RecentFile Then
+					PutRecentFile(aPath)
+					RecentFile = aPath
+				End If
+			End If
 			DataToFile = s_size
 			Exit Function
 		End If
@@ -181,9 +188,13 @@ Partial Public Class frmMain
 		Dim oldfile2 As Short = 1710 'Oldファイル2
 		Dim oldfile3 As Short = 1810 'Oldファイル3
 		Dim newfile As Short = 1910 '新ファイル
+		' The cases held before, put back when the read fails.
+		Dim oldCount As Integer = Counter
+		Dim oldData() As OneData = Data
 
 		If IsXml(aPath) = True Then
 			FileToData = XmlToData(aPath)
+			If FileToData = 0 Then Counter = oldCount : Data = oldData
 			DataChanged = 0 '変更フラグOFF
 			Exit Function
 		End If
@@ -233,6 +244,7 @@ Partial Public Class frmMain
 			ShowError(1)
 			FileToData = 0 'ERROR
 		End Try
+		If FileToData = 0 Then Counter = oldCount : Data = oldData
 	End Function
 
 	'旧データファイル
@@ -500,6 +512,8 @@ Partial Public Class frmMain
 	'Returns:1:Success, 0:Error
 	Private Function DataToXml(ByVal aPath As String) As Integer
 		Dim i As Integer
+		Dim stream As IO.FileStream = Nothing
+		Dim writer As IO.StreamWriter = Nothing
 		Try
 
 			' File.OpenWrite does not truncate, so without the delete an existing longer file
@@ -509,8 +523,8 @@ Partial Public Class frmMain
 			End If
 
 			' FileStream に書き込む
-			Dim stream As IO.FileStream = IO.File.OpenWrite(aPath)
-			Dim writer As IO.StreamWriter = New IO.StreamWriter(stream, System.Text.Encoding.UTF8)
+			stream = IO.File.OpenWrite(aPath)
+			writer = New IO.StreamWriter(stream, System.Text.Encoding.UTF8)
 
 			'XMLファイル作成
 			PutDeclare(writer)
@@ -540,6 +554,11 @@ Partial Public Class frmMain
 			Return 1
 
 		Catch ex As Exception
+			Try
+				If writer IsNot Nothing Then writer.Close()
+				If stream IsNot Nothing Then stream.Close()
+			Catch
+			End Try
 			'ファイルを開くのに失敗したとき
 			ShowError(8)
 			Return 0
@@ -554,9 +573,10 @@ Partial Public Class frmMain
 
 		s_cnt = 0
 		GetBarMat(kei_mat)
+		Dim reader As XmlTextReader = Nothing
 
 		Try
-			Dim reader As XmlTextReader = New XmlTextReader(aPath)
+			reader = New XmlTextReader(aPath)
 			' With no resolver, DTDs and external entities named in the file are not fetched.
 			reader.XmlResolver = Nothing
 
@@ -584,6 +604,7 @@ Partial Public Class frmMain
 			' just as an error does.
 			Return s_cnt
 		Catch ex As Exception
+			If reader IsNot Nothing Then reader.Close()
 			s_cnt = 0
 			ShowError(1)
 			Return s_cnt
@@ -652,7 +673,7 @@ Partial Public Class frmMain
 					' two columns. Filling the first column sets ie; filling the second, or the
 					' only one when pr_xn is 1, returns the next record index so printing
 					' continues on a new page.
-					If i < Counter And iw_y = pr_yn Then '改ページ
+					If i < ii And iw_y = pr_yn Then '改ページ
 						iw_y = 0
 						If pr_xn = 1 Or ie = 1 Then
 							PrintControl = i + 1 '現在ページ印刷終了,継続フラグセット
@@ -721,6 +742,7 @@ Partial Public Class frmMain
 		'テキスト
 		fFont = New Font("Tahoma", 8)
 		fMoji = fFont.Height / 2
+		fFont.Dispose()
 		' These are the widths left and right of the inner part, shifted by the offset, e.g. width
 		' 450, step 150 and offset 20 give 170 and 130.
 		iStr = CStr(CInt((iWidth - iStep) / 2 + iOffset))
@@ -747,6 +769,7 @@ Partial Public Class frmMain
 
 		g = picShape.CreateGraphics()
 		g.Clear(Color.WhiteSmoke)
+		g.Dispose()
 	End Sub
 
 #End Region
@@ -861,10 +884,12 @@ Partial Public Class frmMain
 
 		'ファイル保存確認
 		If Counter > 0 And DataChanged > 0 Then
-			' 0 saves first, -1 keeps the form open, and any other answer closes without saving.
+			' 0 saves first (a save cancelled or failed keeps the form open), -1 keeps the form open,
+			' and any other answer closes without saving.
 			i = ShowConfirm(1)
 			If i = 0 Then
 				mnuSave_Click(sender, e)
+				If DataChanged > 0 Then e.Cancel = True
 			ElseIf i = -1 Then
 				e.Cancel = True
 				Exit Sub

@@ -151,6 +151,7 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
@@ -179,7 +180,7 @@ Partial Public Class frmMain
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
         Dim frm As New frmPreview
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frm.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
 
         pr_page_count = 1
@@ -320,7 +321,7 @@ Partial Public Class frmMain
                         FilePut(1, Data(i))
                     End If
                 Next
-                FilePut(1, Data(frm.m_Select(Counter)))
+                FilePut(1, Data(Counter))
                 FileClose(1)
                 ' Counter changes only after writing, so the write loop still covers every old
                 ' entry.

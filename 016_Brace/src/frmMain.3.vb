@@ -372,6 +372,13 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             DataToFile = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
         Try
@@ -402,9 +409,13 @@ Partial Public Class frmMain
         Dim nCount, nCount1 As Int16
         Dim i, j As Integer
         Dim s(9) As Integer
+        ' The cases held before, put back when the read fails.
+        Dim oldCount As Integer = Counter
+        Dim oldData() As OneData = Data
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
+            If FileToData = 0 Then Counter = oldCount : Data = oldData
             DataChanged = 0
             Exit Function
         End If
@@ -440,15 +451,17 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Counter = oldCount
+            Data = oldData
             ShowError(1)
             Return 0
         End Try
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
         Dim i As Integer
-        Dim sw As StreamWriter
+        Dim sw As StreamWriter = Nothing
 
         Try
             If File.Exists(aPath) = True Then
@@ -470,6 +483,11 @@ Partial Public Class frmMain
             fs.Close()
             Return 1
         Catch ex As System.Exception
+            Try
+                If sw IsNot Nothing Then sw.Close()
+                If fs IsNot Nothing Then fs.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -477,7 +495,7 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
-        Dim reader As System.Xml.XmlTextReader
+        Dim reader As System.Xml.XmlTextReader = Nothing
 
         ResetShapeIndex(shape_index)
         Try
@@ -499,6 +517,7 @@ Partial Public Class frmMain
             InitData(iCount)
             reader.Close()
         Catch ex As System.Exception
+            If reader IsNot Nothing Then reader.Close()
             iCount = 0
             ShowError(1)
         End Try
@@ -531,7 +550,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     j += 1
-                    If i < Counter And j = pr_yn Then
+                    If i < e_dat And j = pr_yn Then
                         j = 0
                         If pr_xn = 1 Or n = 1 Then
                             Return i + 1
@@ -611,7 +630,7 @@ Partial Public Class frmMain
         Dim bRet As Integer = 0
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then FormPreview.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1

@@ -214,7 +214,7 @@ Partial Public Class frmMain
                 For j = 0 To 2
                     swi1(j) = Data(tmp_c).dati(j)
                 Next j
-                For j = 0 To 2
+                For j = 0 To 4
                     swi2(j) = Data(tmp_c).opt1(j)
                 Next j
                 For j = 0 To 23
@@ -266,8 +266,8 @@ Partial Public Class frmMain
     '  XMLファイルへのデータの出力
     '-------------------------------------------------------
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim fs As FileStream
-        Dim sw As StreamWriter
+        Dim fs As FileStream = Nothing
+        Dim sw As StreamWriter = Nothing
         Dim i As Integer
 
         Try
@@ -302,6 +302,11 @@ Partial Public Class frmMain
             Return 1
 
         Catch ex As System.Exception
+            Try
+                If sw IsNot Nothing Then sw.Close()
+                If fs IsNot Nothing Then fs.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -317,9 +322,9 @@ Partial Public Class frmMain
         ' read.
         GetBarMat(kei_mat)
 
-        Try
+        Dim rd As Xml.XmlTextReader = Nothing
 
-            Dim rd As Xml.XmlTextReader
+        Try
 
             rd = New Xml.XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities referenced by the file are not fetched.
@@ -350,6 +355,7 @@ Partial Public Class frmMain
             rd.Close()
 
         Catch ex As System.Exception
+            If rd IsNot Nothing Then rd.Close()
             dat_num = 0
             ShowError(1)
         End Try
@@ -433,7 +439,7 @@ Partial Public Class frmMain
                     i_row = i_row + 1
 
                     '次のページへ
-                    If data_num < Counter And i_row = pr_yn Then
+                    If data_num < end_data And i_row = pr_yn Then
                         i_row = 0
                         If pr_xn = 1 Or i_col = 1 Then
                             Return data_num + 1
@@ -470,7 +476,7 @@ Partial Public Class frmMain
 
         ' With positive inputs this check keeps narrowX and narrowY above zero, so the division
         ' for p_scale is defined. kei_t2 alone may be 0.
-        If leng1 = 0 Or leng2 = 0 Or kei_t1 = 0 Then Exit Sub
+        If leng1 = 0 Or leng2 = 0 Or kei_t1 = 0 Then fnt.Dispose() : Exit Sub
 
         pic_scale = 1.0
         mode2 = chkSimple.Checked
@@ -578,6 +584,7 @@ Partial Public Class frmMain
         pos_yt = (picShape.Height - 3 * fnt_h)
         Nline(g, pos_xt, pos_yt, pos_xt + 4 * fnt_h, pos_yt, 2, 0, 3)
         Nprint(g, pos_xt + 6 * fnt_h, pos_yt - fnt_h, "固定辺", 2, 0)
+        fnt.Dispose()
     End Sub
 
     Public Sub ClearShape()
@@ -585,6 +592,7 @@ Partial Public Class frmMain
 
         g = picShape.CreateGraphics()
         g.Clear(Drawing.Color.WhiteSmoke)
+        g.Dispose()
 
     End Sub
 
@@ -772,12 +780,13 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim ret As Integer
 
-        ' If ShowConfirm(1) returns 0 the data is saved first, -1 cancels the close, and any other
-        ' value closes without saving.
+        ' If ShowConfirm(1) returns 0 the data is saved first (a save cancelled or failed cancels
+        ' the close), -1 cancels the close, and any other value closes without saving.
         If Counter > 0 And DataChanged > 0 Then
             ret = ShowConfirm(1)
             If ret = 0 Then
                 mnuSave_Click(sender, e)         '保存して終了
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ret = -1 Then
                 e.Cancel = True : Exit Sub                        '終了中止
             End If
@@ -933,6 +942,10 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
+        If CurMode > 0 Then
+            PutCurData()
+        End If  '表示中の計画の更新
+
         ret = DataToOldFile(SaveFileDialog1.FileName)
         If ret > 0 Then
             CurPath = SaveFileDialog1.FileName
@@ -959,7 +972,7 @@ Partial Public Class frmMain
 
         Dim ret As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then f.Dispose() : Exit Sub
         If CurMode > 0 Then
             PutCurData()    '最後に表示していたデータを書込み
         End If

@@ -518,6 +518,7 @@ Module modMain
         pr_scale_y = pr_scale_x
         PrintShape(g)
         pr_gap = j
+        f1.Dispose()
         '
     End Sub
 
@@ -694,6 +695,7 @@ l3:         we += w5 / wa
         PrintLine(g, w1 + 7.0F + 7.0F, w9 - 2.0F * w16, w1 + 7.0F, w9 - w16, 0, 0)
         PrintLine(g, wb + 7.0F + 7.0F, wc - 2.0F * w16, wb + 7.0F, wc - w16, 0, 0)
         PrintLine(g, w1 + 7.0F + 7.0F, w9 - 2.0F * w16, wb + 7.0F + 7.0F, wc - 2.0F * w16, 0, 0)
+        f2.Dispose()
         '
     End Sub
 
@@ -719,7 +721,7 @@ l3:         we += w5 / wa
         '
         tmp = MakeStrProp("Y0", CStr(opt1(0))) + MakeStrProp("X1", CStr(opt1(1)))
         PutElement(sw, "拘束条件", tmp, "", 1, 0)
-        If dati(2) <= 1 Then
+        If dati(2) <= 1 Or dati(2) = 5 Then
             i = 0 : s = "片持ち版"
         ElseIf dati(2) = 2 Then
             i = 1 : s = "三辺固定"
@@ -735,6 +737,7 @@ l3:         we += w5 / wa
         Else
             i = 2 : s = "一方向版"
         End If
+        tmp = MakeStrProp("ID", CStr(i))
         PutElement(sw, "踊場の計算", tmp, s, 1, 0)
         ' The factor is written only when it exceeds 1.1; otherwise the element is empty.
         If datf(11) - 1.0# > 0.1 Then
@@ -767,10 +770,13 @@ l3:         we += w5 / wa
                         Case 2 : s = "D16"
                         Case 3 : s = "D19"
                         Case 4 : s = "D22"
+                        Case Else : s = bar_d_c(dati(1))
                     End Select
                     m(2) += s
                 ElseIf bar_pla(i) > 0 Then
                     m(2) = kei(bar_pla(8 + i)) & at_n(bar_pla(16 + i))
+                Else
+                    m(2) = ""
                 End If
                 m(3) = resf(1, i).ToString("####0")
                 m(5) = resf(4, i).ToString("##0.00")
@@ -822,6 +828,15 @@ l3:         we += w5 / wa
                         Case "拘束条件"
                             opt1(0) = GetIntAttr(reader, "Y0")
                             opt1(1) = GetIntAttr(reader, "X1")
+                        Case "コンクリート材料"
+                            opt1(4) = GetIntAttr(reader, "ID")
+                        Case "鉄筋材料"
+                            For i = 0 To 5
+                                s2 = GetStrAttr(reader, bar_d_c(i))
+                                For k = 0 To 3
+                                    If s2 = bar_m_c(k) Then kei_mat(i) = k
+                                Next
+                            Next
                         Case "Place"
                             For i = 0 To 7
                                 If GetStrAttr(reader, "Name") = ss(i) Then
@@ -859,7 +874,13 @@ l3:         we += w5 / wa
                             datf(A_KEI_MAT) = StrToFloat(s2)
                         Case "固定度"
                             datf(12) = StrToFloat(s2)
+                        Case "段床の応力割増し"
+                            datf(11) = StrToFloat(s2)
+                        Case "コンクリート材料"
+                            datf(14) = StrToFloat(s2)
                         Case "配筋"
+                            ' A place designed by bar count holds "n-Dxx", the count and size of dati(0) and dati(1).
+                            If InStr(s2, "-") > 1 Then SetBarData1(s2, bar_d_c, 4, dati(0), k, dati(1))
                             ' Only size and pitch are set; the flag in opt2(3·j_n) is left as is.
                             SetBarList(s2, i, k)
                             opt2(1 + 3 * j_n) = i
@@ -885,16 +906,15 @@ l3:         we += w5 / wa
         nBar = 0 : nPitch = -1
         j = strBar.LastIndexOf("@")
         If j > 0 Then
-            tmp = strBar.Substring(0, j)
+            tmp = Trim(strBar.Substring(0, j))
             For i = 0 To 8
-                ' kei entries are space-padded, so they are trimmed before comparing.
+                ' kei entries are space-padded, so both sides are trimmed before comparing.
                 If tmp = Trim(kei(i)) Then
                     nBar = i : Exit For
                 End If
             Next
-            ' Needs four characters from the @. A shorter tail throws, which ReadXml catches,
-            ' returning 0.
-            tmp = strBar.Substring(j, 4)
+            ' The tail from the @ is trimmed before comparing with the trimmed pitch entries.
+            tmp = Trim(strBar.Substring(j))
             For i = 0 To 10
                 If tmp = Trim(at_n(i)) Then nPitch = i : Exit For
             Next

@@ -21,6 +21,13 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             Dim sts As Integer = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If sts = 1 Then
+                DataChanged = 0
+                If Not aPath = RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return sts
         End If
 
@@ -55,9 +62,13 @@ Partial Public Class frmMain
         Dim nCode As Short
         Dim i, j, k As Integer
         Dim sr(4) As Double
+        ' The cases held before, put back when the read fails.
+        Dim oldCount As Integer = Counter
+        Dim oldData() As OneData = Data
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
+            If FileToData = 0 Then Counter = oldCount : Data = oldData
             DataChanged = 0
             Exit Function
         End If
@@ -97,6 +108,7 @@ Partial Public Class frmMain
                     DataChanged = 0
                     Return 1
                 End If
+                Data = oldData
                 Return 0
             Else
                 FileClose(1)
@@ -105,6 +117,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Counter = oldCount
+            Data = oldData
             ShowError(1)
             Return 0
         End Try
@@ -236,7 +250,7 @@ Partial Public Class frmMain
 
     'XMLデータを保存
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim xw As StreamWriter
+        Dim xw As StreamWriter = Nothing
         Dim i As Integer
 
         Try
@@ -253,6 +267,10 @@ Partial Public Class frmMain
             xw.Close()
             Return 1
         Catch ex As Exception
+            Try
+                If xw IsNot Nothing Then xw.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -260,7 +278,7 @@ Partial Public Class frmMain
 
     'XMLデータの読み込み
     Private Function XmlToData(ByVal aPath As String) As Integer
-        Dim xr As XmlTextReader
+        Dim xr As XmlTextReader = Nothing
         Dim i As Integer = 0
 
         GetBarMat(kei_mat)
@@ -283,6 +301,7 @@ Partial Public Class frmMain
             InitData(i)
             xr.Close()
         Catch ex As Exception
+            If xr IsNot Nothing Then xr.Close()
             i = 0
             ShowError(1)
         End Try
@@ -335,7 +354,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     ld = ld + 1
-                    If i < Counter And ld = pr_yn Then
+                    If i < k And ld = pr_yn Then
                         ld = 0
                         If (pr_xn = 1 Or give_up = 1) Then
                             Return i + 1
@@ -479,6 +498,7 @@ Partial Public Class frmMain
                 ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = IO.Path.GetFileNameWithoutExtension(CurPath)

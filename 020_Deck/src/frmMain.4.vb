@@ -312,8 +312,12 @@ Partial Public Class frmMain
         cur_y = origin_y
         PrintPageNum(g, pr_page_count)
         If pr_page_count = 1 Then PrintCaption(g)
+        ' i2 is the last flagged case with a result to print.
         For i As Integer = 1 To Counter
-            If pr_flag(i) = 1 Then i2 = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then i2 = i
+            End If
         Next
         For i As Integer = pr_data_count To i2
             If pr_flag(i) = 1 Then
@@ -321,7 +325,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     i3 += 1
-                    If i < Counter And i3 = pr_yn Then
+                    If i < i2 And i3 = pr_yn Then
                         i3 = 0
                         If pr_xn = 1 Or i4 = 1 Then Return i + 1
                         i4 = 1
@@ -377,6 +381,10 @@ Partial Public Class frmMain
             End Using
             If CurData <= Counter Then GetOneData(CurData - 1)
             DataChanged = 0
+            If aPath <> RecentFile Then
+                PutRecentFile(aPath)
+                RecentFile = aPath
+            End If
             Return 1
         Catch ex As Exception
             ShowError(8)
@@ -443,12 +451,18 @@ Partial Public Class frmMain
 
     '開いたファイルのデータを表示する
     Private Sub OpenFile(ByVal aPath As String)
+        ' A failed read gives back the cases that were open before.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         If FileToData(aPath) > 0 Then
             AfterEdit()
             CurPath = aPath
             CurName = Path.GetFileNameWithoutExtension(aPath)
             SetTitleBar()
             If Counter > 0 Then cboTitle.SelectedIndex = 0
+        Else
+            Data = oldData
+            Counter = oldCounter
         End If
     End Sub
 #End Region

@@ -107,6 +107,13 @@ Partial Public Class frmMain
             ' DataToXml loads every record into the working variables in turn, so the current
             ' record is loaded again here.
             GetOneData(CurData - 1)
+            If i > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    Call RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return i
         End If
 
@@ -134,7 +141,7 @@ Partial Public Class frmMain
 
             '終了
             FileClose(1)
-            ' Only a completed binary write clears the changed flag and updates the recent file.
+            ' Only a completed write clears the changed flag and updates the recent file.
             DataChanged = 0
             If aPath <> RecentFile Then
                 Call RCS8.PutRecentFile(aPath)
@@ -168,7 +175,7 @@ Partial Public Class frmMain
         Dim idat1 As Short, idat2 As Short
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
             Exit Function
         End If
 
@@ -434,7 +441,7 @@ Partial Public Class frmMain
             'データを書き込む
             For k As Integer = 0 To Counter - 1
                 'データを書き込む
-                For i = 0 To 28
+                For i = 0 To 30
                     datf(i) = Data(k).datf(i)
                 Next
                 For i = 12 To 18
@@ -597,6 +604,7 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim fs As System.IO.FileStream = Nothing
         Try
 
             ' File.OpenWrite does not truncate, so without this delete a shorter XML would leave
@@ -605,7 +613,7 @@ Partial Public Class frmMain
                 System.IO.File.Delete(aPath)
             End If
 
-            Dim fs = System.IO.File.OpenWrite(aPath)
+            fs = System.IO.File.OpenWrite(aPath)
             Dim writer = New System.IO.StreamWriter(fs, System.Text.Encoding.UTF8)
             XmlMod.PutDeclare(writer)
             XmlMod.PutTagOpen(writer, XML_ROOT, "", -1)
@@ -625,6 +633,7 @@ Partial Public Class frmMain
 
             Return 1
         Catch ex As Exception
+            If fs IsNot Nothing Then fs.Close()
             RCS8.ShowError(8)
             Return 0
         End Try
@@ -636,10 +645,11 @@ Partial Public Class frmMain
    
         'バー径と鉄筋質量の読み込み
         RCS8.GetBarMat(kei_mat)
+        Dim reader As System.Xml.XmlTextReader = Nothing
 
         Try
 
-            Dim reader As New System.Xml.XmlTextReader(aPath)
+            reader = New System.Xml.XmlTextReader(aPath)
             ' With no resolver, external resources such as DTDs are not fetched.
             reader.XmlResolver = Nothing
 
@@ -668,6 +678,7 @@ Partial Public Class frmMain
             Return iTmpCou
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             iTmpCou = 0
             RCS8.ShowError(1)
             Return 0

@@ -62,6 +62,7 @@ Partial Public Class frmMain
         Dim p As New Pen(Color.DarkBlue)
 
         Dim PaperScale As Single, XO As Single, YO As Single, X2 As Single, Y2 As Single, Xs As Single, Ys As Single
+        Try
 
 
         '文字の縦幅
@@ -230,7 +231,11 @@ Partial Public Class frmMain
             Nprint(g, X2, Y2, tj, 0, 0)
         End If
 
-
+        Finally
+            font.Dispose()
+            sb.Dispose()
+            p.Dispose()
+        End Try
     End Sub
 
     Private Sub ClearShape()
@@ -239,6 +244,7 @@ Partial Public Class frmMain
         ' This drawing is not kept. The next Paint event draws the shape again through DrawShape.
         g = Me.picShape.CreateGraphics()
         g.Clear(Color.WhiteSmoke)
+        g.Dispose()
     End Sub
 
     Private Sub picShape_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picShape.Paint
@@ -395,11 +401,13 @@ Partial Public Class frmMain
         Dim Res As Integer
 
         ' The prompt appears only when cases exist and something changed. ShowConfirm(1) returns 0
-        ' to save and -1 to cancel the close, and any other value closes without saving.
+        ' to save and -1 to cancel the close, and any other value closes without saving. A save
+        ' that is cancelled or fails cancels the close too.
         If (Counter > 0 And DataChanged > 0) Then
             Res = ShowConfirm(1)
             If Res = 0 Then
                 Call mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf Res = -1 Then
                 'cancel
                 e.Cancel = True
@@ -453,6 +461,9 @@ Partial Public Class frmMain
                     Exit Sub
                 End If
             End If
+            ' A failed read gives back the cases that were open before.
+            Dim oldData() As OneData = Data
+            Dim oldCounter As Integer = Counter
             If FileToData(OpenFileDialog1.FileName) > 0 Then
                 cboTitle.Tag = 0
                 cboTitle.Items.Clear()
@@ -475,6 +486,9 @@ Partial Public Class frmMain
                 ' first case. CurData and CurMode must already point at the new-entry slot before
                 ' it does.
                 cboTitle.SelectedIndex = 0
+            Else
+                Data = oldData
+                Counter = oldCounter
             End If
         End If
     End Sub
@@ -533,6 +547,9 @@ Partial Public Class frmMain
                 Call ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then
+                Call PutCurData()
+            End If
             If DataToOldFile(fname) > 0 Then
                 CurPath = fname
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
@@ -563,6 +580,7 @@ Partial Public Class frmMain
 
         previewf = New frmPreview
         If Counter = 0 Then
+            previewf.Dispose()
             Exit Sub
         End If
         If CurMode > 0 Then
@@ -688,6 +706,7 @@ Partial Public Class frmMain
 
         selectf = New frmCopyData
         If Counter = 0 Then
+            selectf.Dispose()
             Exit Sub
         End If
         selectf.m_Count = Counter
@@ -712,6 +731,7 @@ Partial Public Class frmMain
 
         selectf = New frmSelectData
         If Counter = 0 Then
+            selectf.Dispose()
             Exit Sub
         End If
         selectf.m_Job = 1
@@ -782,6 +802,7 @@ Partial Public Class frmMain
 
         sortf = New frmSortData
         If Counter = 0 Then
+            sortf.Dispose()
             Exit Sub
         End If
         sortf.m_Count = Counter

@@ -148,10 +148,13 @@ Partial Public Class frmMain
         c_count = 0
         p_count = 0
 
-        ' x1 ends as the highest flagged case number. With no flag set it stays 0 and the loop
-        ' below prints nothing.
+        ' x1 ends as the highest flagged case number that has a result to print. With none it
+        ' stays 0 and the loop below prints nothing.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then x1 = i
+            If pr_flag(i) = 1 Then
+                Call GetOneData(i - 1)
+                If err_num = 0 Then x1 = i
+            End If
         Next
 
         ' Each call prints one page. It starts at case c_total, the 1-based case number held in
@@ -169,11 +172,11 @@ Partial Public Class frmMain
 
                     p_count = p_count + 1
 
-                    ' A page break happens only while later cases exist. c_count is only ever 0 or
+                    ' A page break happens only while later cases to print exist. c_count is 0 or
                     ' 1, so a page holds at most two columns of pr_yn cases. With pr_xn = 2 and
                     ' pr_yn = 3, cases 1 to 3 fill the first column, cases 4 to 6 the second, and
                     ' the call returns 7.
-                    If i < Counter And p_count = RCS8.pr_yn Then
+                    If i < x1 And p_count = RCS8.pr_yn Then
                         p_count = 0
                         If RCS8.pr_xn = 1 Or c_count = 1 Then
                             Return i + 1
@@ -324,10 +327,12 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Counter > 0 And DataChanged > 0 Then
             ' 0 saves and closes, -1 cancels the close, and any other answer closes without
-            ' saving. The question is asked only when there are cases and unsaved changes.
+            ' saving. The question is asked only when there are cases and unsaved changes. A save
+            ' that is cancelled or fails cancels the close too.
             Select Case RCS8.ShowConfirm(1)
                 Case 0
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True
                     Exit Sub
@@ -385,8 +390,9 @@ Partial Public Class frmMain
                 If RCS8.ShowConfirm(2) = 0 Then Exit Sub
             End If
 
-            ' Only a read that returns a count above 0 replaces the list. Otherwise the combo and
-            ' path stay as they were.
+            ' Only a read that returns a count above 0 replaces the list. Otherwise the program
+            ' starts empty, since a failed read may have left part of the file in the cases and
+            ' the shape list.
             If FileToData(OpenFileDialog1.FileName) > 0 Then
 
                 cboTitle.Tag = 0
@@ -415,6 +421,9 @@ Partial Public Class frmMain
                 Call SetTitleBar()
                 pr_caption = XML_ROOT
                 cboTitle.SelectedIndex = 0 'ファイル開いたら一番最初のデータを。
+            Else
+                DataChanged = 0
+                Call mnuNew_Click(sender, e)
             End If
         End If
     End Sub
@@ -463,6 +472,8 @@ Partial Public Class frmMain
                 Call ShowError(10)
                 Exit Sub
             End If
+            ' Stores edits of the registered case on screen before writing.
+            If CurMode > 0 Then Call PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = System.IO.Path.GetFileNameWithoutExtension(CurPath)
@@ -514,6 +525,9 @@ Partial Public Class frmMain
                 Call SetTitleBar()
                 pr_caption = XML_ROOT
                 cboTitle.SelectedIndex = 0 'ファイル開いたら一番最初のデータを。
+            Else
+                DataChanged = 0
+                Call mnuNew_Click(sender, e)
             End If
         End If
     End Sub
@@ -558,6 +572,9 @@ Partial Public Class frmMain
                 Call SetTitleBar()
                 pr_caption = XML_ROOT
                 cboTitle.SelectedIndex = 0 'ファイル開いたら一番最初のデータを。
+            Else
+                DataChanged = 0
+                Call mnuNew_Click(sender, e)
             End If
         End If
     End Sub
@@ -585,7 +602,7 @@ Partial Public Class frmMain
         Dim dlg As New frmPreview
         Dim i, r As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         ' Stores edits of a registered case shown on screen, so the preview matches the controls.
         If CurMode > 0 Then Call PutCurData()
@@ -723,7 +740,7 @@ Partial Public Class frmMain
         Dim dlg As New frmCopyData
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Count = Counter
         ReDim dlg.m_Title(Counter)
@@ -751,7 +768,7 @@ Partial Public Class frmMain
         Dim i, r As Integer
         Dim fn As String
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Job = 1
         dlg.m_Count = Counter
@@ -826,7 +843,7 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim fn As String
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Count = Counter
         ReDim dlg.m_Title(Counter)

@@ -395,6 +395,9 @@ Partial Public Class frmMain
 
     '開いたファイルのデータを表示する
     Friend Sub OpenFile(ByVal aPath As String)
+        ' A failed read gives back the cases that were open before.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         If FileToData(aPath) > 0 Then
             AfterEdit()
             DataChanged = 0
@@ -402,6 +405,9 @@ Partial Public Class frmMain
             CurName = Path.GetFileNameWithoutExtension(aPath)
             SetTitleBar()
             If Counter > 0 Then cboTitle.SelectedIndex = 0
+        Else
+            Data = oldData
+            Counter = oldCounter
         End If
     End Sub
 #End Region
@@ -415,8 +421,12 @@ Partial Public Class frmMain
         cur_y = origin_y
         PrintPageNum(g, pr_page_count)
         If pr_page_count = 1 Then PrintCaption(g)
+        ' i2 is the last flagged case with a result to print.
         For i As Integer = 1 To Counter
-            If pr_flag(i) = 1 Then i2 = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then i2 = i
+            End If
         Next
         For i As Integer = pr_data_count To i2
             If pr_flag(i) = 1 Then
@@ -424,7 +434,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     i3 += 1
-                    If i < Counter And i3 = pr_yn Then
+                    If i < i2 And i3 = pr_yn Then
                         i3 = 0
                         If pr_xn = 1 Or i4 = 1 Then Return i + 1
                         i4 = 1

@@ -45,10 +45,14 @@ Partial Public Class frmMain
         Dim CX As Integer = 0
         Dim CY As Integer = 0
 
-        ' k is the last flagged case, so the loop ends there rather than at Counter.
+        ' k is the last flagged case with a result to print, so the loop ends there rather than
+        ' at Counter.
         k = 0
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then k = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then k = i
+            End If
         Next i
 
         ' Returns the 1-based case number to start the next page with, or 0 when no case is left.
@@ -63,9 +67,9 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     CY = CY + 1
-                    ' The i < Counter test stops a page break after the last case, so no blank
-                    ' trailing page is asked for.
-                    If i < Counter And CY = pr_yn Then
+                    ' The i < k test stops a page break after the last case to print, so no
+                    ' blank trailing page is asked for.
+                    If i < k And CY = pr_yn Then
                         CY = 0
                         If pr_xn = 1 Or CX = 1 Then Return (i + 1)
                         CX = 1
@@ -194,9 +198,10 @@ Partial Public Class frmMain
         If Counter > 0 And DataChanged > 0 Then
             ans = ShowConfirm(1)
             ' 0 saves before closing, -1 cancels the close, and any other answer closes without
-            ' saving.
+            ' saving. A save that is cancelled or fails cancels the close too.
             If ans = 0 Then
                 mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ans = -1 Then
                 e.Cancel = True
                 Return
@@ -247,6 +252,9 @@ Partial Public Class frmMain
                 If ShowConfirm(2) = 0 Then Exit Sub
             End If
 
+            ' A failed read gives back the cases that were open before.
+            Dim oldData() As OneData = Data
+            Dim oldCounter As Integer = Counter
             If FileToData(OpenFileDialog1.FileName) > 0 Then
                 cboTitle.Tag = 0
                 cboTitle.Items.Clear()
@@ -270,6 +278,9 @@ Partial Public Class frmMain
                 ' Tag is 1 again here, so this change runs the selection handler and shows the
                 ' first case.
                 cboTitle.SelectedIndex = 0
+            Else
+                Data = oldData
+                Counter = oldCounter
             End If
         End If
 
@@ -311,6 +322,7 @@ Partial Public Class frmMain
                 ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = Path.GetFileNameWithoutExtension(CurPath)
@@ -335,7 +347,7 @@ Partial Public Class frmMain
         Dim ans As Integer
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frm.Dispose() : Exit Sub
 
         ' Edits to a stored case are kept before printing reads Data.
         If CurMode > 0 Then PutCurData()
@@ -438,7 +450,7 @@ Partial Public Class frmMain
         Dim dlg As New frmCopyData
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Count = Counter
         ReDim dlg.m_Title(Counter)
@@ -461,7 +473,7 @@ Partial Public Class frmMain
         Dim j As Integer
         Dim tmp As String
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Job = 1
         dlg.m_Count = Counter
@@ -522,7 +534,7 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim tmp As String
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then dlg.Dispose() : Exit Sub
 
         dlg.m_Count = Counter
         ReDim dlg.m_Title(Counter)

@@ -22,10 +22,18 @@ Partial Public Class frmMain
         Dim chk_id3 As Short = 2901     '古いバージョン…Ver7.0可変用
         Dim chk_id4 As Short = 3001     'ToolsVerup2008必須
         Dim lp As Integer
+        ' A failed load puts back the cases held before it, so that Counter, Data and the title
+        ' list still agree. The loaders replace Data by ReDim Preserve, so oldData stays intact.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             lp = XmlToData(aPath)
-            DataChanged = 0
+            If lp > 0 Then
+                DataChanged = 0
+            Else
+                Data = oldData : Counter = oldCounter
+            End If
             Return lp
         End If
         Try
@@ -50,6 +58,7 @@ Partial Public Class frmMain
                         DataChanged = 0
                         Return 1
                     Else
+                        Data = oldData : Counter = oldCounter
                         Return 0
                     End If
                 ElseIf chk = GetDataID(2, 1) + 100 Then
@@ -57,6 +66,7 @@ Partial Public Class frmMain
                         DataChanged = 0
                         Return 1
                     Else
+                        Data = oldData : Counter = oldCounter
                         Return 0
                     End If
                 Else
@@ -116,6 +126,7 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
@@ -547,6 +558,7 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim f As FileStream = Nothing
 
         Try
             ' File.OpenWrite does not truncate an existing file, so a shorter new XML would leave
@@ -555,7 +567,7 @@ Partial Public Class frmMain
                 File.Delete(aPath)
             End If
             ' The file is written as UTF-8.
-            Dim f As FileStream = File.OpenWrite(aPath)
+            f = File.OpenWrite(aPath)
             Dim sw As New StreamWriter(f, UTF8Encoding.UTF8)
 
             PutDeclare(sw)
@@ -578,6 +590,7 @@ Partial Public Class frmMain
             Return 1
 
         Catch ex As Exception
+            If f IsNot Nothing Then f.Close()
             ShowError(8)
             Return 0
         End Try
@@ -588,8 +601,9 @@ Partial Public Class frmMain
 
         ResetShapeIndex(shape_index)
 
+        Dim r As XmlTextReader = Nothing
         Try
-            Dim r As New XmlTextReader(aPath)
+            r = New XmlTextReader(aPath)
             ' Without a resolver, external DTDs and entities are never fetched while reading.
             r.XmlResolver = Nothing
 
@@ -613,6 +627,7 @@ Partial Public Class frmMain
             r.Close()
         Catch ex As Exception
             ' Any exception gives a count of 0, even if some records were already stored.
+            If r IsNot Nothing Then r.Close()
             nCount = 0
             ShowError(1)
         End Try

@@ -150,6 +150,7 @@ Partial Public Class frmMain
             Select Case ShowConfirm(1)
                 Case 0 '保存する
                     mnuSave_Click(sender, e)
+                    If (DataChanged > 0) Then e.Cancel = True
                 Case -1 '保存キャンセル
                     e.Cancel = True
                     Exit Sub
@@ -311,6 +312,11 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
+        If (CurMode > 0) Then
+            ' 表示されているデータを更新
+            PutCurData()
+        End If
+
         If (DataToOldFile(SaveFileDialog1.FileName) <= 0) Then Exit Sub
 
         ' タイトルバーにデータ名を表示
@@ -347,7 +353,7 @@ Partial Public Class frmMain
         Dim flag As Integer
         Dim i As Integer
 
-        If (Counter = 0) Then Exit Sub
+        If (Counter = 0) Then tmpForm.Dispose() : Exit Sub
 
         If (CurMode > 0) Then
             ' 表示されているデータを更新
@@ -481,7 +487,7 @@ Partial Public Class frmMain
         Dim i As Integer
 
         ' データがない場合
-        If (Counter = 0) Then Exit Sub
+        If (Counter = 0) Then tmpForm.Dispose() : Exit Sub
 
         tmpForm.m_Count = Counter
         ReDim tmpForm.m_Title(Counter)
@@ -511,7 +517,7 @@ Partial Public Class frmMain
         Dim num As Integer
 
         ' データがない場合
-        If (Counter = 0) Then Exit Sub
+        If (Counter = 0) Then tmpForm.Dispose() : Exit Sub
 
         tmpForm.m_Job = 1
         tmpForm.m_Count = Counter
@@ -594,7 +600,7 @@ Partial Public Class frmMain
         Dim FilePath As String
 
         ' データがない場合
-        If (Counter = 0) Then Exit Sub
+        If (Counter = 0) Then tmpForm.Dispose() : Exit Sub
 
         tmpForm.m_Count = Counter
         ReDim tmpForm.m_Title(Counter)

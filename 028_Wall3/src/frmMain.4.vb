@@ -363,6 +363,13 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             iRet = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If iRet > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return iRet
         End If
         Try
@@ -392,10 +399,18 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim nCount, nCount1 As Int16
         Dim i As Integer
+        ' A failed load puts back the cases held before it, so that Counter, Data and the title
+        ' list still agree. The loaders replace Data by ReDim Preserve, so oldData stays intact.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             i = XmlToData(aPath)
-            DataChanged = 0
+            If i > 0 Then
+                DataChanged = 0
+            Else
+                Data = oldData : Counter = oldCounter
+            End If
             Return i
         End If
         Try
@@ -419,6 +434,7 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -511,8 +527,13 @@ Partial Public Class frmMain
         End If
         n = 0
         j = 0
+        ' e_dat is the last flagged case that was calculated, so a full page is followed by
+        ' another only when something is left to print on it.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then e_dat = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then e_dat = i
+            End If
         Next
         For i = nodata To e_dat
             If pr_flag(i) = 1 Then
@@ -520,7 +541,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     j += 1
-                    If i < Counter And j = pr_yn Then
+                    If i < e_dat And j = pr_yn Then
                         j = 0
                         If pr_xn = 1 Or n = 1 Then
                             Return i + 1
@@ -617,7 +638,7 @@ Partial Public Class frmMain
         Dim FormPreview As New frmPreview
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then FormPreview.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1

@@ -31,6 +31,13 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             Dim ret As Integer = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If ret > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return ret
         End If
         Dim nn As Short
@@ -68,9 +75,17 @@ Partial Public Class frmMain
         Dim flag_a = CShort(3610)
         Dim flag_b = CShort(3510)
         Dim flag_c = CShort(3706)
+        ' A failed load puts back the cases held before it, so that Counter, Data and the title
+        ' list still agree. The loaders replace Data by ReDim Preserve, so oldData stays intact.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         If IsXml(aPath) Then
             Dim ret As Integer = XmlToData(aPath)
-            DataChanged = 0
+            If ret > 0 Then
+                DataChanged = 0
+            Else
+                Data = oldData : Counter = oldCounter
+            End If
             Return ret
         End If
         Try
@@ -100,6 +115,8 @@ Partial Public Class frmMain
                 If OldFileToData(aPath) > 0 Then
                     DataChanged = 0
                     FileToData = 1
+                Else
+                    Data = oldData : Counter = oldCounter
                 End If
             Else
                 FileClose(1)
@@ -116,6 +133,7 @@ Partial Public Class frmMain
             Return FileToData
         Catch
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -245,11 +263,12 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
+        Dim fs As FileStream = Nothing
         Try
             ' File.OpenWrite does not truncate an existing file. Deleting it first keeps a shorter
             ' output from leaving old bytes after the closing root tag.
             If File.Exists(aPath) Then File.Delete(aPath)
-            Dim fs As FileStream = File.OpenWrite(aPath)
+            fs = File.OpenWrite(aPath)
             Dim sw As New StreamWriter(fs, System.Text.Encoding.UTF8)
             PutDeclare(sw)
             PutTagOpen(sw, XML_ROOT, "", -1)
@@ -267,6 +286,12 @@ Partial Public Class frmMain
             fs.Close()
             Return 1
         Catch ex As System.Exception
+            If fs IsNot Nothing Then
+                Try
+                    fs.Close()
+                Catch
+                End Try
+            End If
             ShowError(8)
             Return 0
         End Try
@@ -275,8 +300,9 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim cnt As Integer = 0
         GetBarMat(kei_mat)
+        Dim reader As XmlTextReader = Nothing
         Try
-            Dim reader As New XmlTextReader(aPath)
+            reader = New XmlTextReader(aPath)
             ' With no resolver, external DTDs and entities are not fetched while reading.
             reader.XmlResolver = Nothing
             While reader.Read
@@ -299,6 +325,7 @@ Partial Public Class frmMain
             reader.Close()
         Catch ex As System.Exception
             cnt = 0
+            If reader IsNot Nothing Then reader.Close()
             ShowError(1)
         End Try
         Return cnt
@@ -347,19 +374,22 @@ Partial Public Class frmMain
         x_cnt = 0
         y_cnt = 0
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then j = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then j = i
+            End If
         Next i
-        ' j is the last flagged index. Example: with pr_yn = 3 and pr_xn = 2, a page holds six
-        ' records in two columns. After the sixth, i + 1 is returned.
+        ' j is the last flagged index that was calculated. Example: with pr_yn = 3 and pr_xn = 2,
+        ' a page holds six records in two columns. After the sixth, i + 1 is returned.
         For i = data_cnt To j
             If pr_flag(i) = 1 Then
                 GetOneData(i - 1)
                 If err_num = 0 Then
                     PrintData(g)
                     y_cnt += 1
-                    ' The last record never starts a new page, so no empty trailing page is
-                    ' produced.
-                    If i < Counter And y_cnt = pr_yn Then
+                    ' The last record to print never starts a new page, so no empty trailing
+                    ' page is produced.
+                    If i < j And y_cnt = pr_yn Then
                         y_cnt = 0
                         If pr_xn = 1 Or x_cnt = 1 Then
                             Return i + 1
@@ -477,6 +507,7 @@ Partial Public Class frmMain
             Select Case ShowConfirm(1)
                 Case 0
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True
             End Select
@@ -575,6 +606,7 @@ Partial Public Class frmMain
                 ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = Path.GetFileNameWithoutExtension(CurPath)
@@ -595,7 +627,7 @@ Partial Public Class frmMain
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
         Dim frmPrev As New frmPreview
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frmPrev.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1
@@ -689,7 +721,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub mnuCopyData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopyData.Click
         Dim frm As New frmCopyData
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frm.Dispose() : Exit Sub
         frm.m_Count = Counter
         ReDim frm.m_Title(Counter)
         For i As Integer = 0 To Counter - 1
@@ -707,7 +739,7 @@ Partial Public Class frmMain
         Dim name As String
         Dim cnt As Integer
         Dim frm As New frmSelectData
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then frm.Dispose() : Exit Sub
         frm.m_Job = 1
         frm.m_Count = Counter
         ReDim frm.m_Title(Counter)

@@ -440,6 +440,13 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             DataToFile = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If DataToFile > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
         Try
@@ -469,10 +476,18 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim nCount, nCount1 As Int16
         Dim i As Integer
+        ' A failed load puts back the cases held before it, so that Counter, Data and the title
+        ' list still agree. The loaders replace Data by ReDim Preserve, so oldData stays intact.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then
+                DataChanged = 0
+            Else
+                Data = oldData : Counter = oldCounter
+            End If
             Exit Function
         End If
         Try
@@ -496,13 +511,14 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData : Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
         Dim i As Integer
         Dim sw As StreamWriter
 
@@ -526,6 +542,7 @@ Partial Public Class frmMain
             fs.Close()
             Return 1
         Catch ex As System.Exception
+            If fs IsNot Nothing Then fs.Close()
             ShowError(8)
             Return 0
         End Try
@@ -533,7 +550,7 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
-        Dim reader As System.Xml.XmlTextReader
+        Dim reader As System.Xml.XmlTextReader = Nothing
 
         GetBarMat(kei_mat)
         Try
@@ -553,6 +570,7 @@ Partial Public Class frmMain
             InitData(iCount)
             reader.Close()
         Catch ex As System.Exception
+            If reader IsNot Nothing Then reader.Close()
             iCount = 0
             ShowError(1)
         End Try
@@ -576,8 +594,13 @@ Partial Public Class frmMain
 
         n = 0
         j = 0
+        ' e_dat is the last flagged case that was calculated, so a full page is followed by
+        ' another only when something is left to print on it.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then e_dat = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then e_dat = i
+            End If
         Next
         For i = nodata To e_dat
             If pr_flag(i) = 1 Then
@@ -585,7 +608,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     j += 1
-                    If i < Counter And j = pr_yn Then
+                    If i < e_dat And j = pr_yn Then
                         j = 0
                         If pr_xn = 1 Or n = 1 Then
                             Return i + 1
@@ -665,7 +688,7 @@ Partial Public Class frmMain
         Dim bRet As Integer = 0
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then FormPreview.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1

@@ -20,6 +20,7 @@ Partial Public Class frmMain
         Dim wVer As Short
         Dim RecCnt As Integer
         Dim k As Integer
+        Dim oldData() As OneData = Data
 
         Try
             SetDefault()
@@ -115,6 +116,9 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            ' Counter is set only after the last record, so putting the old array back keeps the
+            ' cases loaded before.
+            Data = oldData
             ShowError(1)
             Return 0
         End Try
@@ -258,7 +262,7 @@ Partial Public Class frmMain
 
     'XMLデータを保存
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim file As FileStream
+        Dim file As FileStream = Nothing
         Dim xw As StreamWriter
         Dim i As Integer
 
@@ -288,6 +292,7 @@ Partial Public Class frmMain
             Return 1
 
         Catch ex As Exception
+            If file IsNot Nothing Then file.Close()
             ShowError(8)
             Return 0
 
@@ -297,7 +302,7 @@ Partial Public Class frmMain
 
     'XMLデータの読み込み
     Private Function XmlToData(ByVal aPath As String) As Integer
-        Dim xr As XmlTextReader
+        Dim xr As XmlTextReader = Nothing
         Dim i As Integer = 0
 
         '初期値の設定
@@ -305,6 +310,13 @@ Partial Public Class frmMain
         ResetShapeIndex(shape_index)
 
         Try
+            ' The whole file is read once first, so a malformed file fails before any record is
+            ' stored.
+            xr = New XmlTextReader(aPath)
+            xr.XmlResolver = Nothing
+            While xr.Read
+            End While
+            xr.Close()
             xr = New XmlTextReader(aPath)
             ' With no resolver, DTD references and external entities are not fetched.
             xr.XmlResolver = Nothing
@@ -321,12 +333,16 @@ Partial Public Class frmMain
                     End If
                 End If
             End While
-            Counter = i
-            InitData(i)
+            ' A file with no records leaves the cases loaded before.
+            If i > 0 Then
+                Counter = i
+                InitData(i)
+            End If
             xr.Close()
 
         Catch ex As Exception
             ' On any failure the whole load counts as failed, and Counter keeps its old value.
+            If xr IsNot Nothing Then xr.Close()
             i = 0
             ShowError(1)
         End Try
@@ -402,8 +418,8 @@ Partial Public Class frmMain
                     ' After pr_yn records, a single-column layout (pr_xn = 1) ends the page.
                     ' Otherwise a second column of pr_yn follows first. For example, with pr_xn =
                     ' 2 and pr_yn = 3, page 1 holds records 1 to 6 and returns 7. No break is made
-                    ' after the last record.
-                    If i < Counter And ld = pr_yn Then
+                    ' after the last flagged record.
+                    If i < k And ld = pr_yn Then
                         ld = 0
                         If (pr_xn = 1 Or give_up = 1) Then
                             Return i + 1
@@ -525,11 +541,12 @@ Partial Public Class frmMain
 
     Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Counter > 0 And DataChanged > 0 Then
-            ' 0 saves and then closes, -1 keeps the form open, and any other answer closes without
-            ' saving.
+            ' 0 saves and then closes (the form stays open when the save is cancelled or fails),
+            ' -1 keeps the form open, and any other answer closes without saving.
             Select Case ShowConfirm(1)
                 Case 0
                     mnuSave_Click(sender, e)
+                    If DataChanged > 0 Then e.Cancel = True
                 Case -1
                     e.Cancel = True
                     Exit Sub
@@ -649,6 +666,9 @@ Partial Public Class frmMain
                 ShowError(10)
                 Exit Sub
             End If
+            If CurMode > 0 Then
+                PutCurData()
+            End If
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = IO.Path.GetFileNameWithoutExtension(CurPath)
@@ -671,7 +691,7 @@ Partial Public Class frmMain
         Dim f As New frmPreview
         Dim i, j As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then f.Dispose() : Exit Sub
 
         '未書き込みデータがあれば
         If CurMode > 0 Then PutCurData()

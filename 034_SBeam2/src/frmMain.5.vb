@@ -172,6 +172,13 @@ Partial Public Class frmMain
 
         If IsXml(aPath) Then
             fn = DataToXml(aPath)
+            If fn > 0 Then
+                DataChanged = False
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             ' DataToXml loads every record into the working fields, so the current case is
             ' reloaded afterwards.
             GetOneData(CurData - 1)
@@ -219,6 +226,8 @@ Partial Public Class frmMain
         Dim nDataSubVersion As Short = 2703
         Dim n As Integer
         Dim i As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -292,6 +301,9 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            ' A failed read keeps the cases that were loaded before.
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = False
         End Try
@@ -308,6 +320,7 @@ Partial Public Class frmMain
         Dim nMag As Short
         Dim nTmp As Short
         Dim end_n As Integer
+        Dim oldData() As OneData = Data
 
         Try
             Call SetDefault()
@@ -429,6 +442,9 @@ Partial Public Class frmMain
             OldFileToData = 1
         Catch
             FileClose(1)
+            ' Counter is set only after the last case, so putting the old array back keeps the
+            ' cases loaded before.
+            Data = oldData
 
             ShowError(1)
             OldFileToData = False
@@ -589,8 +605,8 @@ Partial Public Class frmMain
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim myFileStream As System.IO.FileStream
-        Dim myWriter As System.IO.StreamWriter
+        Dim myFileStream As System.IO.FileStream = Nothing
+        Dim myWriter As System.IO.StreamWriter = Nothing
 
         Try
             ' File.OpenWrite does not truncate, so a shorter new file would keep the old trailing
@@ -623,6 +639,11 @@ Partial Public Class frmMain
             DataToXml = 1
 
         Catch e As Exception
+            Try
+                If myWriter IsNot Nothing Then myWriter.Close()
+                If myFileStream IsNot Nothing Then myFileStream.Close()
+            Catch
+            End Try
             ShowError(8)
             DataToXml = False
         End Try
@@ -632,9 +653,11 @@ Partial Public Class frmMain
         Dim n As Integer = 0
 
         ResetShapeIndex(shape_index)
+        Dim myReader As Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
 
         Try
-            Dim myReader As Xml.XmlTextReader = New Xml.XmlTextReader(aPath)
+            myReader = New Xml.XmlTextReader(aPath)
             ' No external resources are resolved while reading.
             myReader.XmlResolver = Nothing
 
@@ -651,12 +674,18 @@ Partial Public Class frmMain
                     End If
                 End If
             End While
-            Counter = n
-            ' Keeps the spare slot past the last case, as in the other loaders.
-            InitData(n)
+            ' A file with no records leaves the cases loaded before.
+            If n > 0 Then
+                Counter = n
+                ' Keeps the spare slot past the last case, as in the other loaders.
+                InitData(n)
+            End If
             myReader.Close()
         Catch e As Exception
             ' The caller treats 0 as a failed load. A file with no records gives 0 as well.
+            If myReader IsNot Nothing Then myReader.Close()
+            ' Counter keeps its value, so the old array goes back with it.
+            Data = oldData
             n = 0
             ShowError(1)
         End Try
@@ -791,6 +820,7 @@ Partial Public Class frmMain
         dati1(nTarget) = 0
         dati1(5 + nTarget) = 0
         dati2(nTarget) = 0
+        dat_name(nTarget) = ""
         For j As Integer = 0 To 4
             datf2(nTarget, j) = 0
         Next

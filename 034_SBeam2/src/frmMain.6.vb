@@ -183,6 +183,7 @@ Partial Public Class frmMain
 			ret = ShowConfirm(1)
 			If ret = 0 Then
 				mnuSave_Click(sender, e)
+				If DataChanged > 0 Then e.Cancel = True
 			ElseIf ret = Not 0 Then
 				e.Cancel = True
 				Exit Sub
@@ -319,6 +320,9 @@ Partial Public Class frmMain
 				ShowError(10)
 				Exit Sub
 			End If
+			If CurMode > 0 Then
+				PutCurData()
+			End If
 			ret = DataToOldFile(SaveFileDialog1.FileName)
 			If ret > 0 Then
 				CurPath = SaveFileDialog1.FileName
@@ -344,6 +348,7 @@ Partial Public Class frmMain
 		Dim ret As Integer
 
 		If Counter = 0 Then
+			Dialog.Dispose()
 			Exit Sub
 		End If
 
@@ -662,6 +667,8 @@ Partial Public Class frmMain
 				buf = "  1 / 9999"
 			ElseIf AllResult(mi).res2 > 0.1# Then
 				buf = "  1 / " & AllResult(mi).res2.ToString("#####0")
+			Else
+				buf = ""
 			End If
 			Item.SubItems.Add(buf)
 

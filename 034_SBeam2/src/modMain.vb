@@ -377,7 +377,7 @@ Module modMain
                                 jbi(idat) = 0
                             Next
                             Call CalcDivMoment(nLoad(iLoad), def, k, jbi)
-                            If dati2(iLoad) = 1 Then
+                            If dati2(iLoad + 2) = 1 Then
                                 For idat = 0 To k
                                     jbi(idat) = 2 * jbi(idat)
                                 Next
@@ -835,6 +835,7 @@ Module modMain
         cur_x = sx
         cur_y = sy
         pr_gap = m
+        f.Dispose()
     End Sub
 
     Private Sub PrintLoad(ByVal g As Graphics, ByVal nFlag As Integer)
@@ -873,6 +874,7 @@ Module modMain
                 Call Print_0(g, f, 0, 20 + chry, dat_name(k))
             End If
         Next
+        f.Dispose()
     End Sub
 
     Public Sub WriteXml(ByVal sw As StreamWriter)

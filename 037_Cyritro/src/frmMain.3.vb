@@ -239,6 +239,8 @@ Partial Public Class frmMain
         Dim nCount As Short
         Dim nID As Short
         Dim nRet As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             nRet = XmlToData(aPath)
@@ -268,6 +270,9 @@ Partial Public Class frmMain
             End If
         Catch ex As Exception
             FileClose(1)
+            ' A failed read keeps the cases that were there before.
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             nRet = 0
         End Try
@@ -276,8 +281,9 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim cnt As Integer = 0
+        Dim reader As System.Xml.XmlTextReader = Nothing
         Try
-            Dim reader As New System.Xml.XmlTextReader(aPath)
+            reader = New System.Xml.XmlTextReader(aPath)
             reader.XmlResolver = Nothing
             While reader.Read
                 If reader.NodeType = System.Xml.XmlNodeType.Element AndAlso reader.Name = "Record" Then
@@ -293,6 +299,7 @@ Partial Public Class frmMain
             InitData(cnt)
             reader.Close()
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             cnt = 0
             ShowError(1)
         End Try
@@ -401,7 +408,7 @@ Partial Public Class frmMain
                 GetOneData(i - 1)
                 PrintData(g)
                 end_num += 1
-                If i < Counter And end_num = pr_yn Then
+                If i < j And end_num = pr_yn Then
                     end_num = 0
                     If pr_xn = 1 Or final_num = 1 Then Return i + 1
                     final_num = 1
@@ -443,6 +450,7 @@ Partial Public Class frmMain
         Next i
         Print_2(g, fn, 11, 2, "λy ≦ " & FloatToStr(svf(2), 0) & " + 20n (400N級)", 40, "λy ≦ " & FloatToStr(svf(3), 0) & " + 20n (490N級)")
         Print_2(g, fn, 12, 2, "応力割増率 400N級 " & FloatToStr(svf(0), 2), 40, "490N級 " & FloatToStr(svf(1), 2))
+        fn.Dispose()
     End Sub
 
     Private Sub mnuPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrint.Click, mnuPrintData.Click, btnPrint.Click
@@ -453,7 +461,7 @@ Partial Public Class frmMain
         Dim frm As New frmPreview
         Dim ret As Integer = 0
 
-        If Counter = 0 Then Return
+        If Counter = 0 Then frm.Dispose() : Return
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1

@@ -443,6 +443,13 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             DataToFile = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
         Try
@@ -472,6 +479,8 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim nCount, nCount1 As Int16
         Dim i As Integer
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
@@ -499,13 +508,16 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            ' A failed read keeps the cases that were loaded before.
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
     End Function
 
     Private Function DataToXml(ByVal aPath As String) As Integer
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
         Dim i As Integer
         Dim sw As StreamWriter
 
@@ -529,6 +541,7 @@ Partial Public Class frmMain
             fs.Close()
             Return 1
         Catch ex As System.Exception
+            If fs IsNot Nothing Then fs.Close()
             ShowError(8)
             Return 0
         End Try
@@ -536,7 +549,8 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
-        Dim reader As System.Xml.XmlTextReader
+        Dim reader As System.Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
 
         GetBarMat(kei_mat)
         Try
@@ -552,10 +566,16 @@ Partial Public Class frmMain
                     End If
                 End If
             Loop
-            Counter = iCount
-            InitData(iCount)
+            ' A file with no records leaves the cases loaded before.
+            If iCount > 0 Then
+                Counter = iCount
+                InitData(iCount)
+            End If
             reader.Close()
         Catch ex As System.Exception
+            If reader IsNot Nothing Then reader.Close()
+            ' Counter keeps its value, so the old array goes back with it.
+            Data = oldData
             iCount = 0
             ShowError(1)
         End Try
@@ -588,7 +608,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     j += 1
-                    If i < Counter And j = pr_yn Then
+                    If i < e_dat And j = pr_yn Then
                         j = 0
                         If pr_xn = 1 Or n = 1 Then
                             Return i + 1
@@ -668,7 +688,7 @@ Partial Public Class frmMain
         Dim bRet As Integer = 0
         Dim i As Integer
 
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then FormPreview.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1

@@ -120,6 +120,7 @@ Partial Public Class frmMain
         SaveFileDialog1.FilterIndex = 1
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             If IsXml(SaveFileDialog1.FileName) Then ShowError(10) : Exit Sub
+            If CurMode > 0 Then PutCurData()
             If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
                 CurPath = SaveFileDialog1.FileName
                 CurName = IO.Path.GetFileNameWithoutExtension(CurPath)
@@ -135,8 +136,8 @@ Partial Public Class frmMain
             If DataChanged > 0 Then
                 If ShowConfirm(2) = 0 Then Exit Sub
             End If
-            Counter = ImportText(OpenFileDialog2.FileName)
-            If Counter > 0 Then ShowFileData("")
+            Dim n As Integer = ImportText(OpenFileDialog2.FileName)
+            If n > 0 Then Counter = n : ShowFileData("")
         End If
     End Sub
 
@@ -163,7 +164,7 @@ Partial Public Class frmMain
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
         Dim fm As New frmPreview
-        If Counter = 0 Then Exit Sub
+        If Counter = 0 Then fm.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1 : pr_data_count = 1
         ReDim pr_flag(Counter)

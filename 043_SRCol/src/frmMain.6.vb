@@ -209,6 +209,13 @@ Partial Public Class frmMain
             ' DataToXml leaves the globals holding the last record. Reloading CurData-1 restores
             ' the one on screen.
             GetOneData(CurData - 1)   'xml化に必要なCurData分をdataから取得する
+            If ret = 1 Then
+                DataChanged = 0 '変更フラグをクリア
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return ret
         End If
         Try
@@ -254,6 +261,9 @@ Partial Public Class frmMain
         Dim OLD_ID As Short = 3610 'COL8	<03.08.18>
         Dim HUKU_ID As Short = 3510   'HUKU_ID	'<03.08.18>
         Dim KABE_ID As Short = 3702   'KABE_ID
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         '   xmlか調べる
         If IsXml(aPath) Then
@@ -309,6 +319,8 @@ Partial Public Class frmMain
                     DataChanged = 0        '変更フラグをクリア
                     FileToData = 1
                 Else
+                    Data = oldData
+                    Counter = oldCounter
                     FileToData = 0
                 End If
 
@@ -320,6 +332,8 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
@@ -594,6 +608,10 @@ Partial Public Class frmMain
             fs.Close()
             DataToXml = 1
         Catch ex As Exception
+            Try
+                If fs IsNot Nothing Then fs.Close()
+            Catch
+            End Try
             ShowError(8)
             DataToXml = 0
         End Try
@@ -610,6 +628,8 @@ Partial Public Class frmMain
 
         Dim i As Integer
         Dim reader As XmlTextReader
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         i = 0
         ' SetDefault does not reset kei_mat. Each record starts from these values, or from what
@@ -641,9 +661,15 @@ Partial Public Class frmMain
             reader.Close()
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             i = 0
             ShowError(1)
         End Try
+        ' A failed or empty load puts back the records and count it found, which the list shows.
+        If i = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return i
 
     End Function
@@ -825,10 +851,12 @@ Partial Public Class frmMain
         Dim pc As Integer = 0
 
         max = 0
-        ' pr_flag is indexed 1 to Counter while Data is 0-based, hence GetOneData(i - 1).
+        ' pr_flag is indexed 1 to Counter while Data is 0-based, hence GetOneData(i - 1). max is
+        ' the last flagged record that is printed, that is, with err_num 0.
         For i = 1 To Counter
             If pr_flag(i) = 1 Then
-                max = i
+                Call GetOneData(i - 1)
+                If modMain.err_num = 0 Then max = i
             End If
         Next
         For i = data_no To max
@@ -840,7 +868,7 @@ Partial Public Class frmMain
                     Call modMain.PrintData(g)
                     pc += 1
                     '    　 改ページの判定
-                    If i < Counter And pc = pr_yn Then
+                    If i < max And pc = pr_yn Then
                         pc = 0
                         If pr_xn = 1 Or lc = 1 Then
                             ' This returns the record number to resume from on the next page; 0
@@ -994,11 +1022,12 @@ Partial Public Class frmMain
         Dim YN As Integer
 
         If Counter > 0 And DataChanged > 0 Then
-            ' ShowConfirm returns 0 to save and -1 to cancel closing; any other value closes
-            ' without saving.
+            ' ShowConfirm returns 0 to save (a cancelled or failed save keeps the window open)
+            ' and -1 to cancel closing; any other value closes without saving.
             YN = ShowConfirm(1)
             If YN = 0 Then
                 Call mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf YN = -1 Then
                 e.Cancel = True
             End If

@@ -135,6 +135,9 @@ Partial Public Class frmMain
         Exit Sub
       End If
 
+      If CurMode > 0 Then
+        PutCurData()
+      End If
       If DataToOldFile(SaveFileDialog1.FileName) > 0 Then
         CurPath = SaveFileDialog1.FileName
         CurName = Path.GetFileNameWithoutExtension(CurPath)
@@ -152,8 +155,13 @@ Partial Public Class frmMain
       End If
 
       ' ImportText returns the number of cases read, and this becomes the new count directly.
+      ' It has already replaced Data, so a failed or empty import starts a new data set.
       Counter = ImportText(OpenFileDialog2.FileName)
-      If Counter <= 0 Then Exit Sub
+      If Counter <= 0 Then
+        DataChanged = 0
+        Call mnuNew_Click(sender, e)
+        Exit Sub
+      End If
 
       cboTitle.Tag = 0
       cboTitle.Items.Clear()

@@ -378,7 +378,7 @@ Partial Public Class frmMain
 		If optQs3.Checked Then
 			bTmp = False
 		Else
-			bTmp = True
+			bTmp = chkTanki.Checked
 		End If
 		lblQs0.Enabled = bTmp
 		lblQs1.Enabled = bTmp
@@ -782,6 +782,15 @@ Partial Public Class frmMain
             DataToFile = DataToXml(aPath)
             ' 戻す
             Call GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                'データ未変更
+                DataChanged = 0
+                '直近で使用したファイルの記録
+                If aPath <> RecentFile Then
+                    Call RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -846,6 +855,9 @@ Partial Public Class frmMain
             '結果を返す
             DataToXml = 1
         Catch ex As Exception
+            If fsTmp IsNot Nothing Then
+                fsTmp.Close()
+            End If
             ShowError(8)
             DataToXml = 0
         End Try
@@ -864,6 +876,9 @@ Partial Public Class frmMain
         Dim recCount As Short
         Dim datatype As Short
         Dim i As Integer
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -900,6 +915,8 @@ Partial Public Class frmMain
                     DataChanged = 0   ' ここで初期化
                     FileToData = 1
                 Else
+                    Data = oldData
+                    Counter = oldCounter
                     FileToData = 0
                 End If
             Else
@@ -910,6 +927,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             'ファイルの読み込みに失敗しました。
             ShowError(1)
             FileToData = 0

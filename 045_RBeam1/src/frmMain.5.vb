@@ -220,6 +220,9 @@ Partial Public Class frmMain
 				For j = 0 To 37
 					df(j) = CSng(Data(i).datf(j))
 				Next 
+				For j = 0 To 2
+					df(j * 10 + 2) = df(j * 10 + 2) / 10
+				Next 
 				For j = 0 To 26
 					di(j) = CShort(Data(i).dati(j))
 				Next 
@@ -305,12 +308,15 @@ Partial Public Class frmMain
 	Private Function XmlToData(ByVal aPath As String) As Integer
 		
 		Dim i As Integer
+		Dim oldData() As OneData = Data
+		Dim oldCounter As Integer = Counter
 		i = 0
 		
 		RCS8.GetBarMat(modMain.kei_mat)
 		
+		Dim txtXml As XmlTextReader = Nothing
 		Try
-			Dim txtXml As New XmlTextReader(aPath)
+			txtXml = New XmlTextReader(aPath)
 			txtXml.XmlResolver = Nothing
 			
 			While (txtXml.Read())
@@ -337,9 +343,17 @@ Partial Public Class frmMain
 			
 			txtXml.Close()
 		Catch e As Exception
+			If txtXml IsNot Nothing Then
+				txtXml.Close()
+			End If
 			i = 0
 			ShowError(1)
 		End Try
+		' A failed or empty load puts back the records and count it found, which the list shows.
+		If i = 0 Then
+			Data = oldData
+			Counter = oldCounter
+		End If
 		
 		XmlToData = i
 		
@@ -485,10 +499,11 @@ Partial Public Class frmMain
 		End If
 		
 		' pr_flag runs from 1 to Counter, and GetOneData takes the 0-based index i - 1. The last
-		' flagged record found here bounds the print loop.
+		' flagged record that is printed (err_num 0) found here bounds the print loop.
 		For i = 1 To Counter
 			If (pr_flag(i) = 1) Then
-				i2 = i
+				GetOneData(i - 1)
+				If err_num = 0 Then i2 = i
 			End If
 		Next i
 		
@@ -506,9 +521,9 @@ Partial Public Class frmMain
 					i3 = i3 + 1
 					' A column holds pr_yn records. With pr_xn = 1 one column fills a page;
 					' otherwise a second column is used first. For example, with pr_yn = 3 and
-					' pr_xn = 2, records 1 to 6 fill page 1 and 7 is returned. The i < Counter
+					' pr_xn = 2, records 1 to 6 fill page 1 and 7 is returned. The i < i2
 					' test stops a new page being requested when the last record fills one.
-					If i < Counter And i3 = pr_yn Then
+					If i < i2 And i3 = pr_yn Then
 						i3 = 0
 
 						If pr_xn = 1 Or i4 = 1 Then
@@ -675,10 +690,12 @@ Partial Public Class frmMain
 		
 		If Counter > 0 And DataChanged > 0 Then
 			result = ShowConfirm(1)
-			' A result of 0 saves, -1 cancels the close, and any other result closes without
-			' saving. In the other handlers, ShowConfirm(2) = 0 means stop.
+			' A result of 0 saves (a cancelled or failed save keeps the window open), -1 cancels
+			' the close, and any other result closes without saving. In the other handlers,
+			' ShowConfirm(2) = 0 means stop.
 			If result = 0 Then
 				mnuSave_Click(sender, e)
+				If DataChanged > 0 Then e.Cancel = True
 			ElseIf result = -1 Then 
 				e.Cancel = True
 				Exit Sub
@@ -813,6 +830,9 @@ Partial Public Class frmMain
 			If IsXml(SaveFileDialog1.FileName) Then
 				ShowError(10)
 			Else
+				If CurMode > 0 Then
+					PutCurData()
+				End If
 				cnt = DataToOldFile(SaveFileDialog1.FileName)
 				If cnt > 0 Then
 					CurPath = SaveFileDialog1.FileName
@@ -834,7 +854,8 @@ Partial Public Class frmMain
 					Exit Sub
 				End If
 			End If
-			' Counter is taken straight from the result, so a failed import leaves 0 records.
+			' Counter is taken straight from the result. ImportText has already replaced Data, so a
+			' failed or empty import starts a new data set.
 			Counter = ImportText(OpenFileDialog2.FileName)
 			
 			If Counter > 0 Then
@@ -860,6 +881,9 @@ Partial Public Class frmMain
 				pr_caption = "大梁の設計"
 				
 				cboTitle.SelectedIndex = 0
+			Else
+				DataChanged = 0
+				mnuNew_Click(sender, e)
 			End If
 		End If
 	End Sub
@@ -924,6 +948,7 @@ Partial Public Class frmMain
 		frmP = New frmPreview
 		
 		If Counter = 0 Then
+			frmP.Dispose()
 			Exit Sub
 		End If
 		

@@ -425,6 +425,13 @@ Partial Public Class frmMain
         If RCS8.IsXml(aPath) Then
             DataToFile = DataToXml(aPath)
             If CurData <= Counter Then GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -479,6 +486,9 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim recCount As Short
         Dim datatype As Short
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -508,6 +518,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
@@ -516,10 +528,13 @@ Partial Public Class frmMain
     'XMLファイルを読み込む
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim i As Integer = 0
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         RCS8.GetBarMat(kei_mat)
+        Dim txtXml As XmlTextReader = Nothing
         Try
-            Dim txtXml As New XmlTextReader(aPath)
+            txtXml = New XmlTextReader(aPath)
             txtXml.XmlResolver = Nothing
             While (txtXml.Read())
                 If txtXml.NodeType = XmlNodeType.Element AndAlso txtXml.Name = "Record" Then
@@ -535,9 +550,15 @@ Partial Public Class frmMain
             InitData(i)
             txtXml.Close()
         Catch e As Exception
+            If txtXml IsNot Nothing Then txtXml.Close()
             i = 0
             ShowError(1)
         End Try
+        ' A failed or empty load puts back the records and count it found, which the list shows.
+        If i = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         XmlToData = i
     End Function
 
@@ -634,8 +655,12 @@ Partial Public Class frmMain
             PrintCaption(g)
         End If
 
+        ' i2 is the last flagged case that is printed (err_num 0).
         For i = 1 To Counter
-            If (pr_flag(i) = 1) Then i2 = i
+            If (pr_flag(i) = 1) Then
+                GetOneData(i - 1)
+                If err_num = 0 Then i2 = i
+            End If
         Next i
 
         For i = data_print To i2
@@ -644,7 +669,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g)
                     i3 = i3 + 1
-                    If i < Counter And i3 = pr_yn Then
+                    If i < i2 And i3 = pr_yn Then
                         i3 = 0
                         If pr_xn = 1 Or i4 = 1 Then
                             PrintControl = i + 1

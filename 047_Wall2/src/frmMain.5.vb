@@ -392,6 +392,9 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim nCount, nCount1 As Int16
         Dim i As Integer
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then Return XmlToData(aPath)
         Try
@@ -414,6 +417,8 @@ Partial Public Class frmMain
             Return 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -438,6 +443,10 @@ Partial Public Class frmMain
             GetOneData(CurData - 1)
             Return 1
         Catch
+            Try
+                If sw IsNot Nothing Then sw.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -448,6 +457,8 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim iCount As Integer = 0
         Dim reader As System.Xml.XmlTextReader
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         GetBarMat(kei_mat)
         Try
@@ -467,9 +478,15 @@ Partial Public Class frmMain
             InitData(iCount)
             reader.Close()
         Catch
+            If reader IsNot Nothing Then reader.Close()
             iCount = 0
             ShowError(1)
         End Try
+        ' A failed or empty load puts back the records and count it found, which the list shows.
+        If iCount = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         Return iCount
     End Function
 
@@ -549,17 +566,23 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim j As Integer = 0
         Dim n As Integer = 0
+        Dim last As Integer = 0
 
         cur_x = origin_x
         cur_y = origin_y
         PrintPageNum(g, pr_page_count)
         If pr_page_count = 1 Then PrintCaption(g)
+        ' last is the last calculated case, the last one printed.
+        For i = 1 To Counter
+            GetOneData(i - 1)
+            If err_num = 0 Then last = i
+        Next i
         For i = pr_data_count To Counter
             GetOneData(i - 1)
             If err_num = 0 Then
                 PrintData(g)
                 j += 1
-                If i < Counter And j = pr_yn Then
+                If i < last And j = pr_yn Then
                     j = 0
                     If pr_xn = 1 Or n = 1 Then Return i + 1
                     n = 1

@@ -293,7 +293,7 @@ Partial Public Class frmMain
         dati2(7) = BoolToInt(chkWeight1.Checked)                   '基礎自重を自動計算しない
         dati2(8) = BoolToInt(chkWeight2.Checked)                   '応力計算時に自重を引かない
         dati2(9) = cboXY.SelectedIndex                             '二軸曲げの取扱い
-        ' 付着の検討方法: CalcMatはdati2(12)、PrintDataはdati2(13)を読む
+        ' 付着の検討方法: CalcMatとPrintDataはdati2(12)、ShowResultはdati2(13)を読む
         dati2(12) = BoolToInt(chkFuchaku.Checked)
         dati2(13) = dati2(12)
         If dati2(5) > 0 Then
@@ -531,6 +531,10 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             s_size = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If s_size = 1 And aPath <> RecentFile Then
+                PutRecentFile(aPath)
+                RecentFile = aPath
+            End If
             Return s_size
         End If
 
@@ -564,6 +568,9 @@ Partial Public Class frmMain
     Private Function FileToData(ByVal aPath As String) As Integer
         Dim i As Integer
         Dim tmp_intw, tmp_intw2 As Short
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
@@ -593,6 +600,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0 'ERROR
         End Try
@@ -602,11 +611,12 @@ Partial Public Class frmMain
     'Returns:1:Success, 0:Error
     Private Function DataToXml(ByVal aPath As String) As Integer
         Dim i As Integer
+        Dim stream As FileStream = Nothing
         Try
             If File.Exists(aPath) Then
                 File.Delete(aPath)
             End If
-            Dim stream As FileStream = File.OpenWrite(aPath)
+            stream = File.OpenWrite(aPath)
             Dim writer As StreamWriter = New StreamWriter(stream, System.Text.Encoding.UTF8)
 
             PutDeclare(writer)
@@ -624,6 +634,10 @@ Partial Public Class frmMain
             DataChanged = 0 '変更フラグOFF
             Return 1
         Catch ex As Exception
+            Try
+                If stream IsNot Nothing Then stream.Close()
+            Catch
+            End Try
             ShowError(8)
             Return 0
         End Try
@@ -633,10 +647,13 @@ Partial Public Class frmMain
     'Returns:Counter:Success, 0:Error
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim s_cnt As Integer = 0
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         GetBarMat(kei_mat)
+        Dim reader As XmlTextReader = Nothing
         Try
-            Dim reader As XmlTextReader = New XmlTextReader(aPath)
+            reader = New XmlTextReader(aPath)
             reader.XmlResolver = Nothing
             Do While (reader.Read())
                 If reader.NodeType = XmlNodeType.Element Then
@@ -656,8 +673,16 @@ Partial Public Class frmMain
             Counter = s_cnt
             InitData(s_cnt)
             reader.Close()
+            ' A file without records keeps the records and count it found, which the list shows.
+            If s_cnt = 0 Then
+                Data = oldData
+                Counter = oldCounter
+            End If
             Return s_cnt
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             Return 0
         End Try
@@ -702,7 +727,8 @@ Partial Public Class frmMain
         ii = 0
         For i = 1 To Counter
             If pr_flag(i) = 1 Then
-                ii = i
+                GetOneData(i - 1)
+                If err_num = 0 Then ii = i '印刷する最後のデータ
             End If
         Next
         For i = start_num To ii
@@ -711,7 +737,7 @@ Partial Public Class frmMain
                 If err_num = 0 Then
                     PrintData(g) 'データ印字
                     iw_y = iw_y + 1
-                    If i < Counter And iw_y = pr_yn Then '改ページ
+                    If i < ii And iw_y = pr_yn Then '改ページ
                         iw_y = 0
                         If pr_xn = 1 Or ie = 1 Then
                             Return i + 1 '現在ページ印刷終了,継続フラグセット

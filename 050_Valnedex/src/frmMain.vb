@@ -524,6 +524,13 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             DataToFile = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -555,6 +562,9 @@ Partial Public Class frmMain
         Dim nCount As Short
         Dim nMag As Short
         Dim n As Integer
+        ' A failed read puts these back, so Counter and Data still match the list on screen.
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -583,6 +593,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             ShowError(1)
             FileToData = 0
         End Try
@@ -611,8 +623,11 @@ Partial Public Class frmMain
 
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim n As Integer = 0
+        Dim myReader As Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
         Try
-            Dim myReader As New Xml.XmlTextReader(aPath)
+            myReader = New Xml.XmlTextReader(aPath)
             myReader.XmlResolver = Nothing
             While myReader.Read
                 If myReader.NodeType = Xml.XmlNodeType.Element AndAlso myReader.Name = "Record" Then
@@ -633,9 +648,15 @@ Partial Public Class frmMain
             InitData(n)
             myReader.Close()
         Catch e As Exception
+            If myReader IsNot Nothing Then myReader.Close()
             n = 0
             ShowError(1)
         End Try
+        ' A failed or empty load puts back the records and count it found, which the list shows.
+        If n = 0 Then
+            Data = oldData
+            Counter = oldCounter
+        End If
         XmlToData = n
     End Function
 

@@ -651,6 +651,13 @@ Partial Public Class frmMain
             Dim buf As Integer
             buf = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If buf > 0 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Return buf
         End If
 
@@ -676,7 +683,7 @@ Partial Public Class frmMain
             FilePut(1, Data)
 
             FileClose(1)
-            ' DataChanged is cleared only after a complete binary write. On failure it keeps its
+            ' DataChanged is cleared only after a complete write. On failure it keeps its
             ' value.
             DataChanged = 0
             If aPath <> RecentFile Then
@@ -702,6 +709,8 @@ Partial Public Class frmMain
         Dim shCount As Short, shKey As Short
         Dim shOld1 As Short = 2610
         Dim shOld2 As Short = 2707
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If IsXml(aPath) Then
             Dim buf As Integer
@@ -781,6 +790,8 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             RCS8.ShowError(1)
             FileToData = 0
 
@@ -795,6 +806,7 @@ Partial Public Class frmMain
         Dim mzB_box As Byte
         Dim mzS_box As Single
         Dim mzA_A(4) As Double
+        Dim oldData() As OneData = Data
 
         Try
             ' The old layout has no dati(13) to dati(25) or opt(1) to opt(4). Those fields keep
@@ -884,6 +896,7 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
             RCS8.ShowError(1)
             OldFileToData = 0
 

@@ -13,6 +13,13 @@ Partial Public Class frmMain
         If RCS8.IsXml(aPath) Then
             DataToFile = DataToXml(aPath)
             GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    RCS8.PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -49,6 +56,8 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim nLen, nID As Short
         Dim cData As System.Array
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
@@ -79,6 +88,8 @@ Partial Public Class frmMain
             FileToData = 1
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             RCS8.ShowError(1)
             FileToData = 0
         End Try
@@ -110,6 +121,7 @@ Partial Public Class frmMain
     '--- XMLからのデータ読込み（結果は計算しなおす） ---
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim i As Integer = 0
+        Dim oldData() As OneData = Data
 
         Try
             Using rt As New System.Xml.XmlTextReader(aPath)
@@ -126,9 +138,13 @@ Partial Public Class frmMain
                     End If
                 Loop
             End Using
-            Counter = i
-            InitData(i)
+            ' A file with no usable Record leaves the old cases as they were.
+            If i > 0 Then
+                Counter = i
+                InitData(i)
+            End If
         Catch
+            Data = oldData
             i = 0
             RCS8.ShowError(1)
         End Try
@@ -160,7 +176,10 @@ Partial Public Class frmMain
         If RCS8.pr_page_count = 1 Then RCS8.PrintCaption(g)
 
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then nEnd = i
+            If pr_flag(i) = 1 Then
+                GetOneData(i - 1)
+                If err_num = 0 Then nEnd = i
+            End If
         Next
         For i = RCS8.pr_data_count To nEnd
             If pr_flag(i) = 1 Then
@@ -169,7 +188,7 @@ Partial Public Class frmMain
                     PrintData(g)
                     pr_y += 1
                     '行が満杯ならば
-                    If i < Counter And pr_y = RCS8.pr_yn Then
+                    If i < nEnd And pr_y = RCS8.pr_yn Then
                         pr_y = 0
                         If RCS8.pr_xn = 1 Or pr_x = 1 Then Return i + 1
                         pr_x = 1

@@ -36,8 +36,15 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             DataToFile = DataToXml(aPath)
             ' DataToXml loads every case into the working fields in turn, so this reloads the
-            ' current one. This path leaves DataChanged and the recent-file entry as they were.
+            ' current one.
             Call GetOneData(CurData - 1)
+            If DataToFile = 1 Then
+                DataChanged = 0
+                If aPath <> RecentFile Then
+                    Call PutRecentFile(aPath)
+                    RecentFile = aPath
+                End If
+            End If
             Exit Function
         End If
 
@@ -87,6 +94,8 @@ Partial Public Class frmMain
         Dim nID As Short
         Dim cData As System.Array
         Dim NewID, OldID As Short
+        Dim oldData() As OneData = Data
+        Dim oldCounter As Integer = Counter
 
         ' These are the IDs of the two old formats. DataToOldFile writes 2719, so its files come
         ' back through OldFileToData with ver 1.
@@ -150,6 +159,8 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
+            Counter = oldCounter
             Call ShowError(1)
             FileToData = 0
         End Try
@@ -164,6 +175,7 @@ Partial Public Class frmMain
         Dim nTemp As Short
         Dim i As Integer
         Dim Value As Single
+        Dim oldData() As OneData = Data
 
         Try
             ReDim tmpValue(4)
@@ -219,6 +231,7 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
+            Data = oldData
             Call ShowError(1)
             OldFileToData = 0
 
@@ -358,6 +371,10 @@ Partial Public Class frmMain
             DataToXml = 1
 
         Catch ex As Exception
+            Try
+                If str IsNot Nothing Then str.Close()
+            Catch
+            End Try
             Call ShowError(8)
             DataToXml = 0
         End Try
@@ -368,9 +385,11 @@ Partial Public Class frmMain
     Private Function XmlToData(ByVal aPath As String) As Integer
         Dim i As Integer = 0
         Dim r As Integer
+        Dim rt As System.Xml.XmlTextReader = Nothing
+        Dim oldData() As OneData = Data
 
         Try
-            Dim rt As New System.Xml.XmlTextReader(aPath)
+            rt = New System.Xml.XmlTextReader(aPath)
             ' With no resolver, DTDs and external entities named in the file are not fetched.
             rt.XmlResolver = Nothing
 
@@ -392,13 +411,18 @@ Partial Public Class frmMain
                 End If
             Loop
 
-            Counter = i
-            Call InitData(i)
+            ' A file with no usable Record leaves the old cases as they were.
+            If i > 0 Then
+                Counter = i
+                Call InitData(i)
+            End If
             rt.Close()
 
         Catch ex As Exception
             ' The return value is the number of cases. A result of 0, whether from an error or
             ' from a file with no usable Record, makes mnuOpen treat the open as failed.
+            If rt IsNot Nothing Then rt.Close()
+            Data = oldData
             i = 0
             Call ShowError(1)
         End Try
@@ -454,8 +478,12 @@ Partial Public Class frmMain
 
         '最後のデータ番号を探す
         For i = 1 To Counter
-            ' nEnd stays 0 when no case is flagged, and then nothing is printed.
-            If pr_flag(i) = 1 Then nEnd = i
+            ' nEnd is the last flagged case that calculated successfully; it stays 0 when there
+            ' is none, and then nothing is printed.
+            If pr_flag(i) = 1 Then
+                Call GetOneData(i - 1)
+                If err_num = 0 Then nEnd = i
+            End If
         Next
 
         For i = nCount To nEnd 'スタートと終了データは常に計算していること
@@ -468,7 +496,7 @@ Partial Public Class frmMain
                     pr_y = pr_y + 1
 
                     '行が満杯ならば
-                    If i < Counter And pr_y = pr_yn Then
+                    If i < nEnd And pr_y = pr_yn Then
                         pr_y = 0
 
                         '縦一列のみならば終了
@@ -591,12 +619,14 @@ Partial Public Class frmMain
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim ret As Integer
 
-        ' The question is asked only when there are cases. A ShowConfirm result of 0 saves, -1
+        ' The question is asked only when there are cases. A ShowConfirm result of 0 saves and
+        ' keeps the form open if the data is still unsaved, -1
         ' cancels closing, and anything else closes without saving.
         If Counter > 0 And DataChanged > 0 Then
             ret = ShowConfirm(1)
             If ret = 0 Then
                 Call mnuSave_Click(sender, e)
+                If DataChanged > 0 Then e.Cancel = True
             ElseIf ret = -1 Then
                 e.Cancel = True
                 Exit Sub
@@ -725,6 +755,9 @@ Partial Public Class frmMain
             If IsXml(SaveFileDialog1.FileName) Then
                 Call ShowError(10)
                 Exit Sub
+            End If
+            If CurMode > 0 Then
+                Call PutCurData() '現在のコントロールの値をデータに代入
             End If
             ret = DataToOldFile(SaveFileDialog1.FileName)
             If ret > 0 Then
