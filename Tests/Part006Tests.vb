@@ -4,7 +4,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Slab
 
-' 006_Slab: the jobs of issue 12, run from the program's start.
+' 006_Slab (スラブの設計): its jobs, run from the program's start.
 Public Class Part006Tests
 
     ' A folder of its own, so that the file dialogs list few files.

@@ -4,7 +4,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Wall1
 
-' 048_Wall1 (地下外壁の設計): the jobs of issue 54, run from the program's start.
+' 048_Wall1 (地下外壁の設計): its jobs, run from the program's start.
 Public Class Part048Tests
     Implements IDisposable
 

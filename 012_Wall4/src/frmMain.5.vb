@@ -130,7 +130,6 @@ Partial Public Class frmMain
             GetOneData(CurData - 1)
             Return iRet
         End If
-        '[issue 12 fix]
         Try
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Write)
 
@@ -194,7 +193,6 @@ Partial Public Class frmMain
             ' Any other ID is checked against the legacy format IDs. A legacy file is reopened and
             ' parsed from the start by OldFileToData.
             If nCount1 = GetDataID(1, 24) Then
-                ' 2006.04 Issue 9
                 FileGet(1, nCount1, -1)
                 FileGet(1, nCount1, -1)
                 n = Counter
@@ -496,7 +494,6 @@ Partial Public Class frmMain
 
         Dim maxPage As Integer = pr_page_count
         Dim nodata As Integer = pr_data_count
-        '[issue 23 fix]
         cur_x = origin_x
         cur_y = origin_y
 
