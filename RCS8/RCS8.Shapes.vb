@@ -75,7 +75,6 @@ Partial Module RCS8
         'For User Shape Get
         TotalUserShape = 0
         TotalUserH = 0
-        Dim UShape() As Integer
 
         Try
 
@@ -174,19 +173,12 @@ Partial Module RCS8
             End If
 
             'R01.05.29
-            ReDim UShape(0)
-
-            UShape(0) = 1
-            ' FileClose takes an array of file numbers; this closes file 1 on both paths.
-            FileClose(UShape)
+            FileClose(1)
 
         Catch
             'R01.05.29
-            ReDim UShape(0)
-
             ' On any failure, whatever was read before it stays in the lists and totals.
-            UShape(0) = 1
-            FileClose(UShape)
+            FileClose(1)
         End Try
 
 

@@ -520,7 +520,7 @@ Partial Module RCS8
 	'全塑性モーメントの計算
 	Function SteelZp(ByVal sp() As Double) As Double
 		Dim b, h, tw, tf, r As Double
-		Dim s, sz As Double
+		Dim s As Double
 		
 		b = 0.1 * sp(0)
 		h = 0.1 * sp(1)
@@ -529,8 +529,7 @@ Partial Module RCS8
 		r = 0.1 * sp(4)
 		s = b - 2 * tf
         ' The result is in cm³. 0.4292 is about (4 - π)/2 for the fillets.
-        sz = h * tf * (b - tf) + s * s * tw / 4 + 0.4292 * r * r * (s - 0.4467 * r)
-        SteelZp = sz
+        SteelZp = h * tf * (b - tf) + s * s * tw / 4 + 0.4292 * r * r * (s - 0.4467 * r)
     End Function
 	
 	'データファイル用のファイルフィルタを返す
@@ -695,7 +694,6 @@ Partial Module RCS8
 	
 	'一時ファイル名の取得
 	Public Function GetTempFile(ByVal id1 As Integer, ByVal id2 As Integer) As String
-		Dim S As String
 		Dim PathName As String
         Dim data_id As Integer
 
@@ -704,8 +702,7 @@ Partial Module RCS8
         data_id = 100 * id1 + id2
         PathName = System.IO.Path.GetTempPath
         If Right(PathName, 1) <> "\" Then PathName = PathName & "\"
-        S = PathName & "_" & CStr(data_id) & ".Tmp"
-        GetTempFile = S
+        GetTempFile = PathName & "_" & CStr(data_id) & ".Tmp"
     End Function
 	
 	<Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
