@@ -68,13 +68,13 @@ Partial Module RCS8
         _pdf = 0
 
         Dim k, sec As Integer
-        Dim font_kind, gothic_opt, font_opt, j, yoko, tate, line_gap, font_size, font_size1, font_size2, line_width, top_mgn, left_mgn, bottom_mgn, sec_gap As Integer
+        Dim font_kind, page_print, page_pos, j, yoko, tate, caption_style, right_mgn, font_size1, font_size2, line_width, top_mgn, left_mgn, bottom_mgn, sec_gap As Integer
         Dim top_margn As Single
         Dim fnt1 As System.Drawing.Font
 
         sec = 0 : k = 0 : pr_xn = 0 : pr_yn = 0
 
-        Call GetPrnStyle(font_kind, font_size1, font_size2, left_mgn, font_size, top_mgn, bottom_mgn, tate, yoko, sec_gap, gothic_opt, font_opt, j, line_gap, line_width)
+        Call GetPrnStyle(font_kind, font_size1, font_size2, left_mgn, right_mgn, top_mgn, bottom_mgn, tate, yoko, sec_gap, page_print, page_pos, j, caption_style, line_width)
 
         If font_kind = 0 Then
             pr_font_name = PR_MINCHO
