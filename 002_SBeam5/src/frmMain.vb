@@ -110,8 +110,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf1, "横補剛の区間長さ")
         ToolTip1.SetToolTip(lblDatf2, "横座屈長さ「klb」の「lb」に対する比")
         ' ダイアログの初期化
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 17)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 17)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         ' RCS8.dllにXMLルートを教える
         RCS8.pr_caption = XML_ROOT
         ' 計算書のバックカラー
