@@ -118,7 +118,7 @@ Partial Public Class frmMain
         PanelResult.BackColor = RCS8.GetBackColor()
         ' ラベルの反映先の更新
         RCS8.pr_xw = 80
-        RCS8.pr_yw = A_LBL_RESF
+        RCS8.pr_yw = 13
         ' 形状データ取得
         RCS8.SetShapeData(shape_index, shape_list, user_shape_list)
         ' コントロールの初期化
