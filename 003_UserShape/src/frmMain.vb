@@ -54,16 +54,16 @@ Public Class frmMain
         End If
 
         '初期化
-        For i = 0 To 20
-            For j = 0 To 4
+        For i = 0 To MAX_H
+            For j = 0 To NUM_H_LIST
                 ' Rows run to 20 (10 for the other kinds), one past the entry limit. DeleteData
                 ' copies from row i+1, so this spare row must stay zero to blank the freed last
                 ' slot.
                 ListH(i, j) = 0
             Next
         Next
-        For i = 0 To 10
-            For j = 0 To 9
+        For i = 0 To MAX_OTHER
+            For j = 0 To NUM_OTHER_LIST
                 ListW(i, j) = 0
                 ListC(i, j) = 0
                 ListL(i, j) = 0
@@ -101,7 +101,7 @@ Public Class frmMain
                         ' File positions are 1-based, as SaveData stores them.
                         Seek(1, RCS8.UserContents(0, 0))
                         For i = 0 To NumH - 1
-                            For j = 0 To 4
+                            For j = 0 To NUM_H_LIST
                                 ' H-section rows are stored as raw Singles, five per row.
                                 FileGet(1, nVal, -1)
                                 ListH(i, j) = nVal
@@ -113,7 +113,7 @@ Public Class frmMain
                         NumW = RCS8.UserContents(1, 1)
                         Seek(1, RCS8.UserContents(1, 0))
                         For i = 0 To NumW - 1
-                            For j = 0 To 9
+                            For j = 0 To NUM_OTHER_LIST
                                 FileGet(1, nInt, -1)
                                 ' The other kinds store each value as an Integer in a fixed-point
                                 ' form. Columns 2 and 3 are tenths, and columns 4 and 9 are
@@ -145,7 +145,7 @@ Public Class frmMain
                         NumC = RCS8.UserContents(2, 1)
                         Seek(1, RCS8.UserContents(2, 0))
                         For i = 0 To NumC - 1
-                            For j = 0 To 9
+                            For j = 0 To NUM_OTHER_LIST
                                 FileGet(1, nInt, -1)
                                 Select Case j
                                     Case 0, 1
@@ -172,7 +172,7 @@ Public Class frmMain
                         NumL = RCS8.UserContents(3, 1)
                         Seek(1, RCS8.UserContents(3, 0))
                         For i = 0 To NumL - 1
-                            For j = 0 To 9
+                            For j = 0 To NUM_OTHER_LIST
                                 FileGet(1, nInt, -1)
                                 Select Case j
                                     Case 0, 1, 2, 3
@@ -320,7 +320,7 @@ Public Class frmMain
         Dim k As Integer
 
         'クリア
-        For k = 0 To 9
+        For k = 0 To NUM_OTHER_LIST
             ' The add form starts from a blank shape. Edit fills it with the chosen row instead.
             shape(k) = 0
         Next k
@@ -328,7 +328,7 @@ Public Class frmMain
         If nFlag = 0 Then
             ' The limits are 20 H-sections and 10 of each other kind, matching the row counts
             ' SaveData writes and the limit labels.
-            If NumH = 20 Then
+            If NumH = MAX_H Then
                 Call RCS8.ShowWarning(3)
                 Exit Sub
             End If
@@ -337,7 +337,7 @@ Public Class frmMain
             frmShape.ShowDialog(Me)
             frmShape.Dispose()
         ElseIf nFlag = 1 Then
-            If NumW = 10 Then
+            If NumW = MAX_OTHER Then
                 Call RCS8.ShowWarning(3)
                 Exit Sub
             End If
@@ -346,7 +346,7 @@ Public Class frmMain
             frmShape.ShowDialog(Me)
             frmShape.Dispose()
         ElseIf nFlag = 2 Then
-            If NumC = 10 Then
+            If NumC = MAX_OTHER Then
                 Call RCS8.ShowWarning(3)
                 Exit Sub
             End If
@@ -355,7 +355,7 @@ Public Class frmMain
             frmShape.ShowDialog(Me)
             frmShape.Dispose()
         ElseIf nFlag = 3 Then
-            If NumL = 10 Then
+            If NumL = MAX_OTHER Then
                 Call RCS8.ShowWarning(3)
                 Exit Sub
             End If
@@ -458,14 +458,14 @@ Public Class frmMain
         If nFlag = 0 Then
             ' The full capacity is always written, not just NumH rows. This keeps each block the
             ' same size, so rewriting it in place never runs into the next block.
-            For i = 0 To 19
-                For j = 0 To 4
+            For i = 0 To MAX_H - 1
+                For j = 0 To NUM_H_LIST
                     FilePut(1, ListH(i, j), -1)
                 Next
             Next
         ElseIf nFlag = 1 Then
-            For i = 0 To 9
-                For j = 0 To 9
+            For i = 0 To MAX_OTHER - 1
+                For j = 0 To NUM_OTHER_LIST
                     nVal = ListW(i, j)
                     Select Case j
                         Case 0, 1
@@ -490,8 +490,8 @@ Public Class frmMain
                 Next
             Next
         ElseIf nFlag = 2 Then
-            For i = 0 To 9
-                For j = 0 To 9
+            For i = 0 To MAX_OTHER - 1
+                For j = 0 To NUM_OTHER_LIST
                     nVal = ListC(i, j)
                     Select Case j
                         Case 0, 1
@@ -513,8 +513,8 @@ Public Class frmMain
                 Next
             Next
         ElseIf nFlag = 3 Then
-            For i = 0 To 9
-                For j = 0 To 9
+            For i = 0 To MAX_OTHER - 1
+                For j = 0 To NUM_OTHER_LIST
                     nVal = ListL(i, j)
                     Select Case j
                         Case 0, 1, 2, 3
@@ -569,7 +569,7 @@ Public Class frmMain
         If nFlag = 0 Then
             nPos = ListBoxH.SelectedIndex
             If nPos < 0 Then Return
-            For k = 0 To 4
+            For k = 0 To NUM_H_LIST
                 shape(k) = ListH(nPos, k)
             Next k
             Dim frmShape As New frmShapeH
@@ -577,7 +577,7 @@ Public Class frmMain
             ' Only OK copies the buffer back and marks the kind changed; cancelling leaves the row
             ' unchanged.
             If frmShape.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                For k = 0 To 4
+                For k = 0 To NUM_H_LIST
                     ListH(nPos, k) = shape(k)
                 Next k
                 ListBoxH.Items(nPos) = GetListItem(nFlag)
@@ -587,13 +587,13 @@ Public Class frmMain
         ElseIf nFlag = 1 Then
             nPos = ListBoxW.SelectedIndex
             If nPos < 0 Then Return
-            For k = 0 To 9
+            For k = 0 To NUM_OTHER_LIST
                 shape(k) = ListW(nPos, k)
             Next k
             Dim frmShape As New frmShapeW
             frmShape.nMode = 1
             If frmShape.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                For k = 0 To 9
+                For k = 0 To NUM_OTHER_LIST
                     ListW(nPos, k) = shape(k)
                 Next k
                 ListBoxW.Items(nPos) = GetListItem(nFlag)
@@ -603,13 +603,13 @@ Public Class frmMain
         ElseIf nFlag = 2 Then
             nPos = ListBoxC.SelectedIndex
             If nPos < 0 Then Return
-            For k = 0 To 9
+            For k = 0 To NUM_OTHER_LIST
                 shape(k) = ListC(nPos, k)
             Next k
             Dim frmShape As New frmShapeC
             frmShape.nMode = 1
             If frmShape.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                For k = 0 To 9
+                For k = 0 To NUM_OTHER_LIST
                     ListC(nPos, k) = shape(k)
                 Next k
                 ListBoxC.Items(nPos) = GetListItem(nFlag)
@@ -619,13 +619,13 @@ Public Class frmMain
         ElseIf nFlag = 3 Then
             nPos = ListBoxL.SelectedIndex
             If nPos < 0 Then Return
-            For k = 0 To 9
+            For k = 0 To NUM_OTHER_LIST
                 shape(k) = ListL(nPos, k)
             Next k
             Dim frmShape As New frmShapeL
             frmShape.nMode = 1
             If frmShape.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                For k = 0 To 9
+                For k = 0 To NUM_OTHER_LIST
                     ListL(nPos, k) = shape(k)
                 Next k
                 ListBoxL.Items(nPos) = GetListItem(nFlag)
@@ -655,8 +655,8 @@ Public Class frmMain
             If nPos < 0 Then Return
             ' Moves the later rows up one place. The last step copies the zeroed spare row, which
             ' blanks the old last row.
-            For i = nPos To 19
-                For j = 0 To 4
+            For i = nPos To MAX_H - 1
+                For j = 0 To NUM_H_LIST
                     ListH(i, j) = ListH(i + 1, j)
                 Next j
             Next i
@@ -667,8 +667,8 @@ Public Class frmMain
         ElseIf nFlag = 1 Then
             nPos = ListBoxW.SelectedIndex
             If nPos < 0 Then Return
-            For i = nPos To 9
-                For j = 0 To 9
+            For i = nPos To MAX_OTHER - 1
+                For j = 0 To NUM_OTHER_LIST
                     ListW(i, j) = ListW(i + 1, j)
                 Next j
             Next i
@@ -678,8 +678,8 @@ Public Class frmMain
         ElseIf nFlag = 2 Then
             nPos = ListBoxC.SelectedIndex
             If nPos < 0 Then Return
-            For i = nPos To 9
-                For j = 0 To 9
+            For i = nPos To MAX_OTHER - 1
+                For j = 0 To NUM_OTHER_LIST
                     ListC(i, j) = ListC(i + 1, j)
                 Next j
             Next i
@@ -689,8 +689,8 @@ Public Class frmMain
         ElseIf nFlag = 3 Then
             nPos = ListBoxL.SelectedIndex
             If nPos < 0 Then Return
-            For i = nPos To 9
-                For j = 0 To 9
+            For i = nPos To MAX_OTHER - 1
+                For j = 0 To NUM_OTHER_LIST
                     ListL(i, j) = ListL(i + 1, j)
                 Next j
             Next i
