@@ -314,15 +314,15 @@ Partial Public Class frmMain
     Private Sub SetDefault()
         Dim i As Integer
 
-        For i = 0 To 14
+        For i = 0 To A_DATF1
             datf1(i) = 0.0
         Next
 
-        For i = 0 To 7
+        For i = 0 To A_DATF2
             datf2(i) = 0.0
         Next
 
-        For i = 0 To 14
+        For i = 0 To A_DATI
             dati(i) = 0
         Next
 
@@ -881,7 +881,7 @@ Partial Public Class frmMain
         Next
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If ShowConfirm(3) = 1 Then
-                d_title = GetTempFile(2, 18)
+                d_title = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, d_title, OpenMode.Binary, OpenAccess.Write)
                 j = 0
                 For i = 0 To Counter - 1
@@ -947,7 +947,7 @@ Partial Public Class frmMain
         Next
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            d_title = GetTempFile(2, 18)
+            d_title = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, d_title, OpenMode.Binary, OpenAccess.Write)
             ' m_Sort(1..Counter) holds 1-based record numbers in the new order and must use each
             ' record once, or records are repeated and others lost.

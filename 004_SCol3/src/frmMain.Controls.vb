@@ -56,10 +56,10 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf7, "限界時の軸力")
 
         ' ファイルダイアログのフィルタ設定
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 2, 18)
-        ' The filter uses the same 2, 18 pair that DataToFile and FileToData pass to GetDataID for
-        ' the binary header.
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 2, 18)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        ' The filter uses the same JOB_ID1, JOB_ID2 pair that DataToFile and FileToData pass to
+        ' GetDataID for the binary header.
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         ' データファイル形式設定
         pr_caption = XML_ROOT
@@ -661,19 +661,19 @@ Partial Public Class frmMain
         End If
         Data(n).title = title
 
-        For i = 0 To 14
+        For i = 0 To A_DATF1
             nChange = nChange + CompareFloat(Data(n).datf1(i), datf1(i))
         Next
-        For i = 0 To 7
+        For i = 0 To A_DATF2
             nChange = nChange + CompareFloat(Data(n).datf2(i), datf2(i))
         Next
-        For i = 0 To 14
+        For i = 0 To A_DATI
             nChange = nChange + CompareInt(Data(n).dati(i), dati(i))
         Next
-        For i = 0 To 29
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next
-        For i = 0 To 14
+        For i = 0 To A_RESI
             Data(n).resi(i) = CInt(resi(i))
         Next
         Data(n).err_num = err_num
@@ -696,19 +696,19 @@ Partial Public Class frmMain
         title = Data(n).title
 
         Dim i As Integer
-        For i = 0 To 14
+        For i = 0 To A_DATF1
             datf1(i) = Data(n).datf1(i)
         Next
-        For i = 0 To 7
+        For i = 0 To A_DATF2
             datf2(i) = Data(n).datf2(i)
         Next
-        For i = 0 To 14
+        For i = 0 To A_DATI
             dati(i) = Data(n).dati(i)
         Next
-        For i = 0 To 29
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next
-        For i = 0 To 14
+        For i = 0 To A_RESI
             resi(i) = Data(n).resi(i)
         Next
         err_num = Data(n).err_num
@@ -725,11 +725,11 @@ Partial Public Class frmMain
         ' Preserve keeps the entries below n. The five inner arrays of entry n are allocated
         ' fresh, with the sizes PutOneData and GetOneData loop over: 15, 8, 15, 30 and 15.
         ReDim Preserve Data(n)
-        ReDim Data(n).datf1(14)
-        ReDim Data(n).datf2(7)
-        ReDim Data(n).dati(14)
-        ReDim Data(n).resf(29)
-        ReDim Data(n).resi(14)
+        ReDim Data(n).datf1(A_DATF1)
+        ReDim Data(n).datf2(A_DATF2)
+        ReDim Data(n).dati(A_DATI)
+        ReDim Data(n).resf(A_RESF)
+        ReDim Data(n).resi(A_RESI)
 
     End Sub
 
@@ -948,7 +948,7 @@ Partial Public Class frmMain
             ' slot. With 3 cases Data runs 0 to 3 and a count of 3 is written. A count above 32767
             ' makes CShort throw, which ends in ShowError(8).
             nCount = CShort(UBound(Data, 1))
-            nID = GetDataID(2, 18)
+            nID = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCount)
             FilePut(1, nID)
             nCount = 0
@@ -988,7 +988,7 @@ Partial Public Class frmMain
         Dim nCount As Short
         Dim nID As Short
         ' These two IDs send the file to OldFileToData. Any other ID that does not match
-        ' GetDataID(2, 18) is rejected with ShowError(2).
+        ' GetDataID(JOB_ID1, JOB_ID2) is rejected with ShowError(2).
         Dim nOldID1 As Short = 2610
         Dim nOldID2 As Short = 2718
         Dim nRet As Integer
@@ -1013,7 +1013,7 @@ Partial Public Class frmMain
             FileGet(1, nCount)
             FileGet(1, nID)
 
-            If nID = GetDataID(2, 18) Then
+            If nID = GetDataID(JOB_ID1, JOB_ID2) Then
                 ' These two reads skip the two zero Shorts that follow the ID in the header.
                 FileGet(1, nID)
                 FileGet(1, nID)
