@@ -609,7 +609,7 @@ Partial Public Class frmMain
             dsp_flag(11) = 1
         End If
 
-        m_dsp(12) = resf(A_LBL_RESF).ToString("#######0")
+        m_dsp(12) = resf(17).ToString("#######0")
         m_dsp(13) = resf(12).ToString("#######0")
         If nType = 1 Then
             m_dsp(14) = resf(11).ToString("#######0")

@@ -1242,7 +1242,7 @@ Partial Public Class frmMain
         Me.lblDatf2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblDatf2.Location = New System.Drawing.Point(92, 224)
         Me.lblDatf2.Name = "lblDatf2"
-        Me.lblDatf2.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.lblDatf2.Size = New System.Drawing.Size(17, 12)
         Me.lblDatf2.TabIndex = 29
         Me.lblDatf2.Text = "lb"
         '
@@ -1312,7 +1312,7 @@ Partial Public Class frmMain
         Me.lblDatf4.AutoSize = True
         Me.lblDatf4.Location = New System.Drawing.Point(92, 272)
         Me.lblDatf4.Name = "lblDatf4"
-        Me.lblDatf4.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.lblDatf4.Size = New System.Drawing.Size(17, 12)
         Me.lblDatf4.TabIndex = 35
         Me.lblDatf4.Text = "上"
         '
@@ -1350,7 +1350,7 @@ Partial Public Class frmMain
         Me.lblDatf5.AutoSize = True
         Me.lblDatf5.Location = New System.Drawing.Point(216, 272)
         Me.lblDatf5.Name = "lblDatf5"
-        Me.lblDatf5.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.lblDatf5.Size = New System.Drawing.Size(17, 12)
         Me.lblDatf5.TabIndex = 38
         Me.lblDatf5.Text = "下"
         '
@@ -1495,7 +1495,7 @@ Partial Public Class frmMain
         Me.txtDatf20.Location = New System.Drawing.Point(48, 144)
         Me.txtDatf20.Name = "txtDatf20"
         Me.txtDatf20.Size = New System.Drawing.Size(48, 22)
-        Me.txtDatf20.TabIndex = A_LBL_RESF
+        Me.txtDatf20.TabIndex = 17
         Me.txtDatf20.Text = "Datf20"
         Me.txtDatf20.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
