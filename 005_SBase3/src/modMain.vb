@@ -751,13 +751,13 @@ Module modMain
                         Case "間隔"
                             If ms = 3 Then datf1(9) = RCS8.StrToFloat(sVal)
                         Case "引張側の本数"
-                            If ms = 3 Then dati1(0) = CInt(RCS8.StrToInt(sVal))
+                            If ms = 3 Then dati1(0) = RCS8.StrToInt(sVal)
                         Case "全本数"
-                            If ms = 3 Then dati1(1) = CInt(RCS8.StrToInt(sVal))
+                            If ms = 3 Then dati1(1) = RCS8.StrToInt(sVal)
                         Case "径"
-                            If ms = 3 Then dati1(2) = CInt(RCS8.StrToInt(sVal))
+                            If ms = 3 Then dati1(2) = RCS8.StrToInt(sVal)
                         Case "F"
-                            If ms = 3 Then dati1(3) = CInt(RCS8.StrToInt(sVal))
+                            If ms = 3 Then dati1(3) = RCS8.StrToInt(sVal)
                         Case "コンクリート材料"
                             If ms = 4 Then
                                 ' This Fc is handed to SetBarData2 for HOOP later, and WriteXml
