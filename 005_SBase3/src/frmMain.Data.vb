@@ -151,7 +151,7 @@ Partial Public Class frmMain
         For i = 0 To 10
             datf1(i) = StrToFloat(txtDatf1(i).Text)
         Next
-        datf1(JOB_ID2) = StrToFloat(txtFc.Text)
+        datf1(15) = StrToFloat(txtFc.Text)
 
         dati1(0) = txtDati0.Value               '引張側ボルト本数
         dati1(1) = txtDati1.Value               '全ボルト本数
@@ -188,7 +188,7 @@ Partial Public Class frmMain
         For i = 0 To 10
             txtDatf1(i).Text = FloatToStr(datf1(i), 0)
         Next
-        txtFc.Text = FloatToStr(datf1(JOB_ID2), 0)
+        txtFc.Text = FloatToStr(datf1(15), 0)
         txtDati0.Value = dati1(0)
         txtDati1.Value = dati1(1)
         txtDati2.Text = dati1(2)
@@ -426,7 +426,7 @@ Partial Public Class frmMain
         Array.Clear(dati1, 0, dati1.Length)
         Array.Clear(dati2, 0, dati2.Length)
         ' The defaults of InitControl; HOOP is written to XML for side columns only.
-        datf1(JOB_ID2) = 21 : dati1(3) = 235 : dati1(4) = 100 : dati1(7) = 1
+        datf1(15) = 21 : dati1(3) = 235 : dati1(4) = 100 : dati1(7) = 1
         title = ""
         err_num = -1
     End Sub

@@ -9,10 +9,6 @@ Module modMain
     ' *********************************************************
     Public Const JOB_NAME As String = "埋込み柱脚の設計"
     Public Const JOB_ID1 As Integer = 2
-    ''' <summary>
-    ''' JOB_ID2 is also the datf1 index of the concrete Fc and the printed steel code for shape 6,
-    ''' so changing it moves both.
-    ''' </summary>
     Public Const JOB_ID2 As Integer = 15
     Public Const A_DATF1 As Integer = 19
     Public Const A_DATF2 As Integer = 7
@@ -67,7 +63,7 @@ Module modMain
 
     '   共通形質用変数定義
     Public shape_list(RCS8.MAX_SHAPE_LIST, 4) As Double
-    Public user_shape_list(RCS8.MAX_USER_SHAPE, A_DATI1 - 1) As Integer
+    Public user_shape_list(RCS8.MAX_USER_SHAPE, 10) As Integer
     Public shape_index(6, 2) As Integer
     ''' <summary>
     ''' This is indexed by dati2(0). Codes 3 to 5 never reach GetShapeData in DoCalc, so their −1 is
@@ -193,9 +189,9 @@ Module modMain
                 dhy(j) = datf2(j)
                 ' データによるエラーチェック
                 If i = 3 And j < 4 And dhy(j) < 0.1 Then
-                    err_num = A_DATI1
+                    err_num = 11
                 ElseIf j < 2 And dhy(j) < 0.1 Then
-                    err_num = A_DATI1
+                    err_num = 11
                 End If
             Next j
             If err_num > 0 Then Exit Function
@@ -208,17 +204,17 @@ Module modMain
                     ' The outer size must exceed twice dhy(2) by 0.1, and a given dhy(3) must
                     ' exceed dhy(2) by 0.1.
                     If dhy(0) < 2.0 * dhy(2) + 0.1 Then
-                        err_num = A_DATI1
+                        err_num = 11
                         Exit Function
                     End If
                     If dhy(3) > 0.1 And dhy(3) < dhy(2) + 0.1 Then
-                        err_num = A_DATI1
+                        err_num = 11
                         Exit Function
                     End If
                     RCS8.MembBox(dhy, ddt)
                 Case 14
                     If dhy(0) < 2.0 * dhy(1) + 0.1 Then
-                        err_num = A_DATI1
+                        err_num = 11
                         Exit Function
                     End If
                     RCS8.MembPipe(dhy, ddt)
@@ -431,7 +427,7 @@ Module modMain
             Case 5  ' 一般構造用角型鋼
                 i = 14
             Case 6  ' 角形鋼板
-                i = JOB_ID2
+                i = 15
         End Select
         s(0) = RCS8.PrintSteelMemb(i, datf2, -1, "")
         s(1) = ", 内のり高さ " + datf1(6).ToString("##0.00") + "m"
@@ -490,7 +486,7 @@ Module modMain
         End If
 
         s(0) = "鋼材 " + s(0)
-        s(1) = ", コンクリート Fc" + datf1(JOB_ID2).ToString("###0")
+        s(1) = ", コンクリート Fc" + datf1(15).ToString("###0")
         s(2) = ", アンカーボルトF値 " + CStr(dati1(3)) + "N/mm2"
 
         If dati1(5) = 1 Then
@@ -574,7 +570,7 @@ Module modMain
             Case 5  ' 一般構造用角型鋼
                 i = 14
             Case 6  ' 角形鋼板
-                i = JOB_ID2
+                i = 15
         End Select
         Tmp = RCS8.PrintSteelMemb(i, datf2, -1, "")
 
@@ -625,7 +621,7 @@ Module modMain
         XmlMod.PutTagOpen(sw, "コンクリート柱", "", 1)
         XmlMod.PutElement(sw, "B", "", datf1(0).ToString("#####0"), 2, 0)
         XmlMod.PutElement(sw, "D", "", datf1(1).ToString("#####0"), 2, 0)
-        XmlMod.PutElement(sw, "コンクリート材料", "", "Fc" + datf1(JOB_ID2).ToString("#####0"), 2, 0)
+        XmlMod.PutElement(sw, "コンクリート材料", "", "Fc" + datf1(15).ToString("#####0"), 2, 0)
 
         If dati1(5) = 1 Then
             Tmp = bar_d_c(dati1(7)) & "@" & dati1(4)
@@ -762,7 +758,7 @@ Module modMain
                             If ms = 4 Then
                                 ' This Fc is handed to SetBarData2 for HOOP later, and WriteXml
                                 ' writes the concrete material before HOOP to keep that order.
-                                Call XmlMod.SetConcreteData(sVal, Fc, datf1(JOB_ID2))
+                                Call XmlMod.SetConcreteData(sVal, Fc, datf1(15))
                             End If
                         Case "HOOP"
                             If ms = 4 Then Call XmlMod.SetBarData2(sVal, bar_d_c, 10, Fc, dati1(7), dati1(4))
