@@ -49,10 +49,7 @@ Module modMain
     Public datf2(A_DATF2) As Double
     Public dati1(A_DATI1) As Integer
     Public dati2(A_DATI2) As Integer
-    ''' <summary>
-    ''' The upper bound must match A_RESF, which the reset loop in DoCalc uses.
-    ''' </summary>
-    Public resf(20) As Double
+    Public resf(A_RESF) As Double
 
     Public title As String
 
