@@ -465,7 +465,7 @@ Partial Public Class frmMain
         Next
         If frmSelect.ShowDialog = Windows.Forms.DialogResult.OK Then
             If ShowConfirm(3) = 1 Then
-                fn = GetTempFile(1, 1)
+                fn = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, fn, OpenMode.Binary, OpenAccess.Write)
                 j = 0
                 ' Records left unmarked (m_Select = 0) are kept in their old order, and j counts
@@ -514,7 +514,7 @@ Partial Public Class frmMain
             frmSort.m_Title(i) = Data(i).title
         Next
         If frmSort.ShowDialog = Windows.Forms.DialogResult.OK Then
-            fn = GetTempFile(1, 1)
+            fn = GetTempFile(JOB_ID1, JOB_ID2)
             ' Whole structures are written to a temporary binary file and read back, which
             ' reorders the array without overlapping copies.
             FileOpen(1, fn, OpenMode.Binary, OpenAccess.Write)
@@ -562,7 +562,7 @@ Partial Public Class frmMain
         frmDef.def_bar = def_bar : frmDef.kei = kei : frmDef.at_n = at_n
         If frmDef.ShowDialog = Windows.Forms.DialogResult.OK Then
             '既定鉄筋の変更を登録
-            PutBarDef(1, 7, def_bar)
+            PutBarDef(JOB_ID2, A_DEF_BAR, def_bar)
         End If
         frmDef.Dispose()
     End Sub

@@ -195,8 +195,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf4, "全荷重")
         ToolTip1.SetToolTip(lblDatf5, "片持床の先端荷重")
 
-        Me.OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 1)
-        Me.SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 1)
+        Me.OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        Me.SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         pr_caption = XML_ROOT
 
         PanelResult.BackColor = GetBackColor()
@@ -204,7 +204,7 @@ Partial Public Class frmMain
         GetBarMat(kei_mat)
         ' def_bar must be filled before InitControl, which reads its pairs as size and pitch
         ' indices.
-        GetBarDef(1, 7, def_bar)
+        GetBarDef(JOB_ID2, A_DEF_BAR, def_bar)
 		
 		pr_xw = 70 : pr_yw = 15
 		InitControl()

@@ -205,23 +205,23 @@ Partial Public Class frmMain
         End If
         Data(n).title = title
 
-        For j = 0 To 15
+        For j = 0 To A_DATF
             hw = CompareFloat(Data(n).datf(j), datf(j)) + hw
         Next
 
-        For j = 0 To 30
+        For j = 0 To A_RESF
             Data(n).resf(j) = resf(j)
         Next
 
-        For j = 0 To 23
+        For j = 0 To A_BAR_PLA
             Data(n).bar_pla(j) = bar_pla(j)
         Next
 
-        For j = 0 To 20
+        For j = 0 To A_OPT
             hw += CompareInt(Data(n).opt(j), opt(j))
         Next
 
-        For j = 0 To 10
+        For j = 0 To A_KEI_MAT
             hw += CompareInt(Data(n).kei_mat(j), kei_mat(j))
         Next
 
@@ -245,24 +245,24 @@ Partial Public Class frmMain
         '基本情報
         title = Data(n).title
 
-        For j = 0 To 15
+        For j = 0 To A_DATF
             datf(j) = Data(n).datf(j)
         Next
 
-        For j = 0 To 30
+        For j = 0 To A_RESF
             resf(j) = Data(n).resf(j)
         Next
 
         '配筋位置区分
-        For j = 0 To 23
+        For j = 0 To A_BAR_PLA
             bar_pla(j) = Data(n).bar_pla(j)
         Next
 
-        For j = 0 To 20
+        For j = 0 To A_OPT
             opt(j) = Data(n).opt(j)
         Next
 
-        For j = 0 To 10
+        For j = 0 To A_KEI_MAT
             kei_mat(j) = Data(n).kei_mat(j)
         Next
 
@@ -278,10 +278,10 @@ Partial Public Class frmMain
         ReDim Preserve Data(n)
 
         '配列の初期化
-        ReDim Data(n).datf(15)
-        ReDim Data(n).resf(30)
-        ReDim Data(n).bar_pla(23)
-        ReDim Data(n).opt(20)
+        ReDim Data(n).datf(A_DATF)
+        ReDim Data(n).resf(A_RESF)
+        ReDim Data(n).bar_pla(A_BAR_PLA)
+        ReDim Data(n).opt(A_OPT)
         ReDim Data(n).kei_mat(PITCH_AUTO - 1)
 
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class frmMain
                 cat = (CShort(UBound(Data)))
                 FilePut(1, cat)
 
-                cat = GetDataID(1, 1)
+                cat = GetDataID(JOB_ID1, JOB_ID2)
                 FilePut(1, cat)
 
                 '配筋の型（旧タイプは０）とBarMatの区分
@@ -642,7 +642,7 @@ Partial Public Class frmMain
                 '件数
                 FileGet(1, dum)
                 FileGet(1, cat)
-                If cat = GetDataID(1, 1) Then  '鋼材対応版
+                If cat = GetDataID(JOB_ID1, JOB_ID2) Then  '鋼材対応版
                     '配筋の種類と区分
                     FileGet(1, cat)
                     FileGet(1, cat)
@@ -674,7 +674,7 @@ Partial Public Class frmMain
                         FileToData = 0    'すでに表示済
                     End If
 
-                ElseIf cat = (GetDataID(1, 1) + 100) Then
+                ElseIf cat = (GetDataID(JOB_ID1, JOB_ID2) + 100) Then
                     FileClose(1)
                     If NewFileToData(aPath) > 0 Then
                         DataChanged = 0
@@ -957,7 +957,7 @@ Partial Public Class frmMain
     Private Sub SetDefault()
         Dim n As Integer
 
-        For n = 0 To 15
+        For n = 0 To A_DATF
             datf(n) = 0
         Next
         datf(6) = 40    'H
@@ -965,15 +965,15 @@ Partial Public Class frmMain
         datf(8) = 21    'sl
         datf(PITCH_AUTO) = 24   'fy
 
-        For n = 0 To 30
+        For n = 0 To A_RESF
             resf(n) = 0
         Next
 
-        For n = 0 To 23
+        For n = 0 To A_BAR_PLA
             bar_pla(n) = 0
         Next
 
-        For n = 0 To 20
+        For n = 0 To A_OPT
             opt(n) = 0
         Next
         ' Sets auto pitch for opt(2), opt(5), opt(8) and opt(11).
