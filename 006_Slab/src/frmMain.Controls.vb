@@ -39,9 +39,7 @@ Partial Public Class frmMain
 #Region "Windows フォーム デザイナで生成されたコード "
 #End Region 
 	Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Indices 0 to 8 are written below, so PITCH_AUTO must be at least 9 for this array to
-        ' hold them.
-        Dim w(PITCH_AUTO - 1) As Double
+        Dim w(10) As Double
 		Dim df As Double
 		Dim i As Integer
 		Dim j As Integer
@@ -326,7 +324,7 @@ Partial Public Class frmMain
         End If
 
         datf(8) = StrToFloat(txtFc.Text)
-        datf(PITCH_AUTO) = StrToFloat(txtGamma.Text)
+        datf(11) = StrToFloat(txtGamma.Text)
 
 		Dim i As Integer
 		' Each bar set uses a triple: opt(3i) is 0 for auto pitch and 1 otherwise, opt(3i+1) the
@@ -363,7 +361,7 @@ Partial Public Class frmMain
         txtDatf7.Text = CStr(opt(15))
 
         txtFc.Text = FloatToStr(datf(8), 0)
-        txtGamma.Text = FloatToStr(datf(PITCH_AUTO), 0)
+        txtGamma.Text = FloatToStr(datf(11), 0)
 		
 		
 		cboBound.SelectedIndex = bound

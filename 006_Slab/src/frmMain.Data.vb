@@ -282,7 +282,7 @@ Partial Public Class frmMain
         ReDim Data(n).resf(A_RESF)
         ReDim Data(n).bar_pla(A_BAR_PLA)
         ReDim Data(n).opt(A_OPT)
-        ReDim Data(n).kei_mat(PITCH_AUTO - 1)
+        ReDim Data(n).kei_mat(A_KEI_MAT)
 
     End Sub
 
@@ -479,12 +479,12 @@ Partial Public Class frmMain
         Dim resf(20) As Single
         Dim bar_pla(23) As Short
         Dim opt(15) As Short
-        Dim kei_mat(PITCH_AUTO - 1) As Short
+        Dim kei_mat(10) As Short
 
         dum = CShort(Counter)
         Dim v0 As Byte = 10
 
-        For k = 0 To PITCH_AUTO
+        For k = 0 To 11
             datf(k) = 0
         Next
 
@@ -497,7 +497,7 @@ Partial Public Class frmMain
         Next
 
         ' opt(0..11) keep these defaults. Only opt(12..15) are taken from each record.
-        For k = 0 To PITCH_AUTO
+        For k = 0 To 11
             If k Mod 3 = 2 Then
                 opt(k) = 10
             Else
@@ -522,7 +522,7 @@ Partial Public Class frmMain
 
                 Call WriteOldString(1, 51, Data(n).title, -1)
 
-                For k = 0 To PITCH_AUTO
+                For k = 0 To 11
                     datf(k) = CSng(Data(n).datf(k))
                 Next
 
@@ -538,7 +538,7 @@ Partial Public Class frmMain
                     kei_mat(k) = CShort(Data(n).kei_mat(k))
                 Next
 
-                For k = 0 To PITCH_AUTO
+                For k = 0 To 11
                     FilePut(1, datf(k))
                 Next
 
@@ -735,7 +735,7 @@ Partial Public Class frmMain
 
             For n = 0 To (cnt - 1)
                 title = ReadOldString(1, 51, 1)
-                For k = 0 To PITCH_AUTO
+                For k = 0 To 11
                     FileGet(1, temp)
                     datf(k) = temp
                 Next
@@ -963,7 +963,7 @@ Partial Public Class frmMain
         datf(6) = 40    'H
         datf(7) = 1     'fc
         datf(8) = 21    'sl
-        datf(PITCH_AUTO) = 24   'fy
+        datf(11) = 24   'fy
 
         For n = 0 To A_RESF
             resf(n) = 0

@@ -694,7 +694,7 @@ Partial Class frmMain
         Me.Label32.ForeColor = System.Drawing.Color.Black
         Me.Label32.Location = New System.Drawing.Point(16, 206)
         Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(A_LBL_RESF, 14)
+        Me.Label32.Size = New System.Drawing.Size(37, 14)
         Me.Label32.TabIndex = 78
         Me.Label32.Text = "t / Lx"
         '
@@ -1424,7 +1424,7 @@ Partial Class frmMain
         Me.Label15.Location = New System.Drawing.Point(12, 300)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(57, 12)
-        Me.Label15.TabIndex = A_LBL_RESF
+        Me.Label15.TabIndex = 37
         Me.Label15.Text = "設計配筋"
         '
         'Label17

@@ -21,8 +21,8 @@ Module modMain
 	''' </summary>
 	Public Const A_DATF As Short = 15
 	''' <summary>
-	''' resf slots are 0–3 M, 4–7 at, 8–11 Q, 16–19 ratio, 20 (A_OPT) deflection, 21 lx/δ, 22 lx/t,
-	''' 23 (A_BAR_PLA) wp, 24 required t, 25 τmax and 26 allowable shear.
+	''' resf slots are 0–3 M, 4–7 at, 8–11 Q, 16–19 ratio, 20 deflection, 21 lx/δ, 22 lx/t,
+	''' 23 wp, 24 required t, 25 τmax and 26 allowable shear.
 	''' </summary>
 	Public Const A_RESF As Short = 30
 	
@@ -158,9 +158,9 @@ Module modMain
 
         '0.7m幅の単位換算
 
-        resf(A_OPT) = opt(A_DATF) * CalcDisp()
-        If resf(A_OPT) > 0.001 Then
-            resf(21) = 1000.0# * datf(0) / resf(A_OPT)
+        resf(20) = opt(15) * CalcDisp()
+        If resf(20) > 0.001 Then
+            resf(21) = 1000.0# * datf(0) / resf(20)
         End If
         ' Span over thickness: lx = 4 m and t = 200 mm give 20, printed as t/lx = 1/20.
         resf(22) = 1000.0# * datf(0) / datf(5)
@@ -392,10 +392,10 @@ Module modMain
         ioption(6) = 4
         ioption(7) = 5
         ioption(8) = 13
-        ioption(9) = A_KEI_MAT
+        ioption(9) = 10
         ioption(10) = 11
         ioption(11) = 12
-        ioption(12) = A_DATF
+        ioption(12) = 15
         ioption(13) = 16
         ioption(14) = 14
 
@@ -419,11 +419,11 @@ Module modMain
         If bound <= 1 And datf(2) > 0.01 And opt(14) = 0 Then
             'コンクリートの収縮ひび割れの防止の検討では
             'スラブ厚と鉄筋の強度及びかぶりを考慮する
-            resf(A_BAR_PLA) = r - 0.001 * datf(11) * datf(5)
+            resf(23) = r - 0.001 * datf(11) * datf(5)
             ' Required thickness in mm. With ly/lx = 1.5, wp = 3.2 and lx = 4 it is
             ' 0.02*(0.8/0.9)*(1+0.32+0.4)*4000 ≈ 122 mm.
             resf(24) = 0.02 * ((sx / lax - 0.7) / (sx / lax - 0.6)) * _
-                (1.0# + 0.1 * resf(A_BAR_PLA) + 0.1 * lax) * 1000.0# * lax
+                (1.0# + 0.1 * resf(23) + 0.1 * lax) * 1000.0# * lax
         ElseIf bound = 2 And datf(2) > 0.01 And opt(14) = 0 Then
             ' For the cantilever the required thickness is lx/10 in mm, so lx = 2 m gives 200 mm.
             resf(24) = 100.0# * lax
@@ -546,7 +546,7 @@ Module modMain
         ioption(11) = 9
         ioption(12) = 11
         ioption(13) = 12
-        ioption(14) = A_KEI_MAT
+        ioption(14) = 10
 
         e = RCS8.ConcreteE(datf(8), datf(11))
 
@@ -607,7 +607,7 @@ Module modMain
     '---------------------------------------------------------------
     Public Sub PrintData(ByVal g As System.Drawing.Graphics)
         Dim i, j, k, ii As Integer
-        Dim name_sum(A_BAR_PLA) As String
+        Dim name_sum(23) As String
         Dim fnt As New System.Drawing.Font(RCS8.pr_font_name, RCS8.pr_font_size1)
 
         RCS8.pr_scale_x = 1.0#
@@ -626,7 +626,7 @@ Module modMain
         RCS8.Print_1(g, fnt, 10, 3, "下端筋")
         RCS8.Print_1(g, fnt, 11, 3, "検定比")
 
-        For i = 0 To A_BAR_PLA
+        For i = 0 To 23
             name_sum(i) = ""
         Next
 
@@ -640,8 +640,8 @@ Module modMain
         RCS8.Print_1(g, fnt, 1, 2, name_sum(0) & name_sum(1))
 
         name_sum(2) = "w = " & RCS8.FloatToStr(datf(2), 0) & "kN/m2"
-        If datf(2) > 0.0# And resf(A_BAR_PLA) > 0.001 Then
-            name_sum(3) = ",  wp = " & resf(A_BAR_PLA).ToString("####0.0") & "kN/m2"
+        If datf(2) > 0.0# And resf(23) > 0.001 Then
+            name_sum(3) = ",  wp = " & resf(23).ToString("####0.0") & "kN/m2"
         ElseIf bound = 2 And Math.Abs(datf(4)) > 0.001 Then
             name_sum(3) = ",  p = " & RCS8.FloatToStr(datf(4), 0) & "kN/m"
         End If
@@ -668,10 +668,10 @@ Module modMain
             name_sum(7) = name_sum(7) & "短期"
         End If
         name_sum(7) = name_sum(7) & ",  応力の割増率：" & datf(7).ToString("#0.00")
-        name_sum(7) = name_sum(7) & ",  変形増大係数：" & opt(A_DATF)
+        name_sum(7) = name_sum(7) & ",  変形増大係数：" & opt(15)
         RCS8.Print_1(g, fnt, 4, 2, name_sum(7))
 
-        For i = 0 To A_BAR_PLA
+        For i = 0 To 23
             name_sum(i) = ""
         Next
 
@@ -695,7 +695,7 @@ Module modMain
         Next
 
         For i = 0 To 3
-            name_sum(A_OPT + i) = RCS8.Form_22(resf(16 + i))
+            name_sum(20 + i) = RCS8.Form_22(resf(16 + i))
         Next
 
         For j = 0 To 7
@@ -723,7 +723,7 @@ Module modMain
         RCS8.Print_4(g, fnt, 10, 16, name_sum(16), 30, name_sum(17), 44, name_sum(18), 58, name_sum(19))
         RCS8.Print_4(g, fnt, 11, 21, name_sum(20), 35, name_sum(21), 49, name_sum(22), 63, name_sum(23))
 
-        For i = 0 To A_BAR_PLA
+        For i = 0 To 23
             name_sum(i) = ""
         Next
 
@@ -746,8 +746,8 @@ Module modMain
         End If
         RCS8.Print_1(g, fnt, 12, 2, name_sum(0) & name_sum(1) & name_sum(2))
 
-        If resf(A_OPT) > 0.001 Then
-            name_sum(3) = "最大変位量：" & resf(A_OPT).ToString("##0.0") & "mm"
+        If resf(20) > 0.001 Then
+            name_sum(3) = "最大変位量：" & resf(20).ToString("##0.0") & "mm"
             If resf(21) > 0.001 Then
                 name_sum(3) = name_sum(3) & " ( 1/" & resf(21).ToString("#####") & " )"
             End If
@@ -804,7 +804,7 @@ Module modMain
 
         XmlMod.PutElement(sw, "w", "", RCS8.FloatToStr(datf(2), 0), 1, 0) '荷重
         If datf(2) > 0.01 And datf(3) > 0.01 Then
-            XmlMod.PutElement(sw, "wp", "", resf(A_BAR_PLA).ToString("####0.0"), 1, 0)
+            XmlMod.PutElement(sw, "wp", "", resf(23).ToString("####0.0"), 1, 0)
         End If
         If bound = 2 And datf(4) > 0.01 Then
             XmlMod.PutElement(sw, "p", "", datf(4).ToString("####0.0"), 1, 0) '集中荷重
@@ -823,7 +823,7 @@ Module modMain
         XmlMod.PutElement(sw, "荷重種別", strAttr, tmp, 1, 0)
 
         XmlMod.PutElement(sw, "応力の割増率", "", datf(7).ToString("##0.00"), 1, 0) '割増率
-        XmlMod.PutElement(sw, "変位の割増率", "", CStr(opt(A_DATF)), 1, 0)
+        XmlMod.PutElement(sw, "変位の割増率", "", CStr(opt(15)), 1, 0)
 
         For j = 0 To 7
             i = bar_sort(j)
@@ -859,7 +859,7 @@ Module modMain
         XmlMod.PutElement(sw, "τmax", "", resf(25).ToString("##0.00"), 1, 0)
 
         If datf(2) > 0.0# Then
-            XmlMod.PutElement(sw, "δ", "", resf(A_OPT).ToString("##0.0"), 1, 0)
+            XmlMod.PutElement(sw, "δ", "", resf(20).ToString("##0.0"), 1, 0)
             XmlMod.PutElement(sw, "δ_lx", "", resf(21).ToString("#####0"), 1, 0)
             XmlMod.PutElement(sw, "t_lx", "", resf(22).ToString("#####0"), 1, 0)
         End If
@@ -980,7 +980,7 @@ Module modMain
                         Case "応力の割増率"
                             datf(7) = RCS8.StrToFloat(strVal)
                         Case "変位の割増率"
-                            opt(A_DATF) = RCS8.StrToInt(strVal)
+                            opt(15) = RCS8.StrToInt(strVal)
                         Case "コンクリート材料"
                             XmlMod.SetConcreteData(strVal, fck, datf(8))
                         ' Top bars are read only for end places and bottom bars only for centres,
@@ -1055,7 +1055,7 @@ Module modMain
             Next
             'バーピッチの検索
             strTmp = strBar.Substring(ipos)
-            For i = 0 To A_KEI_MAT
+            For i = 0 To 10
                 If strTmp = Trim(at_n(i)) Then
                     nPitch = i
                     Exit For
