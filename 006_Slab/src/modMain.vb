@@ -651,13 +651,13 @@ Module modMain
         RCS8.Print_1(g, fnt, 2, 2, name_sum(2) & name_sum(3) & name_sum(9))
 
         name_sum(0) = "支持条件：" & bound_name(bound)
-        Dim [ctype] As String
+        Dim buf As String
         If datf(11) > 21.001 Then
-            [ctype] = "Fc"
+            buf = "Fc"
         Else
-            [ctype] = "Lc"
+            buf = "Lc"
         End If
-        name_sum(1) = ", 使用材料：" & [ctype] & datf(8).ToString("##0")
+        name_sum(1) = ", 使用材料：" & buf & datf(8).ToString("##0")
         name_sum(1) = name_sum(1) & ", " & bar_m_c(opt(18))
         RCS8.Print_1(g, fnt, 3, 2, name_sum(0) & name_sum(1))
 
@@ -678,17 +678,17 @@ Module modMain
         For j = 0 To 2
             For i = 0 To 3
                 If j = 0 Or j = 2 Then
-                    [ctype] = RCS8.Form_41(resf(4 * j + i))
+                    buf = RCS8.Form_41(resf(4 * j + i))
                 Else
-                    [ctype] = RCS8.Form_60(resf(4 * j + i), 0)
+                    buf = RCS8.Form_60(resf(4 * j + i), 0)
                 End If
-                If [ctype] <> "" Then
+                If buf <> "" Then
                     If j = 0 Then
-                        name_sum(0 + i) = [ctype]
+                        name_sum(0 + i) = buf
                     ElseIf j = 1 Then
-                        name_sum(4 + i) = [ctype]
+                        name_sum(4 + i) = buf
                     ElseIf j = 2 Then
-                        name_sum(8 + i) = [ctype]
+                        name_sum(8 + i) = buf
                     End If
                 End If
             Next
@@ -736,11 +736,11 @@ Module modMain
         If resf(25) > 0.001 Then
             name_sum(2) = "τmax = " & resf(25).ToString("##0.00") & "N/mm2"
             If resf(26) > 0.001 Then
-                [ctype] = resf(26).ToString("##0.00")
+                buf = resf(26).ToString("##0.00")
                 If resf(25) < resf(26) Then
-                    name_sum(2) = name_sum(2) & " < " & [ctype]
+                    name_sum(2) = name_sum(2) & " < " & buf
                 Else
-                    name_sum(2) = name_sum(2) & " > " & [ctype]
+                    name_sum(2) = name_sum(2) & " > " & buf
                 End If
             End If
         End If
