@@ -28,25 +28,25 @@ Partial Module RCS8
                                ByVal w As Double, ByVal y As Double) As Double
         ' All these arrays are Integer, because "As Integer" applies to every name in the Dim.
         ' Each table holds num(bound) entries for its bound.
-        Dim pend(20), val(30), disp(10), tbl4(10), tbl5(10), tbl6(30), tbl7(10), tbl8(10), tbl9(10), _
+        Dim tbl1(20), tbl2(30), tbl3(10), tbl4(10), tbl5(10), tbl6(30), tbl7(10), tbl8(10), tbl9(10), _
             tbl10(30), tbl11(10), tbl12(10), num(12) As Integer
         Dim list() As Integer
         Dim i, j As Integer
         Dim tmp, t2, u, v, L As Double
 
-        pend(0) = 150 : pend(1) = 178 : pend(2) = 207 : pend(3) = 228 : pend(4) = 246 : pend(5) = 260
-        pend(6) = 275 : pend(7) = 285 : pend(8) = 292 : pend(9) = 300 : pend(10) = 303 : pend(11) = 307
-        pend(12) = 310 : pend(13) = 312 : pend(14) = 312 : pend(15) = 314 : pend(16) = 314 : pend(17) = 314
-        pend(18) = 314 : pend(19) = 314 : pend(20) = 314
+        tbl1(0) = 150 : tbl1(1) = 178 : tbl1(2) = 207 : tbl1(3) = 228 : tbl1(4) = 246 : tbl1(5) = 260
+        tbl1(6) = 275 : tbl1(7) = 285 : tbl1(8) = 292 : tbl1(9) = 300 : tbl1(10) = 303 : tbl1(11) = 307
+        tbl1(12) = 310 : tbl1(13) = 312 : tbl1(14) = 312 : tbl1(15) = 314 : tbl1(16) = 314 : tbl1(17) = 314
+        tbl1(18) = 314 : tbl1(19) = 314 : tbl1(20) = 314
 
-        val(0) = 400 : val(1) = 466 : val(2) = 600 : val(3) = 800 : val(4) = 1066 : val(5) = 1333
-        val(6) = 1666 : val(7) = 2000 : val(8) = 2400 : val(9) = 2800 : val(10) = 3200
-        val(11) = 3600 : val(12) = 4133 : val(13) = 4600 : val(14) = 5000 : val(15) = 5466
-        val(16) = 5933 : val(17) = 6266 : val(18) = 6666 : val(19) = 7066 : val(20) = 7533
-        val(21) = 7866 : val(22) = 8266 : val(23) = 8666 : val(24) = 9000 : val(25) = 9333
-        val(26) = 9666 : val(27) = 10000 : val(28) = 10266 : val(29) = 10466 : val(30) = 10666
-        disp(0) = 400 : disp(1) = 390 : disp(2) = 380 : disp(3) = 370 : disp(4) = 360 : disp(5) = 350
-        disp(6) = 340 : disp(7) = 330 : disp(8) = 320 : disp(9) = 310 : disp(10) = 300
+        tbl2(0) = 400 : tbl2(1) = 466 : tbl2(2) = 600 : tbl2(3) = 800 : tbl2(4) = 1066 : tbl2(5) = 1333
+        tbl2(6) = 1666 : tbl2(7) = 2000 : tbl2(8) = 2400 : tbl2(9) = 2800 : tbl2(10) = 3200
+        tbl2(11) = 3600 : tbl2(12) = 4133 : tbl2(13) = 4600 : tbl2(14) = 5000 : tbl2(15) = 5466
+        tbl2(16) = 5933 : tbl2(17) = 6266 : tbl2(18) = 6666 : tbl2(19) = 7066 : tbl2(20) = 7533
+        tbl2(21) = 7866 : tbl2(22) = 8266 : tbl2(23) = 8666 : tbl2(24) = 9000 : tbl2(25) = 9333
+        tbl2(26) = 9666 : tbl2(27) = 10000 : tbl2(28) = 10266 : tbl2(29) = 10466 : tbl2(30) = 10666
+        tbl3(0) = 400 : tbl3(1) = 390 : tbl3(2) = 380 : tbl3(3) = 370 : tbl3(4) = 360 : tbl3(5) = 350
+        tbl3(6) = 340 : tbl3(7) = 330 : tbl3(8) = 320 : tbl3(9) = 310 : tbl3(10) = 300
 
         tbl4(0) = 193 : tbl4(1) = 243 : tbl4(2) = 287 : tbl4(3) = 331 : tbl4(4) = 375 : tbl4(5) = 412
         tbl4(6) = 443 : tbl4(7) = 475 : tbl4(8) = 500 : tbl4(9) = 518 : tbl4(10) = 537
@@ -98,15 +98,15 @@ Partial Module RCS8
         Select Case bound
             Case 1
                 For i = 0 To num(bound) - 1
-                    list(i) = pend(i)
+                    list(i) = tbl1(i)
                 Next i
             Case 2
                 For i = 0 To num(bound) - 1
-                    list(i) = val(i)
+                    list(i) = tbl2(i)
                 Next i
             Case 3
                 For i = 0 To num(bound) - 1
-                    list(i) = disp(i)
+                    list(i) = tbl3(i)
                 Next i
             Case 4
                 For i = 0 To num(bound) - 1
