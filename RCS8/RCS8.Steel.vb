@@ -323,19 +323,19 @@ Partial Module RCS8
     End Function
 	
 	Function SteelFbOld(ByVal sp() As Double, ByVal ai() As Double, ByVal lb As Double, ByVal fy As Double, ByVal c As Double) As Double
-		Dim c1, Iy, f, fb2, fb As Double
+		Dim c1, fb1, f, fb2, fb As Double
 		
 		c1 = fy / 1.5
 		f = PI * PI * 205000 / (0.6 * fy)
         ' lb in m times 100 gives cm, divided by ai(5) in cm. This needs ai(5) to be a radius, as
         ' MembBH and MembHp set it.
         fb2 = 100 * lb / ai(5)
-        Iy = (1 - 0.4 * fb2 * fb2 / (c * f)) * c1
-        If Iy < 0 Then Iy = 0
+        fb1 = (1 - 0.4 * fb2 * fb2 / (c * f)) * c1
+        If fb1 < 0 Then fb1 = 0
         f = sp(1) * sp(3)
         fb = 89000 * f / (1000 * lb * sp(0))
-        If Iy > fb Then
-            fb2 = Iy
+        If fb1 > fb Then
+            fb2 = fb1
         Else
             fb2 = fb
         End If
@@ -346,12 +346,12 @@ Partial Module RCS8
     End Function
 	
 	Function SteelFb_2C(ByVal sp() As Double, ByVal ai() As Double, ByVal lb As Double, ByVal t As Double, ByVal f As Double, ByVal c As Double, ByVal m2m1 As Double) As Double
-        Dim dJ, f1, Fb, fe, lmd As Double
+        Dim dJ, f1, E, fe, lmd As Double
 
-        ' Stresses are scaled by 0.01 here, and Fb holds E = 205000 on the same scale. The result
+        ' Stresses are scaled by 0.01 here, and E = 205000 is on the same scale. The result
         ' is scaled back by 100. For example, f = 235 gives f1 = 1.567.
         f1 = 0.01 * f / 1.5
-        Fb = 2050
+        E = 2050
         lb = lb * 100
         ' 組み立て梁
         fe = 2 * ai(5) + 1 / 10 * t
@@ -362,9 +362,9 @@ Partial Module RCS8
 
         If lmd <= 120 * System.Math.Sqrt(c) Then
             ' 9.8696… is π² and 19.739… is 2π².
-            fe = (1.1 - 0.44999999999999996 * f1 * lmd * lmd / (9.869604401089358 * Fb * c)) * f1
+            fe = (1.1 - 0.44999999999999996 * f1 * lmd * lmd / (9.869604401089358 * E * c)) * f1
         Else
-            fe = 19.739208802178716 * Fb * c / (3 * lmd * lmd)
+            fe = 19.739208802178716 * E * c / (3 * lmd * lmd)
         End If
 
         If fe < f1 Then
