@@ -184,7 +184,7 @@ Partial Module RCS8
             ai(4) = ai(2) / (H / 2)
             ' 断面2次半径
             ds = B / 6 - dh
-            s = H * dh + ds * W + 0.8584073464102069 * fr * fr / 2
+            s = H * dh + ds * W + (4 - PI) * fr * fr / 2
             dw = dh * H * H * H / 12 + ds * W * W * W / 12
             dw = dw + 0.0364 * fr * fr * fr * fr + 0.0959 * W * fr * fr * fr + 0.1073 * W * W * fr * fr
             ai(5) = System.Math.Sqrt(dw / s)
@@ -361,10 +361,9 @@ Partial Module RCS8
         lmd = lb / System.Math.Sqrt(fe / 2 / dJ)
 
         If lmd <= 120 * System.Math.Sqrt(c) Then
-            ' 9.8696… is π² and 19.739… is 2π².
-            fe = (1.1 - 0.44999999999999996 * f1 * lmd * lmd / (9.869604401089358 * E * c)) * f1
+            fe = (1.1 - 0.44999999999999996 * f1 * lmd * lmd / (PI * PI * E * c)) * f1
         Else
-            fe = 19.739208802178716 * E * c / (3 * lmd * lmd)
+            fe = 2 * PI * PI * E * c / (3 * lmd * lmd)
         End If
 
         If fe < f1 Then
