@@ -434,7 +434,7 @@ Partial Public Class frmMain
             Dim t_f_nam As String
             Dim msg As Integer = ShowConfirm(3)
             If msg = 1 Then
-                t_f_nam = GetTempFile(2, 13) '一時ファイル
+                t_f_nam = GetTempFile(JOB_ID1, JOB_ID2) '一時ファイル
                 FileOpen(1, t_f_nam, OpenMode.Binary, OpenAccess.Write)
                 n = 0
                 For i = 0 To Counter - 1
@@ -484,7 +484,7 @@ Partial Public Class frmMain
         For i = 0 To Counter - 1 : dialog1.m_Title(i) = Data(i).title : Next
         If dialog1.ShowDialog() = DialogResult.OK Then
             Dim t_f_nam As String
-            t_f_nam = GetTempFile(2, 13) '一時ファイル
+            t_f_nam = GetTempFile(JOB_ID1, JOB_ID2) '一時ファイル
 
             FileOpen(1, t_f_nam, OpenMode.Binary, OpenAccess.Write)
             ' m_Sort(i) is the 1-based original position of the case placed at position i.

@@ -45,8 +45,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(LabelQS, "短期の設計せん断力")
 
         'ファイルダイアログのフィルタ設定
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 2, 13)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 2, 13)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         'RCSグローバル変数初期化
         pr_caption = XML_ROOT
         PanelResult.BackColor = GetBackColor()
@@ -126,7 +126,7 @@ Partial Public Class frmMain
         txtTitle.Text = ""
 
         Dim i As Integer
-        For i = 0 To 7
+        For i = 0 To A_LBL_RESF
             lblResf(i).Text = ""
         Next
         lblWarning.Text = ""
@@ -233,7 +233,7 @@ Partial Public Class frmMain
         ' Any nonzero err_num clears the results. This includes -1 for an uncalculated record,
         ' which shows no message.
         If err_num Then
-            For i = 0 To 7
+            For i = 0 To A_LBL_RESF
                 lblResf(i).Text = ""
             Next
             Select Case err_num
@@ -253,7 +253,7 @@ Partial Public Class frmMain
 
         SetResultItem()
 
-        For i = 0 To 7
+        For i = 0 To A_LBL_RESF
             lblResf(i).Text = m_dsp(i)
             If dsp_flag(i) = 0 Then
                 lblResf(i).ForeColor = Color.Black
@@ -271,7 +271,7 @@ Partial Public Class frmMain
     Private Sub SetResultItem()
         Dim i As Integer
 
-        For i = 0 To 7
+        For i = 0 To A_LBL_RESF
             m_dsp(i) = ""
             dsp_flag(i) = 0
         Next
@@ -511,7 +511,7 @@ Partial Public Class frmMain
             '出力データ数を取得
             Dim num As Short = UBound(Data)
             'ファイル出力(ヘッダー部)
-            Dim id As Short = GetDataID(2, 13)
+            Dim id As Short = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, num)
             FilePut(1, id)
             num = 0 : id = 0
@@ -558,7 +558,7 @@ Partial Public Class frmMain
                 'データ数、バージョンを取得
                 FileGet(1, num)
                 FileGet(1, ver)
-                If ver = GetDataID(2, 13) Then
+                If ver = GetDataID(JOB_ID1, JOB_ID2) Then
 
                     ' Skips the two zero Shorts that DataToFile writes after the id.
                     FileGet(1, ver)
