@@ -101,8 +101,8 @@ Partial Public Class frmMain
     Const TITLE_NONE As String = "無題"
     ''' <summary>
     ''' This is an upper bound, not a count. VB array declarations take the last index, so 7 gives
-    ''' eight slots, 0 to 7, matching lblResf0 to lblResf7 and txtDati0 to txtDati7. Changing it
-    ''' resizes lblResf, txtDati, m_dsp and dsp_flag together.
+    ''' eight slots, 0 to 7, matching lblResf0 to lblResf7. Changing it resizes lblResf, m_dsp and
+    ''' dsp_flag together.
     ''' </summary>
     Const A_LBL_RESF As Integer = 7
 
@@ -123,7 +123,7 @@ Partial Public Class frmMain
     ''' number by hand.
     ''' </summary>
     Dim txtDatf(10) As System.Windows.Forms.TextBox
-    Dim txtDati(A_LBL_RESF) As System.Windows.Forms.TextBox
+    Dim txtDati(7) As System.Windows.Forms.TextBox
     ''' <summary>
     ''' m_dsp and dsp_flag are Public and share the A_LBL_RESF bound, so code outside the form can
     ''' rely on eight entries each.
