@@ -352,7 +352,7 @@ Partial Public Class frmMain
                 For j = 0 To 18
                     nOr(j) = Data(i).dati(j)
                 Next
-                For j = 0 To 10         ' for Bug 065 (2004.10.20)
+                For j = 0 To 10
                     nKe(j) = Data(i).kei_mat(j)
                 Next
                 WriteOldString(1, 51, Data(i).title, -1)
