@@ -365,30 +365,30 @@ Partial Public Class frmMain
         '-----------------------------
 
         'dati = インテジャ のデータ
-        txtDati0.Value = CInt(dati(0))       '柱の主筋の本数
-        txtDati1.Value = CInt(dati(1))       '柱の副筋の本数
+        txtDati0.Value = dati(0)       '柱の主筋の本数
+        txtDati1.Value = dati(1)       '柱の副筋の本数
         ' A stored index must fall inside the combo's item range. For cboBar21 that is 0 to 11,
         ' for cboBar20 and cboBar22 it is 0 to 10, and for the wall bar combos it is 0 to 8.
-        cboBar20.SelectedIndex = CInt(dati(2))  '柱の主筋の径
+        cboBar20.SelectedIndex = dati(2)  '柱の主筋の径
 
-        txtDati3.Value = CInt(dati(3))       '柱のサイ筋の二面の本数
-        cboBar21.SelectedIndex = CInt(dati(4))  '柱のサイ筋の径
+        txtDati3.Value = dati(3)       '柱のサイ筋の二面の本数
+        cboBar21.SelectedIndex = dati(4)  '柱のサイ筋の径
 
-        txtDati5.Value = CInt(dati(5))       '柱の短期フーチングのフープの間隔
+        txtDati5.Value = dati(5)       '柱の短期フーチングのフープの間隔
         chkDati6.Checked = IntToBool(dati(6))    '柱の副筋をサイ筋とする
         chkDati7.Checked = IntToBool(dati(7))    '柱の曲げ補強筋
 
-        cboWBar1.SelectedIndex = CInt(dati(8))  '壁の横筋の径
-        txtDati9.Value = CInt(dati(9))       '壁の横筋の間隔
+        cboWBar1.SelectedIndex = dati(8)  '壁の横筋の径
+        txtDati9.Value = dati(9)       '壁の横筋の間隔
 
-        cboWBar2.SelectedIndex = CInt(dati(10))  'の縦筋の径
-        txtDati11.Value = CInt(dati(11))     '壁の縦筋の間隔
+        cboWBar2.SelectedIndex = dati(10)  'の縦筋の径
+        txtDati11.Value = dati(11)     '壁の縦筋の間隔
         chkDati12.Checked = IntToBool(dati(12))  '壁の横筋・縦筋を同じにする
         chkDati13.Checked = IntToBool(dati(13))  '行数を逆に解析する
-        txtDati14.Value = CInt(dati(14))     '壁の行数
+        txtDati14.Value = dati(14)     '壁の行数
 
-        txtDati15.Value = CInt(dati(15))         '壁の長さの倍数
-        cboBar22.SelectedIndex = CInt(dati(16))  '高強度筋の径
+        txtDati15.Value = dati(15)         '壁の長さの倍数
+        cboBar22.SelectedIndex = dati(16)  '高強度筋の径
 
         chkGamma.Checked = IntToBool(dati(18))   'γ係数フラグ
 
@@ -646,7 +646,7 @@ Partial Public Class frmMain
 
         'integerの比較
         For i = 0 To 27
-            kf += CInt(CompareFloat(Data(n).dati(i), dati(i)))
+            kf += CompareFloat(Data(n).dati(i), dati(i))
         Next i
 
         ' Results are copied without being compared, so recalculating alone never counts as a
@@ -657,7 +657,7 @@ Partial Public Class frmMain
 
         '部材リストの比較
         For i = 0 To 10
-            kf += CInt(CompareInt(Data(n).kei_mat(i), kei_mat(i)))
+            kf += CompareInt(Data(n).kei_mat(i), kei_mat(i))
         Next i
 
         '高強度筋のデータ比較
@@ -695,7 +695,7 @@ Partial Public Class frmMain
 
         'integer
         For i = 0 To 27
-            dati(i) = CInt(Data(n).dati(i))
+            dati(i) = Data(n).dati(i)
         Next i
 
         'resf
@@ -705,7 +705,7 @@ Partial Public Class frmMain
 
         '部材リスト
         For i = 0 To 10
-            kei_mat(i) = CInt(Data(n).kei_mat(i))
+            kei_mat(i) = Data(n).kei_mat(i)
         Next i
 
         '高強度筋
