@@ -212,7 +212,7 @@ Partial Public Class frmMain
 		mnval(3, 0) = resf(23)
 		mnval(3, 1) = resf(24)
 		mnval(4, 0) = resf(35)
-		mnval(4, 1) = resf(A_LBL_RESF)
+		mnval(4, 1) = resf(36)
 		mnval(5, 0) = resf(37)
 		mnval(5, 1) = resf(38)
 		mnval(6, 0) = datf(6)

@@ -93,7 +93,7 @@ Partial Public Class frmMain
         lblResf(35) = lblResf35
         ' Every slot from 0 to A_LBL_RESF must be filled here, because InitControl, ShowResult and
         ' SetResultItem loop over that whole range and set Text on each entry.
-        lblResf(A_LBL_RESF) = lblResf36
+        lblResf(36) = lblResf36
 
         '径のコンボにデータ設定（主筋）
         For i = 0 To 8

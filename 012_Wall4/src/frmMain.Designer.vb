@@ -1488,7 +1488,7 @@ Partial Class frmMain
         Me.lblResf2.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblResf2.Location = New System.Drawing.Point(240, 28)
         Me.lblResf2.Name = "lblResf2"
-        Me.lblResf2.Size = New System.Drawing.Size(A_LBL_RESF, 16)
+        Me.lblResf2.Size = New System.Drawing.Size(36, 16)
         Me.lblResf2.TabIndex = 73
         Me.lblResf2.Text = "2"
         '
@@ -1706,7 +1706,7 @@ Partial Class frmMain
         '
         Me.Label77.AutoSize = True
         Me.Label77.ForeColor = System.Drawing.Color.Gray
-        Me.Label77.Location = New System.Drawing.Point(A_LBL_RESF, 138)
+        Me.Label77.Location = New System.Drawing.Point(36, 138)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(23, 12)
         Me.Label77.TabIndex = 20
@@ -1716,7 +1716,7 @@ Partial Class frmMain
         '
         Me.Label89.AutoSize = True
         Me.Label89.ForeColor = System.Drawing.Color.Gray
-        Me.Label89.Location = New System.Drawing.Point(A_LBL_RESF, 252)
+        Me.Label89.Location = New System.Drawing.Point(36, 252)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(23, 12)
         Me.Label89.TabIndex = 20
@@ -1726,7 +1726,7 @@ Partial Class frmMain
         '
         Me.Label88.AutoSize = True
         Me.Label88.ForeColor = System.Drawing.Color.Gray
-        Me.Label88.Location = New System.Drawing.Point(A_LBL_RESF, 238)
+        Me.Label88.Location = New System.Drawing.Point(36, 238)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(23, 12)
         Me.Label88.TabIndex = 20
@@ -1736,7 +1736,7 @@ Partial Class frmMain
         '
         Me.Label76.AutoSize = True
         Me.Label76.ForeColor = System.Drawing.Color.Gray
-        Me.Label76.Location = New System.Drawing.Point(A_LBL_RESF, 122)
+        Me.Label76.Location = New System.Drawing.Point(36, 122)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(23, 12)
         Me.Label76.TabIndex = 20
@@ -1924,7 +1924,7 @@ Partial Class frmMain
         'PictureBox1
         '
         Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.PictureBox1.Location = New System.Drawing.Point(156, A_LBL_RESF)
+        Me.PictureBox1.Location = New System.Drawing.Point(156, 36)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(230, 130)
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -2320,7 +2320,7 @@ Partial Class frmMain
         Me.txtDati14.Location = New System.Drawing.Point(300, 344)
         Me.txtDati14.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.txtDati14.Name = "txtDati14"
-        Me.txtDati14.Size = New System.Drawing.Size(A_LBL_RESF, 22)
+        Me.txtDati14.Size = New System.Drawing.Size(36, 22)
         Me.txtDati14.TabIndex = 52
         Me.txtDati14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txtDati14.Value = New Decimal(New Integer() {1, 0, 0, 0})
@@ -2350,7 +2350,7 @@ Partial Class frmMain
         Me.txtDati15.Location = New System.Drawing.Point(384, 344)
         Me.txtDati15.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.txtDati15.Name = "txtDati15"
-        Me.txtDati15.Size = New System.Drawing.Size(A_LBL_RESF, 22)
+        Me.txtDati15.Size = New System.Drawing.Size(36, 22)
         Me.txtDati15.TabIndex = 54
         Me.txtDati15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -2361,7 +2361,7 @@ Partial Class frmMain
         Me.lblWBar1.Location = New System.Drawing.Point(104, 270)
         Me.lblWBar1.Name = "lblWBar1"
         Me.lblWBar1.Size = New System.Drawing.Size(22, 14)
-        Me.lblWBar1.TabIndex = A_LBL_RESF
+        Me.lblWBar1.TabIndex = 36
         Me.lblWBar1.Text = "2 -"
         '
         'cboBar22
@@ -2514,7 +2514,7 @@ Partial Class frmMain
         Me.txtDati0.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
         Me.txtDati0.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
         Me.txtDati0.Name = "txtDati0"
-        Me.txtDati0.Size = New System.Drawing.Size(A_LBL_RESF, 22)
+        Me.txtDati0.Size = New System.Drawing.Size(36, 22)
         Me.txtDati0.TabIndex = 23
         Me.txtDati0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txtDati0.Value = New Decimal(New Integer() {2, 0, 0, 0})
@@ -2537,7 +2537,7 @@ Partial Class frmMain
         Me.txtDati1.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
         Me.txtDati1.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
         Me.txtDati1.Name = "txtDati1"
-        Me.txtDati1.Size = New System.Drawing.Size(A_LBL_RESF, 22)
+        Me.txtDati1.Size = New System.Drawing.Size(36, 22)
         Me.txtDati1.TabIndex = 25
         Me.txtDati1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txtDati1.Value = New Decimal(New Integer() {2, 0, 0, 0})
@@ -2549,7 +2549,7 @@ Partial Class frmMain
         Me.txtDati3.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.txtDati3.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
         Me.txtDati3.Name = "txtDati3"
-        Me.txtDati3.Size = New System.Drawing.Size(A_LBL_RESF, 22)
+        Me.txtDati3.Size = New System.Drawing.Size(36, 22)
         Me.txtDati3.TabIndex = 28
         Me.txtDati3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txtDati3.Value = New Decimal(New Integer() {2, 0, 0, 0})
@@ -2706,7 +2706,7 @@ Partial Class frmMain
         '
         Me.txtDatf0.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtDatf0.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txtDatf0.Location = New System.Drawing.Point(76, A_LBL_RESF)
+        Me.txtDatf0.Location = New System.Drawing.Point(76, 36)
         Me.txtDatf0.Name = "txtDatf0"
         Me.txtDatf0.Size = New System.Drawing.Size(44, 22)
         Me.txtDatf0.TabIndex = 4

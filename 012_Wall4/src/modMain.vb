@@ -223,9 +223,8 @@ Module modMain
                 End If
             End If
         End If
-        ' resf(A_DATF) is slot 19 and holds the total steel area Σat. A_DATI (27) is also used as
-        ' a result slot for N1, so changing either constant moves stored results.
-        resf(A_DATF) = resf(15) + resf(17) + resf(18)
+        ' resf(19) holds the total steel area Σat.
+        resf(19) = resf(15) + resf(17) + resf(18)
 
 
         '''' 許容応力度から必要な鉄筋を求める。
@@ -257,7 +256,7 @@ Module modMain
         If resf(18) > 0.1 And n > dhk(2, 1) Then n = dhk(2, 1)
 
         resf(20) = n 'min(fti)
-        resf(21) = -n * resf(A_DATF) 'NT
+        resf(21) = -n * resf(19) 'NT
         ' MT is taken from NT before NT is scaled to kN, so both are still in N and mm. If the two
         ' lines are swapped, MT comes out 1000 times too small.
         resf(22) = resf(21) * resf(1) 'MT
@@ -598,7 +597,7 @@ Module modMain
         Print_1(g, fb, 8, x, strs(0) & strs(1))
 
         strs(0) = "全断面積 A = " & resf(5).ToString("#########") & "mm2"
-        strs(1) = ", Σat = " & resf(A_DATF).ToString("########") & "mm2"
+        strs(1) = ", Σat = " & resf(19).ToString("########") & "mm2"
         strs(2) = " ( 柱主筋 " & resf(15).ToString("########")
         strs(2) += ", 曲げ補強筋 " & resf(17).ToString("########")
         If resf(18) > 0.1 Then
@@ -631,7 +630,7 @@ Module modMain
         Print_1(g, fb, 12, x + 2, strs(1) & strs(2) & strs(3) & strs(4))
 
         For i = 0 To 3
-            strs(i) = resf(A_DATI + i).ToString("########0")
+            strs(i) = resf(27 + i).ToString("########0")
         Next i
         strs(4) = resf(31).ToString("########0")
         strs(0) = "N1 = " & strs(0) & "kN"
@@ -806,7 +805,7 @@ Module modMain
         PutElement(sw, "L", "", resf(0).ToString("#####0"), 1, 0)
         PutElement(sw, "e", "", resf(1).ToString("#####0"), 1, 0)
         PutElement(sw, "A", "", resf(5).ToString("#####0"), 1, 0)
-        PutElement(sw, "Σat", "", resf(A_DATF).ToString("#####0"), 1, 0)
+        PutElement(sw, "Σat", "", resf(19).ToString("#####0"), 1, 0)
         PutElement(sw, "minfti", "", resf(20).ToString("#####0"), 1, 0)
         PutElement(sw, "NT", "", resf(21).ToString("#####0"), 1, 0)
         PutElement(sw, "MT", "", resf(22).ToString("#####0"), 1, 0)
@@ -819,7 +818,7 @@ Module modMain
             PutElement(sw, "dt", "", resf(11 + 2 * j).ToString("#####0"), 2, 0)
             PutElement(sw, "σc", "", resf(25 + 8 * j).ToString("#####0"), 2, 0)
             PutElement(sw, "σt", "", resf(26 + 8 * j).ToString("#####0"), 2, 0)
-            PutElement(sw, "N1", "", resf(A_DATI + 8 * j).ToString("#####0"), 2, 0)
+            PutElement(sw, "N1", "", resf(27 + 8 * j).ToString("#####0"), 2, 0)
             PutElement(sw, "M1", "", resf(28 + 8 * j).ToString("#####0"), 2, 0)
             PutElement(sw, "N2", "", resf(29 + 8 * j).ToString("#####0"), 2, 0)
             PutElement(sw, "M2", "", resf(30 + 8 * j).ToString("#####0"), 2, 0)
