@@ -51,7 +51,7 @@ Partial Public Class frmMain
 		Next 
 		If fm2.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 			If RCS8.ShowConfirm(3) = System.Windows.Forms.DialogResult.OK Then '削除します。よろしいですか？
-				fnam = RCS8.GetTempFile(1, 24)
+				fnam = RCS8.GetTempFile(JOB_ID1, JOB_ID2)
 				' Writing the records to a temporary file and reading them back compacts Data in
 				' place without a second array.
 				FileOpen(1, fnam, OpenMode.Binary, OpenAccess.Write)
@@ -119,7 +119,7 @@ Partial Public Class frmMain
 		Next 
 		If fm2.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 			
-			fnam = RCS8.GetTempFile(1, 24)
+			fnam = RCS8.GetTempFile(JOB_ID1, JOB_ID2)
 			FileOpen(1, fnam, OpenMode.Binary, OpenAccess.Write)
 			For i = 1 To Counter
 				' m_Sort holds one-based original positions for slots 1 to Counter, hence the

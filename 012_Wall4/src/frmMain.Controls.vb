@@ -126,8 +126,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf11, "短期の設計せん断力")
 
         'オープン及び保存ダイアログのフィルタを設定
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 1, 24)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 1, 24)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         'キャプション用の文字列を設定
         RCS8.pr_caption = XML_ROOT
@@ -640,29 +640,29 @@ Partial Public Class frmMain
         Data(n).title = title
 
         'floatの比較
-        For i = 0 To 19
+        For i = 0 To A_DATF
             kf += CompareFloat(Data(n).datf(i), datf(i))
         Next i
 
         'integerの比較
-        For i = 0 To 27
+        For i = 0 To A_DATI
             kf += CompareFloat(Data(n).dati(i), dati(i))
         Next i
 
         ' Results are copied without being compared, so recalculating alone never counts as a
         ' change. hi_bar_name and err_num below are likewise copied without adding to kf.
-        For i = 0 To 59
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next i
 
         '部材リストの比較
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             kf += CompareInt(Data(n).kei_mat(i), kei_mat(i))
         Next i
 
         '高強度筋のデータ比較
         Data(n).hi_bar_name = hi_bar_name
-        For i = 0 To 7
+        For i = 0 To A_HI_BAR
             kf += CompareFloat(Data(n).hi_bar(i), hi_bar(i))
         Next i
 
@@ -689,28 +689,28 @@ Partial Public Class frmMain
         title = Data(n).title
 
         'float
-        For i = 0 To 19
+        For i = 0 To A_DATF
             datf(i) = Data(n).datf(i)
         Next i
 
         'integer
-        For i = 0 To 27
+        For i = 0 To A_DATI
             dati(i) = Data(n).dati(i)
         Next i
 
         'resf
-        For i = 0 To 59
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next i
 
         '部材リスト
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             kei_mat(i) = Data(n).kei_mat(i)
         Next i
 
         '高強度筋
         hi_bar_name = Data(n).hi_bar_name
-        For i = 0 To 7
+        For i = 0 To A_HI_BAR
             hi_bar(i) = Data(n).hi_bar(i)
         Next i
 

@@ -16,12 +16,12 @@ Partial Public Class frmMain
         ' arrays, so call it only before the slot is filled.
         Dim i As Integer
         ReDim Preserve Data(n)
-        ReDim Data(n).datf(19)
-        ReDim Data(n).dati(27)
+        ReDim Data(n).datf(A_DATF)
+        ReDim Data(n).dati(A_DATI)
         '以下は可変長なのでReDimでなくてもよい
-        ReDim Data(n).resf(59)
-        ReDim Data(n).kei_mat(10)
-        ReDim Data(n).hi_bar(7)
+        ReDim Data(n).resf(A_RESF)
+        ReDim Data(n).kei_mat(A_KEI_MAT)
+        ReDim Data(n).hi_bar(A_HI_BAR)
     End Sub
     '****************************************************************************************
     Private Sub SetTitle()
@@ -138,7 +138,7 @@ Partial Public Class frmMain
             FilePut(1, nCount)
 
             ' DataID
-            nCount = GetDataID(1, 24)
+            nCount = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCount, -1)
 
             ' Dummy
@@ -192,7 +192,7 @@ Partial Public Class frmMain
             FileGet(1, nCount1)
             ' Any other ID is checked against the legacy format IDs. A legacy file is reopened and
             ' parsed from the start by OldFileToData.
-            If nCount1 = GetDataID(1, 24) Then
+            If nCount1 = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, nCount1, -1)
                 FileGet(1, nCount1, -1)
                 n = Counter

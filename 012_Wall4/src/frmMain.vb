@@ -4,12 +4,12 @@ Partial Public Class frmMain
     Private components As System.ComponentModel.IContainer
     Private CurData As Integer = 1
     ''' <summary>
-    ''' VB bounds are inclusive: 36 gives 37 slots, 0 through 36; 8 gives 9.
+    ''' VB bounds are inclusive: A_LBL_RESF (36) gives 37 slots, 0 through 36; 8 gives 9.
     ''' </summary>
-    Private lblResf(36) As Label
+    Private lblResf(A_LBL_RESF) As Label
     Private cboBar2(8) As ComboBox
-    Public m_dsp(36) As String
-    Public dsp_flag(36) As Integer
+    Public m_dsp(A_LBL_RESF) As String
+    Public dsp_flag(A_LBL_RESF) As Integer
     Private CurPath, CurName, RecentFile As String
     Private pr_flag() As Integer
     Const XML_ROOT As String = JOB_NAME

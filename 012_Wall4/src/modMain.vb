@@ -23,9 +23,9 @@ Module modMain
     ''' </summary>
     Public bar_ft(3, 2), kei_ft(9, 2) As Double
 
-    Public datf(19), resf(59) As Double
+    Public datf(A_DATF), resf(A_RESF) As Double
 
-    Public dati(27) As Integer
+    Public dati(A_DATI) As Integer
     Public Const A_DATF As Integer = 19
     Public Const A_DATI As Integer = 27
     Public Const A_RESF As Integer = 59
@@ -36,9 +36,9 @@ Module modMain
     ''' <summary>
     ''' Maps each bar_d_c index to a row of bar_m_c and bar_ft.
     ''' </summary>
-    Public kei_mat(10) As Integer
+    Public kei_mat(A_KEI_MAT) As Integer
     Public hi_bar_name As String
-    Public hi_bar(7) As Double
+    Public hi_bar(A_HI_BAR) As Double
     Public title As String
     Public err_num As Integer = -1
 
