@@ -45,9 +45,8 @@ Partial Public Class frmMain
         lblResf(6) = lblResf6 : lblResf(7) = lblResf7
         lblResf(8) = lblResf8 : lblResf(9) = lblResf9
         lblResf(10) = lblResf10 : lblResf(11) = lblResf11
-        ' The loops run 0 To A_LBL_RESF, so every index up to it needs a label. With lblResf12 set
-        ' just before, A_LBL_RESF is expected to be 13.
-        lblResf(12) = lblResf12 : lblResf(A_LBL_RESF) = lblResf13
+        ' The loops run 0 To A_LBL_RESF, so every index up to it needs a label.
+        lblResf(12) = lblResf12 : lblResf(13) = lblResf13
 
         txtDatf3(0) = txtDatf30 : txtDatf3(1) = txtDatf31
         txtDatf3(2) = txtDatf32 : txtDatf3(3) = txtDatf33

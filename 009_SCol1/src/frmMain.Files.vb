@@ -197,7 +197,7 @@ Partial Public Class frmMain
                     End If
                     If Data(ii).dati3(12) = 1 Then
                         For j As Integer = 0 To 9
-                            resf_index(j) = Data(ii).dati3(A_LBL_RESF + j)
+                            resf_index(j) = Data(ii).dati3(13 + j)
                         Next
                         Data(ii).dati3(1) = CheckUserShape(Data(ii).dati3(1), resf_index, shape_index, user_shape_list, shape_list)
                     End If

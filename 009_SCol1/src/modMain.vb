@@ -654,7 +654,7 @@ L_ERR:
             buf = buf & ", fb = " & FloatToStr(resf(3), 3) & "N/mm2"
             ' dati3(23) is the same flag passed to SteelFb. The note appears only when it is set
             ' and lky is over 0.01.
-            If (dati3(0) <= 3 Or dati3(0) = 14) AndAlso (dati3(A_OPT + 19) > 0 And datf1(2) > 0.01) Then
+            If (dati3(0) <= 3 Or dati3(0) = 14) AndAlso (dati3(23) > 0 And datf1(2) > 0.01) Then
                 buf = buf & " (旧規準値)"
             End If
         End If
