@@ -426,7 +426,7 @@ Partial Public Class frmMain
         Next i
         If dlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             If ShowConfirm(3) = 1 Then
-                tmp_path = GetTempFile(2, 2)
+                tmp_path = GetTempFile(JOB_ID1, JOB_ID2)
                 ' Kept cases are written out and read back one after another, which packs them at
                 ' indices 0..cnt-1 in their old order.
                 FileOpen(1, tmp_path, OpenMode.Binary, OpenAccess.Write)
@@ -484,7 +484,7 @@ Partial Public Class frmMain
             dlg.m_Title(i) = Data(i).title
         Next i
         If dlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            tmp_path = GetTempFile(2, 2)
+            tmp_path = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, tmp_path, OpenMode.Binary, OpenAccess.Write)
             ' m_Sort holds 1-based source positions at 1..Counter, so a new order of (2, 1) puts
             ' old Data(1) first.
@@ -552,13 +552,13 @@ Partial Public Class frmMain
 
         ' The 23 results (0..22) of the current case are kept so that they can be put back if the
         ' list is cancelled.
-        Dim save_resf(22) As Double
+        Dim save_resf(A_RESF) As Double
         Dim frm As frmShowAllMemb
         Dim i As Integer
         Dim s As String
         Dim item As ListViewItem
 
-        For i = 0 To 22
+        For i = 0 To A_RESF
             save_resf(i) = resf(i)
         Next i
         ReDim AllResult(cboMemb.Items.Count - 2)
@@ -602,7 +602,7 @@ Partial Public Class frmMain
         Else
             ' On cancel the earlier results are put back, so the current case still shows its own
             ' values.
-            For i = 0 To 22
+            For i = 0 To A_RESF
                 resf(i) = save_resf(i)
             Next i
         End If

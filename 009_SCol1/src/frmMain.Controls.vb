@@ -69,8 +69,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(LabelN, "軸力")
 
         ' フィルター
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 2)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 2)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         ' RCS8へ値を渡す
         RCS8.pr_caption = XML_ROOT
@@ -639,27 +639,27 @@ Partial Public Class frmMain
         If Data(n).title <> title Then nChanged += 1
         Data(n).title = title
         ' 主な入力項目
-        For i = 0 To 12
+        For i = 0 To A_DATF1
             nChanged += RCS8.CompareFloat(Data(n).datf1(i), datf1(i))
         Next i
         For i = 0 To 2
-            For j = 0 To 4
+            For j = 0 To A_DATF2
                 nChanged += RCS8.CompareFloat(Data(n).datf2(i, j), datf2(i, j))
             Next j
         Next i
-        For i = 0 To 7
+        For i = 0 To A_DATF3
             nChanged += RCS8.CompareFloat(Data(n).datf3(i), datf3(i))
         Next i
-        For i = 0 To 9
+        For i = 0 To A_DATI1
             nChanged += RCS8.CompareInt(Data(n).dati1(i), dati1(i))
         Next i
         For i = 0 To 2
             nChanged += RCS8.CompareInt(Data(n).dati2(i), dati2(i))
         Next i
-        For i = 0 To 27
+        For i = 0 To A_DATI3
             nChanged += RCS8.CompareInt(Data(n).dati3(i), dati3(i))
         Next i
-        For i = 0 To 4
+        For i = 0 To A_OPT
             nChanged += RCS8.CompareInt(Data(n).opt(i), opt(i))
         Next i
         For i = 0 To 2
@@ -668,7 +668,7 @@ Partial Public Class frmMain
         Next i
         ' resf and err_num are copied but not counted, so a recalculation alone never marks the
         ' data as changed.
-        For i = 0 To 22
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next i
         Data(n).err_num = err_num
@@ -688,33 +688,33 @@ Partial Public Class frmMain
         ' タイトル
         title = Data(n).title
         ' 主な入力項目
-        For i = 0 To 12
+        For i = 0 To A_DATF1
             datf1(i) = Data(n).datf1(i)
         Next i
         For i = 0 To 2
-            For j = 0 To 4
+            For j = 0 To A_DATF2
                 datf2(i, j) = Data(n).datf2(i, j)
             Next j
         Next i
-        For i = 0 To 7
+        For i = 0 To A_DATF3
             datf3(i) = Data(n).datf3(i)
         Next i
-        For i = 0 To 9
+        For i = 0 To A_DATI1
             dati1(i) = Data(n).dati1(i)
         Next i
         For i = 0 To 2
             dati2(i) = Data(n).dati2(i)
         Next i
-        For i = 0 To 27
+        For i = 0 To A_DATI3
             dati3(i) = Data(n).dati3(i)
         Next i
-        For i = 0 To 4
+        For i = 0 To A_OPT
             opt(i) = Data(n).opt(i)
         Next i
         For i = 0 To 2
             dat_name(i) = Data(n).dat_name(i)
         Next i
-        For i = 0 To 22
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next i
         err_num = Data(n).err_num
@@ -732,15 +732,15 @@ Partial Public Class frmMain
         ' arrays. Their bounds must match the loops in PutOneData and GetOneData (12, 2x4, 7, 9,
         ' 2, 27, 4, 2, 22).
         ReDim Preserve Data(n)
-        ReDim Data(n).datf1(12)
-        ReDim Data(n).datf2(2, 4)
-        ReDim Data(n).datf3(7)
-        ReDim Data(n).dati1(9)
+        ReDim Data(n).datf1(A_DATF1)
+        ReDim Data(n).datf2(2, A_DATF2)
+        ReDim Data(n).datf3(A_DATF3)
+        ReDim Data(n).dati1(A_DATI1)
         ReDim Data(n).dati2(2)
-        ReDim Data(n).dati3(27)
-        ReDim Data(n).opt(4)
+        ReDim Data(n).dati3(A_DATI3)
+        ReDim Data(n).opt(A_OPT)
         ReDim Data(n).dat_name(2)
-        ReDim Data(n).resf(22)
+        ReDim Data(n).resf(A_RESF)
 
     End Sub
 

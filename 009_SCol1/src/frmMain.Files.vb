@@ -113,7 +113,7 @@ Partial Public Class frmMain
             ' The loaders also initialise the slot at index Counter, so UBound(Data) is the record
             ' count written here.
             Dim nCount As Short = CShort(UBound(Data))
-            Dim nID As Short = GetDataID(2, 2)
+            Dim nID As Short = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCount)
             FilePut(1, nID)
 
@@ -163,10 +163,10 @@ Partial Public Class frmMain
             FileGet(1, nCount)
             FileGet(1, nID)
 
-            ' The second short selects the reader: GetDataID(2, 2) is this layout, 2610 or 2702
-            ' goes to OldFileToData, and GetDataID(2, 2)+100 goes to NewFileToData. Any other
-            ' value is rejected as an unsupported file.
-            If nID = GetDataID(2, 2) Then
+            ' The second short selects the reader: GetDataID(JOB_ID1, JOB_ID2) is this layout, 2610
+            ' or 2702 goes to OldFileToData, and GetDataID(JOB_ID1, JOB_ID2)+100 goes to
+            ' NewFileToData. Any other value is rejected as an unsupported file.
+            If nID = GetDataID(JOB_ID1, JOB_ID2) Then
                 ' Skips the two zero shorts DataToFile writes after the count and id.
                 FileGet(1, nID)
                 FileGet(1, nID)
@@ -219,7 +219,7 @@ Partial Public Class frmMain
                 End If
                 Exit Function
 
-            ElseIf nID = GetDataID(2, 2) + 100 Then
+            ElseIf nID = GetDataID(JOB_ID1, JOB_ID2) + 100 Then
                 FileClose(1)
                 If NewFileToData(aPath) > 0 Then
                     DataChanged = 0

@@ -17,13 +17,13 @@ Partial Public Class frmMain
 	Dim lblInp2(2, 4) As Label
 	Dim lblName(2) As Label
 	Dim lblBoth(2) As Label
-	Dim lblResf(13) As Label
+	Dim lblResf(A_LBL_RESF) As Label
 	Dim lblDelete(2) As LinkLabel
 
 	Dim txtDatf3(3) As TextBox
 
-	Dim m_dsp(13) As String
-	Dim dsp_flag(13) As Integer
+	Dim m_dsp(A_LBL_RESF) As String
+	Dim dsp_flag(A_LBL_RESF) As Integer
 	Dim __datf2(2, 4) As Double
 	Dim __dati1(9) As Integer
 	Dim __dat_i2(2) As Integer
