@@ -51,31 +51,31 @@ Partial Public Class frmMain
     '++++++++++++++++++++++++++++++
     Private Sub SetDefault()
         Dim i, j As Integer
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             ' Slot i of dati1 holds the cybebex_list code of load i, and slot 8 + i holds the load
             ' number chosen in the dialog.
             datf1(i) = 0
         Next i
 
-        For i = 0 To 4
-            For j = 0 To 4
+        For i = 0 To A_DATF1
+            For j = 0 To A_DATF2
                 datf2(i, j) = 0
             Next j
         Next i
 
-        For i = 0 To 16
+        For i = 0 To A_DATI1
             dati1(i) = 0
         Next i
 
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             dati2(i) = 0
         Next i
 
-        For i = 0 To 9
+        For i = 0 To A_RESF
             resf(i) = 0
         Next i
 
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             dat_name(i) = ""
         Next i
 
@@ -941,7 +941,7 @@ Partial Public Class frmMain
         If iFrm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If ShowConfirm(3) = 1 Then
 
-                tmpName = GetTempFile(1, 15)
+                tmpName = GetTempFile(JOB_ID1, JOB_ID2)
                 ' Channel 1 is used for the temporary file, so it must not be open anywhere else
                 ' while this runs.
                 FileOpen(1, tmpName, OpenMode.Binary, OpenAccess.Write)
@@ -1023,7 +1023,7 @@ Partial Public Class frmMain
         Next i
 
         If iFrm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            tmpName = GetTempFile(1, 15)
+            tmpName = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, tmpName, OpenMode.Binary, OpenAccess.Write)
             For i = 1 To Counter
                 FilePut(1, Data(iFrm.m_Sort(i) - 1))

@@ -111,8 +111,8 @@ Partial Public Class frmMain
 
         ToolTip1.SetToolTip(lblDatf0, "梁のスパン長")
 
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 1, 15)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 1, 15)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         RCS8.pr_caption = XML_ROOT
 
@@ -205,7 +205,7 @@ Partial Public Class frmMain
         For i As Integer = 0 To 4
             Call InitLoadData(i)
         Next
-        For i As Integer = 0 To 9
+        For i As Integer = 0 To A_LBL_RESF
             lblResf(i).Text = ""
         Next
         lblWarning.Text = ""
@@ -274,7 +274,7 @@ Partial Public Class frmMain
         ' err_num -1, set by PutCurData in add mode, reaches Case Else. Results are blanked and no
         ' warning is shown.
         If err_num <> 0 Then    'エラーがある場合
-            For i = 0 To 9
+            For i = 0 To A_LBL_RESF
                 lblResf(i).Text = ""
             Next
 
@@ -293,7 +293,7 @@ Partial Public Class frmMain
         Call SetResultItem()
 
         '計算結果の表示
-        For i = 0 To 9
+        For i = 0 To A_LBL_RESF
             lblResf(i).Text = m_dsp(i)
             If dsp_flag(i) = 0 Then
                 lblResf(i).ForeColor = Color.Black
@@ -307,7 +307,7 @@ Partial Public Class frmMain
         Dim i As Integer
 
         'ディスプレイ項目内容の初期化
-        For i = 0 To 9
+        For i = 0 To A_LBL_RESF
             m_dsp(i) = ""
             dsp_flag(i) = 0
         Next
@@ -353,24 +353,24 @@ Partial Public Class frmMain
         If Data(n).title <> title Then cg = cg + 1
         Data(n).title = title
 
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             cg = cg + RCS8.CompareFloat(Data(n).datf1(i), datf1(i))
         Next
-        For i = 0 To 4
-            For j = 0 To 4
+        For i = 0 To A_DATF1
+            For j = 0 To A_DATF2
                 cg = cg + RCS8.CompareFloat(Data(n).datf2(i, j), datf2(i, j))
             Next
         Next
-        For i = 0 To 16
+        For i = 0 To A_DATI1
             cg = cg + RCS8.CompareInt(Data(n).dati1(i), dati1(i))
         Next
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             cg = cg + RCS8.CompareInt(Data(n).dati2(i), dati2(i))
         Next
-        For i = 0 To 9
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             If Data(n).dat_name(i) <> dat_name(i) Then cg = cg + 1
             Data(n).dat_name(i) = dat_name(i)
         Next
@@ -392,24 +392,24 @@ Partial Public Class frmMain
         Dim j As Integer
 
         title = Data(n).title
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             datf1(i) = Data(n).datf1(i)
         Next
-        For i = 0 To 4
-            For j = 0 To 4
+        For i = 0 To A_DATF1
+            For j = 0 To A_DATF2
                 datf2(i, j) = Data(n).datf2(i, j)
             Next
         Next
-        For i = 0 To 16
+        For i = 0 To A_DATI1
             dati1(i) = Data(n).dati1(i)
         Next
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             dati2(i) = Data(n).dati2(i)
         Next
-        For i = 0 To 4
+        For i = 0 To A_DATF1
             dat_name(i) = Data(n).dat_name(i)
         Next
-        For i = 0 To 9
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next
         err_num = Data(n).err_num
@@ -422,12 +422,12 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub InitData(ByVal n As Integer)
         ReDim Preserve Data(n)
-        ReDim Data(n).datf1(4)
-        ReDim Data(n).datf2(4, 4)
-        ReDim Data(n).dati1(16)
-        ReDim Data(n).dati2(4)
-        ReDim Data(n).dat_name(4)
-        ReDim Data(n).resf(9)
+        ReDim Data(n).datf1(A_DATF1)
+        ReDim Data(n).datf2(A_DATF1, A_DATF2)
+        ReDim Data(n).dati1(A_DATI1)
+        ReDim Data(n).dati2(A_DATF1)
+        ReDim Data(n).dat_name(A_DATF1)
+        ReDim Data(n).resf(A_RESF)
     End Sub
 
     Private Sub SetTitle()
@@ -573,7 +573,7 @@ Partial Public Class frmMain
             nVersion = UBound(Data)
             FilePut(1, nVersion)
 
-            nVersion = RCS8.GetDataID(1, 15)
+            nVersion = RCS8.GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nVersion)
 
             nVersion = 0
@@ -630,9 +630,9 @@ Partial Public Class frmMain
             FileGet(1, buf_i1)
             FileGet(1, buf_i2)
 
-            ' The second Short tells the formats apart. Current files carry GetDataID(1, 15), and
-            ' legacy files carry one of the four codes above.
-            If buf_i2 = RCS8.GetDataID(1, 15) Then '新形式
+            ' The second Short tells the formats apart. Current files carry GetDataID(JOB_ID1,
+            ' JOB_ID2), and legacy files carry one of the four codes above.
+            If buf_i2 = RCS8.GetDataID(JOB_ID1, JOB_ID2) Then '新形式
                 ' Skips the two reserved Shorts written as 0.
                 FileGet(1, buf_i2)
                 FileGet(1, buf_i2)

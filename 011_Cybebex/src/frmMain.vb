@@ -87,12 +87,8 @@ Partial Public Class frmMain
     ''' </summary>
     Private lblDelete(4) As LinkLabel                           '削除リンク
 
-    ''' <summary>
-    ''' This array and dsp_flag use the literal 9 rather than A_LBL_RESF, so changing the constant
-    ''' does not resize them. Keep both at the same upper bound as lblResf by hand.
-    ''' </summary>
-    Private m_dsp(9) As String                 '画面表示用データ
-    Private dsp_flag(9) As Integer             '表示フラグ
+    Private m_dsp(A_LBL_RESF) As String        '画面表示用データ
+    Private dsp_flag(A_LBL_RESF) As Integer    '表示フラグ
     ''' <summary>
     ''' Declared without a size, so it is Nothing until it is ReDim'd. Indexing it before that
     ''' raises NullReferenceException.

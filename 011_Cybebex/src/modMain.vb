@@ -99,7 +99,7 @@ Module modMain
 
         If err_num <= 0 Then
 
-            For i = 0 To 9
+            For i = 0 To A_RESF
                 resf(i) = 0
             Next i
 
