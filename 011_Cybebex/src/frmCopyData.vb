@@ -20,8 +20,7 @@ Public Class frmCopyData
             ' Bounded by m_Count, not the array length, so m_Count must not exceed m_Title's size;
             ' zero leaves the list empty.
             For i As Integer = 0 To m_Count - 1
-                Dim aaa As String = m_Title(i)
-                Me.lstTitle.Items.Add(aaa)
+                Me.lstTitle.Items.Add(m_Title(i))
             Next i
         End If
     End Sub
