@@ -275,7 +275,7 @@ Partial Public Class frmMain
         '
         Me.mnuNew.Name = "mnuNew"
         Me.mnuNew.ShortcutKeys = System.Windows.Forms.Keys.N Or System.Windows.Forms.Keys.Control
-        Me.mnuNew.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuNew.Size = New System.Drawing.Size(219, 26)
         Me.mnuNew.Text = "新規作成(&N)"
         '
         'mnuOpen
@@ -284,14 +284,14 @@ Partial Public Class frmMain
         Me.mnuOpen.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuOpen.Name = "mnuOpen"
         Me.mnuOpen.ShortcutKeys = System.Windows.Forms.Keys.O Or System.Windows.Forms.Keys.Control
-        Me.mnuOpen.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuOpen.Size = New System.Drawing.Size(219, 26)
         Me.mnuOpen.Text = "開く(&O)..."
         '
         'mnuName
         '
         Me.mnuName.Name = "mnuName"
         Me.mnuName.ShortcutKeys = System.Windows.Forms.Keys.A Or System.Windows.Forms.Keys.Control
-        Me.mnuName.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuName.Size = New System.Drawing.Size(219, 26)
         Me.mnuName.Text = "名前をつけて保存(&A)..."
         '
         'mnuSave
@@ -300,13 +300,13 @@ Partial Public Class frmMain
         Me.mnuSave.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuSave.Name = "mnuSave"
         Me.mnuSave.ShortcutKeys = System.Windows.Forms.Keys.S Or System.Windows.Forms.Keys.Control
-        Me.mnuSave.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuSave.Size = New System.Drawing.Size(219, 26)
         Me.mnuSave.Text = "上書き保存(&S)"
         '
         'mnuNameOld
         '
         Me.mnuNameOld.Name = "mnuNameOld"
-        Me.mnuNameOld.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuNameOld.Size = New System.Drawing.Size(219, 26)
         Me.mnuNameOld.Text = "旧版の形式で保存(&L)..."
         '
         'ToolStripMenuItem1
@@ -318,7 +318,7 @@ Partial Public Class frmMain
         '
         Me.mnuImport.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuImportText, Me.mnuImportXml})
         Me.mnuImport.Name = "mnuImport"
-        Me.mnuImport.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuImport.Size = New System.Drawing.Size(219, 26)
         Me.mnuImport.Text = "応力ファイルのインポート"
         '
         'mnuImportText
@@ -341,7 +341,7 @@ Partial Public Class frmMain
         'mnuPrnStyle
         '
         Me.mnuPrnStyle.Name = "mnuPrnStyle"
-        Me.mnuPrnStyle.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrnStyle.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrnStyle.Text = "印刷書式の設定(&U)..."
         '
         'mnuPrint
@@ -350,7 +350,7 @@ Partial Public Class frmMain
         Me.mnuPrint.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPrint.Name = "mnuPrint"
         Me.mnuPrint.ShortcutKeys = System.Windows.Forms.Keys.P Or System.Windows.Forms.Keys.Control
-        Me.mnuPrint.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrint.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrint.Tag = "0"
         Me.mnuPrint.Text = "印刷(&P)..."
         '
@@ -359,13 +359,13 @@ Partial Public Class frmMain
         Me.mnuPreview.Image = CType(resources.GetObject("mnuPreview.Image"), System.Drawing.Image)
         Me.mnuPreview.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPreview.Name = "mnuPreview"
-        Me.mnuPreview.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPreview.Size = New System.Drawing.Size(219, 26)
         Me.mnuPreview.Text = "印刷プレビュー(&V)..."
         '
         'mnuPrintData
         '
         Me.mnuPrintData.Name = "mnuPrintData"
-        Me.mnuPrintData.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrintData.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrintData.Tag = "1"
         Me.mnuPrintData.Text = "データを選択して印刷(&D)..."
         '
@@ -377,7 +377,7 @@ Partial Public Class frmMain
         'mnuExit
         '
         Me.mnuExit.Name = "mnuExit"
-        Me.mnuExit.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuExit.Size = New System.Drawing.Size(219, 26)
         Me.mnuExit.Text = "終了(&X)"
         '
         'mnuEdit
@@ -393,7 +393,7 @@ Partial Public Class frmMain
         Me.mnuBeforeData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuBeforeData.Name = "mnuBeforeData"
         Me.mnuBeforeData.ShortcutKeys = System.Windows.Forms.Keys.F8
-        Me.mnuBeforeData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuBeforeData.Size = New System.Drawing.Size(212, 26)
         Me.mnuBeforeData.Text = "前のデータを編集(&B)"
         '
         'mnuNextData
@@ -402,7 +402,7 @@ Partial Public Class frmMain
         Me.mnuNextData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuNextData.Name = "mnuNextData"
         Me.mnuNextData.ShortcutKeys = System.Windows.Forms.Keys.F9
-        Me.mnuNextData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuNextData.Size = New System.Drawing.Size(212, 26)
         Me.mnuNextData.Text = "次のデータを編集(&N)"
         '
         'mnuNewData
@@ -411,7 +411,7 @@ Partial Public Class frmMain
         Me.mnuNewData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuNewData.Name = "mnuNewData"
         Me.mnuNewData.ShortcutKeys = System.Windows.Forms.Keys.F10
-        Me.mnuNewData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuNewData.Size = New System.Drawing.Size(212, 26)
         Me.mnuNewData.Text = "新しいデータを編集(&A)"
         '
         'ToolStripSeparator2
@@ -423,25 +423,25 @@ Partial Public Class frmMain
         '
         Me.mnuDuplicate.Name = "mnuDuplicate"
         Me.mnuDuplicate.ShortcutKeys = System.Windows.Forms.Keys.F12
-        Me.mnuDuplicate.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuDuplicate.Size = New System.Drawing.Size(212, 26)
         Me.mnuDuplicate.Text = "直前のデータをコピー(&R)"
         '
         'mnuCopyData
         '
         Me.mnuCopyData.Name = "mnuCopyData"
-        Me.mnuCopyData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuCopyData.Size = New System.Drawing.Size(212, 26)
         Me.mnuCopyData.Text = "データを選択してコピー(&C)..."
         '
         'mnuDeleteData
         '
         Me.mnuDeleteData.Name = "mnuDeleteData"
-        Me.mnuDeleteData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuDeleteData.Size = New System.Drawing.Size(212, 26)
         Me.mnuDeleteData.Text = "データを選択して削除(&D)..."
         '
         'mnuSortData
         '
         Me.mnuSortData.Name = "mnuSortData"
-        Me.mnuSortData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuSortData.Size = New System.Drawing.Size(212, 26)
         Me.mnuSortData.Text = "データの並べ替え(&S)..."
         '
         'mnuRun
@@ -457,7 +457,7 @@ Partial Public Class frmMain
         Me.mnuCalc.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuCalc.Name = "mnuCalc"
         Me.mnuCalc.ShortcutKeys = System.Windows.Forms.Keys.F5
-        Me.mnuCalc.Size = New System.Drawing.Size(132, A_LBL_RESF)
+        Me.mnuCalc.Size = New System.Drawing.Size(132, 26)
         Me.mnuCalc.Text = "計算(&C)"
         '
         'mnuPutData
@@ -466,7 +466,7 @@ Partial Public Class frmMain
         Me.mnuPutData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPutData.Name = "mnuPutData"
         Me.mnuPutData.ShortcutKeys = System.Windows.Forms.Keys.F7
-        Me.mnuPutData.Size = New System.Drawing.Size(132, A_LBL_RESF)
+        Me.mnuPutData.Size = New System.Drawing.Size(132, 26)
         Me.mnuPutData.Text = "確定(&P)"
         '
         'ToolStrip1
@@ -829,7 +829,7 @@ Partial Public Class frmMain
         Me.Label48.ForeColor = System.Drawing.Color.Gray
         Me.Label48.Location = New System.Drawing.Point(284, 144)
         Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label48.Size = New System.Drawing.Size(26, 12)
         Me.Label48.TabIndex = 132
         Me.Label48.Text = "cm3"
         '
@@ -839,7 +839,7 @@ Partial Public Class frmMain
         Me.Label47.ForeColor = System.Drawing.Color.Gray
         Me.Label47.Location = New System.Drawing.Point(204, 144)
         Me.Label47.Name = "Label47"
-        Me.Label47.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label47.Size = New System.Drawing.Size(26, 12)
         Me.Label47.TabIndex = 132
         Me.Label47.Text = "cm3"
         '
@@ -849,7 +849,7 @@ Partial Public Class frmMain
         Me.Label10.ForeColor = System.Drawing.Color.Gray
         Me.Label10.Location = New System.Drawing.Point(124, 144)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label10.Size = New System.Drawing.Size(26, 12)
         Me.Label10.TabIndex = 132
         Me.Label10.Text = "cm4"
         '
@@ -2172,7 +2172,7 @@ Partial Public Class frmMain
         Me.LabelSize1.Location = New System.Drawing.Point(29, 156)
         Me.LabelSize1.Name = "LabelSize1"
         Me.LabelSize1.Size = New System.Drawing.Size(31, 12)
-        Me.LabelSize1.TabIndex = A_LBL_RESF
+        Me.LabelSize1.TabIndex = 26
         Me.LabelSize1.Text = "BH -"
         '
         'cboShape1
