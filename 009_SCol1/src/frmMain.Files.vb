@@ -713,7 +713,6 @@ Partial Public Class frmMain
 
 
         Dim overflag1 As Integer = 0
-        Dim overflag2 As Integer = 0
         ' save_data is the last record flagged for printing; when none is flagged it stays 0 and
         ' nothing is printed.
         For i = 1 To Counter
