@@ -867,7 +867,6 @@ Partial Public Class frmMain
             FileClose(1)
             result = 1
         Catch ex As System.Exception
-            Dim e As System.Exception = ex
             FileClose(1)
             RCS8.ShowError(8)
             result = 0
@@ -910,7 +909,6 @@ Partial Public Class frmMain
             Result = 1
 
         Catch ex As System.Exception
-            Dim e As System.Exception = ex
             If fs IsNot Nothing Then fs.Close()
             Call RCS8.ShowError(8)
             Result = 0
