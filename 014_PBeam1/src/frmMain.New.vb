@@ -1,4 +1,4 @@
-' frmMain の構築と後始末、およびレイアウトが使う定数 (元のファイルに無かった部分)
+' frmMain の構築と後始末、およびレイアウトが使う定数
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmMain
 
