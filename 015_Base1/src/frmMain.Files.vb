@@ -708,12 +708,12 @@ Partial Public Class frmMain
 		'Picture初期化
 		g.Clear(Color.WhiteSmoke)
 
-		iWidth = StrToInt(CStr(txtDatf2.Text))
-		iHeight = StrToInt(CStr(txtDatf3.Text))
-		iStep = StrToInt(CStr(txtDatf6.Text))
-		iTop = StrToInt(CStr(txtDatf7.Text))
-		iOffset = StrToInt(CStr(txtDatf15.Text))
-		iBottom = StrToInt(CStr(txtDatf16.Text))
+		iWidth = StrToInt(txtDatf2.Text)
+		iHeight = StrToInt(txtDatf3.Text)
+		iStep = StrToInt(txtDatf6.Text)
+		iTop = StrToInt(txtDatf7.Text)
+		iOffset = StrToInt(txtDatf15.Text)
+		iBottom = StrToInt(txtDatf16.Text)
 		' Nothing is drawn unless width, height, step and top are all non-zero.
 		If iWidth = 0 Or iHeight = 0 Or iStep = 0 Or iTop = 0 Then Exit Sub
 
