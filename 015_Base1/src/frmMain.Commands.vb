@@ -312,7 +312,7 @@ Partial Public Class frmMain
 
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             If RCS8.ShowConfirm(3) = 1 Then
-                temp_file = GetTempFile(1, 10)
+                temp_file = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, temp_file, OpenMode.Binary, OpenAccess.Write)
                 counter_new = 0
                 For i As Integer = 0 To Counter - 1
@@ -374,7 +374,7 @@ Partial Public Class frmMain
             frm.m_Title(i) = Data(i).title
         Next
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            temp_file = GetTempFile(1, 10)
+            temp_file = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, temp_file, OpenMode.Binary, OpenAccess.Write)
             For i As Integer = 1 To Counter
                 FilePut(1, Data(frm.m_Sort(i) - 1))

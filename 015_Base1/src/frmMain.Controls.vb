@@ -119,8 +119,8 @@ Partial Public Class frmMain
             cboBar1.Items.Add(bar_d_c(i))
         Next i
 
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 10)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 10)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         pr_caption = XML_ROOT
         PanelResult.BackColor = GetBackColor()
         Call GetBarMat(kei_mat)
@@ -565,31 +565,31 @@ Partial Public Class frmMain
         End If
         Data(n).title = title
 
-        For i = 0 To 22
+        For i = 0 To A_DATF
             x = x + CompareFloat(Data(n).datf(i), datf(i))
         Next i
-        For i = 0 To 1
+        For i = 0 To A_DATI1
             x = x + CompareFloat(Data(n).dati1(i), dati1(i))
         Next i
-        For i = 0 To 22
+        For i = 0 To A_DATI2
             x = x + CompareFloat(Data(n).dati2(i), dati2(i))
         Next i
 
         ' Results, resi and err_num are copied without being counted, so a new calculation alone
         ' never raises DataChanged.
         For i = 0 To 1
-            For j = 0 To 35
+            For j = 0 To A_RESF
                 Data(n).resf(i, j) = resf(i, j)
             Next j
         Next i
 
         For i = 0 To 1
-            For j = 0 To 1
+            For j = 0 To A_RESI
                 Data(n).resi(i, j) = resi(i, j)
             Next j
         Next i
 
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             x = x + CompareInt(Data(n).kei_mat(i), kei_mat(i))
         Next i
         Data(n).err_num = err_num
@@ -606,29 +606,29 @@ Partial Public Class frmMain
         ' Inputs and results are restored together, so a stored case can be shown without
         ' recalculating. The controls are updated separately by ShowData.
         title = Data(n).title
-        For i = 0 To 22
+        For i = 0 To A_DATF
             datf(i) = Data(n).datf(i)
         Next i
-        For i = 0 To 1
+        For i = 0 To A_DATI1
             dati1(i) = Data(n).dati1(i)
         Next i
-        For i = 0 To 22
+        For i = 0 To A_DATI2
             dati2(i) = Data(n).dati2(i)
         Next i
 
         For i = 0 To 1
-            For j = 0 To 35
+            For j = 0 To A_RESF
                 resf(i, j) = Data(n).resf(i, j)
             Next j
         Next i
 
         For i = 0 To 1
-            For j = 0 To 1
+            For j = 0 To A_RESI
                 resi(i, j) = Data(n).resi(i, j)
             Next j
         Next i
 
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             kei_mat(i) = Data(n).kei_mat(i)
         Next i
         err_num = Data(n).err_num

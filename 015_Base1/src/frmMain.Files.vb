@@ -13,12 +13,12 @@ Partial Public Class frmMain
 		' through here before PutOneData fills it. Loaders end with InitData(Counter), so Data
 		' always holds one spare slot past the last record.
 		ReDim Preserve Data(n)
-		ReDim Data(n).datf(22)
-		ReDim Data(n).dati1(1)
-		ReDim Data(n).dati2(22)
-		ReDim Data(n).resf(1, 35)
-		ReDim Data(n).resi(1, 1)
-		ReDim Data(n).kei_mat(10)
+		ReDim Data(n).datf(A_DATF)
+		ReDim Data(n).dati1(A_DATI1)
+		ReDim Data(n).dati2(A_DATI2)
+		ReDim Data(n).resf(1, A_RESF)
+		ReDim Data(n).resi(1, A_RESI)
+		ReDim Data(n).kei_mat(A_KEI_MAT)
 	End Sub
 
 	Private Sub SetTitle() '現在のタイトルを設定
@@ -155,7 +155,7 @@ Partial Public Class frmMain
 			FilePut(1, fsize)
 
 			'新規ファイルの場合
-			i = GetDataID(1, 10)
+			i = GetDataID(JOB_ID1, JOB_ID2)
 			FilePut(1, CShort(i))
 			i = 0
 			FilePut(1, CShort(i)) '予備
@@ -203,9 +203,10 @@ Partial Public Class frmMain
 			FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
 			FileGet(1, tmp_intw)
 			FileGet(1, tmp_intw2)
-			' The second Short tells the formats apart: GetDataID(1, 10) is this format, 1610 to
-			' 1910 go to OldFileToData, and GetDataID(1, 10) + 100 goes to NewFileToData.
-			If tmp_intw2 = GetDataID(1, 10) Then 'Ver3以降の場合
+			' The second Short tells the formats apart: GetDataID(JOB_ID1, JOB_ID2) is this format,
+			' 1610 to 1910 go to OldFileToData, and GetDataID(JOB_ID1, JOB_ID2) + 100 goes to
+			' NewFileToData.
+			If tmp_intw2 = GetDataID(JOB_ID1, JOB_ID2) Then 'Ver3以降の場合
 				FileGet(1, tmp_intw2)
 				FileGet(1, tmp_intw2)
 				Counter = tmp_intw
@@ -226,7 +227,7 @@ Partial Public Class frmMain
 				Else
 					FileToData = 0 'ERROR
 				End If
-			ElseIf tmp_intw2 = (GetDataID(1, 10) + 100) Then
+			ElseIf tmp_intw2 = (GetDataID(JOB_ID1, JOB_ID2) + 100) Then
 				FileClose(1)
 				If (NewFileToData(aPath) > 0) Then
 					DataChanged = 0 '変更フラグOFF
@@ -365,10 +366,10 @@ Partial Public Class frmMain
 			' Only row 0 of the results is in this format, so row 1 is cleared once for all
 			' records.
 			For i = 0 To 1
-				For ii = 0 To 35
+				For ii = 0 To A_RESF
 					resf(i, ii) = 0
 				Next
-				For ii = 0 To 1
+				For ii = 0 To A_RESI
 					resi(i, ii) = 0
 				Next
 			Next
@@ -615,17 +616,17 @@ Partial Public Class frmMain
 	Private Sub SetDefault()
 		Dim i As Integer
 
-		For i = 0 To 22
+		For i = 0 To A_DATF
 			datf(i) = 0
 		Next
 		datf(8) = 80
 		datf(17) = 21
 		datf(18) = 24
 
-		For i = 0 To 1
+		For i = 0 To A_DATI1
 			dati1(i) = 0
 		Next
-		For i = 0 To 22
+		For i = 0 To A_DATI2
 			dati2(i) = 0
 		Next
 		dati2(4) = 1
@@ -780,12 +781,12 @@ Partial Public Class frmMain
 		Dim i As Integer
 		Dim mat_form As New frmBarMat
 
-		For i = 0 To 10
+		For i = 0 To A_KEI_MAT
 			mat_form.m_BarMat(i) = kei_mat(i)
 		Next
 		' Cancel leaves kei_mat unchanged.
 		If mat_form.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-			For i = 0 To 10
+			For i = 0 To A_KEI_MAT
 				kei_mat(i) = mat_form.m_BarMat(i)
 			Next
 		End If

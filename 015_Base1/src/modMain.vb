@@ -78,7 +78,7 @@ Module modMain
             For i = 0 To A_RESF
                 resf(j, i) = 0
             Next i
-            For i = 0 To 1
+            For i = 0 To A_RESI
                 resi(j, i) = 0
             Next i
         Next j
