@@ -1527,7 +1527,7 @@ Partial Class frmMain
         Me.lblResf19.Location = New System.Drawing.Point(230, 68)
         Me.lblResf19.Name = "lblResf19"
         Me.lblResf19.Size = New System.Drawing.Size(36, 16)
-        Me.lblResf19.TabIndex = A_LBL_RESF
+        Me.lblResf19.TabIndex = 52
         Me.lblResf19.Text = "19"
         Me.lblResf19.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -2022,7 +2022,7 @@ Partial Class frmMain
         Me.lblDatf14.Location = New System.Drawing.Point(132, 312)
         Me.lblDatf14.Name = "lblDatf14"
         Me.lblDatf14.Size = New System.Drawing.Size(29, 14)
-        Me.lblDatf14.TabIndex = A_LBL_RESF
+        Me.lblDatf14.TabIndex = 52
         Me.lblDatf14.Text = "MEy"
         '
         'lblDatf13
@@ -2630,7 +2630,7 @@ Partial Class frmMain
         'PictureBox8
         '
         Me.PictureBox8.Image = My.Resources.Resources.Base1_2
-        Me.PictureBox8.Location = New System.Drawing.Point(244, A_LBL_RESF)
+        Me.PictureBox8.Location = New System.Drawing.Point(244, 52)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(207, 233)
         Me.PictureBox8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
