@@ -442,7 +442,7 @@ Partial Public Class frmMain
             For i = 0 To Counter - 1
                 If Data(i).dati(15) = 1 Then
                     For j = 0 To 9
-                        s(j) = Data(i).dati(JOB_ID2 + j)
+                        s(j) = Data(i).dati(16 + j)
                     Next
                     Data(i).dati(9) = CheckUserShape(Data(i).dati(9), s, shape_index, user_shape_list, shape_list)
                 End If

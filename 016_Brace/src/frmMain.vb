@@ -551,7 +551,7 @@ Partial Class frmMain
         Me.Label25.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label25.Location = New System.Drawing.Point(132, 52)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(14, A_LBL_RESF)
+        Me.Label25.Size = New System.Drawing.Size(14, 13)
         Me.Label25.TabIndex = 74
         Me.Label25.Text = "2"
         '
@@ -561,7 +561,7 @@ Partial Class frmMain
         Me.Label26.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label26.Location = New System.Drawing.Point(132, 72)
         Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(14, A_LBL_RESF)
+        Me.Label26.Size = New System.Drawing.Size(14, 13)
         Me.Label26.TabIndex = 74
         Me.Label26.Text = "3"
         '
@@ -571,7 +571,7 @@ Partial Class frmMain
         Me.Label39.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label39.Location = New System.Drawing.Point(132, 132)
         Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(14, A_LBL_RESF)
+        Me.Label39.Size = New System.Drawing.Size(14, 13)
         Me.Label39.TabIndex = 74
         Me.Label39.Text = "4"
         '
@@ -581,7 +581,7 @@ Partial Class frmMain
         Me.Label24.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label24.Location = New System.Drawing.Point(132, 152)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(14, A_LBL_RESF)
+        Me.Label24.Size = New System.Drawing.Size(14, 13)
         Me.Label24.TabIndex = 74
         Me.Label24.Text = "5"
         '
@@ -591,7 +591,7 @@ Partial Class frmMain
         Me.Label4.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.Location = New System.Drawing.Point(132, 32)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(14, A_LBL_RESF)
+        Me.Label4.Size = New System.Drawing.Size(14, 13)
         Me.Label4.TabIndex = 74
         Me.Label4.Text = "1"
         '
@@ -613,7 +613,7 @@ Partial Class frmMain
         Me.lblResf0.Location = New System.Drawing.Point(8, 28)
         Me.lblResf0.Name = "lblResf0"
         Me.lblResf0.Size = New System.Drawing.Size(116, 16)
-        Me.lblResf0.TabIndex = A_LBL_RESF
+        Me.lblResf0.TabIndex = 13
         Me.lblResf0.Text = "0"
         '
         'lblResf2
@@ -1049,7 +1049,7 @@ Partial Class frmMain
         Me.txtDati2.Location = New System.Drawing.Point(252, 112)
         Me.txtDati2.Name = "txtDati2"
         Me.txtDati2.Size = New System.Drawing.Size(44, 22)
-        Me.txtDati2.TabIndex = A_LBL_RESF
+        Me.txtDati2.TabIndex = 13
         Me.txtDati2.Text = "Dati2"
         Me.txtDati2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '

@@ -243,9 +243,8 @@ Module modMain
             For i = 0 To TotalUserShape - 1
                 If user_shape_list(i, 10) = dati(9) Then
                     For j = 0 To 9
-                        ' Indices 0 to 9 go to dati(16..25) through the JOB_ID2 offset. This stays
-                        ' inside dati's bound of 29.
-                        dati(JOB_ID2 + j) = user_shape_list(i, j)
+                        ' Indices 0 to 9 go to dati(16..25). This stays inside dati's bound of 29.
+                        dati(16 + j) = user_shape_list(i, j)
                     Next
                     Exit For
                 End If
