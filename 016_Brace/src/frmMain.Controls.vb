@@ -529,13 +529,13 @@ Partial Public Class frmMain
     Private Function PrintControl(ByVal g As Graphics) As Integer
         Dim i, j, n As Integer
         Dim e_dat As Integer
-        Dim maxPage As Integer = pr_page_count
-        Dim nodata As Integer = pr_data_count
+        Dim page_num As Integer = pr_page_count
+        Dim start_num As Integer = pr_data_count
 
         cur_x = origin_x
         cur_y = origin_y
-        PrintPageNum(g, maxPage)
-        If maxPage = 1 Then
+        PrintPageNum(g, page_num)
+        If page_num = 1 Then
             PrintCaption(g)
         End If
 
@@ -544,7 +544,7 @@ Partial Public Class frmMain
         For i = 1 To Counter
             If pr_flag(i) = 1 Then e_dat = i
         Next
-        For i = nodata To e_dat
+        For i = start_num To e_dat
             If pr_flag(i) = 1 Then
                 GetOneData(i - 1)
                 If err_num = 0 Then
