@@ -532,8 +532,8 @@ Module modMain
         Dim wa, wb, wc, wd, we As Single
         Dim i, lmn, j_n As Integer
         Dim f2 As New Font(pr_font_name, CSng(pr_font_size2))
-        Dim r1 As Single = CSng(chrx * pr_font_size2 / pr_font_size1)
-        Dim r2 As Single = CSng(chry * pr_font_size2 / pr_font_size1)
+        Dim r1 As Single = chrx * pr_font_size2 / pr_font_size1
+        Dim r2 As Single = chry * pr_font_size2 / pr_font_size1
         Dim ss As String
 
         '
@@ -553,9 +553,9 @@ Module modMain
         ' wa is chosen so that the plan width L1 + 2·L2 fits 150 units, or the height L4 + 2·L3
         ' fits 90 units, whichever governs.
         If w1 + 2 * w2 > 1.5 * (w4 + 2 * w3) Then
-            wa = CSng((w1 + 2 * w2) / 150)
+            wa = (w1 + 2 * w2) / 150
         Else
-            wa = CSng((w4 + 2 * w3) / 90)
+            wa = (w4 + 2 * w3) / 90
         End If
         '
         pts(0, 0) = w9
@@ -581,9 +581,9 @@ l1:     we += w5 / wa
         For i = 4 To 7
             ' A cantilever landing (case 5) is drawn only L3 deep.
             If dati(2) < 5 Then
-                pts(i, 1) = w11 + CSng((w4 + 2 * w3) / wa)
+                pts(i, 1) = w11 + (w4 + 2 * w3) / wa
             Else
-                pts(i, 1) = w11 + CSng(w3 / wa)
+                pts(i, 1) = w11 + w3 / wa
             End If
         Next
         ' Zeroed so that no L4 dimension is labelled for case 5.
@@ -592,7 +592,7 @@ l1:     we += w5 / wa
         PrintBox(g, pts(0, 0), pts(0, 1), pts(7, 0), pts(7, 1), 1)
         PrintLine(g, pts(1, 0), pts(1, 1), pts(5, 0), pts(5, 1), 0, 1)
         PrintLine(g, pts(2, 0), pts(2, 1), pts(6, 0), pts(6, 1), 0, 1)
-        w16 = w11 + CSng(w3 / wa) : PrintLine(g, pts(1, 0), w16, pts(2, 0), w16, 0, 1)
+        w16 = w11 + w3 / wa : PrintLine(g, pts(1, 0), w16, pts(2, 0), w16, 0, 1)
         we = pts(1, 0)
 l2:     we += w5 / wa
         If we < pts(2, 0) Then
@@ -640,7 +640,7 @@ l3:         we += w5 / wa
         PrintLine(g, pts(0, 0), pts(4, 1) + 16, pts(3, 0), pts(4, 1) + 16, 0, 0)
         '
         ss = datf(2).ToString("####0")
-        we = CSng(w3 / wa)
+        we = w3 / wa
         Print_0(g, f2, w9 - 20.0F - (ss.Length + 1) * r1, CSng(w11 + we / 2.0F - r2 / 2.0#), ss)
         Print_0(g, f2, w9 - 20.0F - (ss.Length + 1) * r1, CSng(pts(4, 1) - we / 2.0F - r2 / 2.0#), ss)
         PrintLine(g, w9 - 8.0F, w11, w9 - 16.0F, w11, 0, 0)
@@ -648,7 +648,7 @@ l3:         we += w5 / wa
             ss = datf(3).ToString("####0")
             Print_0(g, f2, w9 - 20.0F - (ss.Length + 1) * r1, CSng((pts(0, 1) + pts(4, 1)) / 2.0F - r2 / 2.0#), ss)
         End If
-        we = CSng(w11 + w3 / wa)
+        we = w11 + w3 / wa
         PrintLine(g, w9 - 8.0F, we, w9 - 16.0F, we, 0, 0)
         we += w4 / wa
         PrintLine(g, w9 - 8.0F, we, w9 - 16.0F, we, 0, 0)
@@ -659,7 +659,7 @@ l3:         we += w5 / wa
         wd = 25.0#
         If w5 < w6 Then wd = wd * w5 / w6
         w11 = wb : w16 = wc
-        w6 = CSng(wd * w6 / w5)
+        w6 = wd * w6 / w5
         For j_n = 0 To 2
             PrintLine(g, w11, w16, w11 - wd, w16, 0, 1)
             If j_n < 2 Then
