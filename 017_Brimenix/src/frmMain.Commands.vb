@@ -189,7 +189,7 @@ Partial Public Class frmMain
         If deleteDataForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If ShowConfirm(3) = 1 Then
                 'テンポラリーファイルの書き換え
-                fileName = GetTempFile(1, 13)
+                fileName = GetTempFile(JOB_ID1, JOB_ID2)
                 ' File number 1 must be free here; it is closed before the same number is reopened
                 ' for reading.
                 FileOpen(1, fileName, OpenMode.Binary, OpenAccess.Write)
@@ -265,7 +265,7 @@ Partial Public Class frmMain
         '実際の並び替え処理
         If sortingDataForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'テンポラリーファイルの書き換え
-            fileName = GetTempFile(1, 13)
+            fileName = GetTempFile(JOB_ID1, JOB_ID2)
             ' Writing the new order to a file and reading it back means no record in Data is
             ' overwritten before it has been read for its new place.
             FileOpen(1, fileName, OpenMode.Binary, OpenAccess.Write)
@@ -377,14 +377,14 @@ Partial Public Class frmMain
 
         Dim barmatForm As New frmBarMat()
 
-        For c As Integer = 0 To 10
+        For c As Integer = 0 To A_KEI_MAT
             barmatForm.m_BarMat(c) = kei_mat(c)
         Next
 
         If barmatForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             ' kei_mat entries 0 to 10 are copied back only on OK; Cancel leaves them unchanged.
-            For c As Integer = 0 To 10
+            For c As Integer = 0 To A_KEI_MAT
                 kei_mat(c) = barmatForm.m_BarMat(c)
             Next
         End If
@@ -405,7 +405,7 @@ Partial Public Class frmMain
 
         If defbarForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The bar defaults are stored only when the dialog is closed with OK.
-            Call PutBarDef(13, 15, def_bar)
+            Call PutBarDef(JOB_ID2, 15, def_bar)
         End If
 
         defbarForm.Dispose()

@@ -146,14 +146,14 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf10, "手すりの重量")
 		
         ' 初期化
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 13)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 13)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         RCS8.pr_caption = XML_ROOT
         pic_scale = 1
         PanelResult.BackColor = GetBackColor()
 		
 		GetBarMat(kei_mat)
-        GetBarDef(13, 15, def_bar)
+        GetBarDef(JOB_ID2, 15, def_bar)
 		
 		pr_xw = 92
         pr_yw = 19
@@ -548,33 +548,33 @@ Partial Public Class frmMain
         If Data(n).title <> title Then k = k + 1
         Data(n).title = title
 
-        For i = 0 To 17
+        For i = 0 To A_DATF
             k = k + CompareFloat(Data(n).datf(i), datf(i))
         Next
 
-        For i = 0 To 5
+        For i = 0 To A_DATI
             k = k + CompareInt(Data(n).dati(i), dati(i))
         Next
 
-        For i = 0 To 7
+        For i = 0 To A_OPT1
             k = k + CompareInt(Data(n).opt1(i), opt1(i))
         Next
 
-        For i = 0 To 27
+        For i = 0 To A_OPT2
             k = k + CompareInt(Data(n).opt2(i), opt2(i))
         Next
 
-        For i = 0 To 5
-            For j = 0 To 7
+        For i = 0 To A_RESF
+            For j = 0 To MAX_POS
                 Data(n).resf(i, j) = resf(i, j)
             Next
         Next
 
-        For i = 0 To 23
+        For i = 0 To A_BAR_PLA
             Data(n).bar_pla(i) = bar_pla(i)
         Next
 
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             k = k + CompareInt(Data(n).kei_mat(i), kei_mat(i))
         Next
 
@@ -593,33 +593,33 @@ Partial Public Class frmMain
         Dim j As Integer = 0
 
 		title = Data(n).title
-        For i = 0 To 17
+        For i = 0 To A_DATF
             datf(i) = Data(n).datf(i)
         Next
 
-        For i = 0 To 5
+        For i = 0 To A_DATI
             dati(i) = Data(n).dati(i)
         Next
 
-        For i = 0 To 7
+        For i = 0 To A_OPT1
             opt1(i) = Data(n).opt1(i)
         Next
 
-        For i = 0 To 27
+        For i = 0 To A_OPT2
             opt2(i) = Data(n).opt2(i)
         Next
 
-        For i = 0 To 5
-            For j = 0 To 7
+        For i = 0 To A_RESF
+            For j = 0 To MAX_POS
                 resf(i, j) = Data(n).resf(i, j)
             Next
         Next
 
-        For i = 0 To 23
+        For i = 0 To A_BAR_PLA
             bar_pla(i) = Data(n).bar_pla(i)
         Next
 
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             kei_mat(i) = Data(n).kei_mat(i)
         Next
 
@@ -633,13 +633,13 @@ Partial Public Class frmMain
 		' Preserve keeps records below n. Every loop bound in PutOneData and GetOneData must match
 		' these upper bounds, or the copy runs past an array.
 		ReDim Preserve Data(n)
-		ReDim Data(n).datf(17)
-		ReDim Data(n).dati(5)
-		ReDim Data(n).opt1(7)
-		ReDim Data(n).opt2(27)
-		ReDim Data(n).resf(5, 7)
-		ReDim Data(n).bar_pla(23)
-		ReDim Data(n).kei_mat(10)
+		ReDim Data(n).datf(A_DATF)
+		ReDim Data(n).dati(A_DATI)
+		ReDim Data(n).opt1(A_OPT1)
+		ReDim Data(n).opt2(A_OPT2)
+		ReDim Data(n).resf(A_RESF, MAX_POS)
+		ReDim Data(n).bar_pla(A_BAR_PLA)
+		ReDim Data(n).kei_mat(A_KEI_MAT)
 		
 	End Sub
 
@@ -788,7 +788,7 @@ Partial Public Class frmMain
 
             ' This must equal the ID FileToData compares against, or the file is rejected on
             ' loading.
-            Data_No = GetDataID(1, 13)
+            Data_No = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, Data_No, -1)  '1994/07/09
             Data_No = 0
             FilePut(1, Data_No, -1)  '1994/07/09
@@ -847,7 +847,7 @@ Partial Public Class frmMain
             FileGet(1, dim_data, -1)  ' 添字の次元
             FileGet(1, Data_No, -1)  '1994/07/09
 
-            If Data_No = GetDataID(1, 13) Then
+            If Data_No = GetDataID(JOB_ID1, JOB_ID2) Then
                 '新しいセル生成
                 FileGet(1, Data_No, -1)  '1994/07/09
                 FileGet(1, Data_No, -1)  '1994/07/09

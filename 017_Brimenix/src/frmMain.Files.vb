@@ -371,7 +371,7 @@ Partial Public Class frmMain
     Private Sub SetDefault()
         Dim i As Integer
 
-        For i = 0 To 17
+        For i = 0 To A_DATF
             datf(i) = 0
         Next
 
@@ -381,15 +381,15 @@ Partial Public Class frmMain
         datf(13) = 40
         datf(14) = 21
 
-        For i = 0 To 5
+        For i = 0 To A_DATI
             dati(i) = 0
         Next
 
-        For i = 0 To 7
+        For i = 0 To A_OPT1
             opt1(i) = 0
         Next
 
-        For i = 0 To 27
+        For i = 0 To A_OPT2
             opt2(i) = 0
         Next
 
@@ -601,12 +601,12 @@ Partial Public Class frmMain
         Dim i As Integer
 
         ' The dialog works on a copy, so kei_mat changes only when the dialog closes with OK.
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             f.m_BarMat(i) = kei_mat(i)
         Next
 
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            For i = 0 To 10
+            For i = 0 To A_KEI_MAT
                 kei_mat(i) = f.m_BarMat(i)
             Next
         End If
