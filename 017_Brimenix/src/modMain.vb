@@ -144,18 +144,18 @@ Module modMain
             ' depth.
             d = bar_ft(kei_mat(dati(1)), 0)
             resf(0, 2) = datf(8) * mj * qw(3) * qw(3) / 2.0#
-            resf(0, 2) += datf(A_KEI_MAT) * mj * qw(3)
+            resf(0, 2) += datf(10) * mj * qw(3)
             resf(0, 2) *= datf(11)
             ' The lever arm is 7/8 of the depth. With the depth in metres, the factor 1000 turns
             ' kN·m into mm² of steel. The landing loop below uses 1 000 000 because its depth is
             ' in mm.
             resf(1, 2) = resf(0, 2) * 1000.0# / (d * qw(5) * 7.0# / 8.0#)
             resf(2, 2) = datf(8) * mj * qw(3)
-            resf(2, 2) += datf(A_KEI_MAT) * mj
+            resf(2, 2) += datf(10) * mj
             resf(2, 2) *= datf(11)
-            ' JOB_ID2 is 13, so this stores the flight's effective depth in mm in datf(13). For
-            ' cases 0, 1 and 5 PrintData prints this value instead of t − dt.
-            datf(JOB_ID2) = 1000.0# * qw(5)
+            ' This stores the flight's effective depth in mm in datf(13). For cases 0, 1 and 5
+            ' PrintData prints this value instead of t − dt.
+            datf(13) = 1000.0# * qw(5)
         ElseIf nn = 2 Then
             '
             If datf(2) > datf(0) Then
@@ -428,10 +428,10 @@ Module modMain
         '
         str(0) = "w = " & datf(8).ToString("###0.0") & "kN/m2"
         If dati(2) = 0 Or dati(2) = 1 Or dati(2) = 5 Then
-            If datf(A_KEI_MAT) > 0.001 Then
-                str(0) &= ", p = " & datf(A_KEI_MAT).ToString("###0.0") & "kN/m"
+            If datf(10) > 0.001 Then
+                str(0) &= ", p = " & datf(10).ToString("###0.0") & "kN/m"
             End If
-            str(1) = datf(JOB_ID2).ToString("###0")
+            str(1) = datf(13).ToString("###0")
         Else
             str(1) = (datf(6) - datf(7)).ToString("###0")
         End If
@@ -717,7 +717,7 @@ l3:         we += w5 / wa
         PutElement(sw, "dt", "", datf(7).ToString("#####0"), 1, 0)
         PutElement(sw, "w1", "", datf(8).ToString("###0.0"), 1, 0)
         PutElement(sw, "w2", "", datf(9).ToString("###0.0"), 1, 0)
-        PutElement(sw, "p", "", datf(A_KEI_MAT).ToString("####0.0"), 1, 0)
+        PutElement(sw, "p", "", datf(10).ToString("####0.0"), 1, 0)
         '
         tmp = MakeStrProp("Y0", CStr(opt1(0))) + MakeStrProp("X1", CStr(opt1(1)))
         PutElement(sw, "拘束条件", tmp, "", 1, 0)
@@ -871,7 +871,7 @@ l3:         we += w5 / wa
                         Case "w2"
                             datf(9) = StrToFloat(s2)
                         Case "p"
-                            datf(A_KEI_MAT) = StrToFloat(s2)
+                            datf(10) = StrToFloat(s2)
                         Case "固定度"
                             datf(12) = StrToFloat(s2)
                         Case "段床の応力割増し"
