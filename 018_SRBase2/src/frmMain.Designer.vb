@@ -499,7 +499,7 @@ Partial Class frmMain
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnOpen, Me.btnSave, Me.btnPrint, Me.btnPreview, Me.btnDuplicate, Me.ToolStripSeparator3, Me.lblThisData, Me.cboTitle, Me.lblDataNum, Me.btnBefore, Me.btnNext, Me.btnNewData, Me.btnPutData, Me.btnCalc})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(732, A_LBL_RESF)
+        Me.ToolStrip1.Size = New System.Drawing.Size(732, 27)
         Me.ToolStrip1.TabIndex = 5
         Me.ToolStrip1.Text = "ToolStrip1"
         '
@@ -556,7 +556,7 @@ Partial Class frmMain
         'ToolStripSeparator3
         '
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
-        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, A_LBL_RESF)
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 27)
         '
         'lblThisData
         '
@@ -573,7 +573,7 @@ Partial Class frmMain
         Me.cboTitle.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.cboTitle.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboTitle.Name = "cboTitle"
-        Me.cboTitle.Size = New System.Drawing.Size(220, A_LBL_RESF)
+        Me.cboTitle.Size = New System.Drawing.Size(220, 27)
         Me.cboTitle.ToolTipText = "現在表示しているデータ"
         '
         'lblDataNum
@@ -893,7 +893,7 @@ Partial Class frmMain
         Me.Label35.ForeColor = System.Drawing.Color.Gray
         Me.Label35.Location = New System.Drawing.Point(92, 48)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label35.Size = New System.Drawing.Size(19, 12)
         Me.Label35.TabIndex = 170
         Me.Label35.Text = "kN"
         '
@@ -938,7 +938,7 @@ Partial Class frmMain
         Me.Label40.ForeColor = System.Drawing.Color.Gray
         Me.Label40.Location = New System.Drawing.Point(92, 168)
         Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label40.Size = New System.Drawing.Size(19, 12)
         Me.Label40.TabIndex = 170
         Me.Label40.Text = "kN"
         '
@@ -949,7 +949,7 @@ Partial Class frmMain
         Me.Label39.ForeColor = System.Drawing.Color.Gray
         Me.Label39.Location = New System.Drawing.Point(92, 148)
         Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label39.Size = New System.Drawing.Size(19, 12)
         Me.Label39.TabIndex = 170
         Me.Label39.Text = "kN"
         '
@@ -960,7 +960,7 @@ Partial Class frmMain
         Me.Label37.ForeColor = System.Drawing.Color.Gray
         Me.Label37.Location = New System.Drawing.Point(92, 128)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label37.Size = New System.Drawing.Size(19, 12)
         Me.Label37.TabIndex = 170
         Me.Label37.Text = "kN"
         '
@@ -971,7 +971,7 @@ Partial Class frmMain
         Me.Label28.ForeColor = System.Drawing.Color.Gray
         Me.Label28.Location = New System.Drawing.Point(92, 28)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label28.Size = New System.Drawing.Size(19, 12)
         Me.Label28.TabIndex = 170
         Me.Label28.Text = "kN"
         '
@@ -1771,7 +1771,7 @@ Partial Class frmMain
         Me.Label24.ForeColor = System.Drawing.Color.Gray
         Me.Label24.Location = New System.Drawing.Point(76, 120)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label24.Size = New System.Drawing.Size(19, 12)
         Me.Label24.TabIndex = 9
         Me.Label24.Text = "kN"
         '
@@ -1866,7 +1866,7 @@ Partial Class frmMain
         Me.txtDatf11.Location = New System.Drawing.Point(112, 88)
         Me.txtDatf11.Name = "txtDatf11"
         Me.txtDatf11.Size = New System.Drawing.Size(52, 22)
-        Me.txtDatf11.TabIndex = A_LBL_RESF
+        Me.txtDatf11.TabIndex = 27
         Me.txtDatf11.Text = "Datf1"
         Me.txtDatf11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -2040,7 +2040,7 @@ Partial Class frmMain
         Me.Label7.ForeColor = System.Drawing.Color.Gray
         Me.Label7.Location = New System.Drawing.Point(76, 148)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label7.Size = New System.Drawing.Size(19, 12)
         Me.Label7.TabIndex = 11
         Me.Label7.Text = "kN"
         '
@@ -2146,8 +2146,8 @@ Partial Class frmMain
         Me.Label22.ForeColor = System.Drawing.Color.Gray
         Me.Label22.Location = New System.Drawing.Point(76, 260)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(MAX_DATF, 12)
-        Me.Label22.TabIndex = MAX_DATF
+        Me.Label22.Size = New System.Drawing.Size(19, 12)
+        Me.Label22.TabIndex = 19
         Me.Label22.Text = "kN"
         '
         'lblDatf2
@@ -2186,7 +2186,7 @@ Partial Class frmMain
         Me.Label8.ForeColor = System.Drawing.Color.Gray
         Me.Label8.Location = New System.Drawing.Point(76, 232)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label8.Size = New System.Drawing.Size(19, 12)
         Me.Label8.TabIndex = 17
         Me.Label8.Text = "kN"
         '
@@ -2988,7 +2988,7 @@ Partial Class frmMain
         Me.LabelMM1.Location = New System.Drawing.Point(400, 168)
         Me.LabelMM1.Name = "LabelMM1"
         Me.LabelMM1.Size = New System.Drawing.Size(23, 12)
-        Me.LabelMM1.TabIndex = A_LBL_RESF
+        Me.LabelMM1.TabIndex = 27
         Me.LabelMM1.Text = "mm"
         '
         'LabelX13
@@ -3068,7 +3068,7 @@ Partial Class frmMain
         Me.LabelSize1.Location = New System.Drawing.Point(108, 168)
         Me.LabelSize1.Name = "LabelSize1"
         Me.LabelSize1.Size = New System.Drawing.Size(31, 12)
-        Me.LabelSize1.TabIndex = MAX_DATF
+        Me.LabelSize1.TabIndex = 19
         Me.LabelSize1.Text = "BH -"
         '
         'cboShape1

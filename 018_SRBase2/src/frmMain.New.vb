@@ -21,19 +21,19 @@ Public Partial Class frmMain
     Private m_dsp(A_LBL_RESF) As String
     Private dsp_flag(A_LBL_RESF) As Integer
     ''' <summary>
-    ''' Read as pairs. The constants here are values, so changing MAX_DATF or A_LBL_RESF changes
-    ''' these entries. First values stay within 0..MAX_DATF and second values within 0..A_LBL_RESF.
+    ''' The datf1 index of each box txtDatf(0..MAX_DATF), in box order: ControlToData and ShowData
+    ''' map box i to datf1(datf_ind(i)).
     ''' </summary>
     Private datf_ind() As Integer =
                 {0, 1,
                 14, 15,
                 3, 17,
                 4, 18,
-                5, MAX_DATF,
+                5, 19,
                 6, 20,
                 7, 21,
                 8, 22,
-                13, A_LBL_RESF,
+                13, 27,
                 11, 25}
 
     Public Sub New()
