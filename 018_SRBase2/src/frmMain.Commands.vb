@@ -103,7 +103,7 @@ Partial Public Class frmMain
             If ShowConfirm(3) = 1 Then
                 ' Entries that are kept go out to a temporary file and come back packed into
                 ' Data(0) onwards.
-                Dim fname As String = GetTempFile(3, 4)
+                Dim fname As String = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, fname, OpenMode.Binary, OpenAccess.Write)
                 Dim cnt As Integer = 0
                 For i = 0 To Counter - 1
@@ -164,7 +164,7 @@ Partial Public Class frmMain
         Next i
 
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim fname As String = GetTempFile(3, 4)
+            Dim fname As String = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, fname, OpenMode.Binary, OpenAccess.Write)
             For i = 1 To Counter
                 ' m_Sort(1 to Counter) holds one-based old positions; with {3,1,2}, Data(2) comes

@@ -114,8 +114,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf7, "長期の軸力")
         ToolTip1.SetToolTip(lblDatf8, "地震時の軸力")
 
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 3, 4)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 3, 4)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         pr_caption = XML_ROOT
         PanelResult.BackColor = GetBackColor()
@@ -579,8 +579,7 @@ Partial Public Class frmMain
     '***********************************************************************
     Private Sub SetControl()
 
-        ' enb has entries 0 to 19, so MAX_DATF must not exceed 19.
-        Dim enb(19) As Boolean
+        Dim enb(MAX_DATF) As Boolean
         Dim i, j As Integer
         Dim bol As Boolean
         Dim nType As Integer

@@ -36,7 +36,7 @@ Partial Public Class frmMain
             ' 4 Shorts (the upper index of Data, the data ID, 0, 0), then every slot of Data.
             nCount = UBound(Data)
             FilePut(1, nCount)
-            nCode = GetDataID(3, 4)
+            nCode = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCode)
             nCode = 0
             FilePut(1, nCode)
@@ -78,7 +78,7 @@ Partial Public Class frmMain
             FileGet(1, nCount)
             FileGet(1, nCode)
 
-            If nCode = GetDataID(3, 4) Then
+            If nCode = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, nCode)
                 FileGet(1, nCode)
                 Counter = nCount

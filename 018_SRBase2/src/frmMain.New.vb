@@ -12,7 +12,7 @@ Public Partial Class frmMain
     ''' </summary>
     Private lblResf(A_LBL_RESF) As Label
     Private txtDatf(MAX_DATF) As TextBox
-    Private txtDati(5) As NumericUpDown
+    Private txtDati(MAX_DATI) As NumericUpDown
     Private txtDatf2(1, 3) As TextBox
     Private txtDatf3(5) As TextBox
     Private txtSvf(4) As TextBox
