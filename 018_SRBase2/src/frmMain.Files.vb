@@ -337,7 +337,7 @@ Partial Public Class frmMain
     Private Function PrintControl(ByVal g As Graphics) As Integer
         Dim i, k As Integer
         Dim ld As Integer = 0
-        Dim give_up As Integer = 0
+        Dim i_col As Integer = 0
         Dim pn As Integer = pr_page_count
 
         cur_x = origin_x
@@ -356,13 +356,13 @@ Partial Public Class frmMain
                     ld = ld + 1
                     If i < k And ld = pr_yn Then
                         ld = 0
-                        If (pr_xn = 1 Or give_up = 1) Then
+                        If (pr_xn = 1 Or i_col = 1) Then
                             Return i + 1
                         Else
-                            give_up = 1
+                            i_col = 1
                         End If
                     End If
-                    SetPrnInfo(give_up, ld)
+                    SetPrnInfo(i_col, ld)
                 End If
             End If
         Next
