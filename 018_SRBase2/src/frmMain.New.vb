@@ -8,7 +8,7 @@ Public Partial Class frmMain
 
     Dim CurData As Integer = 1
     ''' <summary>
-    ''' VB bounds are top indices, so &amp;H1B gives 28 slots, 0 to 27.
+    ''' VB bounds are top indices, so A_LBL_RESF (27) gives 28 slots, 0 to 27.
     ''' </summary>
     Private lblResf(A_LBL_RESF) As Label
     Private txtDatf(MAX_DATF) As TextBox
