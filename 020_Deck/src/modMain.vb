@@ -353,11 +353,10 @@ Module modMain
 		' 1 kN·m over 1 cm3 is 1000 N/mm2.
 		resf(20) = 1000 * Mu / ze
 		
-		' resf(A_DATF) is slot 21 of resf, holding the allowable concrete tension 0.62·√Fc in
-		' N/mm2; Fc=21 gives 2.84. Changing A_DATF moves this slot.
-		resf(A_DATF) = 0.62 * Math.Sqrt(datf(11))
+		' resf(21) holds the allowable concrete tension 0.62·√Fc in N/mm2; Fc=21 gives 2.84.
+		resf(21) = 0.62 * Math.Sqrt(datf(11))
 		
-		resf(7) = resf(20) / resf(A_DATF)
+		resf(7) = resf(20) / resf(21)
 		
 		resf(12) = S
 		resf(16) = Mu
@@ -504,9 +503,9 @@ Module modMain
 		
 		resf(20) = 1000 * Mu / ze
 		
-		resf(A_DATF) = 0.62 * Math.Sqrt(datf(11))
+		resf(21) = 0.62 * Math.Sqrt(datf(11))
 		
-		resf(7) = resf(20) / resf(A_DATF)
+		resf(7) = resf(20) / resf(21)
 		
 		resf(12) = S
 		resf(16) = Mu
@@ -675,13 +674,13 @@ Module modMain
 
             s(1) = "→ σt = " & resf(20).ToString("##0.00") & "N/mm2"
 
-            If (resf(20) > resf(A_DATF)) Then
+            If (resf(20) > resf(21)) Then
                 s(1) = s(1) & " > "
             Else
                 s(1) = s(1) & " < "
             End If
 
-            s(1) = s(1) & resf(A_DATF).ToString("##0.00")
+            s(1) = s(1) & resf(21).ToString("##0.00")
 
             s(2) = " ( Z = " & resf(19).ToString("####0") & "cm3 )"
 
@@ -994,7 +993,7 @@ Module modMain
                 Call PutElement(sw, "w", "", resf(12).ToString("###0.00"), 2, 0)
                 Call PutElement(sw, "M", "", resf(16).ToString("###0.00"), 2, 0)
                 Call PutElement(sw, "Z", "", resf(19).ToString("####0.0"), 2, 0)
-                Call PutElement(sw, "検定比", "", (resf(20) / resf(A_DATF)).ToString("###0.00"), 2, 0)
+                Call PutElement(sw, "検定比", "", (resf(20) / resf(21)).ToString("###0.00"), 2, 0)
             Else
                 Call PutElement(sw, "M", "", resf(16).ToString("###0.00"), 2, 0)
                 Call PutElement(sw, "Z", "", resf(18).ToString("####0.0"), 2, 0)
