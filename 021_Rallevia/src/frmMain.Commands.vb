@@ -273,7 +273,7 @@ Partial Public Class frmMain
                 ' bar_pla(9) into svi1(5).
                 calcf.svi1(i * 3 + j) = bar_pla(j * 4 + i)
             Next j
-            calcf.svf1(i) = 0.01 * CDbl(res2(1, i))
+            calcf.svf1(i) = 0.01 * res2(1, i)
             calcf.svf2(i) = res2(3, i)
             calcf.svf3(i) = res2(5, i)
         Next i

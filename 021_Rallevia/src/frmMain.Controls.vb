@@ -318,37 +318,37 @@ Partial Public Class frmMain
 	Private Sub ControlToData()
 		Dim alpha As Integer
 		
-		datf(0) = StrToFloat(CStr(txtDatf0.Text))
-		datf(1) = StrToFloat(CStr(txtDatf1.Text))
-		datf(2) = StrToFloat(CStr(txtDatf2.Text))
-		datf(3) = StrToFloat(CStr(txtDatf3.Text))
-		datf(4) = StrToFloat(CStr(txtDatf4.Text))
-		datf(5) = StrToFloat(CStr(txtDatf5.Text))
-		datf(6) = StrToFloat(CStr(txtDatf6.Text))
-		datf(7) = StrToFloat(CStr(txtDatf7.Text))
-		datf(8) = StrToFloat(CStr(txtDatf8.Text))
-		datf(9) = StrToFloat(CStr(txtDatf9.Text))
-		datf(10) = StrToFloat(CStr(txtDatf10.Text))
-		datf(11) = StrToFloat(CStr(txtDatf11.Text))
-		datf(12) = StrToFloat(CStr(txtDatf12.Text))
-        datf(13) = StrToFloat(CStr(txtDatf13.Text))
-        datf(14) = StrToFloat(CStr(txtDatf14.Text))
-        datf(15) = StrToFloat(CStr(txtDatf15.Text))
-        datf(16) = StrToFloat(CStr(txtDatf16.Text))
-        datf(17) = StrToFloat(CStr(txtDatf17.Text))
-        datf(18) = StrToFloat(CStr(txtDatf18.Text))
+		datf(0) = StrToFloat(txtDatf0.Text)
+		datf(1) = StrToFloat(txtDatf1.Text)
+		datf(2) = StrToFloat(txtDatf2.Text)
+		datf(3) = StrToFloat(txtDatf3.Text)
+		datf(4) = StrToFloat(txtDatf4.Text)
+		datf(5) = StrToFloat(txtDatf5.Text)
+		datf(6) = StrToFloat(txtDatf6.Text)
+		datf(7) = StrToFloat(txtDatf7.Text)
+		datf(8) = StrToFloat(txtDatf8.Text)
+		datf(9) = StrToFloat(txtDatf9.Text)
+		datf(10) = StrToFloat(txtDatf10.Text)
+		datf(11) = StrToFloat(txtDatf11.Text)
+		datf(12) = StrToFloat(txtDatf12.Text)
+        datf(13) = StrToFloat(txtDatf13.Text)
+        datf(14) = StrToFloat(txtDatf14.Text)
+        datf(15) = StrToFloat(txtDatf15.Text)
+        datf(16) = StrToFloat(txtDatf16.Text)
+        datf(17) = StrToFloat(txtDatf17.Text)
+        datf(18) = StrToFloat(txtDatf18.Text)
         ' From here the mapping shifts. Strength and unit weight go to datf(19) and datf(20), and
         ' txtDatf19 to txtDatf26 go to datf(21) to datf(28). ShowData must mirror this.
-        datf(19) = StrToFloat(CStr(txtFc.Text))
-        datf(20) = StrToFloat(CStr(txtGamma.Text))
-        datf(21) = StrToFloat(CStr(txtDatf19.Text))
-        datf(22) = StrToFloat(CStr(txtDatf20.Text))
-        datf(23) = StrToFloat(CStr(txtDatf21.Text))
-        datf(24) = StrToFloat(CStr(txtDatf22.Text))
-        datf(25) = StrToFloat(CStr(txtDatf23.Text))
-        datf(26) = StrToFloat(CStr(txtDatf24.Text))
-		datf(27) = StrToFloat(CStr(txtDatf25.Text))
-        datf(28) = StrToFloat(CStr(txtDatf26.Text))
+        datf(19) = StrToFloat(txtFc.Text)
+        datf(20) = StrToFloat(txtGamma.Text)
+        datf(21) = StrToFloat(txtDatf19.Text)
+        datf(22) = StrToFloat(txtDatf20.Text)
+        datf(23) = StrToFloat(txtDatf21.Text)
+        datf(24) = StrToFloat(txtDatf22.Text)
+        datf(25) = StrToFloat(txtDatf23.Text)
+        datf(26) = StrToFloat(txtDatf24.Text)
+		datf(27) = StrToFloat(txtDatf25.Text)
+        datf(28) = StrToFloat(txtDatf26.Text)
 
         If radStyle0.Checked = True Then
             opt(14) = 0
@@ -377,7 +377,7 @@ Partial Public Class frmMain
             End If
         Next
 		
-		title = CStr(txtTitle.Text)
+		title = txtTitle.Text
 		' An empty title is stored as TITLE_NONE, never as "".
 		If title = "" Then
             title = TITLE_NONE
