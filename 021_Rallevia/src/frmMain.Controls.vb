@@ -812,8 +812,7 @@ Partial Public Class frmMain
             Next
         Next
 
-        ' Data(n).bar_pla is dimensioned 0 to 11, so PITCH_AUTO must not exceed 11.
-        For i = 0 To PITCH_AUTO
+        For i = 0 To A_BAR_PLA
             Data(n).bar_pla(i) = bar_pla(i)
         Next
 
@@ -864,7 +863,7 @@ Partial Public Class frmMain
             Next
         Next
 
-        For i = 0 To PITCH_AUTO
+        For i = 0 To A_BAR_PLA
             bar_pla(i) = Data(n).bar_pla(i)
         Next
 
