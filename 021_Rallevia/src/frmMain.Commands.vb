@@ -751,7 +751,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        tempname = GetTempFile(1, 14)
+        tempname = GetTempFile(JOB_ID1, JOB_ID2)
         FileOpen(1, tempname, OpenMode.Binary, OpenAccess.Write)
         count = 0
         ' m_Select(i) = 0 marks a case to keep, and kept cases are written in their original
@@ -818,7 +818,7 @@ Partial Public Class frmMain
         End If
         ' The reordered records go through a temporary file because writing straight back into
         ' Data would overwrite cases not yet copied.
-        tempname = GetTempFile(1, 14)
+        tempname = GetTempFile(JOB_ID1, JOB_ID2)
         FileOpen(1, tempname, OpenMode.Binary, OpenAccess.Write)
         For i = 1 To Counter
             ' m_Sort is read from index 1 and holds 1-based original positions, so m_Sort(i) - 1

@@ -168,8 +168,8 @@ Partial Public Class frmMain
 
         ToolTip1.SetToolTip(LabelSigma, "最大接地圧")
 
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 14)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 14)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         pr_caption = XML_ROOT
         pic_scale = 1
@@ -784,30 +784,30 @@ Partial Public Class frmMain
 		End If
 		Data(n).title = title
 
-        For i = 0 To 30
+        For i = 0 To A_DATF
             points = points + CompareFloat(Data(n).datf(i), datf(i))
         Next
 
-        For i = 0 To 21
+        For i = 0 To A_OPT
             points = points + CompareInt(Data(n).opt(i), opt(i))
         Next
 
-        For i = 0 To 40
+        For i = 0 To A_RES13
             Data(n).res1(i) = res1(i)
         Next
 
-        For i = 0 To 5
-            For j = 0 To 3
+        For i = 0 To A_RES24
+            For j = 0 To MAX_POS
                 Data(n).res2(i, j) = res2(i, j)
             Next
         Next
 
-        For i = 0 To 40
+        For i = 0 To A_RES13
             Data(n).res3(i) = res3(i)
         Next
 
-        For i = 0 To 5
-            For j = 0 To 3
+        For i = 0 To A_RES24
+            For j = 0 To MAX_POS
                 Data(n).res4(i, j) = res4(i, j)
             Next
         Next
@@ -816,7 +816,7 @@ Partial Public Class frmMain
             Data(n).bar_pla(i) = bar_pla(i)
         Next
 
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             points = points + CompareInt(Data(n).kei_mat(i), kei_mat(i))
         Next
 
@@ -835,30 +835,30 @@ Partial Public Class frmMain
 
 		title = Data(n).title
 
-		For i = 0 To 30
+		For i = 0 To A_DATF
 			datf(i) = Data(n).datf(i)
 		Next 
 		
-		For i = 0 To 21
+		For i = 0 To A_OPT
 			opt(i) = Data(n).opt(i)
 		Next 
 
-        For i = 0 To 40
+        For i = 0 To A_RES13
             res1(i) = Data(n).res1(i)
         Next
 
-        For i = 0 To 5
-            For j = 0 To 3
+        For i = 0 To A_RES24
+            For j = 0 To MAX_POS
                 res2(i, j) = Data(n).res2(i, j)
             Next
         Next
 
-        For i = 0 To 40
+        For i = 0 To A_RES13
             res3(i) = Data(n).res3(i)
         Next
 
-        For i = 0 To 5
-            For j = 0 To 3
+        For i = 0 To A_RES24
+            For j = 0 To MAX_POS
                 res4(i, j) = Data(n).res4(i, j)
             Next
         Next
@@ -867,7 +867,7 @@ Partial Public Class frmMain
             bar_pla(i) = Data(n).bar_pla(i)
         Next
 
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             kei_mat(i) = Data(n).kei_mat(i)
         Next
 
@@ -879,14 +879,14 @@ Partial Public Class frmMain
         ' Preserve keeps the earlier cases, but the member arrays of Data(n) are reset. Their
         ' bounds must match the loops in PutOneData and GetOneData.
         ReDim Preserve Data(n)
-        ReDim Data(n).datf(30)
-        ReDim Data(n).opt(21)
-        ReDim Data(n).res1(40)
-        ReDim Data(n).res2(5, 3)
-        ReDim Data(n).res3(40)
-        ReDim Data(n).res4(5, 3)
-        ReDim Data(n).bar_pla(11)
-        ReDim Data(n).kei_mat(10)
+        ReDim Data(n).datf(A_DATF)
+        ReDim Data(n).opt(A_OPT)
+        ReDim Data(n).res1(A_RES13)
+        ReDim Data(n).res2(A_RES24, MAX_POS)
+        ReDim Data(n).res3(A_RES13)
+        ReDim Data(n).res4(A_RES24, MAX_POS)
+        ReDim Data(n).bar_pla(A_BAR_PLA)
+        ReDim Data(n).kei_mat(A_KEI_MAT)
 
     End Sub
 	

@@ -128,7 +128,7 @@ Partial Public Class frmMain
             FilePut(1, i2)
 
             'データIDを書き込む
-            i2 = RCS8.GetDataID(1, 14)
+            i2 = RCS8.GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, i2)
 
             '保留
@@ -188,7 +188,7 @@ Partial Public Class frmMain
             'データIDを読み込む
             FileGet(1, idat2)
 
-            If idat2 = RCS8.GetDataID(1, 14) Then
+            If idat2 = RCS8.GetDataID(JOB_ID1, JOB_ID2) Then
 
                 '保留を読み飛ばす
                 FileGet(1, idat2)
@@ -218,7 +218,7 @@ Partial Public Class frmMain
                     Return 0
                 End If
 
-            ElseIf idat2 = RCS8.GetDataID(1, 14) + 100 Then '新しいフォーマット
+            ElseIf idat2 = RCS8.GetDataID(JOB_ID1, JOB_ID2) + 100 Then '新しいフォーマット
                 FileClose(1)
                 If NewFileToData(aPath) > 0 Then
                     DataChanged = 0

@@ -47,14 +47,14 @@ Module modMain
     ''' bearing fe, 19 Fc, 20 concrete γ, 21 seismic coefficient, 22–24 shear key L, φ, c, 25/26
     ''' front soil γ, φ, 27 H0 (m), 28 additional weight.
     ''' </summary>
-    Public datf(30) As Double       '入力データ
+    Public datf(A_DATF) As Double       '入力データ
     ''' <summary>
     ''' Index layout: 3i to 3i + 2 are mode, kei index and pitch index for position i (0–3). 12
     ''' earth-pressure method, 13 front soil weight, 14 wall type, 15 seismic case, 16 shear key, 17
     ''' front passive pressure, 18 nonzero skips deriving the load angle, 19 material code of the
     ''' smallest diameter.
     ''' </summary>
-    Public opt(21) As Integer       '選択データ
+    Public opt(A_OPT) As Integer       '選択データ
     ''' <summary>
     ''' Index layout: 0 stability ka, 1–3 W1–W3, 4 ΣV, 5 PH, 6 PH' or PE, 7 ΣH, 8 Mt, 9 Mr, 10
     ''' overturning factor, 11 sliding factor, 12 d, 13 e, 14/15 toe/heel pressure, 16 pressure
@@ -62,19 +62,19 @@ Module modMain
     ''' 25 e/L, 26 W4, 27 its arm, 28 passive resistance, 29/30 key resistances, 31 stem ka, 32 load
     ''' angle, 33 wedge angle, 34 σmax, 35/36 τmax stem/slab, 37 allowable τ.
     ''' </summary>
-    Public res1(40) As Double       '常時に関する計算結果
+    Public res1(A_RES13) As Double       '常時に関する計算結果
     ''' <summary>
     ''' Rows: 0 M, 1 at, 2 Q, 4 τ, 5 check ratio. Columns: 0 stem base, 1 stem middle, 2 toe, 3
     ''' heel.
     ''' </summary>
-    Public res2(5, 3) As Double     '常時に関する応力計算結果
-    Public res3(40) As Double       '地震時に関する計算結果
-    Public res4(5, 3) As Double     '地震時に関する応力計算結果
+    Public res2(A_RES24, MAX_POS) As Double     '常時に関する応力計算結果
+    Public res3(A_RES13) As Double       '地震時に関する計算結果
+    Public res4(A_RES24, MAX_POS) As Double     '地震時に関する応力計算結果
     ''' <summary>
     ''' Layout as set in CalcMat: 0–3 mode (−1 when no pitch fits), 4–7 kei index, 8–11 pitch index.
     ''' </summary>
-    Public bar_pla(11) As Integer   '最終的な配筋結果
-    Public kei_mat(10) As Integer   '鉄筋材料の区分コード
+    Public bar_pla(A_BAR_PLA) As Integer   '最終的な配筋結果
+    Public kei_mat(A_KEI_MAT) As Integer   '鉄筋材料の区分コード
     Public title As String          'タイトル
     ''' <summary>
     ''' Error code of the last DoCalc: −1 before the first run, 0 when no check failed.
