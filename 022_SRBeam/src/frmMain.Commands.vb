@@ -781,7 +781,7 @@ Partial Public Class frmMain
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Cases are removed only when ShowConfirm(3) returns 1.
             If RCS8.ShowConfirm(3) = 1 Then
-                fn = RCS8.GetTempFile(3, 1)
+                fn = RCS8.GetTempFile(JOB_ID1, JOB_ID2)
 
                 FileOpen(1, fn, OpenMode.Binary, OpenAccess.Write)
 
@@ -854,7 +854,7 @@ Partial Public Class frmMain
 
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            fn = RCS8.GetTempFile(3, 1)
+            fn = RCS8.GetTempFile(JOB_ID1, JOB_ID2)
 
             ' Records are moved through a binary file instead of being assigned to one another.
             ' Assigning a structure copies its array references, so two entries would end up

@@ -184,8 +184,8 @@ Partial Public Class frmMain
 		cboTanbu1.Items.Add("先")
 		
 		'ファイルダイアログを設定
-		OpenFileDialog1.Filter = GetFilter(XML_ROOT, 3, 1)
-		SaveFileDialog1.Filter = GetFilter(XML_ROOT, 3, 1)
+		OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+		SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 		
 		pr_caption = XML_ROOT
 		

@@ -405,7 +405,7 @@ Partial Public Class frmMain
             s = UBound(Data)
             FilePut(1, s)
             'データ区分保存
-            s = GetDataID(3, 1)
+            s = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, s)
             'データ形式(ダミー)保存
             s = 0
@@ -457,7 +457,7 @@ Partial Public Class frmMain
             FileGet(1, s)
             FileGet(1, oftype)
 
-            If oftype = GetDataID(3, 1) Then
+            If oftype = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, oftype)  'データ形式(ダミー)は読み飛ばし
                 FileGet(1, oftype)  'ダミー2つ目   (データ数以降のデータ個数    (大梁はゼロ))
                 Counter = s

@@ -3,14 +3,14 @@ Partial Public Class frmMain
 
     Dim CurData As Integer = 1
 
-    Dim lblResf(64) As Label
+    Dim lblResf(A_LBL_RESF) As Label
     Dim txtDatf(MAX_DATF) As TextBox
     Dim txtDati(MAX_DATI) As NumericUpDown
     Dim txtDatf2(2, 3) As TextBox
     Dim cboShape(2) As ComboBox
     Dim cboMemb(2) As ComboBox
-    Dim m_dsp(64) As String
-    Dim dsp_flag(64) As Integer
+    Dim m_dsp(A_LBL_RESF) As String
+    Dim dsp_flag(A_LBL_RESF) As Integer
     ''' <summary>
     ''' Has 20 entries, the same count as txtDatf; keep the two in step.
     ''' </summary>
