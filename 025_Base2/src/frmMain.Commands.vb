@@ -488,7 +488,7 @@ Partial Public Class frmMain
                 ' Kept cases, those where m_Select(i) = 0, are written to a temp binary file in
                 ' order and read back into positions 0 to j - 1, which closes the gaps left by
                 ' deleted cases.
-                tmp = GetTempFile(1, 11)
+                tmp = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, tmp, OpenMode.Binary, OpenAccess.Write)
                 j = 0
                 For i = 0 To Counter - 1
@@ -548,7 +548,7 @@ Partial Public Class frmMain
             ' m_Sort(i), for i from 1 to Counter, holds the 1-based old position of the case that
             ' goes to new position i. Example: m_Sort = (_, 3, 1, 2) gives Data(2), Data(0),
             ' Data(1).
-            tmp = GetTempFile(1, 11)
+            tmp = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, tmp, OpenMode.Binary, OpenAccess.Write)
             For i = 1 To Counter
                 FilePut(1, Data(dlg.m_Sort(i) - 1))

@@ -216,17 +216,17 @@ Partial Public Class frmMain
         End If
         Data(n).title = title
 
-        For i = 0 To 18
+        For i = 0 To A_DATF
             k = k + CompareFloat(Data(n).datf(i), datf(i))
         Next i
-        For i = 0 To 1
+        For i = 0 To A_DATI1
             k = k + CompareFloat(Data(n).dati1(i), dati1(i))
         Next i
-        For i = 0 To 15
+        For i = 0 To A_DATI2
             k = k + CompareFloat(Data(n).dati2(i), dati2(i))
         Next i
         For i = 0 To 1
-            For j = 0 To 25
+            For j = 0 To A_RESF
                 ' Results and err_num are copied without adding to k, so a recalculation alone
                 ' does not mark the data as changed.
                 Data(n).resf(i, j) = resf(i, j)
@@ -237,7 +237,7 @@ Partial Public Class frmMain
                 Data(n).resi(i, j) = resi(i, j)
             Next j
         Next i
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             k = k + CompareInt(Data(n).kei_mat(i), kei_mat(i))
         Next i
         Data(n).err_num = err_num
@@ -255,17 +255,17 @@ Partial Public Class frmMain
 
         title = Data(n).title
 
-        For i = 0 To 18
+        For i = 0 To A_DATF
             datf(i) = Data(n).datf(i)
         Next i
-        For i = 0 To 1
+        For i = 0 To A_DATI1
             dati1(i) = Data(n).dati1(i)
         Next i
-        For i = 0 To 15
+        For i = 0 To A_DATI2
             dati2(i) = Data(n).dati2(i)
         Next i
         For i = 0 To 1
-            For j = 0 To 25
+            For j = 0 To A_RESF
                 resf(i, j) = Data(n).resf(i, j)
             Next j
         Next i
@@ -274,7 +274,7 @@ Partial Public Class frmMain
                 resi(i, j) = Data(n).resi(i, j)
             Next j
         Next i
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             kei_mat(i) = Data(n).kei_mat(i)
         Next i
 
@@ -288,12 +288,12 @@ Partial Public Class frmMain
         ' must match the loops in PutOneData, GetOneData and SetDefault (19 datf, 2 dati1, 16
         ' dati2, 2x26 resf, 2x2 resi, 11 kei_mat).
         ReDim Preserve Data(n)
-        ReDim Data(n).datf(18)
-        ReDim Data(n).dati1(1)
-        ReDim Data(n).dati2(15)
-        ReDim Data(n).resf(1, 25)
+        ReDim Data(n).datf(A_DATF)
+        ReDim Data(n).dati1(A_DATI1)
+        ReDim Data(n).dati2(A_DATI2)
+        ReDim Data(n).resf(1, A_RESF)
         ReDim Data(n).resi(1, 1)
-        ReDim Data(n).kei_mat(10)
+        ReDim Data(n).kei_mat(A_KEI_MAT)
 
     End Sub
 
@@ -463,7 +463,7 @@ Partial Public Class frmMain
             fs = UBound(Data)
             FilePut(1, fs)
 
-            fs = GetDataID(1, 11)
+            fs = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, fs)
 
             ' These two reserved Shorts are read back as dummies by FileToData.
@@ -520,7 +520,7 @@ Partial Public Class frmMain
 
             ' The second Short identifies the format: the current ID, the current ID + 100 for the
             ' BinaryReader layout, or one of the legacy IDs.
-            If wk = GetDataID(1, 11) Then
+            If wk = GetDataID(JOB_ID1, JOB_ID2) Then
                 'Data
 
                 FileGet(1, wk)  'dummy
@@ -560,7 +560,7 @@ Partial Public Class frmMain
                 Exit Function
             End If
 
-            If wk = GetDataID(1, 11) + 100 Then
+            If wk = GetDataID(JOB_ID1, JOB_ID2) + 100 Then
                 ReDim tmp(0)
                 tmp(0) = 1
                 FileClose(tmp)

@@ -137,8 +137,8 @@ Partial Public Class frmMain
         Next
 
         'ファイルダイアログのフィルターを設定する
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 11)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 11)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         'キャプションを構成ファイルから取得する
         pr_caption = XML_ROOT

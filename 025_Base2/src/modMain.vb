@@ -32,13 +32,13 @@ Module modMain
     ''' </summary>
     Public bar_ft(,) As Double = New Double(3, 2) {}
 
-    Public datf() As Double = New Double(18) {}
-    Public dati1() As Integer = New Integer(1) {}
-    Public dati2() As Integer = New Integer(15) {}
+    Public datf() As Double = New Double(A_DATF) {}
+    Public dati1() As Integer = New Integer(A_DATI1) {}
+    Public dati2() As Integer = New Integer(A_DATI2) {}
     ''' <summary>
     ''' Row 0 is long-term, row 1 short-term.
     ''' </summary>
-    Public resf(,) As Double = New Double(1, 25) {}
+    Public resf(,) As Double = New Double(1, A_RESF) {}
     Public resi(,) As Integer = New Integer(1, 1) {}
 
     ''' <summary>
