@@ -540,7 +540,7 @@ Partial Public Class frmMain
         End If
 
         ' 一時ファイルの作成
-        FilePath = GetTempFile(2, 1)
+        FilePath = GetTempFile(JOB_ID1, JOB_ID2)
 
         ' 一時ファイルに書き込み
         FileOpen(1, FilePath, OpenMode.Binary, OpenAccess.Write)
@@ -617,7 +617,7 @@ Partial Public Class frmMain
         End If
 
         ' 一時ファイルの作成
-        FilePath = GetTempFile(2, 1)
+        FilePath = GetTempFile(JOB_ID1, JOB_ID2)
 
         ' 一時ファイルに書き込み
         FileOpen(1, FilePath, OpenMode.Binary, OpenAccess.Write)

@@ -46,8 +46,8 @@ Partial Public Class frmMain
     ToolTip1.SetToolTip(LabelT, "コンクリート床の厚さ")
     ToolTip1.SetToolTip(LabelTD, "コンクリート床のかさ上げ高さ")
 
-    OpenFileDialog1.Filter = GetFilter(XML_ROOT, 2, 1)
-    SaveFileDialog1.Filter = GetFilter(XML_ROOT, 2, 1)
+    OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+    SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
     pr_caption = XML_ROOT
 
     PanelResult.BackColor = GetBackColor()

@@ -547,22 +547,22 @@ Set_Membs:
         ' Flag 0 copies the load data of the current case into the __ buffers. Any other flag
         ' copies the buffers back, so a paste repeats the last copy.
         If (nFlag = 0) Then	    'コピー用
-            For i = 0 To 9
+            For i = 0 To A_DATI1
                 __dati1(i) = dati1(i)
             Next i
-            For i = 0 To 2
-                For i1 = 0 To 4
+            For i = 0 To MAX_LOAD
+                For i1 = 0 To A_DATF2
                     __datf2(i, i1) = datf2(i, i1)
                 Next i1
                 __dati2(i) = dati2(i)			'荷重の種別
                 __dat_name(i) = dat_name(i)
             Next i
         Else			'貼り付け用
-            For i = 0 To 9
+            For i = 0 To A_DATI1
                 dati1(i) = __dati1(i)
             Next i
-            For i = 0 To 2
-                For i1 = 0 To 4
+            For i = 0 To MAX_LOAD
+                For i1 = 0 To A_DATF2
                     datf2(i, i1) = __datf2(i, i1)
                 Next i1
                 dati2(i) = __dati2(i)			'荷重の種別
@@ -596,37 +596,37 @@ Set_Membs:
         data(n).title = title
         ' These loop bounds must stay within the array sizes set in InitData. datf1 needs
         ' A_LBL_RESF - 1 to be at least 20.
-        For i = 0 To 20
+        For i = 0 To A_DATF1
             ' In this method, the numeric fields reach data(n) only through CompareFloat and
             ' CompareInt.
             ret += CompareFloat(data(n).datf1(i), datf1(i))
         Next i
-        For i = 0 To 2
-            For i2 = 0 To 4
+        For i = 0 To MAX_LOAD
+            For i2 = 0 To A_DATF2
                 ret += CompareFloat(data(n).datf2(i, i2), datf2(i, i2))
             Next i2
         Next i
-        For i = 0 To 15
+        For i = 0 To A_DATF3
             ret += CompareFloat(data(n).datf3(i), datf3(i))
         Next i
 
-        For i = 0 To 9
+        For i = 0 To A_DATI1
             ret += CompareInt(data(n).dati1(i), dati1(i))
         Next i
-        For i = 0 To 2
+        For i = 0 To MAX_LOAD
             ret += CompareInt(data(n).dati2(i), dati2(i))
         Next i
-        For i = 0 To 38
+        For i = 0 To A_DATI3
             ret += CompareInt(data(n).dati3(i), dati3(i))
         Next i
-        For i = 0 To 4
+        For i = 0 To A_OPT
             ret += CompareInt(data(n).opt(i), opt(i))
         Next i
-        For i = 0 To 2
+        For i = 0 To MAX_LOAD
             If (data(n).dat_name(i) <> dat_name(i)) Then ret += 1
             data(n).dat_name(i) = dat_name(i)		'1999.10.31
         Next i
-        For i = 0 To 39
+        For i = 0 To A_RESF
             data(n).resf(i) = resf(i)
         Next i
         data(n).err_num = err_num
@@ -643,34 +643,34 @@ Set_Membs:
         Dim i As Int32
 
         title = data(n).title
-        For i = 0 To 20
+        For i = 0 To A_DATF1
             datf1(i) = data(n).datf1(i)
         Next i
-        For i = 0 To 2
-            For i2 As Int32 = 0 To 4
+        For i = 0 To MAX_LOAD
+            For i2 As Int32 = 0 To A_DATF2
                 datf2(i, i2) = data(n).datf2(i, i2)
             Next i2
         Next i
-        For i = 0 To 15
+        For i = 0 To A_DATF3
             datf3(i) = data(n).datf3(i)
         Next i
 
-        For i = 0 To 9
+        For i = 0 To A_DATI1
             dati1(i) = data(n).dati1(i)
         Next i
-        For i = 0 To 2
+        For i = 0 To MAX_LOAD
             dati2(i) = data(n).dati2(i)
         Next i
-        For i = 0 To 38
+        For i = 0 To A_DATI3
             dati3(i) = data(n).dati3(i)
         Next i
-        For i = 0 To 4
+        For i = 0 To A_OPT
             opt(i) = data(n).opt(i)
         Next i
-        For i = 0 To 2
+        For i = 0 To MAX_LOAD
             dat_name(i) = data(n).dat_name(i)	'1999.10.31
         Next i
-        For i = 0 To 39
+        For i = 0 To A_RESF
             resf(i) = data(n).resf(i)
         Next i
         err_num = data(n).err_num
@@ -686,14 +686,14 @@ Set_Membs:
         ReDim Preserve data(n)
 
         ReDim data(n).datf1(A_LBL_RESF - 1)
-        ReDim data(n).datf2(2, 4)
-        ReDim data(n).datf3(15)
-        ReDim data(n).dati1(9)
-        ReDim data(n).dati2(2)
-        ReDim data(n).dati3(38)
-        ReDim data(n).opt(4)
-        ReDim data(n).dat_name(2)
-        ReDim data(n).resf(39)
+        ReDim data(n).datf2(MAX_LOAD, A_DATF2)
+        ReDim data(n).datf3(A_DATF3)
+        ReDim data(n).dati1(A_DATI1)
+        ReDim data(n).dati2(MAX_LOAD)
+        ReDim data(n).dati3(A_DATI3)
+        ReDim data(n).opt(A_OPT)
+        ReDim data(n).dat_name(MAX_LOAD)
+        ReDim data(n).resf(A_RESF)
     End Sub
 
     '****************************************
@@ -841,7 +841,7 @@ Set_Membs:
             ' Int16 values, and the data array follows. A record number of -1 writes at the
             ' current position.
             Dim i2 As Int16 = UBound(data)
-            Dim id As Int16 = GetDataID(2, 1)
+            Dim id As Int16 = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, i2, -1)
             FilePut(1, id, -1)
             i2 = 0

@@ -42,7 +42,7 @@ Partial Public Class frmMain
             FileGet(1, nid)
             FileGet(1, chk)
 
-            If Not chk = GetDataID(2, 1) Then
+            If Not chk = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileClose(1)
                 ' 2610 and 2701 load as layout 1, with no load names. 2801 and 2901 load as layout
                 ' 2, which adds three load names. 3001 loads as layout 3, which also adds the
@@ -61,7 +61,7 @@ Partial Public Class frmMain
                         Data = oldData : Counter = oldCounter
                         Return 0
                     End If
-                ElseIf chk = GetDataID(2, 1) + 100 Then
+                ElseIf chk = GetDataID(JOB_ID1, JOB_ID2) + 100 Then
                     If NewFileToData(aPath) > 0 Then
                         DataChanged = 0
                         Return 1

@@ -16,18 +16,18 @@ Partial Public Class frmMain
   Dim lblInp2(2, 4) As Label
   Dim lblName(2) As Label
   Dim lblBoth(2) As Label
-  Dim lblResf(21) As Label
+  Dim lblResf(A_LBL_RESF) As Label
   Dim lblDelete(2) As LinkLabel
   Dim txtDatf3(3) As TextBox
 
-  Dim m_dsp(21) As String       ' フレーム図
-  Dim dsp_flag(21) As Integer
+  Dim m_dsp(A_LBL_RESF) As String       ' フレーム図
+  Dim dsp_flag(A_LBL_RESF) As Integer
 
   ' データ配列
-  Dim __datf2(2, 4) As Double
-  Dim __dati1(9) As Integer
-  Dim __dati2(2) As Integer
-  Dim __dat_name(2) As String
+  Dim __datf2(MAX_LOAD, A_DATF2) As Double
+  Dim __dati1(A_DATI1) As Integer
+  Dim __dati2(MAX_LOAD) As Integer
+  Dim __dat_name(MAX_LOAD) As String
 
   Public Sub New()
     InitializeComponent()
