@@ -44,7 +44,7 @@ Module modMain
     ''' <summary>
     ''' kei_mat(i) is the grade index for bar size i of bar_d_c.
     ''' </summary>
-    Public kei_mat() As Integer = New Integer(JOB_ID2 - 1) {}
+    Public kei_mat() As Integer = New Integer(A_KEI_MAT) {}
 
     Public title As String
 
