@@ -594,8 +594,7 @@ Set_Membs:
         ' recalculation alone does not mark the data as changed.
         If data(n).title <> title Then ret += 1
         data(n).title = title
-        ' These loop bounds must stay within the array sizes set in InitData. datf1 needs
-        ' A_LBL_RESF - 1 to be at least 20.
+        ' These loop bounds must stay within the array sizes set in InitData.
         For i = 0 To A_DATF1
             ' In this method, the numeric fields reach data(n) only through CompareFloat and
             ' CompareInt.
@@ -685,7 +684,7 @@ Set_Membs:
         ' an existing slot clears its arrays.
         ReDim Preserve data(n)
 
-        ReDim data(n).datf1(A_LBL_RESF - 1)
+        ReDim data(n).datf1(A_DATF1)
         ReDim data(n).datf2(MAX_LOAD, A_DATF2)
         ReDim data(n).datf3(A_DATF3)
         ReDim data(n).dati1(A_DATI1)
