@@ -234,7 +234,7 @@ Partial Public Class frmMain
     datf1(7) = StrToFloat(txtDatf17.Text)
     datf1(8) = StrToFloat(txtDatf18.Text)
     datf1(14) = StrToFloat(txtFc.Text)
-    dati3(12) = CInt(StrToInt(txtStad.Text))
+    dati3(12) = StrToInt(txtStad.Text)
     dati3(35) = BoolToInt(chkStad.Checked)
     dati3(14) = BoolToInt(chkHogo1.Checked)
     dati3(38) = BoolToInt(chkFb.Checked)
