@@ -73,16 +73,14 @@ Module modMain
         l_d1(9) = 200
         l_d1(10) = 225
         l_d1(11) = 255
-        ' A_RESF, A_OPT, MAX_PILE and A_DATQ are used here only as the numbers 12, 14, 15 and 18.
-        ' Changing those constants would move table entries.
-        l_d1(A_RESF) = 280
+        l_d1(12) = 280
         l_d1(13) = 310
 
-        l_d1(A_OPT) = 80   '16
-        l_d1(MAX_PILE) = 100
+        l_d1(14) = 80   '16
+        l_d1(15) = 100
         l_d1(16) = 130
         l_d1(17) = 160
-        l_d1(A_DATQ) = 190   '18
+        l_d1(18) = 190   '18
         l_d1(19) = 220
         l_d1(20) = 260
         l_d1(21) = 300
@@ -223,14 +221,14 @@ err_out:
         idt(9) = 85
         idt(10) = 110
         idt(11) = 135
-        idt(A_RESF) = 170
+        idt(12) = 170
         idt(13) = 205
-        idt(A_OPT) = 240
-        idt(MAX_PILE) = 280
+        idt(14) = 240
+        idt(15) = 280
         idt(16) = 325
         idt(17) = 375
 
-        idt(A_DATQ) = 85
+        idt(18) = 85
         idt(19) = 110
         idt(20) = 135
         idt(21) = 170
@@ -266,7 +264,7 @@ err_out:
         If beta1 > 60.0# Then beta1 = 60.0#
         alpha1 = datq(2)
         If alpha1 > 30.001 Then alpha1 = 30#
-        alpha1 = datq(A_RESF) * alpha1 * datq(3)
+        alpha1 = datq(12) * alpha1 * datq(3)
         alpha2 = datq(4)
         If alpha2 > 200.001 Then alpha2 = 200#
         alpha2 = datq(13) * alpha2 * datq(5)
@@ -355,12 +353,12 @@ l_50:
                 ' Linear step between rows 9 - i and 8 - i. Example: rc = 100 and i = 7 give rz =
                 ' l_d(31) = 240 and ra1 = 240 - l_d(17) = 80. With ll = 0.3 the result is 0.1 *
                 ' (240 - 24) = 21.6, or 216 after scaling.
-                rz = l_d(A_OPT * (9 - i) + (rc - 70) \ 10)
+                rz = l_d(14 * (9 - i) + (rc - 70) \ 10)
                 ' For i = 9 the next row would be index -1, so the row value itself is the step.
                 If i = 9 Then
                     ra1 = rz
                 Else
-                    ra1 = rz - l_d(A_OPT * (8 - i) + (rc - 70) \ 10)
+                    ra1 = rz - l_d(14 * (8 - i) + (rc - 70) \ 10)
                 End If
                 resf(k, 5) = 0.1 * (rz - ll * ra1)
 
@@ -416,16 +414,16 @@ err_out:
         idt(9) = 75
         idt(10) = 90
         idt(11) = 130
-        idt(A_RESF) = 15
+        idt(12) = 15
 
         idt(13) = 20
-        idt(A_OPT) = 30
-        idt(MAX_PILE) = 40
+        idt(14) = 30
+        idt(15) = 40
         idt(16) = 45
         idt(17) = 70
 
 
-        idt(A_DATQ) = 10
+        idt(18) = 10
         idt(19) = 10
         idt(20) = 15
         idt(21) = 20
@@ -511,7 +509,7 @@ err_out:
         If bl > 60.0# Then bl = 60.0#
         If rz > 30.0# Then rz = 30.0#
         If ll > 200.0# Then ll = 200.0#
-        rz = datq(A_RESF) * rz * datq(3)
+        rz = datq(12) * rz * datq(3)
         ll = datq(13) * ll * datq(5)
 
         ' k is the class code without the method, from 2 to 10. PC uses an L/d threshold of 80 and
@@ -627,7 +625,7 @@ l_100:
         If rz > 30.0# Then rz = 30.0#
         If ll > 200.0# Then ll = 200.0#
 
-        rz = datq(A_RESF) * rz * datq(3)
+        rz = datq(12) * rz * datq(3)
         ll = datq(13) * ll * datq(5)
         t2 = 100.0#
         For i = 0 To opt(9) - 1
@@ -700,7 +698,7 @@ err_out:
             ' File number 1 is fixed, so it must not be open elsewhere while this runs.
             FileOpen(1, RCS8.UserFileName, OpenMode.Binary, OpenAccess.Read, OpenShare.Default)
             FileGet(1, cc)
-            For i = 0 To MAX_PILE
+            For i = 0 To 15
                 For s = 0 To 1
                     FileGet(1, UserContents(i, s))
                 Next s
@@ -810,7 +808,7 @@ err_out:
         If cpo < 2 Then
             text(4) = text(4) + "α･β"
         End If
-        text(4) = text(4) + "･N･Ap + " + "(" + Form_22(datq(A_RESF)) + " Ns･Ls"
+        text(4) = text(4) + "･N･Ap + " + "(" + Form_22(datq(12)) + " Ns･Ls"
         text(4) = text(4) + " +" + Form_22(datq(13)) + " qu･Lc )･φ }"
 
         If cpo < 2 Then
@@ -876,7 +874,7 @@ err_out:
             Print_1(g, pfont1, opt(9) + 24, 5.0!, "Ra2：行政指導による最大支持力")
 
             For i = 0 To opt(9) - 1
-                For j = 0 To A_RESF : text(j) = "" : Next
+                For j = 0 To 12 : text(j) = "" : Next
                 For j = 0 To 1
                     If dati(i, j) > 0 Then text(j) = Form_50(dati(i, j), 0) Else text(j) = "  -"
                 Next j
@@ -895,15 +893,15 @@ err_out:
                 Next j
 
                 If dati(i, 3) <= 0 Then
-                    text(A_RESF) = "   -"
+                    text(12) = "   -"
                 Else
-                    text(A_RESF) = Form_60(dati(i, 3), 0)  '設計
+                    text(12) = Form_60(dati(i, 3), 0)  '設計
                 End If
 
                 Print_4(g, pfont1, 20 + i, 3.0!, text(0), 11.0!, text(1), 19.0!, text(2), 24.0!, text(3))
                 Print_4(g, pfont1, 20 + i, 31.0!, text(4), 38.0!, text(5), 44.0!, text(6), 51.0!, text(7))
                 Print_4(g, pfont1, 20 + i, 57.0!, text(8), 64.0!, text(9), 69.0!, text(10), 76.0!, text(11))
-                Print_1(g, pfont1, 20 + i, 83.0!, text(A_RESF))
+                Print_1(g, pfont1, 20 + i, 83.0!, text(12))
             Next i
 
             PrintBox(g, 2 * chrx, 15.5 * line_h, 90 * chrx, (opt(9) + 20.5) * line_h, 1)
@@ -930,7 +928,7 @@ err_out:
             End If
 
             For i = 0 To opt(9) - 1
-                For j = 0 To A_RESF : text(j) = "" : Next
+                For j = 0 To 12 : text(j) = "" : Next
                 text(0) = Form_50(dati(i, 0), 0)           '杭径（mm）d
                 For j = 0 To 3
                     If j <> 2 Then text(1 + j) = Form_60(resf(i, j), 0) 'R1, R2, Ra
@@ -994,10 +992,10 @@ err_out:
                 Else
                     text(11) = Form_60(dati(i, 3), 0)    '設計
                 End If
-                text(A_RESF) = Form_31(datf(i, 2))
+                text(12) = Form_31(datf(i, 2))
                 text(13) = Form_22(resf(i, 9))        'eta
 
-                Print_3(g, pfont1, 20 + i, 2.0!, text(0), 9.0!, text(A_RESF), 15.0!, text(13))
+                Print_3(g, pfont1, 20 + i, 2.0!, text(0), 9.0!, text(12), 15.0!, text(13))
                 Print_3(g, pfont1, 20 + i, 21.0!, text(1), 28.0!, text(2), 35.0!, text(4))
                 Print_3(g, pfont1, 20 + i, 42.0!, text(5), 48.0!, text(6), 59.0!, text(7))
                 Print_3(g, pfont1, 20 + i, 64.0!, text(8), 72.0!, text(9), 79.0!, text(11))
@@ -1106,7 +1104,7 @@ err_out:
 
         PutElement(sw, "杭長", "", datq(7).ToString("##0.00"), 1, 0)
         PutElement(sw, "n1", "", datq(11).ToString("####"), 1, 0)
-        PutElement(sw, "n2", "", datq(A_RESF).ToString("##0.00"), 1, 0)
+        PutElement(sw, "n2", "", datq(12).ToString("##0.00"), 1, 0)
         PutElement(sw, "n3", "", datq(13).ToString("##0.00"), 1, 0)
         PutElement(sw, "N", "", datq(0).ToString("###0.0"), 1, 0)
         PutElement(sw, "Ns", "", datq(2).ToString("###0.0"), 1, 0)
@@ -1232,7 +1230,7 @@ err_out:
                         Case "n1"
                             datq(11) = StrToFloat(s)
                         Case "n2"
-                            datq(A_RESF) = StrToFloat(s)
+                            datq(12) = StrToFloat(s)
                         Case "n3"
                             datq(13) = StrToFloat(s)
                         Case "N"
