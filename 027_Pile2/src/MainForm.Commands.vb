@@ -26,14 +26,14 @@ Partial Public Class MainForm
         End If
 
         Try
-            For i = 0 To 15
-                For j = 0 To 5
+            For i = 0 To MAX_PILE
+                For j = 0 To A_DATI
                     dati(i, j) = 0
                 Next
-                For j = 0 To 5
+                For j = 0 To A_DATF
                     datf(i, j) = 0
                 Next
-                For j = 0 To 12
+                For j = 0 To A_RESF
                     resf(i, j) = 0
                 Next
             Next
@@ -53,24 +53,24 @@ Partial Public Class MainForm
                 FileGet(1, j)
                 Dim kb As Integer = i - 1
                 'データ読み込み
-                For i = 0 To 18
+                For i = 0 To A_DATQ
                     FileGet(1, datq(i))
                 Next
-                For i = 0 To 14
+                For i = 0 To A_OPT
                     FileGet(1, opt(i))
                 Next
                 For i = 0 To kb
-                    For j = 0 To 5
+                    For j = 0 To A_DATI
                         FileGet(1, dati(i, j))
                     Next
                 Next
                 For i = 0 To kb
-                    For j = 0 To 5
+                    For j = 0 To A_DATF
                         FileGet(1, datf(i, j))
                     Next
                 Next
                 For i = 0 To kb
-                    For j = 0 To 12
+                    For j = 0 To A_RESF
                         FileGet(1, resf(i, j))
                     Next
                 Next
@@ -120,20 +120,20 @@ Partial Public Class MainForm
         Dim work As String
 
         Try
-            For i = 0 To 18
+            For i = 0 To A_DATQ
                 datq(i) = 0
             Next
-            For i = 0 To 14
+            For i = 0 To A_OPT
                 opt(i) = 0
             Next
-            For i = 0 To 15
-                For j = 0 To 5
+            For i = 0 To MAX_PILE
+                For j = 0 To A_DATI
                     dati(i, j) = 0
                 Next
-                For j = 0 To 5
+                For j = 0 To A_DATF
                     datf(i, j) = 0
                 Next
-                For j = 0 To 12
+                For j = 0 To A_RESF
                     resf(i, j) = 0
                 Next
             Next
@@ -213,7 +213,7 @@ Partial Public Class MainForm
             opt(9) = 0
             ' opt(9) counts only the leading rows with dati(i, 0) > 0. The first row that is not
             ' positive ends the count, even if later rows hold data.
-            For i = 0 To 15
+            For i = 0 To MAX_PILE
                 If dati(i, 0) > 0 Then opt(9) = opt(9) + 1 Else Exit For
             Next
             ' opt(0) = 4 or 5 gives opt(8) = 2. For that case the first two dati columns are
@@ -221,7 +221,7 @@ Partial Public Class MainForm
             ' DataToOldFile.
             opt(8) = opt(0) \ 2
             If opt(8) = 2 Then
-                For i = 0 To 15
+                For i = 0 To MAX_PILE
                     datf(i, 1) = dati(i, 0)
                     datf(i, 2) = dati(i, 1)
                 Next
@@ -424,17 +424,17 @@ Partial Public Class MainForm
 
     Private Sub SetDefault()
         Dim Index1, Index2 As Integer
-        For Index1 = 0 To 18
+        For Index1 = 0 To A_DATQ
             datq(Index1) = 0
         Next Index1
-        For Index1 = 0 To 14
+        For Index1 = 0 To A_OPT
             opt(Index1) = 0
         Next Index1
-        For Index1 = 0 To 15
-            For Index2 = 0 To 5
+        For Index1 = 0 To MAX_PILE
+            For Index2 = 0 To A_DATF
                 datf(Index1, Index2) = 0
             Next Index2
-            For Index2 = 0 To 5
+            For Index2 = 0 To A_DATI
                 dati(Index1, Index2) = 0
             Next Index2
         Next Index1

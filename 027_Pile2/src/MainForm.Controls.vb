@@ -140,20 +140,20 @@ Partial Public Class MainForm
 	Private Sub ControlToData()
 		' The old values are copied first so that edits can be counted against them once the
 		' arrays are overwritten.
-		Dim pbuf(18) As Double
-		Dim copt(14) As Integer
-		Dim cdati(15, 5) As Integer
-		Dim cdatf(15, 5) As Double
+		Dim pbuf(A_DATQ) As Double
+		Dim copt(A_OPT) As Integer
+		Dim cdati(MAX_PILE, A_DATI) As Integer
+		Dim cdatf(MAX_PILE, A_DATF) As Double
 		Dim i, j As Integer
 
 		'データを保存
-		For i = 0 To 18
+		For i = 0 To A_DATQ
 			pbuf(i) = datq(i)
 		Next
-		For i = 0 To 14
+		For i = 0 To A_OPT
 			copt(i) = opt(i)
 		Next
-		For i = 0 To 15
+		For i = 0 To MAX_PILE
 			For j = 0 To 5
 				cdati(i, j) = dati(i, j)
 				cdatf(i, j) = datf(i, j)
@@ -161,7 +161,7 @@ Partial Public Class MainForm
 		Next
 
 		'データの更新
-		For i = 0 To 8
+		For i = 0 To MAX_TXT_DATQ
 			datq(i) = StrToFloat(txtDatq(i).Text)
 		Next
 		datq(9) = StrToFloat(txtDat00.Text)
@@ -250,28 +250,28 @@ Partial Public Class MainForm
 
 
 		'保存されていたデータと一致しないパラメータを数える
-		For i = 0 To 18
+		For i = 0 To A_DATQ
 			' Values within 0.001 of the old ones count as unchanged. Each differing entry adds
 			' one to DataChanged, which is never reset here.
 			If System.Math.Abs(datq(i) - pbuf(i)) > 0.001 Then
 				DataChanged = DataChanged + 1
 			End If
 		Next
-		For i = 0 To 14
+		For i = 0 To A_OPT
 			If opt(i) <> copt(i) Then
 				DataChanged = DataChanged + 1
 			End If
 		Next
 		' Per-pile rows are compared only up to the new pile count in opt(9).
 		For i = 0 To opt(9) - 1
-			For j = 0 To 5
+			For j = 0 To A_DATI
 				If dati(i, j) <> cdati(i, j) Then
 					DataChanged = DataChanged + 1
 				End If
 			Next
 		Next
 		For i = 0 To opt(9) - 1
-			For j = 0 To 5
+			For j = 0 To A_DATF
 				If System.Math.Abs(datf(i, j) - cdatf(i, j)) > 0.001 Then
 					DataChanged = DataChanged + 1
 				End If
@@ -286,7 +286,7 @@ Partial Public Class MainForm
 		Dim lval As String
 
 		'データの編集枠に転送
-		For I = 0 To 8
+		For I = 0 To MAX_TXT_DATQ
 			txtDatq(I).Text = FloatToStr(datq(I), 0)
 		Next
 
@@ -395,7 +395,7 @@ Partial Public Class MainForm
 		End Select
 
 		'データ入力エリアの使用状態を設定
-		For i = 0 To 9
+		For i = 0 To MAX_LBL_DATQ
 			' The first matching rule wins, so the order of these tests decides which labels are
 			' disabled.
 			If pileg <> 1 And i <= 1 Then
@@ -658,29 +658,29 @@ Partial Public Class MainForm
 			FilePut(1, h)
 
 			'データを保存
-			For i = 0 To 18
+			For i = 0 To A_DATQ
 				FilePut(1, datq(i))
 			Next
-			For i = 0 To 14
+			For i = 0 To A_OPT
 				FilePut(1, opt(i))
 			Next
 
 			last1 = opt(9) - 1
 			For i = 0 To last1
-				For j = 0 To 5
+				For j = 0 To A_DATI
 					FilePut(1, dati(i, j))
 				Next
 			Next
 			last2 = opt(9) - 1
 			For i = 0 To last2
-				For j = 0 To 5
+				For j = 0 To A_DATF
 					FilePut(1, datf(i, j))
 				Next
 			Next
 
 			last3 = opt(9) - 1
 			For i = 0 To last3
-				For j = 0 To 12
+				For j = 0 To A_RESF
 					FilePut(1, resf(i, j))
 				Next
 			Next
