@@ -246,7 +246,7 @@ Partial Class frmMain
         '
         Me.mnuNew.Name = "mnuNew"
         Me.mnuNew.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.mnuNew.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuNew.Size = New System.Drawing.Size(219, 26)
         Me.mnuNew.Text = "新規作成(&N)"
         '
         'mnuOpen
@@ -255,14 +255,14 @@ Partial Class frmMain
         Me.mnuOpen.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuOpen.Name = "mnuOpen"
         Me.mnuOpen.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
-        Me.mnuOpen.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuOpen.Size = New System.Drawing.Size(219, 26)
         Me.mnuOpen.Text = "開く(&O)..."
         '
         'mnuName
         '
         Me.mnuName.Name = "mnuName"
         Me.mnuName.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
-        Me.mnuName.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuName.Size = New System.Drawing.Size(219, 26)
         Me.mnuName.Text = "名前をつけて保存(&A)..."
         '
         'mnuSave
@@ -271,13 +271,13 @@ Partial Class frmMain
         Me.mnuSave.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuSave.Name = "mnuSave"
         Me.mnuSave.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.mnuSave.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuSave.Size = New System.Drawing.Size(219, 26)
         Me.mnuSave.Text = "上書き保存(&S)"
         '
         'mnuNameOld
         '
         Me.mnuNameOld.Name = "mnuNameOld"
-        Me.mnuNameOld.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuNameOld.Size = New System.Drawing.Size(219, 26)
         Me.mnuNameOld.Text = "旧版の形式で保存(&L)..."
         '
         'ToolStripSeparator4
@@ -288,7 +288,7 @@ Partial Class frmMain
         'mnuPrnStyle
         '
         Me.mnuPrnStyle.Name = "mnuPrnStyle"
-        Me.mnuPrnStyle.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrnStyle.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrnStyle.Text = "印刷書式の設定(&U)..."
         '
         'mnuPrint
@@ -297,7 +297,7 @@ Partial Class frmMain
         Me.mnuPrint.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPrint.Name = "mnuPrint"
         Me.mnuPrint.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
-        Me.mnuPrint.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrint.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrint.Tag = "0"
         Me.mnuPrint.Text = "印刷(&P)..."
         '
@@ -306,13 +306,13 @@ Partial Class frmMain
         Me.mnuPreview.Image = CType(resources.GetObject("mnuPreview.Image"), System.Drawing.Image)
         Me.mnuPreview.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPreview.Name = "mnuPreview"
-        Me.mnuPreview.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPreview.Size = New System.Drawing.Size(219, 26)
         Me.mnuPreview.Text = "印刷プレビュー(&V)..."
         '
         'mnuPrintData
         '
         Me.mnuPrintData.Name = "mnuPrintData"
-        Me.mnuPrintData.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrintData.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrintData.Tag = "1"
         Me.mnuPrintData.Text = "データを選択して印刷(&D)..."
         '
@@ -324,7 +324,7 @@ Partial Class frmMain
         'mnuExit
         '
         Me.mnuExit.Name = "mnuExit"
-        Me.mnuExit.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuExit.Size = New System.Drawing.Size(219, 26)
         Me.mnuExit.Text = "終了(&X)"
         '
         'mnuEdit
@@ -340,7 +340,7 @@ Partial Class frmMain
         Me.mnuBeforeData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuBeforeData.Name = "mnuBeforeData"
         Me.mnuBeforeData.ShortcutKeys = System.Windows.Forms.Keys.F8
-        Me.mnuBeforeData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuBeforeData.Size = New System.Drawing.Size(212, 26)
         Me.mnuBeforeData.Text = "前のデータを編集(&B)"
         '
         'mnuNextData
@@ -349,7 +349,7 @@ Partial Class frmMain
         Me.mnuNextData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuNextData.Name = "mnuNextData"
         Me.mnuNextData.ShortcutKeys = System.Windows.Forms.Keys.F9
-        Me.mnuNextData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuNextData.Size = New System.Drawing.Size(212, 26)
         Me.mnuNextData.Text = "次のデータを編集(&N)"
         '
         'mnuNewData
@@ -358,7 +358,7 @@ Partial Class frmMain
         Me.mnuNewData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuNewData.Name = "mnuNewData"
         Me.mnuNewData.ShortcutKeys = System.Windows.Forms.Keys.F10
-        Me.mnuNewData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuNewData.Size = New System.Drawing.Size(212, 26)
         Me.mnuNewData.Text = "新しいデータを編集(&A)"
         '
         'ToolStripSeparator2
@@ -370,25 +370,25 @@ Partial Class frmMain
         '
         Me.mnuDuplicate.Name = "mnuDuplicate"
         Me.mnuDuplicate.ShortcutKeys = System.Windows.Forms.Keys.F12
-        Me.mnuDuplicate.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuDuplicate.Size = New System.Drawing.Size(212, 26)
         Me.mnuDuplicate.Text = "直前のデータをコピー(&R)"
         '
         'mnuCopyData
         '
         Me.mnuCopyData.Name = "mnuCopyData"
-        Me.mnuCopyData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuCopyData.Size = New System.Drawing.Size(212, 26)
         Me.mnuCopyData.Text = "データを選択してコピー(&C)..."
         '
         'mnuDeleteData
         '
         Me.mnuDeleteData.Name = "mnuDeleteData"
-        Me.mnuDeleteData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuDeleteData.Size = New System.Drawing.Size(212, 26)
         Me.mnuDeleteData.Text = "データを選択して削除(&D)..."
         '
         'mnuSortData
         '
         Me.mnuSortData.Name = "mnuSortData"
-        Me.mnuSortData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuSortData.Size = New System.Drawing.Size(212, 26)
         Me.mnuSortData.Text = "データの並べ替え(&S)..."
         '
         'mnuRun
@@ -404,7 +404,7 @@ Partial Class frmMain
         Me.mnuCalc.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuCalc.Name = "mnuCalc"
         Me.mnuCalc.ShortcutKeys = System.Windows.Forms.Keys.F5
-        Me.mnuCalc.Size = New System.Drawing.Size(132, A_LBL_RESF)
+        Me.mnuCalc.Size = New System.Drawing.Size(132, 26)
         Me.mnuCalc.Text = "計算(&C)"
         '
         'mnuPutData
@@ -413,7 +413,7 @@ Partial Class frmMain
         Me.mnuPutData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPutData.Name = "mnuPutData"
         Me.mnuPutData.ShortcutKeys = System.Windows.Forms.Keys.F7
-        Me.mnuPutData.Size = New System.Drawing.Size(132, A_LBL_RESF)
+        Me.mnuPutData.Size = New System.Drawing.Size(132, 26)
         Me.mnuPutData.Text = "確定(&P)"
         '
         'ToolStrip1
@@ -729,7 +729,7 @@ Partial Class frmMain
         Me.Label48.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label48.Location = New System.Drawing.Point(112, 372)
         Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(A_LBL_RESF, 14)
+        Me.Label48.Size = New System.Drawing.Size(26, 14)
         Me.Label48.TabIndex = 79
         Me.Label48.Text = "Qw"
         '
@@ -1213,7 +1213,7 @@ Partial Class frmMain
         '
         Me.lblResf1.BackColor = System.Drawing.Color.Transparent
         Me.lblResf1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblResf1.Location = New System.Drawing.Point(84, A_LBL_RESF)
+        Me.lblResf1.Location = New System.Drawing.Point(84, 26)
         Me.lblResf1.Name = "lblResf1"
         Me.lblResf1.Size = New System.Drawing.Size(148, 16)
         Me.lblResf1.TabIndex = 46
@@ -1905,7 +1905,7 @@ Partial Class frmMain
         Me.Label90.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label90.Location = New System.Drawing.Point(68, 272)
         Me.Label90.Name = "Label90"
-        Me.Label90.Size = New System.Drawing.Size(A_LBL_RESF, 14)
+        Me.Label90.Size = New System.Drawing.Size(26, 14)
         Me.Label90.TabIndex = 30
         Me.Label90.Text = "ST."
         '
@@ -1926,7 +1926,7 @@ Partial Class frmMain
         Me.Label88.Location = New System.Drawing.Point(68, 244)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(79, 13)
-        Me.Label88.TabIndex = A_LBL_RESF
+        Me.Label88.TabIndex = 26
         Me.Label88.Text = "下端筋  1段筋"
         '
         'Label87

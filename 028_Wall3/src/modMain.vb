@@ -242,15 +242,12 @@ Module modMain
             ' A positive ML means top tension and a negative ML means bottom tension. Short-term
             ' moments are ML+ME for the top and ME-ML for the bottom.
             If datF(6) > 0.1 Then
-                ' resf(A_DATF) is slot 19 and resf(A_DATI) further down is slot 27, because A_DATF
-                ' is 19 and A_DATI is 27. Changing those constants would move these result slots
-                ' too.
-                resf(A_DATF) = datF(6)
-                resf(20) = resf(A_DATF) / resf(18)
+                resf(19) = datF(6)
+                resf(20) = resf(19) / resf(18)
             End If
 
             CalcMa(fs(1), ftj(ftj_i, 1), mdl, ma2, resf(14), resf(10), resf(11), _
-               resf(26), resf(A_DATI), resf(28))
+               resf(26), resf(27), resf(28))
             If datF(6) + datF(8) > 0.1 Then
                 resf(29) = datF(6) + datF(8)
                 resf(30) = resf(29) / resf(28)
@@ -545,13 +542,13 @@ rewrite_f:
         Dim i As Integer
         For i = 0 To 3 : ss(i) = "" : Next
         ' When ML is positive, the top-tension line is printed and the bottom one is not.
-        If resf(A_DATF) < 0.1 And resf(24) < 0.1 Then
+        If resf(19) < 0.1 And resf(24) < 0.1 Then
             ss(0) = "-"
-        ElseIf resf(A_DATF) > 0.1 Then
+        ElseIf resf(19) > 0.1 Then
             ss(0) = "σc =" & Form_40(resf(16), 0) & "N/mm2"
             ss(1) = ", σt =" & Form_40(resf(17), 0) & "N/mm2"
             ss(2) = ", MA =" & Form_50(resf(18), 0) & "kN･m"
-            description = Form_50(resf(A_DATF), 0)
+            description = Form_50(resf(19), 0)
             If resf(20) < 1.0R Then
                 ss(3) = " >" & description
             Else
@@ -573,7 +570,7 @@ rewrite_f:
 
         For i = 0 To 3 : ss(i) = "" : Next
         ss(0) = "σc =" & Form_40(resf(26), 0) & "N/mm2"
-        ss(1) = ", σt =" & Form_40(resf(A_DATI), 0) & "N/mm2"
+        ss(1) = ", σt =" & Form_40(resf(27), 0) & "N/mm2"
         ss(2) = ", MA =" & Form_50(resf(28), 0) & "kN･m"
         If resf(29) > 0.1 Then
             description = Form_50(resf(29), 0)
