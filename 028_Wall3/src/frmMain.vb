@@ -113,7 +113,7 @@ Partial Public Class frmMain
         For i = 0 To 8
             cboWBar2.Items.Add(kei(i))
         Next
-        For i = 0 To 10
+        For i = 0 To MAX_BAR_LIST
             cboBar20.Items.Add(bar_d_c(i))
             cboBar21.Items.Add(bar_d_c(i))
             cboBar22.Items.Add(bar_d_c(i))

@@ -119,7 +119,7 @@ Module modMain
         ElseIf datF(2) < 0.1 And datF(3) < 0.1 Then
             err_num = 7
         End If
-        If dati(6) > 10 Then
+        If dati(6) > MAX_BAR_LIST Then
             dati(21) = 1
             If hi_bar_name = "" Then
                 err_num = 8
@@ -306,7 +306,7 @@ Module modMain
             resf(45) = 0.001R * resf(45)
             ' High-strength stirrups take their bounds, area term and stress from hi_bar. Ordinary
             ' stirrups clamp pw to 0.002..0.012.
-            If dati(6) > 10 Then
+            If dati(6) > MAX_BAR_LIST Then
                 ll = 0.01R * hi_bar(4)
                 ma1 = 0.01R * hi_bar(5)
                 ma2 = 100.0R * dati(5) * hi_bar(1)
@@ -411,7 +411,7 @@ rewrite_f:
         Dim bd1() As Integer = {11, 14, 18, 21, 25, 28, 33, 36, 40, 43, 47}
         Dim bd2() As Integer = {10, 13, 16, 19, 22, 25, 29, 32, 35, 38, 41}
 
-        If bar2 > 10 Then
+        If bar2 > MAX_BAR_LIST Then
             db = hi_bar(0)
         Else
             db = bd1(bar2)
@@ -461,7 +461,7 @@ rewrite_f:
         description &= "-" & bar_d_c(dati(4))
         ss(2) = ", 下端筋 " & description
         description = dati(5) & "-"
-        If dati(6) <= 10 Then
+        If dati(6) <= MAX_BAR_LIST Then
             description &= bar_d_c(dati(6))
         Else
             description &= hi_bar_name
@@ -497,7 +497,7 @@ rewrite_f:
         End If
         ss(0) = "コンクリート " & description & datF(11).ToString("####")
         ss(1) = ", 鉄筋 " & bar_m_c(kei_mat(dati(4))) & "(梁主筋)"
-        If dati(6) <= 10 Then
+        If dati(6) <= MAX_BAR_LIST Then
             description = bar_m_c(kei_mat(dati(6)))
         Else
             description = "高強度"
@@ -639,13 +639,13 @@ rewrite_f:
     '
     '*****************************************
     Public Sub WriteXml(ByVal sw As System.IO.StreamWriter)
-        Dim mm(10) As Integer
+        Dim mm(MAX_BAR_LIST) As Integer
         Dim prop, name() As String, s As String
         Dim name1() As String = _
             {"長期上引張時", "長期下引張時", "短期上引張時", "短期下引張時"}
         Dim i As Integer
         name = name1
-        For i = 0 To 10 : mm(i) = 0 : Next
+        For i = 0 To MAX_BAR_LIST : mm(i) = 0 : Next
 
         PutElement(sw, "Name", "", title, 1, 0)
         PutElement(sw, "B", "", datf(0).ToString("#####0"), 1, 0)
@@ -670,10 +670,10 @@ rewrite_f:
         End If
         s = s & "-" & bar_d_c(dati(4))
         PutElement(sw, "下端主筋", "", s, 1, 0)
-        s = dati(5) & "-" & If(dati(6) <= 10, bar_d_c(dati(6)), hi_bar_name) & "@" & dati(7)
+        s = dati(5) & "-" & If(dati(6) <= MAX_BAR_LIST, bar_d_c(dati(6)), hi_bar_name) & "@" & dati(7)
         PutElement(sw, "ST", "", s, 1, 0)
         ' mm flags the bar sizes in use so that the material list below names only those.
-        mm(dati(4)) = 1 : If dati(6) <= 10 Then mm(dati(6)) = 1
+        mm(dati(4)) = 1 : If dati(6) <= MAX_BAR_LIST Then mm(dati(6)) = 1
 
         prop = MakeStrProp("ps", (100.0R * resf(39)).ToString("#0.00"))
         s = If(dati(13) = 0, "2-", "1-") & Trim(kei(dati(10))) & "@" & dati(11)
