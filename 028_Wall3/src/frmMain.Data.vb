@@ -3,8 +3,7 @@ Option Explicit On
 
 Imports System.IO
 
-' The form's state, data cases, files, results and commands, on the pattern of 012_Wall4's
-' frmMain.4.vb to frmMain.6.vb with this part's index map.
+' The form's state, data cases, files, results and commands.
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
