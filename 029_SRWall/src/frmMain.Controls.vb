@@ -279,9 +279,7 @@ Partial Public Class frmMain
         dati(12) = cboBar2(3).SelectedIndex
         dati(31) = cboBar2(4).SelectedIndex
         dati(25) = RCS8.BoolToInt(chkSameCol.Checked)
-        ' The same constant that indexes the last result label also picks the dati slot for chkR3,
-        ' so changing its value moves where this flag is stored and read back in ShowData.
-        dati(A_LBL_RESF) = RCS8.BoolToInt(chkR3.Checked)
+        dati(22) = RCS8.BoolToInt(chkR3.Checked)
         dati(27) = cboMethod.SelectedIndex
         dati(29) = RCS8.BoolToInt(chkOpen.Checked)
 
@@ -333,7 +331,7 @@ Partial Public Class frmMain
         cboBar2(3).SelectedIndex = dati(12)
         cboBar2(4).SelectedIndex = dati(31)
         chkSameCol.Checked = RCS8.IntToBool(dati(25))
-        chkR3.Checked = RCS8.IntToBool(dati(A_LBL_RESF))
+        chkR3.Checked = RCS8.IntToBool(dati(22))
         cboMethod.SelectedIndex = dati(27)
         chkOpen.Checked = RCS8.IntToBool(dati(29))
 
@@ -546,8 +544,8 @@ Partial Public Class frmMain
             m_dsp(20) = buf & resf(21).ToString("######0")
 
             ' m_resf(21) :  1/100Hc/Lc (mm)
-            m_dsp(21) = resf(A_LBL_RESF).ToString("######0")
-            If resf(A_LBL_RESF) < resf(23) Then
+            m_dsp(21) = resf(22).ToString("######0")
+            If resf(22) < resf(23) Then
                 buf = " <  "
                 dsp_flag(21) = 1
             Else
