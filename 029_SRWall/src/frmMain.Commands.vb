@@ -332,11 +332,11 @@ Partial Public Class frmMain
     End Function
 
     Private Sub SetDefault()
-        For i As Integer = 0 To 44
+        For i As Integer = 0 To A_DATF
             datf(i) = CDbl(0)
         Next
         datf(18) = CDbl(21)
-        For i As Integer = 0 To 34
+        For i As Integer = 0 To A_DATI
             dati(i) = CShort(0)
         Next
         dati(1) = CShort(200)
@@ -406,12 +406,12 @@ Partial Public Class frmMain
 
     Private Sub LinkBarMat_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkBarMat.LinkClicked
         Dim frm As New frmBarMat
-        For i As Integer = 0 To 10
+        For i As Integer = 0 To A_KEI_MAT
             frm.m_BarMat(i) = kei_mat(i)
         Next
         ' kei_mat is updated only on OK, so Cancel leaves it unchanged.
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            For i As Integer = 0 To 10
+            For i As Integer = 0 To A_KEI_MAT
                 kei_mat(i) = frm.m_BarMat(i)
             Next
         End If

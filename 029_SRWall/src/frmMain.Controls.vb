@@ -96,7 +96,7 @@ Partial Public Class frmMain
         ' Each of the five combos gets 11 entries, so the default SelectedIndex of 1 in
         ' InitControl is always in range.
         For i = 0 To 4
-            For j = 0 To 10
+            For j = 0 To MAX_BAR_LIST
                 cboBar2(i).Items.Add(bar_d_c(j))
             Next
         Next i
@@ -190,10 +190,10 @@ Partial Public Class frmMain
 
         ' 数値テキストボックス
         ' 配列内容クリア
-        For i = 0 To 16
+        For i = 0 To MAX_DATF
             txtDatf(i).Text = ""
         Next i
-        For i = 0 To 9
+        For i = 0 To MAX_DATF2
             txtDatf2(i).Text = ""
         Next i
 
@@ -585,16 +585,16 @@ Partial Public Class frmMain
         Data(n).title = title
 
         ' 数値配列データ
-        For i = 0 To 44
+        For i = 0 To A_DATF
             j += RCS8.CompareFloat(Data(n).datf(i), datf(i))
         Next i
-        For i = 0 To 34
+        For i = 0 To A_DATI
             j += RCS8.CompareFloat(Data(n).dati(i), dati(i))
         Next i
-        For i = 0 To 34
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next i
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             j += RCS8.CompareInt(Data(n).kei_mat(i), kei_mat(i))
         Next i
         Data(n).err_num = err_num
@@ -612,16 +612,16 @@ Partial Public Class frmMain
 
         title = Data(n).title
 
-        For i = 0 To 44
+        For i = 0 To A_DATF
             datf(i) = Data(n).datf(i)
         Next i
-        For i = 0 To 34
+        For i = 0 To A_DATI
             dati(i) = Data(n).dati(i)
         Next i
-        For i = 0 To 34
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next i
-        For i = 0 To 10
+        For i = 0 To A_KEI_MAT
             kei_mat(i) = Data(n).kei_mat(i)
         Next i
         err_num = Data(n).err_num

@@ -11,13 +11,13 @@ Partial Public Class frmMain
     Dim CurData As Integer = 1
 
 #Region "Labels"
-    Private lblResf(22) As System.Windows.Forms.Label
+    Private lblResf(A_LBL_RESF) As System.Windows.Forms.Label
 #End Region
 
 #Region "TextBooxes"
-    Private txtDatf(16) As System.Windows.Forms.TextBox
-    Private txtDatf2(9) As System.Windows.Forms.TextBox
-    Private txtDati(5) As System.Windows.Forms.NumericUpDown
+    Private txtDatf(MAX_DATF) As System.Windows.Forms.TextBox
+    Private txtDatf2(MAX_DATF2) As System.Windows.Forms.TextBox
+    Private txtDati(MAX_DATI) As System.Windows.Forms.NumericUpDown
 #End Region
 
 #Region "ComboBoxes"
@@ -27,8 +27,8 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Bound 22 gives 23 entries, as for lblResf; each text pairs with the same-index flag.
     ''' </summary>
-    Public m_dsp(22) As String
-    Public dsp_flag(22) As Integer
+    Public m_dsp(A_LBL_RESF) As String
+    Public dsp_flag(A_LBL_RESF) As Integer
 #End Region
 
 #Region "Form Routines"

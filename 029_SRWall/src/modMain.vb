@@ -623,7 +623,7 @@ Module modMain
     Public Sub WriteXml(ByVal sw As System.IO.StreamWriter)
 
         Dim st(7) As Double
-        Dim bar(10) As Integer
+        Dim bar(MAX_BAR_LIST) As Integer
         Dim name As String, str As String, num As String
 
         XmlMod.PutElement(sw, "Name", "", title, 1, 0)
