@@ -21,7 +21,7 @@ Partial Public Class frmMain
     End Sub
 
     '「外壁線を同じ幅として扱う」をチェックしたとき
-    Private Sub chkSameBeam_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkSameCol.CheckedChanged
+    Private Sub chkSameCol_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkSameCol.CheckedChanged
         SetControl()
     End Sub
 
