@@ -339,7 +339,7 @@ Module modMain
         res1(0) = (qt(0) + qt(3) * (qt(1) + qt(2))) * (1.0# - res1(1))
 
         For i = 0 To A_DATQ
-            For n = 0 To A_DATQ
+            For n = 0 To A_RES2
                 res2(i, n) = 0
             Next n
             For n = 0 To 2
