@@ -25,19 +25,19 @@ Partial Public Class MainForm
     Private Sub ControlToData()
         ' Snapshot of the current values so that changes made in the controls can be counted
         ' afterwards.
-        Dim datq0(15), datf0(15, 7) As Double, dati0(15, 5), opt0(9) As Integer
+        Dim datq0(A_DATQ), datf0(A_DATQ, A_DATF) As Double, dati0(A_DATQ, A_DATI), opt0(A_OPT) As Integer
         Dim I, J As Integer
-        For I = 0 To 15         '数値データ
+        For I = 0 To A_DATQ         '数値データ
             datq0(I) = datq(I)
         Next I
-        For I = 0 To 9          'Option Button
+        For I = 0 To A_OPT          'Option Button
             opt0(I) = opt(I)
         Next I
         For I = 0 To 15
-            For J = 0 To 5          '整数データ
+            For J = 0 To A_DATI          '整数データ
                 dati0(I, J) = dati(I, J)
             Next J
-            For J = 0 To 7          '数値データ
+            For J = 0 To A_DATF          '数値データ
                 datf0(I, J) = datf(I, J)
             Next J
         Next I
@@ -113,12 +113,12 @@ Partial Public Class MainForm
         End Select
         ' DataChanged counts differences. Floating values that differ by 0.001 or less count as
         ' unchanged.
-        For I = 0 To 15         'データに変更があったか否かをチェック
+        For I = 0 To A_DATQ         'データに変更があったか否かをチェック
             If Math.Abs(datq(I) - datq0(I)) > 0.001 Then
                 DataChanged = DataChanged + 1
             End If
         Next I
-        For I = 0 To 9          'データに変更があったか否かをチェック
+        For I = 0 To A_OPT          'データに変更があったか否かをチェック
             If opt(I) <> opt0(I) Then
                 DataChanged = DataChanged + 1
             End If
@@ -126,12 +126,12 @@ Partial Public Class MainForm
         ' Only rows up to the new pile count are compared. Removing rows shows up through the
         ' change in opt(7).
         For I = 0 To opt(7) - 1         'データに変更があったか否かをチェック
-            For J = 0 To 5
+            For J = 0 To A_DATI
                 If dati(I, J) <> dati0(I, J) Then
                     DataChanged = DataChanged + 1
                 End If
             Next J
-            For J = 0 To 7
+            For J = 0 To A_DATF
                 If Math.Abs(datf(I, J) - datf0(I, J)) > 0.001 Then
                     DataChanged = DataChanged + 1
                 End If
@@ -419,32 +419,32 @@ Partial Public Class MainForm
             FilePut(1, sid)
             FilePut(1, sid)
 
-            For I = 0 To 15         '数値データ
+            For I = 0 To A_DATQ         '数値データ
                 FilePut(1, datq(I))
             Next I
 
-            For I = 0 To 9          'Option Button
+            For I = 0 To A_OPT          'Option Button
                 FilePut(1, opt(I))
             Next I
 
             For I = 0 To opt(7) - 1      '整数データ
-                For J = 0 To 5
+                For J = 0 To A_DATI
                     FilePut(1, dati(I, J))
                 Next J
             Next I
 
             For I = 0 To opt(7) - 1     '数値データ
-                For J = 0 To 7
+                For J = 0 To A_DATF
                     FilePut(1, datf(I, J))
                 Next J
             Next I
 
-            For I = 0 To 3          '計算結果（基本）
+            For I = 0 To A_RES1          '計算結果（基本）
                 FilePut(1, res1(I))
             Next I
 
             For I = 0 To opt(7) - 1
-                For J = 0 To 15
+                For J = 0 To A_RES2
                     FilePut(1, res2(I, J))
                 Next J
             Next I
@@ -499,13 +499,13 @@ Partial Public Class MainForm
             ' Per-pile rows are cleared first so rows beyond the file's pile count read as zero.
             ' datq and opt are always read in full in this format.
             For I = 0 To 15       '数値データ
-                For J = 0 To 5
+                For J = 0 To A_DATI
                     dati(I, J) = 0
                 Next J
-                For J = 0 To 7
+                For J = 0 To A_DATF
                     datf(I, J) = 0.0#
                 Next J
-                For J = 0 To 15
+                For J = 0 To A_RES2
                     res2(I, J) = 0.0#       '計算結果（応力と部材力）
                 Next J
             Next
@@ -526,32 +526,32 @@ Partial Public Class MainForm
                 ' reports error 1.
                 num_max = sid - 1
 
-                For I = 0 To 15         '数値データ
+                For I = 0 To A_DATQ         '数値データ
                     FileGet(1, datq(I))
                 Next I
 
-                For I = 0 To 9          'Option Button
+                For I = 0 To A_OPT          'Option Button
                     FileGet(1, opt(I))
                 Next I
 
                 For I = 0 To num_max     '整数データ
-                    For J = 0 To 5
+                    For J = 0 To A_DATI
                         FileGet(1, dati(I, J))
                     Next J
                 Next I
 
                 For I = 0 To num_max     '数値データ
-                    For J = 0 To 7
+                    For J = 0 To A_DATF
                         FileGet(1, datf(I, J))
                     Next J
                 Next I
 
-                For I = 0 To 3          '計算結果（基本）
+                For I = 0 To A_RES1          '計算結果（基本）
                     FileGet(1, res1(I))
                 Next I
 
                 For I = 0 To num_max    '計算結果（応力と部材力）
-                    For J = 0 To 15
+                    For J = 0 To A_RES2
                         FileGet(1, res2(I, J))
                     Next J
                 Next I
@@ -603,24 +603,24 @@ Partial Public Class MainForm
 
             ' The old layout fills only part of the arrays, so everything is zeroed first,
             ' including datq, opt and res1.
-            For I = 0 To 15 '数値データ
+            For I = 0 To A_DATQ '数値データ
                 datq(I) = 0.0#
             Next I
-            For I = 0 To 9          'Option Button
+            For I = 0 To A_OPT          'Option Button
                 opt(I) = 0
             Next I
             For I = 0 To 15
-                For J = 0 To 5
+                For J = 0 To A_DATI
                     dati(I, J) = 0
                 Next J
-                For J = 0 To 7
+                For J = 0 To A_DATF
                     datf(I, J) = 0.0#       '計算データ
                 Next J
-                For J = 0 To 15         '計算データ
+                For J = 0 To A_RES2         '計算データ
                     res2(I, J) = 0.0#
                 Next J
             Next I
-            For I = 0 To 3
+            For I = 0 To A_RES1
                 res1(I) = 0.0#
             Next I
 
