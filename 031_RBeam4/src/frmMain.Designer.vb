@@ -1839,7 +1839,7 @@ Partial Class frmMain
         Me.Label30.Location = New System.Drawing.Point(8, 236)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(55, 12)
-        Me.Label30.TabIndex = A_LBL_RESF
+        Me.Label30.TabIndex = 34
         Me.Label30.Text = "梁の応力"
         '
         'Label47
