@@ -92,7 +92,7 @@ Module modMain
             err_num = 6
         ElseIf dati(9) = 2 And datf(4) < 0.1 Then
             err_num = 7
-        ElseIf dati(7) > 10 And hi_bar_name = "" Then
+        ElseIf dati(7) > MAX_BAR_LIST And hi_bar_name = "" Then
             err_num = 8
         End If
         ' Returns 0 with err_num set to the first failed check. A return of 1 with err_num 0 means
@@ -101,7 +101,7 @@ Module modMain
         ' A stirrup index above 10 is past the 11-entry bar tables. dati(13) then switches to
         ' hi_bar(0) in place of ds, 100*hi_bar(1) in place of bar_at, and hi_bar(3) in place of
         ' the table strength.
-        If dati(7) > 10 Then
+        If dati(7) > MAX_BAR_LIST Then
             dati(13) = 1
         Else
             dati(13) = 0
@@ -365,7 +365,7 @@ Module modMain
         Dim dd() As Integer = {10, 13, 16, 19, 22, 25, 29, _
             32, 35, 38, 41}
         Dim dia As Double
-        If bar2 > 10 Then
+        If bar2 > MAX_BAR_LIST Then
             dia = hi_bar(0)
         Else
             dia = ds(bar2)
@@ -557,7 +557,7 @@ Module modMain
         Next
         XmlMod.PutElement(sw, "上端主筋", "", ss(0), 1, 0)
         XmlMod.PutElement(sw, "下端主筋", "", ss(1), 1, 0)
-        If dati(7) > 10 Then
+        If dati(7) > MAX_BAR_LIST Then
             ds = hi_bar_name
         Else
             ds = bar_d_c(dati(7))
@@ -598,7 +598,7 @@ Module modMain
 
         ds = XmlMod.MakeStrProp("ID", CStr(kei_mat(dati(6))))
         XmlMod.PutElement(sw, "主筋材料", ds, bar_m_c(kei_mat(dati(6))), 1, 0)
-        If dati(7) > 10 Then
+        If dati(7) > MAX_BAR_LIST Then
             j = 3
             ds = hi_bar_name
         Else
