@@ -46,7 +46,7 @@ Partial Public Class MainForm
 
             ' The first Short read into i is the row count and the second into j is the format ID.
             ' A match here means the current layout; rows past kb keep the zeros set above.
-            If j = RCS8.GetDataID(1, 6) Then
+            If j = RCS8.GetDataID(JOB_ID1, JOB_ID2) Then
                 ' These two header Shorts are read only to move past them; their values are
                 ' discarded.
                 FileGet(1, j)

@@ -54,8 +54,8 @@ Partial Public Class MainForm
 		ToolTip1.SetToolTip(lblDatq15, "粘性土中にある杭の長さ")
 
 		'ファイルフィルタ
-		OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 6)
-		SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 6)
+		OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+		SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
 		'ユーザー定義関数が出力するエラーメッセージ
 		pr_caption = XML_ROOT
@@ -649,7 +649,7 @@ Partial Public Class MainForm
 			FilePut(1, h)
 
 			'データ識別子
-			h = GetDataID(1, 6)
+			h = GetDataID(JOB_ID1, JOB_ID2)
 			FilePut(1, h)
 
 			'データの開始行とその数（隠し要素）
