@@ -375,7 +375,7 @@ Partial Public Class frmMain
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Write)
             nCount = UBound(Data)
             FilePut(1, nCount)
-            nCount = GetDataID(1, 23)
+            nCount = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCount, -1)
             nCount = 0
             FilePut(1, nCount, -1)
@@ -416,7 +416,7 @@ Partial Public Class frmMain
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
             FileGet(1, nCount)
             FileGet(1, nCount1)
-            If nCount1 <> GetDataID(1, 23) Then
+            If nCount1 <> GetDataID(JOB_ID1, JOB_ID2) Then
                 FileClose(1)
                 ShowError(2)
                 Return 0

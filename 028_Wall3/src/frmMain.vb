@@ -127,8 +127,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf7, "長期のせん断力")
         ToolTip1.SetToolTip(lblDatf8, "地震時の曲げモーメント")
         ToolTip1.SetToolTip(lblDatf9, "地震時のせん断力")
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 23)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 23)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         pr_caption = XML_ROOT
         PanelResult.BackColor = GetBackColor()
         GetBarMat(kei_mat)
