@@ -48,7 +48,7 @@ Partial Public Class frmMain
             ' written here, stored results are kept on load.
             nn = UBound(Data)
             FilePut(1, nn)
-            nn = GetDataID(3, 6)
+            nn = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nn)
             nn = 1
             FilePut(1, nn)
@@ -99,7 +99,7 @@ Partial Public Class frmMain
             FileGet(1, xx)
             ' This is the current format. Slots 0..Counter are initialised before FileGet fills
             ' the array.
-            If xx = GetDataID(3, 6) Then
+            If xx = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, mm)
                 FileGet(1, xx)
                 Counter = CInt(nn)
@@ -751,7 +751,7 @@ Partial Public Class frmMain
             If ShowConfirm(3) = 1 Then
                 ' Records with m_Select(i) = 0 are kept. They pass through a temp file so they can
                 ' be read back compacted from index 0. The view then moves to the new-record slot.
-                name = GetTempFile(3, 6)
+                name = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, name, OpenMode.Binary, OpenAccess.Write)
                 cnt = 0
                 For i = 0 To Counter - 1

@@ -110,8 +110,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(LabelR32, "最下階の梁下端から最上階の梁上端まで")
 
         ' Open and save use the same filter.
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 3, 6)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 3, 6)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         RCS8.pr_caption = XML_ROOT
 
         PanelResult1.BackColor = RCS8.GetBackColor()

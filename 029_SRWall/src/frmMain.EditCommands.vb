@@ -49,7 +49,7 @@ Partial Public Class frmMain
         Next
         If mySort.ShowDialog = Windows.Forms.DialogResult.OK Then
             '壁で読込んだ全データを入力した順に書き出す　ソートを行う
-            fname = RCS8.GetTempFile(3, 6)
+            fname = RCS8.GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, fname, OpenMode.Binary, OpenAccess.Write)
             For id = 1 To Counter
                 ' m_Sort holds 1-based record numbers from index 1 up to Counter, hence the "- 1"
