@@ -412,7 +412,7 @@ Partial Public Class MainForm
             sid = CShort(opt(7))                           '杭の本数
             FilePut(1, sid)
 
-            sid = GetDataID(1, 7)           'No.07のファイル
+            sid = GetDataID(JOB_ID1, JOB_ID2)           'No.07のファイル
             FilePut(1, sid)
             ' Two zero Shorts follow the ID. FileToData skips them.
             sid = 0
@@ -517,7 +517,7 @@ Partial Public Class MainForm
             ' The second Short selects the format: the current ID from GetDataID(1, 7), one of the
             ' four older IDs, or anything else, which is rejected with error 2.
             FileGet(1, opt9)
-            If opt9 = GetDataID(1, 7) Then
+            If opt9 = GetDataID(JOB_ID1, JOB_ID2) Then
                 ' Skip the two zero Shorts that DataToFile writes after the ID.
                 FileGet(1, opt9)
                 FileGet(1, opt9)

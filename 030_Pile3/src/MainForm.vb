@@ -120,8 +120,8 @@ Partial Public Class MainForm
 
         ToolTip1.SetToolTip(lblDatq7, "地盤の変形係数")
 
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 1, 7)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 1, 7)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         RCS8.pr_caption = XML_ROOT
         RCS8.pr_xw = 82
