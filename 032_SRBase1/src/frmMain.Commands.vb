@@ -831,7 +831,7 @@ Partial Public Class frmMain
 
         If f.ShowDialog = DialogResult.OK Then
             If ShowConfirm(3) = 1 Then
-                s = GetTempFile(3, 3)
+                s = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, s, OpenMode.Binary, OpenAccess.Write)
                 n = 0
                 ' Records with m_Select(i) = 0 are kept. They are written to a temporary file and

@@ -656,7 +656,7 @@ Partial Public Class frmMain
             ' ends in the error branch.
             nCount = UBound(Data)
             FilePut(1, nCount)
-            nCode = GetDataID(3, 3)
+            nCode = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCode)   ' データコード
             nCode = 0
             FilePut(1, nCode)   ' データコード
@@ -712,7 +712,7 @@ Partial Public Class frmMain
             FileGet(1, nCount)      ' 総データ数
             FileGet(1, nCode)       ' データコード
 
-            If nCode = GetDataID(3, 3) Then
+            If nCode = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, nCode)   ' データコード
                 FileGet(1, nCode)   ' データコード
                 ' The count is the written UBound, so slots 0 to Counter are allocated, the last

@@ -58,7 +58,7 @@ Partial Public Class frmMain
         End If
 
         '順番を入れ替えて読み直し
-        F = GetTempFile(3, 3)
+        F = GetTempFile(JOB_ID1, JOB_ID2)
         FileOpen(1, F, OpenMode.Binary, OpenAccess.Write)
         ' m_Sort is read from index 1 and holds 1-based case numbers, hence j - 1.
         For i = 1 To Counter

@@ -130,8 +130,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf7, "長期の軸力")
         ToolTip1.SetToolTip(lblDatf8, "地震時の軸力")
 
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 3, 3)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 3, 3)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         RCS8.pr_caption = XML_ROOT
         PanelResult.BackColor = RCS8.GetBackColor()
