@@ -96,8 +96,8 @@ Partial Public Class frmMain
 
 		'ファイルダイアログの設定
 
-		OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 5)
-		SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 5)
+		OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+		SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 		pr_caption = XML_ROOT
 
 		'結果出力部の設定
