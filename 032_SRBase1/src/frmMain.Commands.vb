@@ -34,16 +34,15 @@ Partial Public Class frmMain
             For RecCnt = 0 To wID - 1
                 title = ReadOldString(1, 51, 1)
                 ' The field order here must match DataToOldFile exactly. Indices 37 down to 28
-                ' come first, in descending order (A_LBL_RESF + 10 = 37), and then 0 to 27
-                ' ascending.
-                i = A_LBL_RESF + 10
-                Do While i >= A_LBL_RESF + 1
+                ' come first, in descending order, and then 0 to 27 ascending.
+                i = 37
+                Do While i >= 28
                     FileGet(1, rc)
                     datf1(i) = rc
                     i = i - 1
                 Loop
                 i = 0
-                Do While i <= A_LBL_RESF
+                Do While i <= 27
                     FileGet(1, rc)
                     datf1(i) = rc
                     i = i + 1
@@ -182,8 +181,7 @@ Partial Public Class frmMain
             FilePut(1, WriteAux)
 
             For RecCnt = 0 To Counter - 1
-                ' A_LBL_RESF + 2 = 29, so datf1 0 to 29 are copied.
-                For j = 0 To A_LBL_RESF + 2
+                For j = 0 To 29
                     rc(j) = Data(RecCnt).datf1(j)
                 Next
                 For j = 0 To 1
@@ -216,10 +214,10 @@ Partial Public Class frmMain
 
                 ' This reverse run (37 down to 28) followed by 0 to 27 mirrors the order
                 ' OldFileToData reads, so the two must be changed together.
-                For j = 37 To A_LBL_RESF + 1 Step -1
+                For j = 37 To 28 Step -1
                     FilePut(1, rc(j))
                 Next
-                For j = 0 To A_LBL_RESF
+                For j = 0 To 27
                     FilePut(1, rc(j))
                 Next
                 For i = 0 To 1

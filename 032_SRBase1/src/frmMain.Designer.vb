@@ -486,7 +486,7 @@ Partial Public Class frmMain
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnOpen, Me.btnSave, Me.btnPrint, Me.btnPreview, Me.btnDuplicate, Me.ToolStripSeparator3, Me.lblThisData, Me.cboTitle, Me.lblDataNum, Me.btnBefore, Me.btnNext, Me.btnNewData, Me.btnPutData, Me.btnCalc})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(732, A_LBL_RESF)
+        Me.ToolStrip1.Size = New System.Drawing.Size(732, 27)
         Me.ToolStrip1.TabIndex = 5
         Me.ToolStrip1.Text = "ToolStrip1"
         '
@@ -543,7 +543,7 @@ Partial Public Class frmMain
         'ToolStripSeparator3
         '
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
-        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, A_LBL_RESF)
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 27)
         '
         'lblThisData
         '
@@ -560,7 +560,7 @@ Partial Public Class frmMain
         Me.cboTitle.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.cboTitle.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboTitle.Name = "cboTitle"
-        Me.cboTitle.Size = New System.Drawing.Size(220, A_LBL_RESF)
+        Me.cboTitle.Size = New System.Drawing.Size(220, 27)
         Me.cboTitle.ToolTipText = "現在表示しているデータ"
         '
         'lblDataNum
@@ -723,7 +723,7 @@ Partial Public Class frmMain
         Me.LabelcNc.ForeColor = System.Drawing.SystemColors.ControlText
         Me.LabelcNc.Location = New System.Drawing.Point(56, 262)
         Me.LabelcNc.Name = "LabelcNc"
-        Me.LabelcNc.Size = New System.Drawing.Size(A_LBL_RESF, 14)
+        Me.LabelcNc.Size = New System.Drawing.Size(27, 14)
         Me.LabelcNc.TabIndex = 184
         Me.LabelcNc.Text = "cNc"
         '
@@ -1596,7 +1596,7 @@ Partial Public Class frmMain
         Me.chkHoko1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkHoko1.Location = New System.Drawing.Point(344, 62)
         Me.chkHoko1.Name = "chkHoko1"
-        Me.chkHoko1.Size = New System.Drawing.Size(32, MAX_DATF)
+        Me.chkHoko1.Size = New System.Drawing.Size(32, 17)
         Me.chkHoko1.TabIndex = 44
         Me.chkHoko1.Text = "Y"
         '
@@ -1606,7 +1606,7 @@ Partial Public Class frmMain
         Me.chkHoko0.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkHoko0.Location = New System.Drawing.Point(304, 62)
         Me.chkHoko0.Name = "chkHoko0"
-        Me.chkHoko0.Size = New System.Drawing.Size(32, MAX_DATF)
+        Me.chkHoko0.Size = New System.Drawing.Size(32, 17)
         Me.chkHoko0.TabIndex = 43
         Me.chkHoko0.Text = "X"
         '
@@ -1909,7 +1909,7 @@ Partial Public Class frmMain
         Me.txtDatf18.Location = New System.Drawing.Point(112, 172)
         Me.txtDatf18.Name = "txtDatf18"
         Me.txtDatf18.Size = New System.Drawing.Size(52, 22)
-        Me.txtDatf18.TabIndex = A_LBL_RESF
+        Me.txtDatf18.TabIndex = 27
         Me.txtDatf18.Text = "Datf8"
         Me.txtDatf18.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -2097,7 +2097,7 @@ Partial Public Class frmMain
         Me.Label8.Location = New System.Drawing.Point(72, 232)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(19, 12)
-        Me.Label8.TabIndex = MAX_DATF
+        Me.Label8.TabIndex = 17
         Me.Label8.Text = "kN"
         '
         'lblDatf3
@@ -2254,7 +2254,7 @@ Partial Public Class frmMain
         Me.Label17.AutoSize = True
         Me.Label17.Location = New System.Drawing.Point(240, 384)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label17.Size = New System.Drawing.Size(17, 12)
         Me.Label17.TabIndex = 62
         Me.Label17.Text = "径"
         '
@@ -2810,7 +2810,7 @@ Partial Public Class frmMain
         Me.LabelMM1.Location = New System.Drawing.Point(400, 172)
         Me.LabelMM1.Name = "LabelMM1"
         Me.LabelMM1.Size = New System.Drawing.Size(23, 12)
-        Me.LabelMM1.TabIndex = A_LBL_RESF
+        Me.LabelMM1.TabIndex = 27
         Me.LabelMM1.Text = "mm"
         '
         'LabelX13
@@ -2900,7 +2900,7 @@ Partial Public Class frmMain
         Me.cboShape1.Location = New System.Drawing.Point(144, 140)
         Me.cboShape1.Name = "cboShape1"
         Me.cboShape1.Size = New System.Drawing.Size(68, 20)
-        Me.cboShape1.TabIndex = MAX_DATF
+        Me.cboShape1.TabIndex = 17
         Me.cboShape1.Tag = "1"
         '
         'LabelShape1

@@ -39,9 +39,7 @@ Partial Public Class frmMain
         lblResf(14) = lblResf14
         lblResf(15) = lblResf15
         lblResf(16) = lblResf16
-        ' This fills slot 17 only while MAX_DATF equals 17, and txtDatf uses the same constant for
-        ' its last slot.
-        lblResf(MAX_DATF) = lblResf17
+        lblResf(17) = lblResf17
         lblResf(18) = lblResf18
         lblResf(19) = lblResf19
         lblResf(20) = lblResf20
