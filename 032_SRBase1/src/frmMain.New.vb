@@ -7,7 +7,7 @@ Partial Public Class frmMain
 	Dim lblResf(A_LBL_RESF) As System.Windows.Forms.Label
 	
 	Dim txtDatf(MAX_DATF) As System.Windows.Forms.TextBox
-	Dim txtDati(5) As System.Windows.Forms.NumericUpDown
+	Dim txtDati(MAX_DATI) As System.Windows.Forms.NumericUpDown
 	Dim txtDatf2(1, 3) As System.Windows.Forms.TextBox
 	Dim txtDatf3(5) As System.Windows.Forms.TextBox
 	Dim txtSvf(3) As System.Windows.Forms.TextBox
