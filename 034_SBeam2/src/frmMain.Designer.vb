@@ -721,7 +721,7 @@ Partial Class frmMain
         Me.lblResf2.Location = New System.Drawing.Point(164, 24)
         Me.lblResf2.Name = "lblResf2"
         Me.lblResf2.Size = New System.Drawing.Size(44, 16)
-        Me.lblResf2.TabIndex = A_LBL_RESF
+        Me.lblResf2.TabIndex = 15
         Me.lblResf2.Text = "2"
         Me.lblResf2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -1290,7 +1290,7 @@ Partial Class frmMain
         Me.lblInp10_1.Location = New System.Drawing.Point(112, 44)
         Me.lblInp10_1.Name = "lblInp10_1"
         Me.lblInp10_1.Size = New System.Drawing.Size(21, 13)
-        Me.lblInp10_1.TabIndex = A_LBL_RESF
+        Me.lblInp10_1.TabIndex = 15
         Me.lblInp10_1.Text = "11"
         '
         'lblInp10_0
@@ -1514,7 +1514,7 @@ Partial Class frmMain
         Me.lblInp13_1.Location = New System.Drawing.Point(112, 44)
         Me.lblInp13_1.Name = "lblInp13_1"
         Me.lblInp13_1.Size = New System.Drawing.Size(21, 13)
-        Me.lblInp13_1.TabIndex = A_LBL_RESF
+        Me.lblInp13_1.TabIndex = 15
         Me.lblInp13_1.Text = "11"
         '
         'lblInp13_0
@@ -1913,7 +1913,7 @@ Partial Class frmMain
         Me.lblInp11_1.Location = New System.Drawing.Point(112, 44)
         Me.lblInp11_1.Name = "lblInp11_1"
         Me.lblInp11_1.Size = New System.Drawing.Size(21, 13)
-        Me.lblInp11_1.TabIndex = A_LBL_RESF
+        Me.lblInp11_1.TabIndex = 15
         Me.lblInp11_1.Text = "11"
         '
         'lblInp11_0
@@ -2308,7 +2308,7 @@ Partial Class frmMain
         Me.txtDatf32.Location = New System.Drawing.Point(164, 122)
         Me.txtDatf32.Name = "txtDatf32"
         Me.txtDatf32.Size = New System.Drawing.Size(44, 22)
-        Me.txtDatf32.TabIndex = A_LBL_RESF
+        Me.txtDatf32.TabIndex = 15
         Me.txtDatf32.Text = "Datf32"
         Me.txtDatf32.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '

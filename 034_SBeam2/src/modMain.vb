@@ -269,9 +269,9 @@ Module modMain
                 ' The larger of the two accumulated end values is kept in resf(20), which is
                 ' printed as Q.
                 If Mx > fb_y Then
-                    resf(MAX_CYBEBEX_TYPE) = Mx
+                    resf(20) = Mx
                 Else
-                    resf(MAX_CYBEBEX_TYPE) = fb_y
+                    resf(20) = fb_y
                 End If
                 resf(j) = 1000000 * resf(j)
                 ' If either axis is wind, the short-term slots end up holding the full total. The
@@ -605,13 +605,13 @@ Module modMain
 
 		resf(6) = Math.Abs(resf(4)) / (E * ai(1))
 		resf(7) = Math.Abs(resf(5)) / (E * ai(2))
-        resf(MAX_CYBEBEX_NORMAL) = Math.Abs(resf(14)) / (E * ai(1))
+        resf(16) = Math.Abs(resf(14)) / (E * ai(1))
         resf(17) = Math.Abs(resf(15)) / (E * ai(2))
         If dati3(3) = 1 Then
             Mx = resf(31) / (E * ai(1))
             resf(6) = resf(6) + Mx
             If dati3(8) + dati3(9) > 0 Then
-                resf(MAX_CYBEBEX_NORMAL) = resf(MAX_CYBEBEX_NORMAL) + Mx
+                resf(16) = resf(16) + Mx
             End If
         ElseIf dati3(3) = 2 Then
             Mx = resf(31) / (E * ai(2))
@@ -622,7 +622,7 @@ Module modMain
         End If
         resf(6) = resf(6) * 100
         resf(7) = resf(7) * 100
-        resf(MAX_CYBEBEX_NORMAL) = resf(MAX_CYBEBEX_NORMAL) * 100
+        resf(16) = resf(16) * 100
         resf(17) = resf(17) * 100
 
         ' Total deflection is the vector sum of both axes.
@@ -634,7 +634,7 @@ Module modMain
 		End If
 
         If dati3(8) + dati3(9) > 0 Then
-            Mx = resf(MAX_CYBEBEX_NORMAL) * resf(MAX_CYBEBEX_NORMAL) + resf(17) * resf(17)
+            Mx = resf(16) * resf(16) + resf(17) * resf(17)
             If Mx > 0.001 Then
                 resf(18) = Math.Sqrt(Mx)
                 resf(19) = 1000 * datf1(0) / resf(18)
@@ -661,7 +661,7 @@ Module modMain
 		If dati3(8) = 1 Then   '短期荷重時
 			w1 = 1.5 * w1
 		End If
-		Mx = Math.Abs(resf(MAX_CYBEBEX_TYPE))
+		Mx = Math.Abs(resf(20))
 		' The bolt count is chosen only while it is 0. It is Fix(Q / capacity) + 1, so an exact
 		' multiple still adds one bolt. For example, Q = 60.32 at 30.16 per bolt gives 3. Because
 		' the count is stored in dati3(2), every later shape in an all-member run reuses it.
@@ -676,7 +676,7 @@ Module modMain
 		resf(26) = ai(3)
 		resf(27) = ai(4)
 		If dati3(0) <= 3 Or dati3(0) = 10 Then
-			resf(A_DATI3) = ai(5)
+			resf(28) = ai(5)
 		End If
 
 		' Passing depends only on the bending sums. Deflection and bolt ratios are reported but
@@ -740,7 +740,7 @@ Module modMain
         Else
             st = st & "(最大値)"
         End If
-        st = st & ", Q = " & resf(MAX_CYBEBEX_TYPE).ToString("####0.0") & "kN"
+        st = st & ", Q = " & resf(20).ToString("####0.0") & "kN"
         r = resf(1 + 10 * dati3(9))
         If dati3(3) = 2 Then
             r = r + resf(30)
@@ -784,8 +784,8 @@ Module modMain
                     st = st & " (旧規準値)"
                 End If
                 st = st & " ( lb = " & datf1(1).ToString("##0.00") & "m"
-                If resf(A_DATI3) > 0.001 Then
-                    st = st & ", lb/i = " & (100 * datf1(1) / resf(A_DATI3)).ToString("###0.0")
+                If resf(28) > 0.001 Then
+                    st = st & ", lb/i = " & (100 * datf1(1) / resf(28)).ToString("###0.0")
                 End If
                 st = st & " )"
         End If
@@ -918,8 +918,8 @@ Module modMain
         Call PutElement(sw, "Zy", "", resf(27).ToString("#########.0"), 1, 0)
 
         Call PutElement(sw, "lb", "", datf1(1).ToString("##0.00"), 1, 0)
-        If resf(A_DATI3) > 0.1 Then
-            Call PutElement(sw, "lb_i", "", (100 * datf1(1) / resf(A_DATI3)).ToString("###0.0"), 1, 0)
+        If resf(28) > 0.1 Then
+            Call PutElement(sw, "lb_i", "", (100 * datf1(1) / resf(28)).ToString("###0.0"), 1, 0)
         End If
         Call PutElement(sw, "ft", "", resf(22).ToString("####0"), 1, 0)
         Call PutElement(sw, "fb", "", resf(23).ToString("####0"), 1, 0)
@@ -944,7 +944,7 @@ Module modMain
             End If
         Next
         Call PutElement(sw, "M", "", resf(10 * dati3(8)).ToString("####0.0"), 2, 0)
-        Call PutElement(sw, "Q", "", resf(MAX_CYBEBEX_TYPE).ToString("####0.0"), 2, 0)
+        Call PutElement(sw, "Q", "", resf(20).ToString("####0.0"), 2, 0)
         Call PutTagClose(sw, "強軸方向", 1)
 
         Call PutTagOpen(sw, "弱軸方向", "", 1)
