@@ -501,7 +501,7 @@ Partial Public Class frmMain
 		Next
 		If Dialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 			If ShowConfirm(3) = 1 Then
-				FileName = GetTempFile(2, 3)
+				FileName = GetTempFile(JOB_ID1, JOB_ID2)
 				' File number 1 is fixed, so no other file may be open on it during this.
 				FileOpen(1, FileName, OpenMode.Binary, OpenAccess.Write)
 				OptNum = 0
@@ -562,7 +562,7 @@ Partial Public Class frmMain
 			Dialog.m_Title(mi) = Data(mi).title
 		Next
 		If Dialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-			FileName = GetTempFile(2, 3)
+			FileName = GetTempFile(JOB_ID1, JOB_ID2)
 			FileOpen(1, FileName, OpenMode.Binary, OpenAccess.Write)
 			' m_Sort holds 1-based original positions in new order. For example, m_Sort(1) = 3
 			' moves the old Data(2) to the front.
@@ -619,7 +619,7 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub LinkAllMemb_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkAllMemb.LinkClicked
-		Dim bakf(38) As Double
+		Dim bakf(A_RESF) As Double
 		Dim Dialog As frmShowAllMemb
 		Dim mi As Integer
 		Dim Item As System.Windows.Forms.ListViewItem
@@ -633,7 +633,7 @@ Partial Public Class frmMain
 
 		' Indices 0..38 of resf are kept because DoCalc(1) overwrites them. They are restored on
 		' cancel.
-		For mi = 0 To 38
+		For mi = 0 To A_RESF
 			bakf(mi) = resf(mi)
 		Next
 
@@ -690,7 +690,7 @@ Partial Public Class frmMain
 			DoCalc(0)
 			ShowResult()
 		Else
-			For mi = 0 To 38
+			For mi = 0 To A_RESF
 				resf(mi) = bakf(mi)
 			Next
 		End If

@@ -103,8 +103,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(LabelL, "スパン長")
         ToolTip1.SetToolTip(LabelLb, "圧縮フランジの支点間距離")
 
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 2, 3)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 2, 3)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         '結果欄の背景色設定
         PanelResult.BackColor = GetBackColor()
@@ -204,7 +204,7 @@ Partial Public Class frmMain
         cboShape.SelectedIndex = 0
         cboMemb.SelectedIndex = 0
 
-        For i = 0 To 3
+        For i = 0 To MAX_LOAD
             InitLoadData(i)
         Next
 
@@ -229,13 +229,13 @@ Partial Public Class frmMain
 
         ' Every array is cleared first because the option flags below are only ever set to 1. An
         ' unchecked box or the first radio button relies on this reset to store 0.
-        For i = 0 To 5
+        For i = 0 To A_DATF1
             datf1(i) = 0
         Next
-        For i = 0 To 28
+        For i = 0 To A_DATI3
             dati3(i) = 0
         Next
-        For i = 0 To 7
+        For i = 0 To A_DATF3
             datf3(i) = 0
         Next
 
@@ -388,7 +388,7 @@ Partial Public Class frmMain
         chkMasatsu.Checked = IntToBool(opt(3))
         cboBolt.SelectedIndex = opt(4)
 
-        For i = 0 To 3
+        For i = 0 To MAX_LOAD
             ShowLoadData(i)
         Next
 
@@ -621,9 +621,9 @@ Partial Public Class frmMain
 
     Private Sub SetTitleBar()
         If CurName = "" Then
-            Me.Text = "無題 - " & "耐風梁の設計"
+            Me.Text = TITLE_NONE & " - " & XML_ROOT
         Else
-            Me.Text = CurName & " - " & "耐風梁の設計"
+            Me.Text = CurName & " - " & XML_ROOT
         End If
     End Sub
 
@@ -637,7 +637,7 @@ Partial Public Class frmMain
         End If
         Data(n).title = title
 
-        For i = 0 To 5
+        For i = 0 To A_DATF1
             flag = flag + CompareFloat(Data(n).datf1(i), datf1(i))
         Next
 
@@ -647,11 +647,11 @@ Partial Public Class frmMain
             Next
         Next
 
-        For i = 0 To 7
+        For i = 0 To A_DATF3
             flag = flag + CompareFloat(Data(n).datf3(i), datf3(i))
         Next
 
-        For i = 0 To 9
+        For i = 0 To A_DATI1
             flag = flag + CompareInt(Data(n).dati1(i), dati1(i))
         Next
 
@@ -659,11 +659,11 @@ Partial Public Class frmMain
             flag = flag + CompareInt(Data(n).dati2(i), dati2(i))
         Next
 
-        For i = 0 To 28
+        For i = 0 To A_DATI3
             flag = flag + CompareInt(Data(n).dati3(i), dati3(i))
         Next
 
-        For i = 0 To 4
+        For i = 0 To A_OPT
             flag = flag + CompareInt(Data(n).opt(i), opt(i))
         Next
 
@@ -676,7 +676,7 @@ Partial Public Class frmMain
 
         ' Results and err_num are copied without counting, so a recalculation alone never marks
         ' the file changed.
-        For i = 0 To 38
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next
 

@@ -8,7 +8,7 @@ Partial Public Class frmMain
         ' Copies stored case n (0-based) into the form's working fields. The loop bounds must
         ' match the array sizes set in InitData, or the copy overruns or leaves stale values.
         title = Data(n).title
-        For i = 0 To 5
+        For i = 0 To A_DATF1
             datf1(i) = Data(n).datf1(i)
         Next
         For i = 0 To 3
@@ -16,25 +16,25 @@ Partial Public Class frmMain
                 datf2(i, j) = Data(n).datf2(i, j)
             Next
         Next
-        For i = 0 To 7
+        For i = 0 To A_DATF3
             datf3(i) = Data(n).datf3(i)
         Next
-        For i = 0 To 9
+        For i = 0 To A_DATI1
             dati1(i) = Data(n).dati1(i)
         Next
         For i = 0 To 3
             dati2(i) = Data(n).dati2(i)
         Next
-        For i = 0 To 28
+        For i = 0 To A_DATI3
             dati3(i) = Data(n).dati3(i)
         Next
         For i = 0 To 3
             dat_name(i) = Data(n).dat_name(i)
         Next
-        For i = 0 To 4
+        For i = 0 To A_OPT
             opt(i) = Data(n).opt(i)
         Next
-        For i = 0 To 38
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next
         err_num = Data(n).err_num
@@ -45,15 +45,15 @@ Partial Public Class frmMain
         ' Resizes Data to n+1 entries and keeps the earlier ones. Entry n then gets new, zeroed
         ' arrays, so anything it held before is lost.
         ReDim Preserve Data(n)
-        ReDim Data(n).datf1(5)
+        ReDim Data(n).datf1(A_DATF1)
         ReDim Data(n).datf2(3, 4)
-        ReDim Data(n).datf3(7)
-        ReDim Data(n).dati1(9)
+        ReDim Data(n).datf3(A_DATF3)
+        ReDim Data(n).dati1(A_DATI1)
         ReDim Data(n).dati2(3)
-        ReDim Data(n).dati3(28)
-        ReDim Data(n).opt(4)
+        ReDim Data(n).dati3(A_DATI3)
+        ReDim Data(n).opt(A_OPT)
         ReDim Data(n).dat_name(3)
-        ReDim Data(n).resf(38)
+        ReDim Data(n).resf(A_RESF)
     End Sub
     Private Sub SetTitle()
         ' CurData can be Counter+1 while a new case is being entered, and that case has no combo
@@ -191,7 +191,7 @@ Partial Public Class frmMain
             ' Header is four Shorts: the count, the magic, and two zero Shorts. FileToData reads
             ' and skips the zeros.
             nCount = UBound(Data)
-            nMag = GetDataID(2, 3)
+            nMag = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCount)
             FilePut(1, nMag)
             nCount = 0
@@ -240,7 +240,7 @@ Partial Public Class frmMain
             FileGet(1, nCount)
             FileGet(1, nMag)
 
-            If nMag = GetDataID(2, 3) Then
+            If nMag = GetDataID(JOB_ID1, JOB_ID2) Then
                 ' Skips the two zero Shorts written after the magic.
                 FileGet(1, nMag)
                 FileGet(1, nMag)
@@ -402,7 +402,7 @@ Partial Public Class frmMain
                 ' means no load.
                 For i = 0 To 3
                     If dati1(i) > 0 Then
-                        For j = 1 To 20
+                        For j = 1 To MAX_CYBEBEX_TYPE
                             If cybebex_list(j) = dati1(i) Then
                                 dati1(5 + i) = j
                                 Exit For
@@ -696,7 +696,7 @@ Partial Public Class frmMain
     Private Sub SetDefault()
         Dim n As Integer
 
-        For n = 0 To 5
+        For n = 0 To A_DATF1
             datf1(n) = 0
         Next
         For n = 0 To 3
@@ -704,19 +704,19 @@ Partial Public Class frmMain
                 datf2(n, i) = 0
             Next
         Next
-        For n = 0 To 7
+        For n = 0 To A_DATF3
             datf3(n) = 0
         Next
-        For n = 0 To 9
+        For n = 0 To A_DATI1
             dati1(n) = 0
         Next
         For n = 0 To 3
             dati2(n) = 0
         Next
-        For n = 0 To 28
+        For n = 0 To A_DATI3
             dati3(n) = 0
         Next
-        For n = 0 To 4
+        For n = 0 To A_OPT
             opt(n) = 0
         Next
         ' Defaults for new cases: opt(2) is 1 and opt(4) is 2, the rest 0.
