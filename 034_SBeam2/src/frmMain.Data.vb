@@ -286,9 +286,7 @@ Partial Public Class frmMain
                 FileToData = 1
             ElseIf nMag = nDataVersion Or nMag = nDataSubVersion Then
                 FileClose(1)
-                Dim n2 As Integer
-                n2 = 1
-                If OldFileToData(aPath, n2) > 0 Then
+                If OldFileToData(aPath, 1) > 0 Then
                     DataChanged = False
                     FileToData = 1
                 Else
