@@ -107,7 +107,7 @@ Module modMain
         Dim Mx, fb_y As Double
         Dim jcl_x, base_save As Integer
 
-        Dim loads(4) As Double
+        Dim sp(4) As Double
 		' All results are cleared first so values from the previous section cannot leak into this
 		' run.
 		err_num = 0
@@ -137,7 +137,7 @@ Module modMain
                 End Select
 
                 For i = 0 To 4
-                    loads(i) = 0
+                    sp(i) = 0
                 Next
                 For i = 0 To 6
                     si(i) = 0
@@ -145,8 +145,8 @@ Module modMain
                 ' Any dimension below 0.001 is rejected, except the fourth value for type 8, which
                 ' may be left at zero.
                 For i = 0 To nCalc - 1
-                    loads(i) = datf3(i)
-                    If loads(i) < 0.001 Then
+                    sp(i) = datf3(i)
+                    If sp(i) < 0.001 Then
                         If dati3(0) = 8 And i = 3 Then
                             Continue For
                         Else
@@ -156,23 +156,23 @@ Module modMain
                 Next
 
                 If dati3(0) = 3 Then
-                    Call MembBH(loads, si, stl_f(opt(0)))
+                    Call MembBH(sp, si, stl_f(opt(0)))
                 ElseIf dati3(0) = 8 Then
                     ' For type 8, the first value must exceed twice the third. A nonzero fourth
                     ' value must exceed the third.
-                    If loads(0) < 2 * loads(2) + 0.001 Then
+                    If sp(0) < 2 * sp(2) + 0.001 Then
                         err_num = 4
-                    ElseIf loads(3) > 0.001 And loads(3) < loads(2) + 0.001 Then
+                    ElseIf sp(3) > 0.001 And sp(3) < sp(2) + 0.001 Then
                         err_num = 4
                     Else
-                        Call MembBox(loads, si)
+                        Call MembBox(sp, si)
                     End If
                 Else
                     ' For type 9, the first value must exceed twice the second.
-                    If loads(0) < 2 * loads(1) + 0.001 Then
+                    If sp(0) < 2 * sp(1) + 0.001 Then
                         err_num = 4
                     Else
-                        Call MembPipe(loads, si)
+                        Call MembPipe(sp, si)
                     End If
                 End If
                 ' si(6) drives the self weight below. It is copied here because the custom-section
@@ -181,19 +181,19 @@ Module modMain
 
             ElseIf dati3(1) > 0 Then
                 If dati3(0) <> 10 Then
-                    Call GetShapeData(ShapeGroup(dati3(0)), dati3(1), loads, si, user_shape_list, stl_f(opt(0)))
-                    If loads(0) < 0.001 Then
+                    Call GetShapeData(ShapeGroup(dati3(0)), dati3(1), sp, si, user_shape_list, stl_f(opt(0)))
+                    If sp(0) < 0.001 Then
                         err_num = 4
                     Else
                         For i = 0 To 3
-                            datf3(i + 4) = loads(i)
+                            datf3(i + 4) = sp(i)
                         Next
                     End If
                 Else
                     For i = 0 To 4
-                        loads(i) = datf3(i)
+                        sp(i) = datf3(i)
                     Next
-                    Call MembHp(loads, si, stl_f(opt(0)))
+                    Call MembHp(sp, si, stl_f(opt(0)))
                 End If
             End If
 
@@ -424,8 +424,8 @@ Module modMain
                     nGroup = ShapeGroup(dati3(0))
                     nCalc = 0
                     For idat = shape_index(nGroup, 0) To shape_index(nGroup, 1)
-                        Call GetShapeData(nGroup, idat, loads, si, user_shape_list, stl_f(opt(0)))
-                        Call CalcMemb(loads, si, base_plane)
+                        Call GetShapeData(nGroup, idat, sp, si, user_shape_list, stl_f(opt(0)))
+                        Call CalcMemb(sp, si, base_plane)
                         AllResult(nCalc).res1 = resf(12) + resf(13)
                         AllResult(nCalc).res2 = resf(19)
                         nCalc = nCalc + 1
@@ -434,15 +434,15 @@ Module modMain
                 Else
                     If dati3(0) = 3 Or dati3(0) = 8 Or dati3(0) = 9 _
                         Or dati3(1) > 0 Then
-                        Call CalcMemb(loads, si, base_plane)
+                        Call CalcMemb(sp, si, base_plane)
                     Else
                         nGroup = ShapeGroup(dati3(0))
                         ' Takes the first shape in the group's range that passes. If none passes,
                         ' dati3(1) is left at the last shape tried.
                         For idat = shape_index(nGroup, 0) To shape_index(nGroup, 1)
-                            Call GetShapeData(nGroup, idat, loads, si, user_shape_list, stl_f(opt(0)))
+                            Call GetShapeData(nGroup, idat, sp, si, user_shape_list, stl_f(opt(0)))
                             nCalc = idat
-                            If CalcMemb(loads, si, base_plane) > 0 Then
+                            If CalcMemb(sp, si, base_plane) > 0 Then
                                 Exit For
                             End If
                         Next
@@ -492,11 +492,11 @@ Module modMain
         Dim li As Double
         Dim ids As Integer
         Dim jcl, fcl As Double
-        Dim base_alpha, res1 As Double
+        Dim cb, res1 As Double
 
         CalcMemb = 0
         w1 = 0
-        base_alpha = 1
+        cb = 1
         res1 = 0
         ids = ShapeCalc(dati3(0))
 
@@ -547,17 +547,17 @@ Module modMain
 
 				' Moment-gradient factor clamped to 1–2.3. With jcl = 0.556 it gives 1.75 − 0.583
 				' + 0.093 = 1.259. With lb ≥ L/2, y and jcl are 0 and the factor is 1.75.
-				base_alpha = 1.75 - 1.05 * jcl + 0.3 * jcl * jcl
-				If base_alpha < 1 Then
-					base_alpha = 1
-				ElseIf base_alpha > 2.3 Then
-					base_alpha = 2.3
+				cb = 1.75 - 1.05 * jcl + 0.3 * jcl * jcl
+				If cb < 1 Then
+					cb = 1
+				ElseIf cb > 2.3 Then
+					cb = 2.3
 				End If
 				res1 = jcl
 			End If
 		End If
 
-		fb = SteelFb(ids, sp, ai, datf1(1), stl_f(opt(0)), stl_40(opt(0)), base_alpha, res1, dati3(24))
+		fb = SteelFb(ids, sp, ai, datf1(1), stl_f(opt(0)), stl_40(opt(0)), cb, res1, dati3(24))
         ' The bending stress allowance is F / 1.5. For types 3 and 10 with sp(3) above 40, the
         ' stl_40 strength is used instead.
         fcb = stl_f(opt(0)) / 1.5
