@@ -1739,7 +1739,7 @@ Partial Public Class frmMain
         Me.txtDati5.Maximum = New Decimal(New Integer() {999, 0, 0, 0})
         Me.txtDati5.Name = "txtDati5"
         Me.txtDati5.Size = New System.Drawing.Size(48, 22)
-        Me.txtDati5.TabIndex = A_LBL_RESF
+        Me.txtDati5.TabIndex = 35
         Me.txtDati5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txtDati5.Value = New Decimal(New Integer() {200, 0, 0, 0})
         '
