@@ -105,8 +105,8 @@ Partial Public Class frmMain
 
         ToolTip1.SetToolTip(LabelL, "スパン長")
 
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 10)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 10)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         RCS8.pr_caption = XML_ROOT
         PanelResult.BackColor = RCS8.GetBackColor()
