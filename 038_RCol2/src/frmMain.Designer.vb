@@ -194,7 +194,7 @@ Partial Class frmMain
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuEdit, Me.mnuRun})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
-        Me.MenuStrip1.Size = New System.Drawing.Size(732, A_LBL_RESF)
+        Me.MenuStrip1.Size = New System.Drawing.Size(732, 24)
         Me.MenuStrip1.TabIndex = 6
         Me.MenuStrip1.Text = "MenuStrip1"
         '
@@ -384,7 +384,7 @@ Partial Class frmMain
         Me.ToolStrip1.BackColor = System.Drawing.SystemColors.Control
         Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnOpen, Me.btnSave, Me.btnPrint, Me.btnPreview, Me.btnDuplicate, Me.ToolStripSeparator3, Me.lblThisData, Me.cboTitle, Me.lblDataNum, Me.btnBefore, Me.btnNext, Me.btnNewData, Me.btnPutData, Me.btnCalc})
-        Me.ToolStrip1.Location = New System.Drawing.Point(0, A_LBL_RESF)
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(732, 27)
         Me.ToolStrip1.TabIndex = 5
@@ -397,7 +397,7 @@ Partial Class frmMain
         Me.btnOpen.Image = CType(resources.GetObject("btnOpen.Image"), System.Drawing.Image)
         Me.btnOpen.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnOpen.Name = "btnOpen"
-        Me.btnOpen.Size = New System.Drawing.Size(30, A_LBL_RESF)
+        Me.btnOpen.Size = New System.Drawing.Size(30, 24)
         Me.btnOpen.ToolTipText = "開く"
         '
         'btnSave
@@ -407,7 +407,7 @@ Partial Class frmMain
         Me.btnSave.Image = CType(resources.GetObject("btnSave.Image"), System.Drawing.Image)
         Me.btnSave.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnSave.Name = "btnSave"
-        Me.btnSave.Size = New System.Drawing.Size(30, A_LBL_RESF)
+        Me.btnSave.Size = New System.Drawing.Size(30, 24)
         Me.btnSave.ToolTipText = "上書き保存"
         '
         'btnPrint
@@ -417,7 +417,7 @@ Partial Class frmMain
         Me.btnPrint.Image = CType(resources.GetObject("btnPrint.Image"), System.Drawing.Image)
         Me.btnPrint.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnPrint.Name = "btnPrint"
-        Me.btnPrint.Size = New System.Drawing.Size(30, A_LBL_RESF)
+        Me.btnPrint.Size = New System.Drawing.Size(30, 24)
         Me.btnPrint.ToolTipText = "印刷"
         '
         'btnPreview
@@ -427,7 +427,7 @@ Partial Class frmMain
         Me.btnPreview.Image = CType(resources.GetObject("btnPreview.Image"), System.Drawing.Image)
         Me.btnPreview.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnPreview.Name = "btnPreview"
-        Me.btnPreview.Size = New System.Drawing.Size(30, A_LBL_RESF)
+        Me.btnPreview.Size = New System.Drawing.Size(30, 24)
         Me.btnPreview.ToolTipText = "印刷プレビュー"
         '
         'btnDuplicate
@@ -437,7 +437,7 @@ Partial Class frmMain
         Me.btnDuplicate.Image = CType(resources.GetObject("btnDuplicate.Image"), System.Drawing.Image)
         Me.btnDuplicate.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnDuplicate.Name = "btnDuplicate"
-        Me.btnDuplicate.Size = New System.Drawing.Size(30, A_LBL_RESF)
+        Me.btnDuplicate.Size = New System.Drawing.Size(30, 24)
         Me.btnDuplicate.ToolTipText = "直前のデータをコピー"
         '
         'ToolStripSeparator3
@@ -451,7 +451,7 @@ Partial Class frmMain
         Me.lblThisData.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.lblThisData.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblThisData.Name = "lblThisData"
-        Me.lblThisData.Size = New System.Drawing.Size(66, A_LBL_RESF)
+        Me.lblThisData.Size = New System.Drawing.Size(66, 24)
         Me.lblThisData.Text = "このデータ"
         '
         'cboTitle
@@ -469,7 +469,7 @@ Partial Class frmMain
         Me.lblDataNum.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.lblDataNum.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblDataNum.Name = "lblDataNum"
-        Me.lblDataNum.Size = New System.Drawing.Size(72, A_LBL_RESF)
+        Me.lblDataNum.Size = New System.Drawing.Size(72, 24)
         Me.lblDataNum.Text = "1 / 0"
         '
         'btnBefore
@@ -479,7 +479,7 @@ Partial Class frmMain
         Me.btnBefore.Image = CType(resources.GetObject("btnBefore.Image"), System.Drawing.Image)
         Me.btnBefore.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnBefore.Name = "btnBefore"
-        Me.btnBefore.Size = New System.Drawing.Size(30, A_LBL_RESF)
+        Me.btnBefore.Size = New System.Drawing.Size(30, 24)
         Me.btnBefore.ToolTipText = "前のデータ"
         '
         'btnNext
@@ -489,7 +489,7 @@ Partial Class frmMain
         Me.btnNext.Image = CType(resources.GetObject("btnNext.Image"), System.Drawing.Image)
         Me.btnNext.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnNext.Name = "btnNext"
-        Me.btnNext.Size = New System.Drawing.Size(30, A_LBL_RESF)
+        Me.btnNext.Size = New System.Drawing.Size(30, 24)
         Me.btnNext.ToolTipText = "次のデータ"
         '
         'btnNewData
@@ -499,7 +499,7 @@ Partial Class frmMain
         Me.btnNewData.Image = CType(resources.GetObject("btnNewData.Image"), System.Drawing.Image)
         Me.btnNewData.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnNewData.Name = "btnNewData"
-        Me.btnNewData.Size = New System.Drawing.Size(30, A_LBL_RESF)
+        Me.btnNewData.Size = New System.Drawing.Size(30, 24)
         Me.btnNewData.ToolTipText = TITLE_NEW
         '
         'btnPutData
@@ -507,7 +507,7 @@ Partial Class frmMain
         Me.btnPutData.Image = CType(resources.GetObject("btnPutData.Image"), System.Drawing.Image)
         Me.btnPutData.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnPutData.Name = "btnPutData"
-        Me.btnPutData.Size = New System.Drawing.Size(53, A_LBL_RESF)
+        Me.btnPutData.Size = New System.Drawing.Size(53, 24)
         Me.btnPutData.Text = "確定"
         '
         'btnCalc
@@ -515,7 +515,7 @@ Partial Class frmMain
         Me.btnCalc.Image = CType(resources.GetObject("btnCalc.Image"), System.Drawing.Image)
         Me.btnCalc.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnCalc.Name = "btnCalc"
-        Me.btnCalc.Size = New System.Drawing.Size(53, A_LBL_RESF)
+        Me.btnCalc.Size = New System.Drawing.Size(53, 24)
         Me.btnCalc.Text = "計算"
         '
         'lblWarning
@@ -1524,7 +1524,7 @@ Partial Class frmMain
         Me.cboBar2.Location = New System.Drawing.Point(68, 164)
         Me.cboBar2.Name = "cboBar2"
         Me.cboBar2.Size = New System.Drawing.Size(60, 22)
-        Me.cboBar2.TabIndex = A_LBL_RESF
+        Me.cboBar2.TabIndex = 24
         '
         'Label15
         '

@@ -157,8 +157,8 @@ Module modMain
         Next
 
         resf(3) = 1
-        ' A_DATF is 14, so this sets offset 3 of the layer-2 block, matching resf(3) for layer 1.
-        resf(A_DATF) = 1
+        ' Offset 3 of the layer-2 block, matching resf(3) for layer 1.
+        resf(14) = 1
         resf(4) = 1
         ' Offset 4 scales τbu: 1 for layer 1, 0.6 for layer 2.
         resf(15) = 0.6
