@@ -212,7 +212,7 @@ Module modMain
         ' d0 is reused from here: cover plus the hoop's buff1 size. b and dc are the width and
         ' depth inside it on both faces, e.g. 600 − 2 × (40 + 11) = 498.
         If dati(12) > 0 Then
-            d0 = CDbl(hi_bar(0))
+            d0 = hi_bar(0)
             yt2 = hi_bar(3)
         Else
             d0 = CDbl(buff1(dati(6)))
@@ -260,7 +260,7 @@ Module modMain
         If H0 / d > 1.5 Then
             ag = CSng(0.9 * d / (2 * H0))
         Else
-            ag = CSng((System.Math.Sqrt(CDbl(H0) * CDbl(H0) + CDbl(d) * CDbl(d)) - CDbl(H0)) / CDbl(d))
+            ag = CSng((System.Math.Sqrt(H0 * H0 + d * d) - H0) / d)
         End If
         ' The arch term is dropped when NL − |Nmt| is below −0.1, i.e. net tension.
         If datf(3) - Math.Abs(datf(4)) < -0.1 Then ag = 0
