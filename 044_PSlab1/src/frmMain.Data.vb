@@ -1,4 +1,4 @@
-' frmMain の構築、データ、ファイルの読込み、事例の切替えと印刷 (元のファイルに無かった部分)
+' frmMain の構築、データ、ファイルの読込み、事例の切替えと印刷
 Option Strict Off
 Option Explicit On
 
