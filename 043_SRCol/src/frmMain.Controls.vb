@@ -550,7 +550,7 @@ Partial Public Class frmMain
         Dim steel_type() As String = {"H", "H", "H", "", "H"}
 
         Dim k As Integer = cboShape(nPos).SelectedIndex
-        Dim baz(4) As Double
+        Dim dimf(4) As Double
         cboMemb(nPos).Items.Clear()
 
         If (steel_type(k) = "") Then '外法
@@ -564,9 +564,9 @@ Partial Public Class frmMain
 
             For i = shape_index(mm, 0) To shape_index(mm, 1)
                 For j = 0 To 4
-                    baz(j) = shape_list(i, j)
+                    dimf(j) = shape_list(i, j)
                 Next j
-                cboMemb(nPos).Items.Add(RCS8.GetMembStr(steel_type(k), baz))
+                cboMemb(nPos).Items.Add(RCS8.GetMembStr(steel_type(k), dimf))
             Next i
 
         Else
@@ -575,9 +575,9 @@ Partial Public Class frmMain
 
             For i = shape_index(6, 0) To shape_index(6, 1)
                 For j = 0 To 4
-                    baz(j) = shape_list(i, j)
+                    dimf(j) = shape_list(i, j)
                 Next
-                cboMemb(nPos).Items.Add(RCS8.GetMembStr("H", baz))
+                cboMemb(nPos).Items.Add(RCS8.GetMembStr("H", dimf))
             Next
 
         End If
