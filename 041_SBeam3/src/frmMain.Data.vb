@@ -51,7 +51,7 @@ Partial Public Class frmMain
             resf(i) = Data(n).resf(i)
         Next
         For i = 0 To 5
-            resi(i) = CInt(Data(n).resi(i))
+            resi(i) = Data(n).resi(i)
         Next
         err_num = Data(n).err_num
     End Sub
