@@ -370,9 +370,9 @@ Public Class frmShowGraph
 
         ' The design point is drawn in every case. Its moment is resf(idr,4), with lines at axial
         ' forces resf(idr,1) and resf(idr,2) projected to both axes.
-        wx0 = conv_x(nx0, unx, CDbl(resf(idr, 4)))
-        wy0 = conv_y(ny0, uny, CDbl(resf(idr, 1)))
-        wy1 = conv_y(ny0, uny, CDbl(resf(idr, 2)))
+        wx0 = conv_x(nx0, unx, resf(idr, 4))
+        wy0 = conv_y(ny0, uny, resf(idr, 1))
+        wy1 = conv_y(ny0, uny, resf(idr, 2))
 
         Nline(g, wx0, ny0, wx0, wy0, 12, 0, 1)
         Nline(g, wx0, ny0, wx0, wy1, 12, 0, 1)
