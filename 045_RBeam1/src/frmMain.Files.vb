@@ -416,10 +416,10 @@ Partial Public Class frmMain
 				' line is ignored.
 				For j = 0 To 5
 					If iw1(j) <> -1 Then
-						datf(CInt(iw1(j))) = i1(j)
+						datf(iw1(j)) = i1(j)
 					End If
 					If iw2(j) <> -1 Then
-						datf(CInt(iw2(j))) = i2(j)
+						datf(iw2(j)) = i2(j)
 					End If
 				Next 
 				
