@@ -5,24 +5,24 @@ Partial Public Class frmMain
         Dim i, j As Integer, change As Integer = 0
         If (Data(n).title <> title) Then change = change + 1
         Data(n).title = title
-        For i = 0 To 23
+        For i = 0 To A_DATF1
             change = change + CompareFloat(Data(n).datf1(i), datf1(i))
         Next
-        For i = 0 To 2
-            For j = 0 To 7
+        For i = 0 To MAX_POS
+            For j = 0 To A_DATF2
                 change = change + CompareFloat(Data(n).datf2(i, j), datf2(i, j))
             Next
         Next
-        For i = 0 To 29
+        For i = 0 To A_DATI
             change = change + CompareInt(Data(n).dati(i), dati(i))
         Next
-        For i = 0 To 9
+        For i = 0 To A_OPT
             change = change + CompareInt(Data(n).opt(i), opt(i))
         Next
-        For i = 0 To 65
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next
-        For i = 0 To 5
+        For i = 0 To A_RESI
             Data(n).resi(i) = resi(i)
         Next
         Data(n).err_num = err_num
@@ -33,24 +33,24 @@ Partial Public Class frmMain
     Private Sub GetOneData(ByVal n As Integer)
         Dim i, j As Integer
         title = Data(n).title
-        For i = 0 To 23
+        For i = 0 To A_DATF1
             datf1(i) = Data(n).datf1(i)
         Next
-        For i = 0 To 2
-            For j = 0 To 7
+        For i = 0 To MAX_POS
+            For j = 0 To A_DATF2
                 datf2(i, j) = Data(n).datf2(i, j)
             Next
         Next
-        For i = 0 To 29
+        For i = 0 To A_DATI
             dati(i) = Data(n).dati(i)
         Next
-        For i = 0 To 9
+        For i = 0 To A_OPT
             opt(i) = Data(n).opt(i)
         Next
-        For i = 0 To 65
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next
-        For i = 0 To 5
+        For i = 0 To A_RESI
             resi(i) = Data(n).resi(i)
         Next
         err_num = Data(n).err_num
@@ -60,12 +60,12 @@ Partial Public Class frmMain
         ' arrays and discards whatever it held. Loaders finish by calling it with the record
         ' count, so one empty spare slot follows the last record.
         ReDim Preserve Data(n)
-        ReDim Data(n).datf1(23)
-        ReDim Data(n).datf2(2, 7)
-        ReDim Data(n).dati(29)
-        ReDim Data(n).opt(9)
-        ReDim Data(n).resf(65)
-        ReDim Data(n).resi(5)
+        ReDim Data(n).datf1(A_DATF1)
+        ReDim Data(n).datf2(MAX_POS, A_DATF2)
+        ReDim Data(n).dati(A_DATI)
+        ReDim Data(n).opt(A_OPT)
+        ReDim Data(n).resf(A_RESF)
+        ReDim Data(n).resi(A_RESI)
     End Sub
     Private Sub SetTitle()
         ' The last list item stands for the new-record slot and keeps its text.
@@ -557,22 +557,22 @@ Partial Public Class frmMain
     End Function
     Private Sub SetDefault()
         Dim i As Integer
-        For i = 0 To 23
+        For i = 0 To A_DATF1
             datf1(i) = 0
         Next
         datf1(13) = 1
         datf1(14) = 1
         datf1(15) = 1
         datf1(16) = 2
-        For i = 0 To 2
-            For j As Integer = 0 To 7
+        For i = 0 To MAX_POS
+            For j As Integer = 0 To A_DATF2
                 datf2(i, j) = 0
             Next
         Next
-        For i = 0 To 29
+        For i = 0 To A_DATI
             dati(i) = 0
         Next
-        For i = 0 To 9
+        For i = 0 To A_OPT
             opt(i) = 0
         Next
         opt(4) = 2
