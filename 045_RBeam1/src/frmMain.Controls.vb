@@ -11,7 +11,7 @@ Partial Public Class frmMain
 		'コントロールを初期化する
 		Dim i As Integer
 		' Three identical groups of six values, one group for each set of six txtDati boxes.
-		Dim iDefData(17) As Integer
+		Dim iDefData(MAX_DATI) As Integer
 		
 		'初期値
 		iDefData(0) = 2
@@ -34,10 +34,10 @@ Partial Public Class frmMain
 		iDefData(17) = 200
 		
 		'節位置
-		For i = 0 To 17
+		For i = 0 To MAX_DATF
 			txtDatf(i).Text = ""
 		Next 
-		For i = 0 To 17
+		For i = 0 To MAX_DATI
             txtDati(i).Value = iDefData(i)
 		Next 
 		txtDati18.Value = 0
@@ -70,7 +70,7 @@ Partial Public Class frmMain
 		txtXf1.Text = ""
 		
 		'結果貼り付け
-		For i = 0 To 31
+		For i = 0 To A_LBL_RESF
 			lblResf(i).Text = ""
 		Next 
 		lblWarning.Text = ""
@@ -93,7 +93,7 @@ Partial Public Class frmMain
 		
 		Dim i As Integer
 		'節位置
-		For i = 0 To 17
+		For i = 0 To MAX_DATF
 			' datf_ind maps text box i to its datf index. ShowData uses the same map, so both must
 			' change together.
 			datf(datf_ind(i)) = StrToFloat(txtDatf(i).Text)
@@ -110,7 +110,7 @@ Partial Public Class frmMain
 		datf(12) = StrToFloat(txtDt1.Text)
 		datf(22) = StrToFloat(txtDt2.Text)
 		
-		For i = 0 To 17
+		For i = 0 To MAX_DATI
             dati(i) = txtDati(i).Value
 		Next 
 		dati(22) = txtDati18.Value
@@ -203,7 +203,7 @@ Partial Public Class frmMain
 		Dim i As Integer
 		
 		'節位置
-		For i = 0 To 17
+		For i = 0 To MAX_DATF
 			txtDatf(i).Text = FloatToStr(datf(datf_ind(i)), 0)
 		Next 
 		
@@ -216,7 +216,7 @@ Partial Public Class frmMain
 		txtDt1.Text = FloatToStr(datf(12), 0)
 		txtDt2.Text = FloatToStr(datf(22), 0)
 		
-		For i = 0 To 17
+		For i = 0 To MAX_DATI
             txtDati(i).Value = dati(i)
 		Next 
 		txtDati18.Value = dati(22)
@@ -297,10 +297,10 @@ Partial Public Class frmMain
 	'コントロールの使用を制限する
 	Private Sub SetControl()
 		Dim i As Integer
-		Dim bEnable(17) As Boolean  'datf(0 to 17)と対応
+		Dim bEnable(MAX_DATF) As Boolean  'datf(0 to 17)と対応
 		Dim bTmp As Boolean  'フレームの設定用テンポラリ変数
 		
-		For i = 0 To 17
+		For i = 0 To MAX_DATF
 			bEnable(i) = True
 		Next 
 		
@@ -335,7 +335,7 @@ Partial Public Class frmMain
 				nTP = 0
 		End Select
 		
-		For i = 0 To 17
+		For i = 0 To MAX_DATF
 			' And binds tighter than Or: boxes are disabled when nTP > 0 and datf_ind(i) >= 10 and
 			' i <> 15, or always when nTP = 2.
 			If nTP > 0 And datf_ind(i) >= 10 And Not i = 15 Or nTP = 2 Then 
@@ -401,7 +401,7 @@ Partial Public Class frmMain
 		
 		'エラーのチェック
 		If err_num Then
-			For i = 0 To 31
+			For i = 0 To A_LBL_RESF
 				lblResf(i).Text = ""
 			Next 
 			Select Case err_num
@@ -427,7 +427,7 @@ Partial Public Class frmMain
 		
 		SetResultItem()
 		
-		For i = 0 To 31
+		For i = 0 To A_LBL_RESF
 			If m_dsp(i) = "0" Or m_dsp(i) = "0.00" Then
 				'表示書式とかぶる
 				lblResf(i).Text = ""
@@ -452,7 +452,7 @@ Partial Public Class frmMain
 		End If
 		
 		
-		For i = 0 To 17
+		For i = 0 To MAX_DATI
             txtDati(i).Value = dati(i)
 		Next 
 		
@@ -464,7 +464,7 @@ Partial Public Class frmMain
 		Dim i As Integer
 		'表示する項目を選択,
 		
-		For i = 0 To 31
+		For i = 0 To A_LBL_RESF
 			m_dsp(i) = ""
 			dsp_flag(i) = 0
 		Next 
@@ -546,25 +546,25 @@ Partial Public Class frmMain
 		Data(n).title = title
 		
 		'データに変更があった場合、1を返す(datf)
-		For i = 0 To 39
+		For i = 0 To A_DATF
 			nStatus = nStatus + CompareFloat(Data(n).datf(i), datf(i))
 		Next 
 		
-		For i = 0 To 35
+		For i = 0 To A_DATI
 			nStatus = nStatus + CompareInt(Data(n).dati(i), dati(i))
 		Next 
 		
-		For i = 0 To 12
+		For i = 0 To A_OPT
 			nStatus = nStatus + CompareInt(Data(n).opt(i), opt(i))
 		Next 
 		
 		' Results are copied without comparison, so a recalculation alone never counts as a
 		' change.
-		For i = 0 To 74
+		For i = 0 To A_RESF
 			Data(n).resf(i) = resf(i)
 		Next 
 		
-		For i = 0 To 10
+		For i = 0 To A_KEI_MAT
 			nStatus = nStatus + CompareInt(Data(n).kei_mat(i), kei_mat(i))
 		Next 
 		
@@ -575,7 +575,7 @@ Partial Public Class frmMain
 		If Data(n).hi_bar_name <> hi_bar_name Then nStatus = nStatus + 1
 		Data(n).hi_bar_name = hi_bar_name
 		
-		For i = 0 To 7
+		For i = 0 To A_HI_BAR
 			nStatus = nStatus + CompareFloat(Data(n).hi_bar(i), hi_bar(i))
 		Next 
 		
@@ -599,25 +599,25 @@ Partial Public Class frmMain
 		title = Data(n).title
 		
 		'dataのデータをコピー
-		For i = 0 To 39
+		For i = 0 To A_DATF
 			datf(i) = Data(n).datf(i)
 		Next 
-		For i = 0 To 35
+		For i = 0 To A_DATI
 			dati(i) = Data(n).dati(i)
 		Next 
-		For i = 0 To 12
+		For i = 0 To A_OPT
 			opt(i) = Data(n).opt(i)
 		Next 
-		For i = 0 To 74
+		For i = 0 To A_RESF
 			resf(i) = Data(n).resf(i)
 		Next 
-		For i = 0 To 10
+		For i = 0 To A_KEI_MAT
 			kei_mat(i) = Data(n).kei_mat(i)
 		Next 
 		l_name = Data(n).l_name
 		r_name = Data(n).r_name
 		hi_bar_name = Data(n).hi_bar_name
-		For i = 0 To 7
+		For i = 0 To A_HI_BAR
 			hi_bar(i) = Data(n).hi_bar(i)
 		Next 
 		
@@ -630,12 +630,12 @@ Partial Public Class frmMain
 		' Preserve keeps the earlier records. Only Data(n) gets new, zeroed inner arrays, so
 		' calling this on an existing index clears that record.
 		ReDim Preserve Data(n)
-		ReDim Data(n).datf(39)
-		ReDim Data(n).dati(35)
-		ReDim Data(n).opt(12)
-		ReDim Data(n).resf(74)
-		ReDim Data(n).kei_mat(10)
-		ReDim Data(n).hi_bar(7)
+		ReDim Data(n).datf(A_DATF)
+		ReDim Data(n).dati(A_DATI)
+		ReDim Data(n).opt(A_OPT)
+		ReDim Data(n).resf(A_RESF)
+		ReDim Data(n).kei_mat(A_KEI_MAT)
+		ReDim Data(n).hi_bar(A_HI_BAR)
 		
 	End Sub
 	

@@ -450,7 +450,7 @@ Partial Public Class frmMain
 		
 		Dim i As Integer
 		
-		For i = 0 To 39
+		For i = 0 To A_DATF
 			datf(i) = 0
 		Next 
 		datf(30) = 21
@@ -458,11 +458,11 @@ Partial Public Class frmMain
 		datf(32) = 1
 		datf(33) = 1
 		
-		For i = 0 To 35
+		For i = 0 To A_DATI
 			dati(i) = 0
 		Next 
 		
-		For i = 0 To 12
+		For i = 0 To A_OPT
 			modMain.opt(i) = 0
 		Next 
 		modMain.opt(1) = 100
@@ -558,12 +558,12 @@ Partial Public Class frmMain
 		Dim BarMatFrm As frmBarMat
 		BarMatFrm = New frmBarMat
 		
-		For i = 0 To 10
+		For i = 0 To A_KEI_MAT
 			BarMatFrm.m_BarMat(i) = kei_mat(i)
 		Next 
 		
 		If BarMatFrm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-			For i = 0 To 10
+			For i = 0 To A_KEI_MAT
 				kei_mat(i) = BarMatFrm.m_BarMat(i)
 			Next 
 		End If

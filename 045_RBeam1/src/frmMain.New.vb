@@ -10,11 +10,11 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Upper bound 31 gives 32 elements, indices 0 to 31.
     ''' </summary>
-    Dim lblResf(31) As Label
-    Dim txtDatf(17) As TextBox
-    Dim txtDati(17) As NumericUpDown
-    Dim m_dsp(31) As String
-    Dim dsp_flag(31) As Integer
+    Dim lblResf(A_LBL_RESF) As Label
+    Dim txtDatf(MAX_DATF) As TextBox
+    Dim txtDati(MAX_DATI) As NumericUpDown
+    Dim m_dsp(A_LBL_RESF) As String
+    Dim dsp_flag(A_LBL_RESF) As Integer
     ''' <summary>
     ''' Eighteen entries, one per input field index 0 to 17; entry i is the data position for field
     ''' i, so order matters.
