@@ -777,7 +777,7 @@ Partial Public Class frmMain
                     a(2) = 5
                 End If
                 a(3) = 7    ' 高さ
-                a(4) = MAX_DATF    ' かぶり厚さ     08/07/14      5
+                a(4) = 17    ' かぶり厚さ     08/07/14      5
                 If Math.Abs(v1(5)) > Math.Abs(v1(6)) Then
                     a(5) = 19
                 Else

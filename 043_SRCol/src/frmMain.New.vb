@@ -27,10 +27,9 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Holds 18 entries, one for each txtDatf element (0 to MAX_DATF), so its length must follow
-    ''' MAX_DATF; two entries are the constants themselves, so changing MAX_DATF or A_LBL_RESF also
-    ''' changes them.
+    ''' MAX_DATF.
     ''' </summary>
-    Private datf_ind() As Integer = {0, 1, 14, 15, 3, MAX_DATF, 4, 18, 5, 19, 6, 20, 7, 21, 8, 22, 13, A_LBL_RESF}
+    Private datf_ind() As Integer = {0, 1, 14, 15, 3, 17, 4, 18, 5, 19, 6, 20, 7, 21, 8, 22, 13, 27}
 
     Public Sub New()
         InitializeComponent()
