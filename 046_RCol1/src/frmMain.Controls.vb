@@ -28,17 +28,14 @@ Partial Public Class frmMain
         '部材の断面検定結果欄
         lblResf(0) = lblResf0 : lblResf(1) = lblResf1 : lblResf(2) = lblResf2 : lblResf(3) = lblResf3 : lblResf(4) = lblResf4
         lblResf(5) = lblResf5 : lblResf(6) = lblResf6 : lblResf(7) = lblResf7 : lblResf(8) = lblResf8 : lblResf(9) = lblResf9
-        ' MAX_QS, MAX_DATF and A_LBL_RESF fill the slots at 11, 19 and 25 in these runs, so the
-        ' runs only line up while those constants keep those values. A different value would leave
-        ' a slot empty and overwrite another.
-        lblResf(10) = lblResf10 : lblResf(MAX_QS) = lblResf11 : lblResf(12) = lblResf12 : lblResf(13) = lblResf13 : lblResf(14) = lblResf14
-        lblResf(15) = lblResf15 : lblResf(16) = lblResf16 : lblResf(17) = lblResf17 : lblResf(18) = lblResf18 : lblResf(MAX_DATF) = lblResf19
+        lblResf(10) = lblResf10 : lblResf(11) = lblResf11 : lblResf(12) = lblResf12 : lblResf(13) = lblResf13 : lblResf(14) = lblResf14
+        lblResf(15) = lblResf15 : lblResf(16) = lblResf16 : lblResf(17) = lblResf17 : lblResf(18) = lblResf18 : lblResf(19) = lblResf19
         lblResf(20) = lblResf20 : lblResf(21) = lblResf21 : lblResf(22) = lblResf22 : lblResf(23) = lblResf23 : lblResf(24) = lblResf24 : lblResf(A_LBL_RESF) = lblResf25
 
         '実数値データ
         txtDatf(0) = txtDatf0 : txtDatf(1) = txtDatf1 : txtDatf(2) = txtDatf2 : txtDatf(3) = txtDatf3 : txtDatf(4) = txtDatf4
         txtDatf(5) = txtDatf5 : txtDatf(6) = txtDatf6 : txtDatf(7) = txtDatf7 : txtDatf(8) = txtDatf8 : txtDatf(9) = txtDatf9
-        txtDatf(10) = txtDatf10 : txtDatf(MAX_QS) = txtDatf11 : txtDatf(12) = txtDatf12 : txtDatf(13) = txtDatf13
+        txtDatf(10) = txtDatf10 : txtDatf(11) = txtDatf11 : txtDatf(12) = txtDatf12 : txtDatf(13) = txtDatf13
         txtDatf(14) = txtDatf14 : txtDatf(15) = txtDatf15 : txtDatf(16) = txtDatf16 : txtDatf(17) = txtDatf17
         txtDatf(18) = txtDatf18 : txtDatf(MAX_DATF) = txtDatf19
 

@@ -21,7 +21,7 @@ Partial Public Class frmMain
         For i = 0 To MAX_QS
             datf(qs_ind(i)) = StrToFloat(txtQs(i).Text)
         Next
-        datf(A_DATI) = StrToFloat(txtFc.Text)
+        datf(28) = StrToFloat(txtFc.Text)
         datf(29) = StrToFloat(txtKaburi.Text)
 
         ' txtDati0..2 はX方向 dati(0..2)、txtDati3..5 はY方向 dati(6..8)
@@ -78,7 +78,7 @@ Partial Public Class frmMain
         For i = 0 To MAX_QS
             txtQs(i).Text = FloatToStr(datf(qs_ind(i)), 0)
         Next
-        txtFc.Text = FloatToStr(datf(A_DATI), 0)
+        txtFc.Text = FloatToStr(datf(28), 0)
         txtKaburi.Text = FloatToStr(datf(29), 0)
 
         For i = 0 To MAX_DATI
@@ -613,7 +613,7 @@ Partial Public Class frmMain
         For i = 0 To A_DATF
             datf(i) = 0
         Next
-        datf(A_DATI) = 21
+        datf(28) = 21
         datf(29) = 40
         datf(12) = 1
         datf(26) = 1

@@ -15,9 +15,6 @@ Public Module modMain
     Public Const JOB_ID2 As Integer = 3
 
     Public Const A_DATF As Integer = 49
-    ''' <summary>
-    ''' A_DATI is also the datf slot that holds the concrete strength Fc.
-    ''' </summary>
     Public Const A_DATI As Integer = 28
     Public Const A_RESF As Integer = 49
     Public Const A_KEI_MAT As Integer = 10
@@ -105,8 +102,7 @@ Public Module modMain
 
         DoCalc = 0
         err_num = 0
-        ' A_DATF and A_RESF are both 49, so this clears every resf slot.
-        For j = 0 To A_DATF
+        For j = 0 To A_RESF
             resf(j) = 0.0#
         Next
 
@@ -177,7 +173,7 @@ Public Module modMain
                     err_num = 2
                     GoTo err
                 End If
-                If datf(A_DATI) < 0.1# Then
+                If datf(28) < 0.1# Then
                     err_num = 3
                     GoTo err
                 End If
@@ -214,16 +210,16 @@ Public Module modMain
 
         ' Index 0 holds long-term and index 1 short-term allowables. Example: Fc = 24 gives fc of
         ' 8 and 16 N/mm².
-        fc(0) = datf(A_DATI) / 3.0#
+        fc(0) = datf(28) / 3.0#
 
         ft(0) = bar_ft(kei_mat(dati(12)), 0)
         ' Main bars of ID 6 (D29) and larger take bar_si(6), 195 N/mm², as their long-term
         ' allowable.
         If dati(12) >= 6 Then ft(0) = bar_si(6)
 
-        fc(1) = datf(A_DATI) * 2.0# / 3.0#
+        fc(1) = datf(28) * 2.0# / 3.0#
         ft(1) = bar_ft(kei_mat(dati(12)), 1)
-        fs(0) = RCS8.ConcreteFs(datf(A_DATI), dati(14))
+        fs(0) = RCS8.ConcreteFs(datf(28), dati(14))
         fs(1) = fs(0) * 1.5#
         ' The long-term check then uses short-term allowables throughout.
         If dati(19) = 1 Then
@@ -246,7 +242,7 @@ Public Module modMain
         ' Must run after the NS+, NS- and MS slots of resf are filled above, because SetBar sizes
         ' bars from them. Arrays are passed as references, so SetBar writing -2 into its ud
         ' parameter changes kf here, and every later loop then skips that direction.
-        Call SetBar(wk, fc, ft, fs, kf, RCS8.GetN(datf(A_DATI)))
+        Call SetBar(wk, fc, ft, fs, kf, RCS8.GetN(datf(28)))
 
         af(0) = 0.0#
         af(1) = 0.0#
@@ -330,11 +326,11 @@ Public Module modMain
 
             ' Column yield moment in N·mm, with N in N. Below 0.4 b D Fc the axial term is 0.5 N D
             ' (1 - N / (b D Fc)); above it the term is a fixed 0.12 b D² Fc.
-            If x1 <= 0.4 * d * dyt * datf(A_DATI) Then
+            If x1 <= 0.4 * d * dyt * datf(28) Then
                 resf(j * 16 + 15) = 0.8 * c * ft(1) * dyt + 0.5 * x1 * dyt * _
-                        (1.0# - x1 / (d * dyt * datf(A_DATI)))
+                        (1.0# - x1 / (d * dyt * datf(28)))
             Else
-                resf(j * 16 + 15) = 0.8 * c * ft(1) * dyt + 0.12 * d * dyt * dyt * datf(A_DATI)
+                resf(j * 16 + 15) = 0.8 * c * ft(1) * dyt + 0.12 * d * dyt * dyt * datf(28)
             End If
 
             resf(j * 16 + 15) = resf(j * 16 + 15) * 0.000001#
@@ -389,18 +385,18 @@ Public Module modMain
             t = 0.0#
             If kf(j) = 0 Then
                 SetNa_0(wk(j, 0), wk(j, 1), wk(j, 2), fc(0), ft(0), wk(j, 3), _
-                        RCS8.GetN(datf(A_DATI)), e, f, g, rnc, rnt)
+                        RCS8.GetN(datf(28)), e, f, g, rnc, rnt)
                 ' A capacity is found only strictly inside the axial limits. Outside them the
                 ' capacity is 0 and the ratio is set to 99.999.
                 If x < rnc And x > rnt Then
                     t = GetMa_0(wk(j, 0), wk(j, 1), wk(j, 2), fc(0), ft(0), wk(j, 3), _
-                          RCS8.GetN(datf(A_DATI)), x, e, f, g)
+                          RCS8.GetN(datf(28)), x, e, f, g)
                 End If
             Else
-                SetNa_1(wk(j, 1), wk(j, 2), fc(0), ft(0), wk(j, 3), RCS8.GetN(datf(A_DATI)), _
+                SetNa_1(wk(j, 1), wk(j, 2), fc(0), ft(0), wk(j, 3), RCS8.GetN(datf(28)), _
                         e, f, g, rnc, rnt, a)
                 If x < rnc And x > rnt Then
-                    t = GetMa_1(wk(j, 1), wk(j, 2), fc(0), ft(0), wk(j, 3), RCS8.GetN(datf(A_DATI)), _
+                    t = GetMa_1(wk(j, 1), wk(j, 2), fc(0), ft(0), wk(j, 3), RCS8.GetN(datf(28)), _
                         x, e, f, g, a)
                 End If
             End If
@@ -423,18 +419,18 @@ Public Module modMain
                     ' The X-bar horizontal area is added to pt for the short-term check only, and
                     ' only for rectangles.
                     If af(j) > 0.001# Then y1 = y1 + Math.Cos(resf(32 + j)) * af(j) / (wk(j, 0) * wk(j, 1))
-                    SetNa_0(wk(j, 0), wk(j, 1), wk(j, 2), fc(1), ft(1), y1, RCS8.GetN(datf(A_DATI)), _
+                    SetNa_0(wk(j, 0), wk(j, 1), wk(j, 2), fc(1), ft(1), y1, RCS8.GetN(datf(28)), _
                             e, f, g, rnc, rnt)
                     If x < rnc And x > rnt Then
-                        t = GetMa_0(wk(j, 0), wk(j, 1), wk(j, 2), fc(1), ft(1), y1, RCS8.GetN(datf(A_DATI)), _
+                        t = GetMa_0(wk(j, 0), wk(j, 1), wk(j, 2), fc(1), ft(1), y1, RCS8.GetN(datf(28)), _
                                 x, e, f, g)
 
                     End If
                 Else
-                    SetNa_1(wk(j, 1), wk(j, 2), fc(1), ft(1), wk(j, 3), RCS8.GetN(datf(A_DATI)), _
+                    SetNa_1(wk(j, 1), wk(j, 2), fc(1), ft(1), wk(j, 3), RCS8.GetN(datf(28)), _
                                e, f, g, rnc, rnt, a)
                     If x < rnc And x > rnt Then
-                        t = GetMa_1(wk(j, 1), wk(j, 2), fc(1), ft(1), wk(j, 3), RCS8.GetN(datf(A_DATI)), _
+                        t = GetMa_1(wk(j, 1), wk(j, 2), fc(1), ft(1), wk(j, 3), RCS8.GetN(datf(28)), _
                                 x, e, f, g, a)
                     End If
                 End If
@@ -745,7 +741,7 @@ term:
         '      n1    :主筋段数
         '      n2    :帯筋段数
         Dim a, b, c As Double
-        Dim d1() As Integer = {11, 14, 18, 21, 25, A_DATI, 33, 36, 40, 43, 47} 'dt
+        Dim d1() As Integer = {11, 14, 18, 21, 25, 28, 33, 36, 40, 43, 47} 'dt
         Dim d2() As Integer = {10, 13, 16, 19, 22, 25, 29, 32, 35, 38, 41}
 
         ' Hoop IDs above 10 are the special hoop, whose size is hi_bar(0).
@@ -1471,7 +1467,7 @@ term:
         Else
             v(0) = "Lc"
         End If
-        v(0) = v(0) & (datf(A_DATI)).ToString("##0")
+        v(0) = v(0) & (datf(28)).ToString("##0")
         v(1) = bar_m_c(kei_mat(dati(12))) & "(主筋)"
         If dati(20) > 0 Then
             v(2) = "高強度筋"
@@ -1542,7 +1538,7 @@ term:
         Else
             str = "Lc"
         End If
-        str = str & (datf(A_DATI)).ToString("###0")
+        str = str & (datf(28)).ToString("###0")
         Call XmlMod.PutElement(sw, "コンクリート材料", s0, str, 1, 0)
 
         s0 = XmlMod.MakeStrProp("ID", CStr(kei_mat(dati(12))))
@@ -1710,7 +1706,7 @@ term:
                         Case "Name"
                             title = ss1
                         Case "コンクリート材料"
-                            Call XmlMod.SetConcreteData(ss1, dati(14), datf(A_DATI))
+                            Call XmlMod.SetConcreteData(ss1, dati(14), datf(28))
                         Case "B"
                             If j <> -1 Then
                                 datf(j * 14) = RCS8.StrToFloat(ss1)
