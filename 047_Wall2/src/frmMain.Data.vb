@@ -166,7 +166,7 @@ Partial Public Class frmMain
             m_dsp(0) = resf(0).ToString("#####0")
             m_dsp(1) = (resf(9) + resf(10) + resf(11)).ToString("#####0")
             m_dsp(2) = (100 * resf(7)).ToString("##0.000")
-            m_dsp(3) = (100 * resf(A_DATF - 2)).ToString("##0.000")
+            m_dsp(3) = (100 * resf(27)).ToString("##0.000")
             m_dsp(4) = (100 * resf(8)).ToString("##0.000")
             m_dsp(5) = resf(1).ToString("#####0")
             m_dsp(6) = resf(17).ToString("#####0")

@@ -16,10 +16,6 @@ Module modMain
     Public Const JOB_ID1 As Integer = 1                 ' Job ID
     Public Const JOB_ID2 As Integer = 8
 
-    ''' <summary>
-    ''' These bounds double as resf indices: resf(A_DATF - 2) is resf(27), resf(A_DATF) is resf(29)
-    ''' and resf(A_DATI) is resf(57), so changing a bound moves stored results.
-    ''' </summary>
     Public Const A_DATF As Integer = 29                 ' datf() の最大数
     Public Const A_DATI As Integer = 57                 ' dati() の最大数
     Public Const A_RESF As Integer = 69                 ' resf() の最大数
@@ -232,13 +228,13 @@ Module modMain
                     resf(7) = (sum * d_angle(dati(0))) / (datf(0) * dati(1))
                     ' resf(27) holds the vertical bar ratio. It equals the horizontal one when the
                     ' vertical bars are the same.
-                    resf(A_DATF - 2) = resf(7)      ' ( 27 )
+                    resf(27) = resf(7)      ' ( 27 )
                     If dati(18) = 0 Then    ' 縦方向の筋を横方向と異なる場合
                         pa = (sum * d_angle(dati(19))) / (datf(0) * dati(20))
                         ' The horizontal ratio is capped at twice the vertical ratio.
                         If (resf(7) > 2 * pa) Then resf(7) = 2 * pa
                         ft_p = kei_ft(dati(19), 1)
-                        resf(A_DATF - 2) = pa      ' ( 27 )
+                        resf(27) = pa      ' ( 27 )
                     End If
                     resf(8) = resf(7)       '  (ry = rx)
                     ' ps is the smallest of the horizontal ratio, each column's hoop ratio scaled
@@ -341,7 +337,7 @@ Module modMain
                         fy_v = 0.001 * area_v * bar_ft(kei_mat(dati(3)), 1)
                         fy_h = 0.001 * area_h * bar_ft(kei_mat(dati(5)), 1)
                         fy_d = 0.001 * area_d * bar_ft(kei_mat(dati(7)), 1)    ' 斜め補強筋の付加斜張力
-                        resf(A_DATF) = fy_d
+                        resf(29) = fy_d
                         ' 開口部左側
                         If dati(25) > 0 Then
                             resf(30) = area_v
@@ -426,7 +422,7 @@ Module modMain
                         sub_l = 0.001 * resf(0) - datf(4)
                         pa = sub_l * (0.707 * fy_d + fy_v)
                         ' The + 1 keeps the divisor at least 4 when dati(45) is 0.
-                        pe = datf(0) * sub_l * sub_l * resf(A_DATF - 2) * ft_p / (4.0 * (dati(45) + 1))
+                        pe = datf(0) * sub_l * sub_l * resf(27) * ft_p / (4.0 * (dati(45) + 1))
 
                         resf(62) = pa + pe
 
@@ -548,7 +544,7 @@ Module modMain
         RCS8.Print_1(g, pr_font1, 8, y, a(0) + a(1))
 
         a(0) = "壁の鉄筋比 (横筋) " + (100 * resf(7)).ToString("##0.000") + "%"
-        a(1) = " (縦筋) " + (100 * resf(A_DATF - 2)).ToString("##0.000") + "%"
+        a(1) = " (縦筋) " + (100 * resf(27)).ToString("##0.000") + "%"
         a(2) = " → ps = " + (100 * resf(8)).ToString("##0.000") + "%"
         RCS8.Print_1(g, pr_font1, 9, y, a(0) + a(1) + a(2))
 
@@ -667,7 +663,7 @@ Module modMain
         ' and follows the order 左上, 左下, 右上, 右下. The strict comparison keeps the first corner on
         ' ties.
         mtemp = resf(54) : j = 0
-        For i = 55 To A_DATI
+        For i = 55 To 57
             If mtemp > resf(i) Then mtemp = resf(i) : j = i - 54
         Next i
         ' mtemp > resf(28) means the resistance exceeds the demand, so it is shown as demand <
@@ -752,7 +748,7 @@ Module modMain
 
         ' 縦筋
         If dati(18) = 0 Then
-            s1 = XmlMod.MakeStrProp("ps", Format(100 * resf(A_DATF - 2), "#0.00"))
+            s1 = XmlMod.MakeStrProp("ps", Format(100 * resf(27), "#0.00"))
             If dati(48) = 0 Then s2 = "2-" Else s2 = "1-"
             s2 = s2 & Trim(kei(dati(19))) & "@" & dati(20)
             XmlMod.PutElement(sw, "壁縦筋", s1, s2, 1, 0)
@@ -846,8 +842,7 @@ Module modMain
         s1 = XmlMod.MakeStrProp("左上", resf(54).ToString("#####0"))
         s1 = s1 + XmlMod.MakeStrProp("左下", resf(55).ToString("#####0"))
         s1 = s1 + XmlMod.MakeStrProp("右上", resf(56).ToString("#####0"))
-        ' resf(A_DATI) is resf(57), the right-bottom corner.
-        s1 = s1 + XmlMod.MakeStrProp("右下", resf(A_DATI).ToString("#####0"))
+        s1 = s1 + XmlMod.MakeStrProp("右下", resf(57).ToString("#####0"))
         XmlMod.PutElement(sw, "付加斜張力", s1, resf(28).ToString("#####0"), 1, 0)
 
         s1 = XmlMod.MakeStrProp("抵抗力", resf(62).ToString("#####0"))
