@@ -371,7 +371,7 @@ Partial Public Class frmMain
             For cnt = 0 To pcnt - 1
                 ' The read order is the legacy file layout and must stay in step with
                 ' DataToOldFile. It reads a title of 51, datf1 37 down to 28, and datf1 0 to
-                ' A_LBL_RESF as Singles. Then datf2 as 16 Singles and resf as 2×36 Singles. Then
+                ' 27 as Singles. Then datf2 as 16 Singles and resf as 2×36 Singles. Then
                 ' Shorts for dati1(12), dati2(6), opt, two dummies and kei_mat(11).
                 sn = ReadOldString(1, 51, 1)
                 title = sn
@@ -379,7 +379,7 @@ Partial Public Class frmMain
                     FileGet(1, c)
                     datf1(i) = c
                 Next
-                For i = 0 To A_LBL_RESF
+                For i = 0 To 27
                     FileGet(1, c)
                     datf1(i) = c
                 Next
@@ -534,7 +534,7 @@ Partial Public Class frmMain
                 For i = 37 To 28 Step -1
                     FilePut(1, c(i))
                 Next
-                For i = 0 To A_LBL_RESF
+                For i = 0 To 27
                     FilePut(1, c(i))
                 Next
                 For i = 0 To 1
