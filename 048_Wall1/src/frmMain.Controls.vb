@@ -412,7 +412,7 @@ Partial Public Class frmMain
         frmDef.nPos = 4 : frmDef.m_Name = pos_name
         frmDef.def_bar = def_bar : frmDef.kei = kei : frmDef.at_n = at_n
         If frmDef.ShowDialog = Windows.Forms.DialogResult.OK Then
-            PutBarDef(9, 9, def_bar)
+            PutBarDef(JOB_ID2, 9, def_bar)
         End If
         frmDef.Dispose()
     End Sub

@@ -174,8 +174,8 @@ Partial Public Class frmMain
 
         ''''''''''''''
         '----開くフォームの設定
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 1, 9)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 1, 9)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         ''''''''''''''''''''''''''''''''''''''''
         '-----各種初期化
@@ -187,7 +187,7 @@ Partial Public Class frmMain
         GetBarMat(kei_mat)
         ' def_bar must be loaded before InitControl, which reads def_bar(0) to def_bar(9) as combo
         ' indexes.
-        GetBarDef(9, 9, def_bar)
+        GetBarDef(JOB_ID2, 9, def_bar)
         '鉄筋かぶり
         pr_xw = 79
         pr_yw = 18
