@@ -46,7 +46,7 @@ Module modMain
         Dim pxy, lx, ly, pt, pw, px, py, ny, hty, z, nwh, zet, mm, mm_x, mm_y, qq, ht, ml, le, er, ew As Double
         ' Pile count for each layout number 0 to 10. Layouts 2 and 3 both have three piles, and
         ' layouts 8 and 9 both have eight.
-        Dim kei_mat2() As Integer = {1, 2, 3, 3, 4, 5, 6, 7, 8, 8, 9}
+        Dim pile_count() As Integer = {1, 2, 3, 3, 4, 5, 6, 7, 8, 8, 9}
         DoCalc = 0
         err_num = 0
         '出力ファイルの初期化
@@ -180,13 +180,13 @@ Module modMain
                     For k = 18 To 21
                         ' Every extreme starts at the average reaction including self-weight; the
                         ' moment increments are then added to or subtracted from it.
-                        resf(i, k) = resf(i, 2) / kei_mat2(dati2(4))  '平均杭反力
+                        resf(i, k) = resf(i, 2) / pile_count(dati2(4))  '平均杭反力
                     Next
 
                     ' py is the column load per pile without self-weight. The self-weight share qq
                     ' enters the slab design only through zet.
-                    py = resf(i, 0) / kei_mat2(dati2(4))
-                    qq = nwh / kei_mat2(dati2(4))          '自重による反力
+                    py = resf(i, 0) / pile_count(dati2(4))
+                    qq = nwh / pile_count(dati2(4))          '自重による反力
                     ' dati2(8)=0 leaves the self-weight share out of the reactions used for slab
                     ' moment and shear; any other value adds qq to each pile.
                     If dati2(8) = 0 Then '自重を考慮する
@@ -204,7 +204,7 @@ Module modMain
                     End If
                     ' Reactions and positions are reset for each direction. Piles not listed in
                     ' the case keep py at coordinate 0.
-                    For k = 0 To kei_mat2(dati2(4)) - 1
+                    For k = 0 To pile_count(dati2(4)) - 1
                         nh(k, 0) = py : nh(k, 1) = 0.0
                     Next
 
@@ -349,7 +349,7 @@ Module modMain
                     q1(0) = 0.0 : q1(1) = 0.0
                     q2(0) = 0.0 : q2(1) = 0.0
                     '土圧による曲げモーメントの計算
-                    For k = 0 To kei_mat2(dati2(4)) - 1
+                    For k = 0 To pile_count(dati2(4)) - 1
                         ' This is the span from the low-side column face to each pile: centroid
                         ' position minus pile position minus half the column width. The next loop
                         ' uses the mirrored span for the opposite face, and the larger side
@@ -358,7 +358,7 @@ Module modMain
                         q1(0) += pt : q2(0) += pw
                     Next
 
-                    For k = 0 To kei_mat2(dati2(4)) - 1
+                    For k = 0 To pile_count(dati2(4)) - 1
                         CalcStr(nh(k, 0) + zet, 0.001 * datf(0), nh(k, 1) - ht - ny, pw, pt)
                         q1(1) += pt : q2(1) += pw
                     Next
@@ -388,7 +388,7 @@ Module modMain
                         mm = resf(i, 17) + resf(i, 0) * 0.001 * datf(19)
                     End If
 
-                    For k = 0 To kei_mat2(dati2(4)) - 1
+                    For k = 0 To pile_count(dati2(4)) - 1
                         nh(k, 0) = py : nh(k, 1) = 0.0
                     Next
 
@@ -527,12 +527,12 @@ Module modMain
                     q1(0) = 0.0 : q1(1) = 0.0
                     q2(0) = 0.0 : q2(1) = 0.0
                     '土圧による曲げモーメントの計算
-                    For k = 0 To kei_mat2(dati2(4)) - 1
+                    For k = 0 To pile_count(dati2(4)) - 1
                         CalcStr(nh(k, 0) + zet, 0.001 * datf(0), ht - nh(k, 1) - ny, pw, pt)
                         q1(0) += pt : q2(0) += pw
                     Next
 
-                    For k = 0 To kei_mat2(dati2(4)) - 1
+                    For k = 0 To pile_count(dati2(4)) - 1
                         CalcStr(nh(k, 0) + zet, 0.001 * datf(0), nh(k, 1) - ht - ny, pw, pt)
                         q1(1) += pt : q2(1) += pw
                     Next
@@ -766,7 +766,7 @@ Module modMain
         Dim bar_kei As Font
         Dim bar_kei_big As Font
         Dim xls, xx1, xx2, xx3, dy As Single
-        Dim kei_num() As Integer = {1, 2, 3, 3, 4, 5, 6, 7, 8, 8, 9}
+        Dim pile_count() As Integer = {1, 2, 3, 3, 4, 5, 6, 7, 8, 8, 9}
 
         bar_kei = New Font(pr_font_name, pr_font_size1)
         bar_kei_big = New Font("ＭＳ ゴシック", pr_font_size1)
@@ -777,7 +777,7 @@ Module modMain
         PrintTitle(g, title, 0) '  タイトルを印刷
 
         PrintBox(g, 0, line_h, pr_xw * chrx, (pr_yw - 1) * line_h, 1) '     枠を印刷
-        mat_char = kei_num(dati2(4)) & "-" & datf(0).ToString("####0") & "φ"
+        mat_char = pile_count(dati2(4)) & "-" & datf(0).ToString("####0") & "φ"
         Print_1(g, bar_kei, 1, 2, mat_char)
         mat_char = "dt = " & datf(12).ToString("###0") & "mm"
         If datf(13) > 0.01 And dati2(7) = 0 Then '自重を考慮する
@@ -1261,7 +1261,7 @@ Module modMain
         Dim lx, ly As Double
         Dim k As Integer
         Dim hn(1) As String
-        Dim bar_sum_num() As Integer = {1, 2, 3, 3, 4, 5, 6, 7, 8, 8, 9}
+        Dim pile_count() As Integer = {1, 2, 3, 3, 4, 5, 6, 7, 8, 8, 9}
         hn(0) = "長期"
         hn(1) = "短期"
 
@@ -1277,7 +1277,7 @@ Module modMain
         ' Values are written rounded to whole numbers, so reading them back loses any fraction.
         PutElement(sw, "杭径", "", datf(0).ToString("#####0"), 1, 0)
         atr = MakeStrProp("ID", CStr(dati2(4)))
-        PutElement(sw, "杭本数", atr, CStr(bar_sum_num(dati2(4))), 1, 0)
+        PutElement(sw, "杭本数", atr, CStr(pile_count(dati2(4))), 1, 0)
 
         PutElement(sw, "NL", "", datf(2).ToString("#####0"), 1, 0)
         PutElement(sw, "NE", "", datf(3).ToString("#####0"), 1, 0)
