@@ -13,12 +13,12 @@ Module modMain
     Public bar_d_c() As String = {"D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"} '鉄筋記号
     Public bar_at() As Double = {71.0, 127.0, 199.0, 287.0, 387.0, 507.0, 642.0, 794.0, 957.0, 1140.0, 1340.0} '鉄筋の断面積
     Public bar_ft(,) As Double = New Double(3, 2) {} '鉄筋の許容応力度
-    Public datf() As Double = New Double(24) {}  'gdatf(I/O) の実体
-    Public dati1() As Integer = New Integer(1) {}  'gdati1(I/O) の実体
-    Public dati2() As Integer = New Integer(29) {}  'gdati2(I/O) の実体
-    Public resf(,) As Double = New Double(1, 29) {}  'gresf(I) の実体
-    Public resi(,) As Integer = New Integer(1, 1) {} 'gresi(I) の実体
-    Public kei_mat() As Integer = New Integer(10) {}  'kei_mat の実体
+    Public datf() As Double = New Double(A_DATF) {}  'gdatf(I/O) の実体
+    Public dati1() As Integer = New Integer(A_DATI1) {}  'gdati1(I/O) の実体
+    Public dati2() As Integer = New Integer(A_DATI2) {}  'gdati2(I/O) の実体
+    Public resf(,) As Double = New Double(1, A_RESF) {}  'gresf(I) の実体
+    Public resi(,) As Integer = New Integer(1, A_RESI) {} 'gresi(I) の実体
+    Public kei_mat() As Integer = New Integer(A_KEI_MAT) {}  'kei_mat の実体
     Public title As String              'title(I)
     ''' <summary>
     ''' -1 before any calculation, 0 after the input checks pass, 1 to 6 for the failed check.
@@ -51,10 +51,10 @@ Module modMain
         err_num = 0
         '出力ファイルの初期化
         For i = 0 To 1
-            For k = 0 To 29
+            For k = 0 To A_RESF
                 resf(i, k) = 0.0
             Next
-            For k = 0 To 1
+            For k = 0 To A_RESI
                 resi(i, k) = 0
             Next
         Next
@@ -965,7 +965,7 @@ Module modMain
         Dim cpy() As Single = New Single(4) {}
         Dim nyp As Integer
         Dim h() As Single
-        ReDim h(24)
+        ReDim h(A_DATF)
         bar_kei = New Font(pr_font_name, pr_font_size2)
         For i = 0 To A_DATF
             h(i) = CType(datf(i), Single)
