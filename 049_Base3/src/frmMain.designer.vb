@@ -1565,7 +1565,7 @@ Partial Public Class frmMain
         Me.Label22.ForeColor = System.Drawing.Color.Gray
         Me.Label22.Location = New System.Drawing.Point(220, 340)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label22.Size = New System.Drawing.Size(34, 12)
         Me.Label22.TabIndex = 62
         Me.Label22.Text = "kN・m"
         '
@@ -1595,7 +1595,7 @@ Partial Public Class frmMain
         Me.Label60.ForeColor = System.Drawing.Color.Gray
         Me.Label60.Location = New System.Drawing.Point(100, 340)
         Me.Label60.Name = "Label60"
-        Me.Label60.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label60.Size = New System.Drawing.Size(34, 12)
         Me.Label60.TabIndex = 59
         Me.Label60.Text = "kN・m"
         '
@@ -1605,7 +1605,7 @@ Partial Public Class frmMain
         Me.Label61.ForeColor = System.Drawing.Color.Gray
         Me.Label61.Location = New System.Drawing.Point(220, 312)
         Me.Label61.Name = "Label61"
-        Me.Label61.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label61.Size = New System.Drawing.Size(34, 12)
         Me.Label61.TabIndex = 56
         Me.Label61.Text = "kN・m"
         '
@@ -1637,7 +1637,7 @@ Partial Public Class frmMain
         Me.Label62.ForeColor = System.Drawing.Color.Gray
         Me.Label62.Location = New System.Drawing.Point(100, 312)
         Me.Label62.Name = "Label62"
-        Me.Label62.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label62.Size = New System.Drawing.Size(34, 12)
         Me.Label62.TabIndex = 53
         Me.Label62.Text = "kN・m"
         '
@@ -2058,7 +2058,7 @@ Partial Public Class frmMain
         Me.lblDatf8.Location = New System.Drawing.Point(136, 184)
         Me.lblDatf8.Name = "lblDatf8"
         Me.lblDatf8.Size = New System.Drawing.Size(21, 14)
-        Me.lblDatf8.TabIndex = A_LBL_RESF
+        Me.lblDatf8.TabIndex = 34
         Me.lblDatf8.Text = "Ay"
         '
         'txtDatf8
