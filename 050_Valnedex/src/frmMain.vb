@@ -1,7 +1,6 @@
-' frmMain code: the first commit holds only the layout and control declarations of this form. The
-' constructor, state, data cases, files, print and handlers below are adapted from 034_SBeam2
-' (same inputs) without its load slots, so that the module's DoCalc/PrintData/WriteXml/ReadXml
-' are reached.
+' The constructor, state, data cases, files, print and handlers of frmMain follow 034_SBeam2
+' (same inputs) without its load slots; they reach the module's DoCalc, PrintData, WriteXml and
+' ReadXml.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
