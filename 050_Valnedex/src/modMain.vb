@@ -338,13 +338,11 @@ Module modMain
         Return Result
     End Function
     ''' <summary>
-    ''' Returns 1 when all four stress ratios are below 1. This local DoCalc is a variable that
-    ''' shadows the function name. VB names are case-insensitive, so tmpr/TmpR, smu/SmU and abt/Abt
-    ''' are the same variables.
+    ''' Returns 1 when all four stress ratios are below 1.
     ''' </summary>
     Private Function CalcMemb(ByVal sp() As Double, _
                         ByVal ai() As Double) As Integer
-        Dim DoCalc As Integer = 0
+        Dim Result As Integer = 0
         Dim E As Double = 205000.0#
         Dim Abt As Double
         Dim rou As Double = 7.7#
@@ -362,19 +360,19 @@ Module modMain
             ' Self-weight is added only when dati(1) is 0. With 0.001·7.7, an ai(6) of 10 gives
             ' 0.077 kN/m.
             resf(6) = 0.001 * rou * ai(6)
-            tmpr = resf(6) * y * y / 8
-            resf(1) = resf(0) + tmpr
-            tmpr2 = 1000 ^ 2 * resf(6) * y * y * y * y
+            TmpR = resf(6) * y * y / 8
+            resf(1) = resf(0) + TmpR
+            TmpR2 = 1000 ^ 2 * resf(6) * y * y * y * y
             If dati(6) > 0 Then
-                tmpr3 = 1 / 185
+                TmpR3 = 1 / 185
             Else
                 If dati(0) = 0 Or dati(7) = 0 Then
-                    tmpr3 = 5 / 384
+                    TmpR3 = 5 / 384
                 Else
-                    tmpr3 = 1 / 185
+                    TmpR3 = 1 / 185
                 End If
             End If
-            e_bp = tmpr3 * tmpr2
+            e_bp = TmpR3 * TmpR2
         End If
         e_fs = RCS8.SteelFb(ShapeCalc(dati(2)), _
                 sp, ai, _
@@ -382,7 +380,7 @@ Module modMain
                 e_ft, 0, dati(20))
 
         ' Long-term allowable is F/1.5. For example, F = 235 gives 156.7 N/mm².
-        abt = stl_f(opt(0)) / 1.5
+        Abt = stl_f(opt(0)) / 1.5
         ' Only dati(2)=5 maps to ShapeCalc 6, so only that kind takes this path. Box (6) maps to
         ' 14 and uses the plain Z-based branch. Each moment is resolved onto the u and v axes at
         ' 45° by dividing by 1.4142 (√2), and the two stresses are added.
@@ -390,16 +388,16 @@ Module modMain
             'îõï˚ä‘âÆ
             SmU = 1000 * resf(1) / 1.4142
             TmpR = 0.1 * sp(0) / 1.4142
-            tmpr2 = TmpR - ai(5) * 1.4142
-            resf(7) = ((smu / (ai(2) / tmpr)) + _
-                       (smu / (ai(3) / tmpr2))) / abt
-            smu = 1000 * resf(2) / 1.4142
-            resf(8) = ((smu / (ai(2) / tmpr)) + _
-                       (smu / (ai(3) / tmpr2))) / abt / 1.5
+            TmpR2 = TmpR - ai(5) * 1.4142
+            resf(7) = ((SmU / (ai(2) / TmpR)) + _
+                       (SmU / (ai(3) / TmpR2))) / Abt
+            SmU = 1000 * resf(2) / 1.4142
+            resf(8) = ((SmU / (ai(2) / TmpR)) + _
+                       (SmU / (ai(3) / TmpR2))) / Abt / 1.5
         Else
             ' The 1000 turns kN·m over Z into N/mm². The weak axis uses ai(4), the strong axis
             ' ai(3), and the short-term check divides by 1.5 for the raised allowable.
-            resf(7) = (1000 * resf(1) / ai(4)) / abt
+            resf(7) = (1000 * resf(1) / ai(4)) / Abt
             resf(8) = (1000 * resf(2) / ai(3)) / e_fs / 1.5
         End If
 
@@ -433,13 +431,13 @@ Module modMain
 
         If ShapeCalc(dati(2)) = 6 Then
             'îõï˚ä‘âÆ
-            smu = (resf(12) + e_bp) / 1.4142
-            TmpR2 = smu / (E * ai(2))
-            TmpR3 = smu / (E * ai(3))
+            SmU = (resf(12) + e_bp) / 1.4142
+            TmpR2 = SmU / (E * ai(2))
+            TmpR3 = SmU / (E * ai(3))
             resf(14) = System.Math.Sqrt(TmpR2 * TmpR2 + TmpR3 * TmpR3)
-            smu = resf(13) / 1.4142
-            TmpR2 = smu / (E * ai(2))
-            TmpR3 = smu / (E * ai(3))
+            SmU = resf(13) / 1.4142
+            TmpR2 = SmU / (E * ai(2))
+            TmpR3 = SmU / (E * ai(3))
             resf(15) = System.Math.Sqrt(TmpR2 * TmpR2 + TmpR3 * TmpR3)
         Else
             resf(14) = (resf(12) + e_bp) / (E * ai(2))
@@ -474,9 +472,9 @@ Module modMain
             resf(8) < 1.0# And _
             resf(9) < 1.0# And _
             resf(10) < 1.0# Then
-            DoCalc = 1
+            Result = 1
         End If
-        Return DoCalc
+        Return Result
     End Function
 
     Public Sub PrintData(ByVal g As Graphics)
