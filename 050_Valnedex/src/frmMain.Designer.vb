@@ -581,7 +581,7 @@ Partial Class frmMain
         Me.Label35.AutoSize = True
         Me.Label35.Location = New System.Drawing.Point(76, 54)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label35.Size = New System.Drawing.Size(11, 12)
         Me.Label35.TabIndex = 77
         Me.Label35.Text = "="
         '
@@ -1224,7 +1224,7 @@ Partial Class frmMain
         Me.Label21.ForeColor = System.Drawing.Color.Gray
         Me.Label21.Location = New System.Drawing.Point(212, 176)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label21.Size = New System.Drawing.Size(11, 12)
         Me.Label21.TabIndex = 19
         Me.Label21.Text = "x"
         '
@@ -1243,7 +1243,7 @@ Partial Class frmMain
         Me.Label20.ForeColor = System.Drawing.Color.Gray
         Me.Label20.Location = New System.Drawing.Point(152, 176)
         Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label20.Size = New System.Drawing.Size(11, 12)
         Me.Label20.TabIndex = 17
         Me.Label20.Text = "x"
         '
@@ -1253,7 +1253,7 @@ Partial Class frmMain
         Me.Label19.ForeColor = System.Drawing.Color.Gray
         Me.Label19.Location = New System.Drawing.Point(92, 176)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(A_LBL_RESF, 12)
+        Me.Label19.Size = New System.Drawing.Size(11, 12)
         Me.Label19.TabIndex = 15
         Me.Label19.Text = "x"
         '

@@ -221,12 +221,11 @@ Module modMain
             resf(12) = 1000 ^ 2 * resf(23) * xl * xl * xl * xl
 
             'ã≠é≤ï˚å¸ÇÃíZä˙î≠éç≠óeÇí ÇÃåv
-            resf(A_DATI) = datf1(2) * datf1(4)
-            ' The wind line load lives in resf(A_DATI). A_DATI is 24, so this is resf(24), and
-            ' changing that constant moves the slot.
-            resf(2) = resf(A_DATI) * datf1(0) * datf1(0) / 8
-            resf(3) = resf(A_DATI) * datf1(0) / 2
-            resf(13) = 1000 ^ 2 * resf(A_DATI) * datf1(0) * _
+            resf(24) = datf1(2) * datf1(4)
+            ' resf(24) holds the wind line load.
+            resf(2) = resf(24) * datf1(0) * datf1(0) / 8
+            resf(3) = resf(24) * datf1(0) / 2
+            resf(13) = 1000 ^ 2 * resf(24) * datf1(0) * _
                             datf1(0) * datf1(0) * datf1(0)
             If dati(0) = 0 Then
                 ctbl = 5 / 384
@@ -532,7 +531,7 @@ Module modMain
         Call RCS8.Print_2(g, fnt, 3, 2, _
                     "弱軸方向の長期荷重", 22, line)
 
-        line = RCS8.Form_32(resf(A_DATI)) + "kN/m"
+        line = RCS8.Form_32(resf(24)) + "kN/m"
         Call RCS8.Print_2(g, fnt, 4, 2, _
                     "強軸方向の短期荷重", 22, line)
 
@@ -706,7 +705,7 @@ Module modMain
         Call XmlMod.PutElement(sw, "長期荷重", Data, (resf(23) + resf(6)).ToString("###0.00"), 1, 0)
         Call XmlMod.PutElement(sw, "風圧力", "", datf1(4).ToString("###0.00"), 1, 0)
         Call XmlMod.PutElement(sw, "短期荷重", "", _
-                    resf(A_DATI).ToString("###0.00"), 1, 0)
+                    resf(24).ToString("###0.00"), 1, 0)
 
         Call XmlMod.PutElement(sw, "弱軸M", "", resf(1).ToString("###0.00"), 1, 0)
         Call XmlMod.PutElement(sw, "強軸M", "", resf(2).ToString("###0.00"), 1, 0)
