@@ -72,8 +72,8 @@ Partial Public Class frmMain
         For i = 0 To 4
             cboBolt.Items.Add(blt_c(i))
         Next
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 2, 4)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 2, 4)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         PanelResult.BackColor = GetBackColor()
         pr_caption = XML_ROOT
         pr_xw = 85
@@ -536,7 +536,7 @@ Partial Public Class frmMain
         Try
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Write)
             nCount = CShort(UBound(Data))
-            nMag = GetDataID(2, 4)
+            nMag = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCount)
             FilePut(1, nMag)
             nCount = 0
@@ -574,7 +574,7 @@ Partial Public Class frmMain
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
             FileGet(1, nCount)
             FileGet(1, nMag)
-            If nMag = GetDataID(2, 4) Then
+            If nMag = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, nMag)
                 FileGet(1, nMag)
                 Counter = nCount

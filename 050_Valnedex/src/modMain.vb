@@ -40,11 +40,11 @@ Module modMain
 
     Public Const MAX_LOAD As Integer = 1
 
-    Public datf1(0 To 8) As Double
-    Public datf2(0 To 7) As Double
-    Public resf(0 To 28) As Double
-    Public dati(0 To 24) As Integer
-    Public opt(0 To 4) As Integer
+    Public datf1(0 To A_DATF1) As Double
+    Public datf2(0 To A_DATF2) As Double
+    Public resf(0 To A_RESF) As Double
+    Public dati(0 To A_DATI) As Integer
+    Public opt(0 To A_OPT) As Integer
     Public title As String
     Public err_num As Integer = -1
 
