@@ -69,7 +69,7 @@ Partial Public Class frmMain
             For dd = 0 To Counter - 1
                 ' The arrays are reused across records. Every slot copied here is overwritten for
                 ' each case, and the other slots stay zero from the loops above.
-                For i = 0 To A_LBL_RESF
+                For i = 0 To 22
                     WriteData1_1(i) = Data(dd).datf1(i)
                 Next
                 For i = 0 To 7
@@ -114,7 +114,7 @@ Partial Public Class frmMain
                 ' The tail of each record is written in descending index order after the fixed
                 ' block. Slots 23 to 25 are never filled, so this writes three zeros and then
                 ' datf1(22).
-                For i = 25 To A_LBL_RESF Step -1
+                For i = 25 To 22 Step -1
                     FilePut(1, WriteData1_1(i))
                 Next
                 For i = 57 To 54 Step -1
@@ -236,7 +236,7 @@ Partial Public Class frmMain
         For i = 0 To 25
             datf1(i) = 0
         Next
-        datf1(19) = 21 : datf1(20) = 1 : datf1(21) = 1 : datf1(A_LBL_RESF) = 1
+        datf1(19) = 21 : datf1(20) = 1 : datf1(21) = 1 : datf1(22) = 1
         For i = 0 To 7
             datf2(i) = 0
         Next
