@@ -250,7 +250,7 @@ Partial Public Class frmMain
     '*** shape_listの値をcboMembにセット *******************************************************
     Private Sub SetMembList()
         Dim i As Integer, j As Integer, nShape As Integer
-        Dim mzA_A(4) As Double
+        Dim dimf(4) As Double
 
         '断面名作成に必要な記号
         Dim str_type() As String = New String(7) {"H", "H", "H", "", "", "", "2C", "H"}
@@ -268,9 +268,9 @@ Partial Public Class frmMain
             ' GetMembIndex rely on this mapping.
             For i = shape_index(k, 0) To shape_index(k, 1)
                 For j = 0 To 4
-                    mzA_A(j) = shape_list(i, j)
+                    dimf(j) = shape_list(i, j)
                 Next j
-                cboMemb.Items.Add(RCS8.GetMembStr(str_type(nShape), mzA_A))
+                cboMemb.Items.Add(RCS8.GetMembStr(str_type(nShape), dimf))
             Next i
         Else
             ' Shape 7 lists the group 6 range of shape_index with the "H" prefix.
@@ -278,9 +278,9 @@ Partial Public Class frmMain
 
             For i = shape_index(6, 0) To shape_index(6, 1)
                 For j = 0 To 4
-                    mzA_A(j) = shape_list(i, j)
+                    dimf(j) = shape_list(i, j)
                 Next j
-                cboMemb.Items.Add(RCS8.GetMembStr("H", mzA_A))
+                cboMemb.Items.Add(RCS8.GetMembStr("H", dimf))
             Next i
         End If
 
@@ -745,7 +745,7 @@ Partial Public Class frmMain
                 ' is replaced by the index that CheckUserH or CheckUserShape returns.
                 ResetShapeIndex(shape_index)
 
-                Dim mzA_A(4) As Double
+                Dim dimf(4) As Double
                 Dim dim_type(10) As Integer
 
                 'Data(n)...データNo, .datf2(m)...要素(フランジ厚等) , .shape_list(i,j)...要素の値
@@ -753,9 +753,9 @@ Partial Public Class frmMain
                     '断面が一般H形のとき、要素を整理(要素の組合せの重複をなくす)
                     If Data(i).dati(0) = 7 Then
                         For j = 0 To 4
-                            mzA_A(j) = Data(i).datf2(j)
+                            dimf(j) = Data(i).datf2(j)
                         Next
-                        Data(i).dati(3) = RCS8.CheckUserH(Data(i).dati(3), mzA_A, shape_index, shape_list)
+                        Data(i).dati(3) = RCS8.CheckUserH(Data(i).dati(3), dimf, shape_index, shape_list)
                     End If
 
                     ' dati(13) = 1 marks a user-defined shape. Its ten dimension types sit in
@@ -803,9 +803,9 @@ Partial Public Class frmMain
         Dim i As Integer, j As Integer
         Dim shNum As Short, shKey As Short
 
-        Dim mzB_box As Byte
-        Dim mzS_box As Single
-        Dim mzA_A(4) As Double
+        Dim c As Byte
+        Dim f As Single
+        Dim dimf(4) As Double
         Dim oldData() As OneData = Data
 
         Try
@@ -820,7 +820,7 @@ Partial Public Class frmMain
             FileGet(1, shNum)
             FileGet(1, shKey)
             ' One byte follows the count and key in the old header. It is read only to skip it.
-            FileGet(1, mzB_box)
+            FileGet(1, c)
 
             ' Each old record is read field by field in this exact order: a 51-byte title, 22
             ' Singles for datf1(0..21), 8 for datf2, 54 for resf(0..53), 9 Shorts for dati(0..8),
@@ -830,16 +830,16 @@ Partial Public Class frmMain
                 title = ReadOldString(1, 51, 1)
 
                 For j = 0 To 21
-                    FileGet(1, mzS_box)
-                    datf1(j) = mzS_box
+                    FileGet(1, f)
+                    datf1(j) = f
                 Next
                 For j = 0 To 7
-                    FileGet(1, mzS_box)
-                    datf2(j) = mzS_box
+                    FileGet(1, f)
+                    datf2(j) = f
                 Next
                 For j = 0 To 53
-                    FileGet(1, mzS_box)
-                    resf(j) = mzS_box
+                    FileGet(1, f)
+                    resf(j) = f
                 Next
                 For j = 0 To 8
                     FileGet(1, shKey)
@@ -856,12 +856,12 @@ Partial Public Class frmMain
                 ' The tail fields are stored in reverse order, so datf1(25..22), resf(57..54) and
                 ' dati(12..9) are read counting down.
                 For j = 25 To 22 Step -1
-                    FileGet(1, mzS_box)
-                    datf1(j) = mzS_box
+                    FileGet(1, f)
+                    datf1(j) = f
                 Next
                 For j = 57 To 54 Step -1
-                    FileGet(1, mzS_box)
-                    resf(j) = mzS_box
+                    FileGet(1, f)
+                    resf(j) = f
                 Next
                 For j = 12 To 9 Step -1
                     FileGet(1, shKey)
@@ -873,9 +873,9 @@ Partial Public Class frmMain
                 End If
                 If dati(0) = 7 Then     '一般H形鋼
                     For j = 0 To 4
-                        mzA_A(j) = datf2(j)
+                        dimf(j) = datf2(j)
                     Next
-                    dati(3) = RCS8.CheckUserH(0, mzA_A, shape_index, shape_list)
+                    dati(3) = RCS8.CheckUserH(0, dimf, shape_index, shape_list)
                 End If
 
                 ' The slot must exist before PutOneData writes into it. DoCalc runs on every

@@ -44,7 +44,7 @@ Public Class frmShowGraph
 
             Mu_max = 0.001 * resf(34) * resf(46 + disp_dir)
             n_y = 0.001 * resf(37 + disp_dir) * resf(46 + disp_dir)
-            If datI(10) = 1 Then
+            If dati(10) = 1 Then
                 '支圧を考慮する場合
                 N_tate = 1.5 * N_tate
                 Mu_max = 1.5 * Mu_max
@@ -59,15 +59,15 @@ Public Class frmShowGraph
 
         ' Two-stage strength line, used only when all three of these conditions hold. Otherwise
         ' p(2,1) equals y1 and the middle segment at 436 is never drawn.
-        If (datI(0) = 4 Or datI(0) = 5) And datI(2) = 1 And datF1(19) > 0.1 Then
-            If datI(0) = 4 Then
-                MembBox(datF2, si)
+        If (dati(0) = 4 Or dati(0) = 5) And dati(2) = 1 And datf1(19) > 0.1 Then
+            If dati(0) = 4 Then
+                MembBox(datf2, si)
             Else
-                MembPipe(datF2, si)
+                MembPipe(datf2, si)
             End If
-            n_yt = datF1(19)        '引張降伏軸力設定
+            n_yt = datf1(19)        '引張降伏軸力設定
             M_tate = 0.1 * n_yt / 3 * si(5)
-            If disp_load = 1 Or datI(10) = 1 Then
+            If disp_load = 1 Or dati(10) = 1 Then
                 M_tate = 2 * M_tate                '短期許容せん断力
             End If
             QA = QA + M_tate
@@ -127,8 +127,8 @@ Public Class frmShowGraph
         If disp_load = 0 Then
             '長期の場合
             For i = 0 To 1
-                M_tate = datF1(7 + 2 * i + disp_dir)
-                N_ld = datF1(3 + disp_dir)
+                M_tate = datf1(7 + 2 * i + disp_dir)
+                N_ld = datf1(3 + disp_dir)
                 x2 = n_M * M_tate
                 y2 = M_mati * N_ld
                 ' Points more than 120 px from the origin are skipped. That leaves 20 px past the
@@ -147,9 +147,9 @@ Public Class frmShowGraph
                 ' The short-term moment adds the absolute value to the long-term one. The axial
                 ' force becomes a range, long-term plus and minus the added term, drawn as a
                 ' vertical bar.
-                M_tate = datF1(7 + 2 * i + disp_dir) + Math.Abs(datF1(11 + 2 * i + disp_dir))
-                N_ld = datF1(3 + disp_dir) + datF1(5 + disp_dir)
-                N_mati = datF1(3 + disp_dir) - datF1(5 + disp_dir)
+                M_tate = datf1(7 + 2 * i + disp_dir) + Math.Abs(datf1(11 + 2 * i + disp_dir))
+                N_ld = datf1(3 + disp_dir) + datf1(5 + disp_dir)
+                N_mati = datf1(3 + disp_dir) - datf1(5 + disp_dir)
                 x2 = n_M * M_tate
                 y2 = M_mati * N_ld
                 y3 = M_mati * N_mati

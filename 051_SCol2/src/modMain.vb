@@ -790,7 +790,7 @@ Module modMain
         Dim ch(5) As String
         Dim prn_font As System.Drawing.Font
         Dim str_name As String
-        Dim pile_type As Integer
+        Dim memb_type As Integer
         Dim xpos, ypos As Single
         Dim tmp_str As String
 
@@ -803,18 +803,18 @@ Module modMain
         '■罫線
         Call PrintBox(g, 0, line_h, (pr_xw) * chrx, (pr_yw - 1) * line_h, 1)
 
-        pile_type = 0
-        ' This maps 7 to 15 for the section name, while DoCalc uses 0. pile_type is 1 for box, 2
+        memb_type = 0
+        ' This maps 7 to 15 for the section name, while DoCalc uses 0. memb_type is 1 for box, 2
         ' for pipe, 3 for built-up angle and 0 otherwise.
         Select Case dati(0)
             Case 0, 1, 2, 3
                 ns = dati(0)
             Case 4                       '  冷間成形角形鋼管
-                ns = 13 : pile_type = 1
+                ns = 13 : memb_type = 1
             Case 5                       '  冷間成型鋼管
-                ns = 14 : pile_type = 2
+                ns = 14 : memb_type = 2
             Case 6
-                ns = 9 : pile_type = 3
+                ns = 9 : memb_type = 3
             Case 7                       '  H-400
                 ns = 15
         End Select
@@ -939,7 +939,7 @@ Module modMain
         ypos = 0
 
         ' The axis and lb lines are printed only for sections other than box and pipe.
-        If pile_type <> 1 And pile_type <> 2 Then
+        If memb_type <> 1 And memb_type <> 2 Then
             ch(0) = "X方向：" : ch(1) = ", Y方向："
             If dati(1) = 0 Then
                 ch(0) = ch(0) + "強軸" : ch(1) = ch(1) + "弱軸"
@@ -974,15 +974,15 @@ Module modMain
         If dati(10) = 1 Then
             Call Print_1(g, prn_font, Inc(ypos), xpos, " ( 短期の許容応力度を使用 )")
         End If
-        If pile_type = 1 Or pile_type = 2 Then
+        If memb_type = 1 Or memb_type = 2 Then
             If dati(2) = 1 And datf1(19) > 0.1 Then
                 ch(0) = "充填コンクリート：Fc" + datf1(19).ToString("####")
                 Call Print_1(g, prn_font, Inc(ypos), xpos, ch(0))
             End If
         End If
 
-        ' Built-up angles print no rank, and the web line is printed only for pile_type 0.
-        If pile_type <> 3 Then
+        ' Built-up angles print no rank, and the web line is printed only for memb_type 0.
+        If memb_type <> 3 Then
             For j = 0 To 1
                 If resi(j) = 0 Then
                     ch(j + 1) = " ( FA )"
@@ -995,19 +995,19 @@ Module modMain
                 End If
             Next
             ch(0) = (resf(43)).ToString("###0.0")
-            If pile_type = 0 Then
+            If memb_type = 0 Then
                 ch(0) = "フランジ " + ch(0)
             End If
 
             Call Print_2(g, prn_font, Inc(ypos), xpos, "幅厚比：", xpos + 8, ch(0) + ch(1))
 
-            If pile_type = 0 Then
+            If memb_type = 0 Then
                 ch(0) = "ウェブ  " + (resf(44)).ToString("###0.0")
                 Call Print_1(g, prn_font, Inc(ypos), xpos + 8, ch(0) + ch(2))
             End If
         End If
 
-        If pile_type = 0 Then
+        If memb_type = 0 Then
             ch(0) = "ウェブの曲げ耐力："
             If dati(7) = 0 Then
                 ch(1) = "考慮"
