@@ -233,17 +233,17 @@ Partial Public Class frmMain
     ' ;     ------------------------------
     Private Sub SetDefault()
         Dim i As Integer
-        For i = 0 To 25
+        For i = 0 To A_DATF1
             datf1(i) = 0
         Next
         datf1(19) = 21 : datf1(20) = 1 : datf1(21) = 1 : datf1(22) = 1
-        For i = 0 To 7
+        For i = 0 To A_DATF2
             datf2(i) = 0
         Next
-        For i = 0 To 25
+        For i = 0 To A_DATI
             dati(i) = 0
         Next
-        For i = 0 To 4
+        For i = 0 To A_OPT
             opt(i) = 0
         Next
         title = ""
@@ -898,7 +898,7 @@ Partial Public Class frmMain
         If pf.ShowDialog = Windows.Forms.DialogResult.OK Then
             If ShowConfirm(3) = 1 Then
                 Dim tmpName As String
-                tmpName = GetTempFile(2, 7)
+                tmpName = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, tmpName, OpenMode.Binary, OpenAccess.Write)
                 Dim ic As Integer = 0
                 For i = 0 To Counter - 1

@@ -438,25 +438,25 @@ Partial Public Class frmMain
 
         ' Loop bounds must match the sizes set in InitData: datf1 and dati 0 to 25, datf2 0 to 7,
         ' opt 0 to 4, resf 0 to 57, resi 0 to 1.
-        For i = 0 To 25
+        For i = 0 To A_DATF1
             buf = buf + CompareFloat(Data(n).datf1(i), datf1(i))
         Next
-        For i = 0 To 7
+        For i = 0 To A_DATF2
             buf = buf + CompareFloat(Data(n).datf2(i), datf2(i))
         Next
-        For i = 0 To 25
+        For i = 0 To A_DATI
             buf = buf + CompareInt(Data(n).dati(i), dati(i))
         Next
-        For i = 0 To 4
+        For i = 0 To A_OPT
             buf = buf + CompareInt(Data(n).opt(i), opt(i))
         Next
 
         ' Results are copied without being counted, so a recalculation alone does not raise
         ' DataChanged.
-        For i = 0 To 57
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next i
-        For i = 0 To 1
+        For i = 0 To A_RESI
             Data(n).resi(i) = resi(i)
         Next i
 
@@ -473,23 +473,23 @@ Partial Public Class frmMain
         Dim i As Integer
 
         title = Data(n).title
-        For i = 0 To 25
+        For i = 0 To A_DATF1
             datf1(i) = Data(n).datf1(i)
         Next
-        For i = 0 To 7
+        For i = 0 To A_DATF2
             datf2(i) = Data(n).datf2(i)
         Next
-        For i = 0 To 25
+        For i = 0 To A_DATI
             dati(i) = Data(n).dati(i)
         Next
-        For i = 0 To 4
+        For i = 0 To A_OPT
             opt(i) = Data(n).opt(i)
         Next
 
-        For i = 0 To 57
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next i
-        For i = 0 To 1
+        For i = 0 To A_RESI
             resi(i) = CInt(Data(n).resi(i))
         Next i
 
@@ -502,12 +502,12 @@ Partial Public Class frmMain
         ' ReDim Preserve keeps records 0 to n - 1. The arrays of record n are then created anew at
         ' the sizes PutOneData and GetOneData expect.
         ReDim Preserve Data(n)
-        ReDim Data(n).datf1(25)
-        ReDim Data(n).datf2(7)
-        ReDim Data(n).dati(25)
-        ReDim Data(n).opt(4)
-        ReDim Data(n).resf(57)
-        ReDim Data(n).resi(1)
+        ReDim Data(n).datf1(A_DATF1)
+        ReDim Data(n).datf2(A_DATF2)
+        ReDim Data(n).dati(A_DATI)
+        ReDim Data(n).opt(A_OPT)
+        ReDim Data(n).resf(A_RESF)
+        ReDim Data(n).resi(A_RESI)
     End Sub
 
 
@@ -668,7 +668,7 @@ Partial Public Class frmMain
             ' record for add mode. With 3 cases the header count is 3 and FilePut writes four
             ' records, the spare one included.
             shNum = UBound(Data)
-            shKey = GetDataID(2, 7)
+            shKey = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, shNum)
             FilePut(1, shKey)
 
@@ -726,7 +726,7 @@ Partial Public Class frmMain
             FileGet(1, shKey)
             ' This is the current format key. The next two reads skip the zero Shorts written
             ' after it.
-            If shKey = GetDataID(2, 7) Then
+            If shKey = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, shKey)
                 FileGet(1, shKey)
 

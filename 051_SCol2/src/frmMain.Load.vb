@@ -75,8 +75,8 @@ Partial Public Class frmMain
 
         ' Open and save use the same filter, so any file type offered for opening is also offered
         ' for saving.
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 7)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 7)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         RCS8.pr_caption = XML_ROOT
         PanelResult.BackColor = RCS8.GetBackColor()

@@ -50,7 +50,7 @@ Partial Public Class frmMain
         If fSort.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             '一旦テンポラリファイルに入れる
-            tempfile = RCS8.GetTempFile(2, 7)
+            tempfile = RCS8.GetTempFile(JOB_ID1, JOB_ID2)
 
             FileOpen(1, tempfile, OpenMode.Binary, OpenAccess.Write)
 

@@ -114,9 +114,9 @@ Partial Public Class frmMain
     Private txtDatf2(3) As System.Windows.Forms.TextBox
 
     'R/F方向
-    Public m_dsp(22) As String
+    Public m_dsp(A_LBL_RESF) As String
     '計算結果の表示Flag
-    Public dsp_flag(22) As Integer
+    Public dsp_flag(A_LBL_RESF) As Integer
     '印刷Flag
     Private pr_flag() As Integer
 

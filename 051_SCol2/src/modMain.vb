@@ -100,7 +100,7 @@ Module modMain
         For i = 0 To A_RESF
             resf(i) = 0
         Next
-        For i = 0 To 1
+        For i = 0 To A_RESI
             resi(i) = -1
         Next
 
