@@ -260,7 +260,7 @@ Module modMain
             ' The lateral buckling reduction is applied only to the strong-axis direction (j =
             ' dati(1)), and only for open sections with lb over 0.1 m. Every other case keeps the
             ' default of fc set just above.
-            If CInt(ns) < 13 And datf1(2) > 0.1 Then
+            If ns < 13 And datf1(2) > 0.1 Then
                 For j = 0 To 1
                     If j = dati(1) Then
                         irl = System.Math.Abs(datf1(7 + j))
@@ -277,7 +277,7 @@ Module modMain
                                 irl = irm / irl
                             End If
 
-                            If CInt(dati(11)) = 1 Then
+                            If dati(11) = 1 Then
                                 irl = -irl
                             End If
 
@@ -295,7 +295,7 @@ Module modMain
 
                             coef = irl
                         End If
-                        If CInt(ns) <> 9 Then
+                        If ns <> 9 Then
                             mg = SteelFb(ns, sp, ai, datf1(2), stl_f(opt(0)), stl_40(opt(0)), iphai, coef, dati(24))
                         Else
                             wb = dati(6)
@@ -308,7 +308,7 @@ Module modMain
             resf(39) = 1.5 * resf(34)
             resf(40) = resf(39)
             coef = 0
-            If CInt(ns) < 13 And datf1(2) > 0.1 Then
+            If ns < 13 And datf1(2) > 0.1 Then
                 For j = 0 To 1
                     If j = dati(1) Then
                         ' The short-term factor uses the sum of long-term and seismic moments at
@@ -324,7 +324,7 @@ Module modMain
                                 irl = irm / irl
                             End If
 
-                            If CInt(dati(11)) = 1 Then
+                            If dati(11) = 1 Then
                                 irl = -irl
                             End If
 
@@ -338,7 +338,7 @@ Module modMain
                             coef = irl
                         End If
 
-                        If CInt(ns) <> 9 Then
+                        If ns <> 9 Then
                             mg = SteelFb(ns, sp, ai, datf1(2), stl_f(opt(0)), stl_40(opt(0)), iphai, coef, dati(24))
                         Else
                             wb = dati(6)
@@ -370,7 +370,7 @@ Module modMain
 
                 '   組山形鋼の弱軸全塑性耐力の計算
 
-                dep = 0.1 * CInt(dati(6))                          '  dt
+                dep = 0.1 * dati(6)                                '  dt
                 ' The factor 0.1 converts dati(6) from mm to cm, as is done with sp elsewhere.
                 yd = dep / 2 + ai(5)                               '  yc
                 ' Ip uses the single-angle area before ai(0) is doubled two lines below. Doubling
@@ -594,7 +594,7 @@ Module modMain
 
             ' Swapped so that tmp_double(0) and tmp_double(1) follow X and Y rather than strong
             ' and weak.
-            If CInt(dati(1)) = 1 Then
+            If dati(1) = 1 Then
                 dep = tmp_double(0)
                 tmp_double(0) = tmp_double(1)
                 tmp_double(1) = dep
