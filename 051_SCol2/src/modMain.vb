@@ -75,11 +75,8 @@ Module modMain
         Dim memb_id, ns, ct_type, jmp, mul_flag As Integer
         Dim tan, mg_e, mh_p, dep, wid, yd, ycp, wd, iphai, irl, irm, wb As Double
         Dim tmp_int(7) As Integer
-        Dim rnk() As Integer
-        ' rnk shares the tmp_int array, so the codes filled in below are what rnk reads. It maps
-        ' dati(0) (0 to 7) to the section code ns: 4 gives 13 (box), 5 gives 14 (pipe), 6 gives 9
-        ' (built-up angle), and 7 gives 0.
-        rnk = tmp_int
+        ' tmp_int maps dati(0) (0 to 7) to the section code ns: 4 gives 13 (box), 5 gives 14
+        ' (pipe), 6 gives 9 (built-up angle), and 7 gives 0.
         Dim tmp_double(2) As Double
 
         tmp_int(0) = 0
@@ -112,7 +109,7 @@ Module modMain
         ' Set to 1 on every run, so each later division by datf1(20) leaves the ratio unchanged.
         datf1(20) = 1.0#    '  aw/as
 
-        ns = rnk(dati(0))
+        ns = tmp_int(dati(0))
 
         ' Error codes: 1 buckling length missing, 2 factor below 0.99, 3 steel grade not allowed
         ' for the section, 4 no listed section chosen, 5 bad dimensions.
@@ -1219,8 +1216,7 @@ Module modMain
     '
     Public Function ReadXml(ByVal reader As XmlTextReader) As Integer
         Dim tagname, str_start, ret_str As String
-        Dim ival, datai, ierr, ind, memb_no As Integer
-        Dim tmp_int() As Integer
+        Dim ival, datai, ind, memb_no As Integer
         Dim conv_data(15) As Integer
 
         ' Turns the code from SetMembIndex into dati(0). A code with no entry gives 0.
@@ -1228,7 +1224,6 @@ Module modMain
         conv_data(4) = 0 : conv_data(5) = 0 : conv_data(6) = 0 : conv_data(7) = 0
         conv_data(8) = 0 : conv_data(9) = 6 : conv_data(10) = 0 : conv_data(11) = 0
         conv_data(12) = 0 : conv_data(13) = 4 : conv_data(14) = 5 : conv_data(15) = 7
-        tmp_int = conv_data
 
         tagname = ""
 
@@ -1315,7 +1310,7 @@ Module modMain
                             ' there.
                             If ind <> -1 Then
                                 Call SetMembIndex(ret_str, shape_index, shape_list, datai, memb_no, datf2)
-                                dati(0) = tmp_int(datai)
+                                dati(0) = conv_data(datai)
                                 dati(3) = memb_no
                             End If
                         Case "NL"
@@ -1342,12 +1337,12 @@ Module modMain
                         Case "Record"
                             ' Returns 1 when Record closes. Reaching the end without it, or any
                             ' exception, returns 0, and values already read stay set.
-                            ierr = 1 : Return ierr
+                            Return 1
                     End Select
                 End If
             End While
         Catch ex As Exception
-            ierr = 0 : Return ierr
+            Return 0
         End Try
         Return 0
     End Function
