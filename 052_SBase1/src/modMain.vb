@@ -116,7 +116,7 @@ Module modMain
         End If
         ' dati(21) is cleared before each run and set to 1 by Calc1 when the plastic moment is
         ' zero.
-        dati(A_DATF1) = 0
+        dati(21) = 0
         For i = 0 To A_DATF1
             datf(i) = datf1(i)
         Next i
@@ -245,7 +245,7 @@ Module modMain
         resf(4) = resf(2) / resf(3)
         ' resf(23) carries ft during the calculation. It may be lowered below for combined tension
         ' and shear, and it is scaled by 0.1 at the end.
-        resf(A_DATI) = datf(0)
+        resf(23) = datf(0)
         If datf(12) > 0.1 Then
             resf(6) = ki2 * datf(12)
             resf(37) = datf(12)
@@ -258,7 +258,7 @@ Module modMain
         End If
         ' ボルト引張検定比
         resf(7) = resf(5) / resf(6)
-        resf(8) = resf(7) / resf(A_DATI)
+        resf(8) = resf(7) / resf(23)
         If dati(19) = 1 And datf(16) > 0.1 Then
             wm = 0.5 * st_l - st_s + 0.05 * dati(1)
             ' Rotational stiffness is computed only when a bolt elongation length is given.
@@ -440,10 +440,10 @@ Module modMain
                 ' For combined action ft becomes 1.4 ft - 1.6 times the shear stress. It is
                 ' applied only when the result is lower, and the tension ratio resf(8) is then
                 ' recomputed.
-                mmax = 1.4 * resf(A_DATI) - 1.6 * Math.Abs(datf(5)) / (2.0# * resf(6))
-                If mmax < resf(A_DATI) Then
-                    resf(A_DATI) = mmax
-                    resf(8) = resf(7) / resf(A_DATI)
+                mmax = 1.4 * resf(23) - 1.6 * Math.Abs(datf(5)) / (2.0# * resf(6))
+                If mmax < resf(23) Then
+                    resf(23) = mmax
+                    resf(8) = resf(7) / resf(23)
                 End If
             End If
         Else
@@ -505,7 +505,7 @@ Module modMain
                 resf(28) = 0.01 * GetMp(ki, dati(15), nd)
                 ' dati(21) flags a zero plastic moment; GetMp returns 0 when N exceeds the section
                 ' yield load.
-                If resf(28) < 0.1 Then dati(A_DATF1) = 1
+                If resf(28) < 0.1 Then dati(21) = 1
                 ' gamma
                 If dati(16) = 1 Then
                     ' The default alpha is 1.3 for stl_c entries 0, 1 and 6 and 1.2 for the rest.
@@ -567,7 +567,7 @@ Module modMain
         End If
         ' Results go back to printed units; fc 160 becomes 16 here. Indices 9 to 12 are plate
         ' moments and 23 is ft.
-        For i = 0 To A_DATI
+        For i = 0 To 23
             Select Case i
                 Case 2, 3, 7, 14, 15, 18, 19, 23
                     resf(i) *= 0.1
@@ -1030,8 +1030,8 @@ Module modMain
         End If
         RCS8.Print_2(g, w_font, RCS8.Inc(x0), x1, s(0), _
             x1 + 10, s(1))
-        ' resf(A_DATF1) is resf(21), the shear resistance R.
-        s(0) = resf(A_DATF1).ToString("#####0") + "kN"
+        ' resf(21) is the shear resistance R.
+        s(0) = resf(21).ToString("#####0") + "kN"
         s(1) = "→  Q / R =" + RCS8.Form_22(resf(22))
         RCS8.Print_2(g, w_font, RCS8.Inc(x0), x1, s(0), _
             x1 + 10, s(1))
@@ -1375,7 +1375,7 @@ Module modMain
 
         prop_str = XmlMod.MakeStrProp("Method", CStr(dati(12)))
         XmlMod.PutTagOpen(sw, "せん断耐力", prop_str, 1)
-        XmlMod.PutElement(sw, "R", "", resf1(A_DATF1).ToString("#####0"), 2, 0)
+        XmlMod.PutElement(sw, "R", "", resf1(21).ToString("#####0"), 2, 0)
         XmlMod.PutElement(sw, "検定比", "", resf1(22).ToString("##0.00"), 2, 0)
         XmlMod.PutTagClose(sw, "せん断耐力", 1)
 
