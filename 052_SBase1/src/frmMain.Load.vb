@@ -88,8 +88,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(LabelConD, "根巻き柱のせい")
 
         'XMLファイル読込,書込
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 8)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 8)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         RCS8.pr_caption = XML_ROOT
 
         '結果テーブルの背景色
@@ -208,10 +208,10 @@ Partial Public Class frmMain
         ClearShape()
 
         '結果非表示
-        For i = 0 To 20
+        For i = 0 To A_LBL_RESF1
             lblResf_1(i).Text = ""
         Next i
-        For i = 0 To 16
+        For i = 0 To A_LBL_RESF2
             lblResf_2(i).Text = ""
         Next i
         lblWarning.Text = ""

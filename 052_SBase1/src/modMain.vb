@@ -43,7 +43,7 @@ Module modMain
     Function DoCalc() As Integer
         Dim i, res As Integer
         Dim datf(A_DATF1) As Double
-        Dim resf(39) As Double
+        Dim resf(A_RESF1) As Double
 
         res = 0
         err_num = 0
