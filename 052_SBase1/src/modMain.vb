@@ -812,14 +812,14 @@ Module modMain
             s(1) = s(1) + ", L = " + datf1(16).ToString("####0") _
               + "mm"
         End If
-        RCS8.Print_1(g, w_font, RCS8.Inc(y1), CSng(x0), _
+        RCS8.Print_1(g, w_font, RCS8.Inc(y1), x0, _
           s(0) + s(1))
 
         ' ベースプレート
         s(0) = "ベースプレート： t = " + CStr(dati(4)) + "mm"
         s(1) = " ( fb = " + datf1(18).ToString("####0") _
           + "N/mm2 )"
-        RCS8.Print_1(g, w_font, RCS8.Inc(y1), CSng(x0), _
+        RCS8.Print_1(g, w_font, RCS8.Inc(y1), x0, _
           s(0) + s(1))
         ' リブプレート
         s(0) = "リブプレート  ： "
@@ -829,14 +829,14 @@ Module modMain
         Else
             s(1) = "なし"
         End If
-        RCS8.Print_1(g, w_font, RCS8.Inc(y1), CSng(x0), _
+        RCS8.Print_1(g, w_font, RCS8.Inc(y1), x0, _
           s(0) + s(1))
 
         ' コンクリート
         s(0) = "コンクリート  ： Fc" + datf1(2).ToString("###0")
         s(1) = " ( fc = " + resf1(3).ToString("####0") _
           + "N/mm2 )"
-        RCS8.Print_1(g, w_font, RCS8.Inc(y1), CSng(x0), _
+        RCS8.Print_1(g, w_font, RCS8.Inc(y1), x0, _
           s(0) + s(1))
 
         'セン断
@@ -849,7 +849,7 @@ Module modMain
             s(1) = "根巻き柱 ( " + datf1(7).ToString("###0") _
               + " x " + datf1(8).ToString("###0") + "mm ) による"
         End If
-        RCS8.Print_1(g, w_font, RCS8.Inc(y1), CSng(x0), _
+        RCS8.Print_1(g, w_font, RCS8.Inc(y1), x0, _
           s(0) + s(1))
 
         s(0) = "終局時の検定  ： "
@@ -863,13 +863,13 @@ Module modMain
                 s(1) = s(1) + "あり )"
             End If
         End If
-        RCS8.Print_1(g, w_font, RCS8.Inc(y1), CSng(x0), _
+        RCS8.Print_1(g, w_font, RCS8.Inc(y1), x0, _
           s(0) + s(1))
         ' Rotation coefficient
         If resf1(35) > 0.001 Then
             s(0) = "参考値 ： 柱脚の回転剛性 " _
               + resf1(35).ToString("####0.00") + " x1E7N･m/rad"
-            RCS8.Print_1(g, w_font, RCS8.Inc(y1), CSng(x0), s(0))
+            RCS8.Print_1(g, w_font, RCS8.Inc(y1), x0, s(0))
         End If
         RCS8.Print_2(g, w_font, 9, 37, "条件1", 75, "条件2")
         RCS8.Print_1(g, w_font, 10, 2, "設計応力")
@@ -1486,7 +1486,7 @@ Module modMain
                             Next i
                         Case "径"
                             If n = 1 Then
-                                dati(3) = CInt(RCS8.StrToInt(str))
+                                dati(3) = RCS8.StrToInt(str)
                             End If
                         Case "F"
                             If n = 1 Then
@@ -1504,33 +1504,33 @@ Module modMain
                             End If
                         Case "t"
                             If n = 2 Then
-                                dati(4) = CInt(RCS8.StrToInt(str))
+                                dati(4) = RCS8.StrToInt(str)
                             ElseIf n = 3 Then
-                                dati(10) = CInt(RCS8.StrToInt(str))
+                                dati(10) = RCS8.StrToInt(str)
                             End If
                         Case "D"
                             If n = 2 Then
-                                dati(5) = CInt(RCS8.StrToInt(str))
+                                dati(5) = RCS8.StrToInt(str)
                             ElseIf n = 4 Then
                                 datf1(8) = RCS8.StrToFloat(str)
                             End If
                         Case "B"
                             If n = 2 Then
-                                dati(6) = CInt(RCS8.StrToInt(str))
+                                dati(6) = RCS8.StrToInt(str)
                             ElseIf n = 4 Then
                                 datf1(7) = RCS8.StrToFloat(str)
                             End If
                         Case "a"
                             If n = 2 Then
-                                dati(7) = CInt(RCS8.StrToInt(str))
+                                dati(7) = RCS8.StrToInt(str)
                             End If
                         Case "g"
                             If n = 2 Then
-                                dati(8) = CInt(RCS8.StrToInt(str))
+                                dati(8) = RCS8.StrToInt(str)
                             End If
                         Case "h"
                             If n = 3 Then
-                                dati(11) = CInt(RCS8.StrToInt(str))
+                                dati(11) = RCS8.StrToInt(str)
                             End If
                         Case "材料"
                             If n = 4 Then
