@@ -177,7 +177,6 @@ Module modMain
     Private Function Calc1(ByRef datf() As Double, ByRef resf() As Double) As Integer
         Dim a, at_s, st_b As Double
         Dim numb As Integer
-        Dim res As Integer
         Dim st_l, st_s, fb As Double
         Dim i As Integer
         Dim md, nd As Double
@@ -204,7 +203,6 @@ Module modMain
         Dim npk() As Integer = {850, 848, 846, 843, 841, 839, _
                                 837, 835, 832, 830, 828}
 
-        res = 0
         For i = 0 To A_RESF1
             resf(i) = 0
         Next i
@@ -594,25 +592,22 @@ Module modMain
                 resf(27) *= 10.0#
             End If
         End If
-        res = 1
-        Return res
+        Return 1
     End Function
 
     Private Function GetBaseStr(ByVal lx As Double, _
       ByVal ly As Double, ByVal w As Double, _
       ByVal c() As Integer) As Double
-        Dim ly_lx As Double
         Dim ky, ci As Integer
         Dim c0, c1, frac, coef As Double
 
-        ly_lx = 0.0#
         ' ky is 100 times the side ratio, truncated. Each table entry covers a step of 0.1
         ' starting at a ratio of 1.0, so a ratio of 1.55 gives ci = 5 and frac = 0.5. Every caller
         ' passes the longer side as ly, so ci is never negative.
         ky = CInt(Fix(100.0# * (ly / lx)))
         ci = ky \ 10 - 10
         If c(ci) = 0 And c(ci + 1) = 0 Then
-            Return ly_lx
+            Return 0.0#
         End If
         c0 = c(ci)
         c1 = c(ci + 1)
@@ -621,8 +616,7 @@ Module modMain
         ' 15.5, w = 0.1: coef = 3871 + (4028 - 3871) x 0.5 = 3949.5, and the result is 0.0001 x
         ' 3949.5 x 0.1 x 100 = 3.9495.
         coef = c0 + (c1 - c0) * frac
-        ly_lx = 0.0001 * coef * w * lx * lx
-        Return ly_lx
+        Return 0.0001 * coef * w * lx * lx
     End Function
 
     Private Sub GetBoltStr(ByRef resw As Double(), _
