@@ -59,8 +59,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(LabelNL2, "長期軸力")
         ToolTip1.SetToolTip(LabelNE2, "限界時の軸力")
 
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 19)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 2, 19)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         RCS8.pr_caption = XML_ROOT
 
@@ -151,7 +151,7 @@ Partial Public Class frmMain
 
         txtTitle.Text = ""
 
-        For i As Integer = 0 To 7
+        For i As Integer = 0 To A_LBL_RESF
             lblResf(i).Text = ""
         Next i
 
@@ -189,7 +189,7 @@ Partial Public Class frmMain
         Next i
 
         '入力データ2を転送してみる
-        For i = 0 To 19
+        For i = 0 To A_DATF2
             datf2(i) = 0
             If i <= 4 And opt(0) = 0 Then
                 'OK
@@ -243,7 +243,7 @@ Partial Public Class frmMain
         Next i
 
         '入力データ2を転送してみる
-        For i = 0 To 19
+        For i = 0 To A_DATF2
             txtDatf2(i).Text = RCS8.FloatToStr(datf2(i), 0)
         Next i
 
@@ -375,7 +375,7 @@ Partial Public Class frmMain
         ' both the results and the warning blank.
         If err_num Then
 
-            For i = 0 To 7
+            For i = 0 To A_LBL_RESF
                 lblResf(i).Text = ""
             Next i
 
@@ -392,7 +392,7 @@ Partial Public Class frmMain
 
             '出力データの作成
             SetResultItem()
-            For i = 0 To 7
+            For i = 0 To A_LBL_RESF
                 '！！！【表示】！！！
                 lblResf(i).Text = m_dsp(i)
                 If dsp_flag(i) = 0 Then
@@ -411,7 +411,7 @@ Partial Public Class frmMain
     ' 計算結果を出力項目用変数にコピー
     Private Sub SetResultItem()
         Dim j As Integer
-        For j = 0 To 7
+        For j = 0 To A_LBL_RESF
             m_dsp(j) = ""
             dsp_flag(j) = 0
         Next
@@ -474,33 +474,33 @@ Partial Public Class frmMain
         Data(n).title = title
 
         '入力データ(1)
-        For i = 0 To 9
+        For i = 0 To A_DATF1
             nChan = nChan + RCS8.CompareFloat(Data(n).datf1(i), datf1(i))
         Next i
 
         '入力データ(2)
-        For i = 0 To 19
+        For i = 0 To A_DATF2
             nChan = nChan + RCS8.CompareFloat(Data(n).datf2(i), datf2(i))
         Next i
 
         '入力データ(i)
-        For i = 0 To 9
+        For i = 0 To A_DATI
             nChan = nChan + RCS8.CompareInt(Data(n).dati(i), dati(i))
         Next i
 
         '2.6a
         'オプション
-        For i = 0 To 5
+        For i = 0 To A_OPT
             nChan = nChan + RCS8.CompareInt(Data(n).opt(i), opt(i))
         Next i
 
         '結果データ
-        For i = 0 To 9
+        For i = 0 To A_RESF
             Data(n).resf(i) = resf(i)
         Next i
 
         'RESI
-        For i = 0 To 5
+        For i = 0 To A_RESI
             Data(n).resi(i) = resi(i)
         Next i
 
@@ -526,29 +526,29 @@ Partial Public Class frmMain
         ' [タイトル]
         title = Data(n).title
         '入力データ
-        For i = 0 To 9
+        For i = 0 To A_DATF1
             datf1(i) = Data(n).datf1(i)
         Next i
-        For i = 0 To 19
+        For i = 0 To A_DATF2
             datf2(i) = Data(n).datf2(i)
         Next i
         '整数型データ
         '入力データ
-        For i = 0 To 9
+        For i = 0 To A_DATI
             dati(i) = Data(n).dati(i)
         Next i
 
         '2.6a
         'オプション
-        For i = 0 To 5
+        For i = 0 To A_OPT
             opt(i) = Data(n).opt(i)
         Next i
 
         '結果データ
-        For i = 0 To 9
+        For i = 0 To A_RESF
             resf(i) = Data(n).resf(i)
         Next i
-        For i = 0 To 5
+        For i = 0 To A_RESI
             resi(i) = Data(n).resi(i)
         Next i
         'エラーコード
@@ -564,13 +564,13 @@ Partial Public Class frmMain
         ' held. This must run before PutOneData or GetOneData touch slot n.
         ReDim Preserve Data(n)
 
-        ReDim Data(n).datf1(9)
-        ReDim Data(n).datf2(19)
-        ReDim Data(n).dati(9)
-        ReDim Data(n).opt(5)
-        ReDim Data(n).resf(9)
+        ReDim Data(n).datf1(A_DATF1)
+        ReDim Data(n).datf2(A_DATF2)
+        ReDim Data(n).dati(A_DATI)
+        ReDim Data(n).opt(A_OPT)
+        ReDim Data(n).resf(A_RESF)
         'RESI
-        ReDim Data(n).resi(5)
+        ReDim Data(n).resi(A_RESI)
 
     End Sub
 

@@ -55,7 +55,7 @@ Partial Public Class frmMain
 
             'ヘッダレコード
             nCount = UBound(Data)
-            nID = GetDataID(2, 19)
+            nID = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nCount)
             FilePut(1, nID)
 
@@ -116,7 +116,7 @@ Partial Public Class frmMain
             FileGet(1, nID)
 
             '新データならば
-            If nID = GetDataID(2, 19) Then
+            If nID = GetDataID(JOB_ID1, JOB_ID2) Then
                 'ダミーを読み飛ばし
                 FileGet(1, nID)
                 FileGet(1, nID)
@@ -435,19 +435,19 @@ Partial Public Class frmMain
     Private Sub SetDefault()
         Dim i As Integer
 
-        For i = 0 To 9
+        For i = 0 To A_DATF1
             datf1(i) = 0
         Next
 
-        For i = 0 To 19
+        For i = 0 To A_DATF2
             datf2(i) = 0
         Next
 
-        For i = 0 To 9
+        For i = 0 To A_DATI
             dati(i) = 0
         Next
 
-        For i = 0 To 5
+        For i = 0 To A_OPT
             opt(i) = 0
         Next
 
@@ -939,7 +939,7 @@ Partial Public Class frmMain
 
                 '一時ファイルを新規に作成し、その中に、選択されなかったデータを入れる
 
-                sRec = GetTempFile(2, 19)
+                sRec = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, sRec, OpenMode.Binary, OpenAccess.Write)
 
                 nCount = 0

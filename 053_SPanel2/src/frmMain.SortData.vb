@@ -40,7 +40,7 @@ Partial Public Class frmMain
 		
 		' m_Sort holds 1-based record numbers in slots 1 to Counter.
 		If (frm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-			fn = RCS8.GetTempFile(2, 19)
+			fn = RCS8.GetTempFile(JOB_ID1, JOB_ID2)
 			
 			' Reordering through the file keeps unread entries from being overwritten and gives
 			' each record its own arrays.

@@ -31,12 +31,11 @@ Partial Public Class frmMain
     Private Const XML_ROOT As String = "柱梁接合部の設計"
 
     ''' <summary>
-    ''' Upper bound 7 gives eight slots, 0 to 7, the same count as the fields lblResf0 to lblResf7
-    ''' declared below. Declaring the array only creates eight Nothing slots; the labels stay
-    ''' separate fields. The literal 7 is the same bound as A_LBL_RESF, so change both together or
-    ''' m_dsp and dsp_flag stop matching this array.
+    ''' Upper bound A_LBL_RESF (7) gives eight slots, 0 to 7, the same count as the fields lblResf0
+    ''' to lblResf7 declared below. Declaring the array only creates eight Nothing slots; the labels
+    ''' stay separate fields.
     ''' </summary>
-    Dim lblResf(7) As Label
+    Dim lblResf(A_LBL_RESF) As Label
     ''' <summary>
     ''' Upper bound 3 gives four Nothing slots, matching the four fields txtDatf10 to txtDatf13.
     ''' </summary>
