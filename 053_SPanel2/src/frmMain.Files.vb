@@ -459,19 +459,19 @@ Partial Public Class frmMain
     '--- データ印刷 ---
 
     Private Function PrintControl(ByVal g As Graphics) As Integer
-        Dim i, nStart, nEnd, nCount As Integer
-        Dim pr_end As Integer
+        Dim i, nStart, nEnd As Integer
+        Dim page_num As Integer
         Dim pr_x, pr_y As Integer
 
         ' pr_data_count is the 1-based number of the first case for this page. The return value is
         ' the number the next page starts at, or 0 when printing is done.
-        pr_end = pr_page_count
-        nCount = pr_data_count
+        page_num = pr_page_count
+        nStart = pr_data_count
         cur_x = origin_x
         cur_y = origin_y
 
-        Call PrintPageNum(g, pr_end) 'ページ番号を印刷
-        If pr_end = 1 Then Call PrintCaption(g) 'ページ番号と一緒に説明文印刷
+        Call PrintPageNum(g, page_num) 'ページ番号を印刷
+        If page_num = 1 Then Call PrintCaption(g) 'ページ番号と一緒に説明文印刷
 
         pr_x = 0 '印刷したデータの数をゼロ
         pr_y = 0
@@ -486,7 +486,7 @@ Partial Public Class frmMain
             End If
         Next
 
-        For i = nCount To nEnd 'スタートと終了データは常に計算していること
+        For i = nStart To nEnd 'スタートと終了データは常に計算していること
             If pr_flag(i) = 1 Then
                 ' pr_flag is 1-based while Data is 0-based.
                 Call GetOneData(i - 1)
