@@ -185,7 +185,8 @@ Partial Public Class frmMain
             Return bRet
         End If
 
-        n = -1
+        n = Counter
+        tmpData = Data
         Try
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
             FileGet(1, nCount)
@@ -195,8 +196,6 @@ Partial Public Class frmMain
             If nCount1 = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, nCount1, -1)
                 FileGet(1, nCount1, -1)
-                n = Counter
-                tmpData = Data
                 Counter = nCount
                 ' Sizes Data to Counter + 1 slots before reading, matching the spare slot that
                 ' DataToFile writes.
@@ -222,10 +221,8 @@ Partial Public Class frmMain
             End If
         Catch
             FileClose(1)
-            If n >= 0 Then
-                Counter = n
-                Data = tmpData
-            End If
+            Counter = n
+            Data = tmpData
             ShowError(1)
             Return 0
         End Try
