@@ -151,10 +151,7 @@ Partial Public Class frmMain
         ' x1 ends as the highest flagged case number that has a result to print. With none it
         ' stays 0 and the loop below prints nothing.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then
-                Call GetOneData(i - 1)
-                If err_num = 0 Then x1 = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then x1 = i
         Next
 
         ' Each call prints one page. It starts at case c_total, the 1-based case number held in
