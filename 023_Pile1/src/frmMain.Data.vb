@@ -423,10 +423,7 @@ Partial Public Class frmMain
         If pr_page_count = 1 Then PrintCaption(g)
         ' i2 is the last flagged case with a result to print.
         For i As Integer = 1 To Counter
-            If pr_flag(i) = 1 Then
-                GetOneData(i - 1)
-                If err_num = 0 Then i2 = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then i2 = i
         Next
         For i As Integer = pr_data_count To i2
             If pr_flag(i) = 1 Then
