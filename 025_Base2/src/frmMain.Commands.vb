@@ -49,10 +49,7 @@ Partial Public Class frmMain
         ' at Counter.
         k = 0
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then
-                GetOneData(i - 1)
-                If err_num = 0 Then k = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then k = i
         Next i
 
         ' Returns the 1-based case number to start the next page with, or 0 when no case is left.
