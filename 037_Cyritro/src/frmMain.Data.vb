@@ -458,10 +458,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click, btnPreview.Click
-        Dim frm As New frmPreview
         Dim ret As Integer = 0
 
-        If Counter = 0 Then frm.Dispose() : Return
+        If Counter = 0 Then Return
+        Dim frm As New frmPreview
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1
