@@ -684,11 +684,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click, btnPreview.Click
-        Dim FormPreview As New frmPreview
         Dim bRet As Integer = 0
         Dim i As Integer
 
-        If Counter = 0 Then FormPreview.Dispose() : Exit Sub
+        If Counter = 0 Then Exit Sub
+        Dim FormPreview As New frmPreview
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1
         pr_data_count = 1
