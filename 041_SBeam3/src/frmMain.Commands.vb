@@ -163,8 +163,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
+        If Counter = 0 Then Exit Sub
         Dim fm As New frmPreview
-        If Counter = 0 Then fm.Dispose() : Exit Sub
         If CurMode > 0 Then PutCurData()
         pr_page_count = 1 : pr_data_count = 1
         ReDim pr_flag(Counter)
