@@ -1274,9 +1274,7 @@ Module modMain
                             datf1(15) = StrToFloat(data)
                         Case "継手部の断面欠損"
                             opt(4) = GetListIndex(data, blt_c, 4)
-                        Case "軸力"
-                            datf1(17) = StrToFloat(data)
-                        Case "NL"
+                        Case "軸力", "NL"
                             datf1(17) = StrToFloat(data)
                         Case "NS"
                             datf1(18) = StrToFloat(data) - datf1(17)
