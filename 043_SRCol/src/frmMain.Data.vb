@@ -855,8 +855,7 @@ Partial Public Class frmMain
         ' the last flagged record that is printed, that is, with err_num 0.
         For i = 1 To Counter
             If pr_flag(i) = 1 Then
-                Call GetOneData(i - 1)
-                If modMain.err_num = 0 Then max = i
+                If Data(i - 1).err_num = 0 Then max = i
             End If
         Next
         For i = data_no To max
