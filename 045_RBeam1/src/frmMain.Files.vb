@@ -502,8 +502,7 @@ Partial Public Class frmMain
 		' flagged record that is printed (err_num 0) found here bounds the print loop.
 		For i = 1 To Counter
 			If (pr_flag(i) = 1) Then
-				GetOneData(i - 1)
-				If err_num = 0 Then i2 = i
+				If Data(i - 1).err_num = 0 Then i2 = i
 			End If
 		Next i
 		
