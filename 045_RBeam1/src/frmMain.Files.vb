@@ -944,12 +944,11 @@ Partial Public Class frmMain
 	Private Sub mnuPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreview.Click
 		
 		Dim frmP As frmPreview
-		frmP = New frmPreview
 		
 		If Counter = 0 Then
-			frmP.Dispose()
 			Exit Sub
 		End If
+		frmP = New frmPreview
 		
 		If CurMode > 0 Then
 			PutCurData()
