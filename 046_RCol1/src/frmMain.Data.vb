@@ -657,10 +657,7 @@ Partial Public Class frmMain
 
         ' i2 is the last flagged case that is printed (err_num 0).
         For i = 1 To Counter
-            If (pr_flag(i) = 1) Then
-                GetOneData(i - 1)
-                If err_num = 0 Then i2 = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then i2 = i
         Next i
 
         For i = data_print To i2
