@@ -574,8 +574,7 @@ Partial Public Class frmMain
         If pr_page_count = 1 Then PrintCaption(g)
         ' last is the last calculated case, the last one printed.
         For i = 1 To Counter
-            GetOneData(i - 1)
-            If err_num = 0 Then last = i
+            If Data(i - 1).err_num = 0 Then last = i
         Next i
         For i = pr_data_count To Counter
             GetOneData(i - 1)
