@@ -726,10 +726,7 @@ Partial Public Class frmMain
         iw_y = 0
         ii = 0
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then
-                GetOneData(i - 1)
-                If err_num = 0 Then ii = i '印刷する最後のデータ
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then ii = i '印刷する最後のデータ
         Next
         For i = start_num To ii
             If pr_flag(i) = 1 Then
