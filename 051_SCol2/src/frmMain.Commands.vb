@@ -334,10 +334,7 @@ Partial Public Class frmMain
         ' the last flagged case that calculated successfully; if there is none it stays 0 and
         ' nothing is printed.
         For i As Integer = 1 To Counter
-            If pr_flag(i) = 1 Then
-                GetOneData(i - 1)
-                If err_num = 0 Then n5 = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then n5 = i
         Next i
         ' n2 is the 1-based case where this page starts. n3 counts cases in the current column,
         ' and n4 is 0 for the first column and 1 for the second.
