@@ -176,10 +176,7 @@ Partial Public Class frmMain
         If RCS8.pr_page_count = 1 Then RCS8.PrintCaption(g)
 
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then
-                GetOneData(i - 1)
-                If err_num = 0 Then nEnd = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then nEnd = i
         Next
         For i = RCS8.pr_data_count To nEnd
             If pr_flag(i) = 1 Then
