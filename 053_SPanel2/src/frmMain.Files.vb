@@ -480,10 +480,7 @@ Partial Public Class frmMain
         For i = 1 To Counter
             ' nEnd is the last flagged case that calculated successfully; it stays 0 when there
             ' is none, and then nothing is printed.
-            If pr_flag(i) = 1 Then
-                Call GetOneData(i - 1)
-                If err_num = 0 Then nEnd = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then nEnd = i
         Next
 
         For i = nStart To nEnd 'スタートと終了データは常に計算していること
