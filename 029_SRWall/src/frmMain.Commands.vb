@@ -374,10 +374,7 @@ Partial Public Class frmMain
         x_cnt = 0
         y_cnt = 0
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then
-                GetOneData(i - 1)
-                If err_num = 0 Then j = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then j = i
         Next i
         ' j is the last flagged index that was calculated. Example: with pr_yn = 3 and pr_xn = 2,
         ' a page holds six records in two columns. After the sixth, i + 1 is returned.
