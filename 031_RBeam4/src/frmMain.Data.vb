@@ -597,10 +597,7 @@ Partial Public Class frmMain
         ' e_dat is the last flagged case that was calculated, so a full page is followed by
         ' another only when something is left to print on it.
         For i = 1 To Counter
-            If pr_flag(i) = 1 Then
-                GetOneData(i - 1)
-                If err_num = 0 Then e_dat = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then e_dat = i
         Next
         For i = nodata To e_dat
             If pr_flag(i) = 1 Then
