@@ -70,10 +70,7 @@ Partial Public Class frmMain
         ' i2 is the last flagged case that was calculated, so a full page is followed by another
         ' only when something is left to print on it.
         For i As Integer = 1 To Counter
-            If pr_flag(i) = 1 Then
-                GetOneData(i - 1)
-                If err_num = 0 Then i2 = i
-            End If
+            If pr_flag(i) = 1 And Data(i - 1).err_num = 0 Then i2 = i
         Next
         For i As Integer = pr_data_count To i2
             If pr_flag(i) = 1 Then
