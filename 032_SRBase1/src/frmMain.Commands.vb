@@ -20,7 +20,6 @@ Partial Public Class frmMain
         Dim wVer As Short
         Dim RecCnt As Integer
         Dim k As Integer
-        Dim oldData() As OneData = Data
 
         Try
             SetDefault()
@@ -115,9 +114,6 @@ Partial Public Class frmMain
 
         Catch
             FileClose(1)
-            ' Counter is set only after the last record, so putting the old array back keeps the
-            ' cases loaded before.
-            Data = oldData
             ShowError(1)
             Return 0
         End Try

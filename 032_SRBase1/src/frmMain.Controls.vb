@@ -759,6 +759,7 @@ Partial Public Class frmMain
                         DataChanged = 0
                         Return 1
                     Else
+                        Data = oldData : Counter = oldCounter
                         Return 0
                     End If
                 Else
