@@ -231,6 +231,7 @@ Partial Public Class frmMain
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
+            If FileToData = 0 Then Data = oldData : Counter = oldCounter
             DataChanged = False
             Exit Function
         End If
@@ -290,6 +291,7 @@ Partial Public Class frmMain
                     DataChanged = False
                     FileToData = 1
                 Else
+                    Data = oldData : Counter = oldCounter
                     FileToData = False
                 End If
             Else
@@ -318,7 +320,6 @@ Partial Public Class frmMain
         Dim nMag As Short
         Dim nTmp As Short
         Dim end_n As Integer
-        Dim oldData() As OneData = Data
 
         Try
             Call SetDefault()
@@ -440,9 +441,6 @@ Partial Public Class frmMain
             OldFileToData = 1
         Catch
             FileClose(1)
-            ' Counter is set only after the last case, so putting the old array back keeps the
-            ' cases loaded before.
-            Data = oldData
 
             ShowError(1)
             OldFileToData = False
@@ -652,7 +650,6 @@ Partial Public Class frmMain
 
         ResetShapeIndex(shape_index)
         Dim myReader As Xml.XmlTextReader = Nothing
-        Dim oldData() As OneData = Data
 
         Try
             myReader = New Xml.XmlTextReader(aPath)
@@ -672,18 +669,13 @@ Partial Public Class frmMain
                     End If
                 End If
             End While
-            ' A file with no records leaves the cases loaded before.
-            If n > 0 Then
-                Counter = n
-                ' Keeps the spare slot past the last case, as in the other loaders.
-                InitData(n)
-            End If
+            Counter = n
+            ' Keeps the spare slot past the last case, as in the other loaders.
+            InitData(n)
             myReader.Close()
         Catch e As Exception
             ' The caller treats 0 as a failed load. A file with no records gives 0 as well.
             If myReader IsNot Nothing Then myReader.Close()
-            ' Counter keeps its value, so the old array goes back with it.
-            Data = oldData
             n = 0
             ShowError(1)
         End Try
