@@ -708,7 +708,7 @@ Partial Public Class frmMain
         Me.lblWarning.BackColor = System.Drawing.Color.Transparent
         Me.lblWarning.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblWarning.ForeColor = System.Drawing.Color.OrangeRed
-        Me.lblWarning.Location = New System.Drawing.Point(A_LBL_RESF, 464)
+        Me.lblWarning.Location = New System.Drawing.Point(64, 464)
         Me.lblWarning.Name = "lblWarning"
         Me.lblWarning.Size = New System.Drawing.Size(248, 20)
         Me.lblWarning.TabIndex = 3
@@ -1253,7 +1253,7 @@ Partial Public Class frmMain
         Me.Label28.ForeColor = System.Drawing.Color.Gray
         Me.Label28.Location = New System.Drawing.Point(40, 46)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label28.Size = New System.Drawing.Size(19, 12)
         Me.Label28.TabIndex = 170
         Me.Label28.Text = "kN"
         '
@@ -2168,7 +2168,7 @@ Partial Public Class frmMain
         Me.Label18.AutoSize = True
         Me.Label18.Location = New System.Drawing.Point(76, 320)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(MAX_DATI, 12)
+        Me.Label18.Size = New System.Drawing.Size(17, 12)
         Me.Label18.TabIndex = 57
         Me.Label18.Text = "上"
         '
@@ -2177,7 +2177,7 @@ Partial Public Class frmMain
         Me.Label19.AutoSize = True
         Me.Label19.Location = New System.Drawing.Point(76, 348)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(MAX_DATI, 12)
+        Me.Label19.Size = New System.Drawing.Size(17, 12)
         Me.Label19.TabIndex = 60
         Me.Label19.Text = "下"
         '
@@ -2261,7 +2261,7 @@ Partial Public Class frmMain
         Me.txtDati7.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
         Me.txtDati7.Name = "txtDati7"
         Me.txtDati7.Size = New System.Drawing.Size(36, 22)
-        Me.txtDati7.TabIndex = A_LBL_RESF
+        Me.txtDati7.TabIndex = 64
         Me.txtDati7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'txtDati8
@@ -2592,7 +2592,7 @@ Partial Public Class frmMain
         Me.txtDatf15.Location = New System.Drawing.Point(292, 98)
         Me.txtDatf15.Name = "txtDatf15"
         Me.txtDatf15.Size = New System.Drawing.Size(60, 22)
-        Me.txtDatf15.TabIndex = MAX_DATI
+        Me.txtDatf15.TabIndex = 17
         Me.txtDatf15.Text = "Datf5"
         Me.txtDatf15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -2611,7 +2611,7 @@ Partial Public Class frmMain
         Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(172, 46)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(MAX_DATI, 12)
+        Me.Label3.Size = New System.Drawing.Size(17, 12)
         Me.Label3.TabIndex = 3
         Me.Label3.Text = "端"
         '
@@ -2629,7 +2629,7 @@ Partial Public Class frmMain
         Me.Label25.AutoSize = True
         Me.Label25.Location = New System.Drawing.Point(360, 46)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(MAX_DATI, 12)
+        Me.Label25.Size = New System.Drawing.Size(17, 12)
         Me.Label25.TabIndex = 6
         Me.Label25.Text = "端"
         '
@@ -2662,7 +2662,7 @@ Partial Public Class frmMain
         Me.lblDatf2.Location = New System.Drawing.Point(44, 130)
         Me.lblDatf2.Name = "lblDatf2"
         Me.lblDatf2.Size = New System.Drawing.Size(22, 14)
-        Me.lblDatf2.TabIndex = MAX_DATF
+        Me.lblDatf2.TabIndex = 19
         Me.lblDatf2.Text = "ML"
         '
         'lblDatf3
@@ -2754,7 +2754,7 @@ Partial Public Class frmMain
         Me.Label22.ForeColor = System.Drawing.Color.Gray
         Me.Label22.Location = New System.Drawing.Point(68, 216)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label22.Size = New System.Drawing.Size(19, 12)
         Me.Label22.TabIndex = 35
         Me.Label22.Text = "kN"
         '
@@ -2784,7 +2784,7 @@ Partial Public Class frmMain
         Me.Label8.ForeColor = System.Drawing.Color.Gray
         Me.Label8.Location = New System.Drawing.Point(68, 188)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(MAX_DATF, 12)
+        Me.Label8.Size = New System.Drawing.Size(19, 12)
         Me.Label8.TabIndex = 30
         Me.Label8.Text = "kN"
         '
@@ -3029,7 +3029,7 @@ Partial Public Class frmMain
         Me.Label47.Location = New System.Drawing.Point(220, 428)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(24, 12)
-        Me.Label47.TabIndex = A_LBL_RESF
+        Me.Label47.TabIndex = 64
         Me.Label47.Text = "mm"
         '
         'LabelSteelMat1
@@ -3263,7 +3263,7 @@ Partial Public Class frmMain
         Me.LabelX12.Location = New System.Drawing.Point(176, 100)
         Me.LabelX12.Name = "LabelX12"
         Me.LabelX12.Size = New System.Drawing.Size(11, 12)
-        Me.LabelX12.TabIndex = MAX_DATF
+        Me.LabelX12.TabIndex = 19
         Me.LabelX12.Text = "x"
         '
         'LabelX11
@@ -3272,7 +3272,7 @@ Partial Public Class frmMain
         Me.LabelX11.Location = New System.Drawing.Point(108, 100)
         Me.LabelX11.Name = "LabelX11"
         Me.LabelX11.Size = New System.Drawing.Size(11, 12)
-        Me.LabelX11.TabIndex = MAX_DATI
+        Me.LabelX11.TabIndex = 17
         Me.LabelX11.Text = "x"
         '
         'txtDatf27
@@ -3471,7 +3471,7 @@ Partial Public Class frmMain
         Me.LabelLj2.AutoSize = True
         Me.LabelLj2.Location = New System.Drawing.Point(152, 216)
         Me.LabelLj2.Name = "LabelLj2"
-        Me.LabelLj2.Size = New System.Drawing.Size(MAX_DATI, 12)
+        Me.LabelLj2.Size = New System.Drawing.Size(17, 12)
         Me.LabelLj2.TabIndex = 41
         Me.LabelLj2.Text = "右"
         '

@@ -691,7 +691,7 @@ Partial Class frmMain
         Me.Label37.ForeColor = System.Drawing.Color.Gray
         Me.Label37.Location = New System.Drawing.Point(96, 190)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(MAX_QS, 12)
+        Me.Label37.Size = New System.Drawing.Size(11, 12)
         Me.Label37.TabIndex = 54
         Me.Label37.Text = "%"
         '
@@ -960,7 +960,7 @@ Partial Class frmMain
         Me.lblResf2.Location = New System.Drawing.Point(148, 52)
         Me.lblResf2.Name = "lblResf2"
         Me.lblResf2.Size = New System.Drawing.Size(48, 16)
-        Me.lblResf2.TabIndex = A_LBL_RESF
+        Me.lblResf2.TabIndex = 15
         Me.lblResf2.Text = "2"
         Me.lblResf2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -1082,7 +1082,7 @@ Partial Class frmMain
         Me.Label27.AutoSize = True
         Me.Label27.Location = New System.Drawing.Point(228, 272)
         Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(MAX_QS, 12)
+        Me.Label27.Size = New System.Drawing.Size(11, 12)
         Me.Label27.TabIndex = 39
         Me.Label27.Text = "-"
         '
@@ -1091,7 +1091,7 @@ Partial Class frmMain
         Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(156, 272)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(MAX_QS, 12)
+        Me.Label1.Size = New System.Drawing.Size(11, 12)
         Me.Label1.TabIndex = 30
         Me.Label1.Text = "-"
         '
@@ -1121,7 +1121,7 @@ Partial Class frmMain
         Me.lblDatf0.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblDatf0.Location = New System.Drawing.Point(48, 64)
         Me.lblDatf0.Name = "lblDatf0"
-        Me.lblDatf0.Size = New System.Drawing.Size(A_LBL_RESF, 14)
+        Me.lblDatf0.Size = New System.Drawing.Size(15, 14)
         Me.lblDatf0.TabIndex = 5
         Me.lblDatf0.Text = "D"
         '
@@ -1132,7 +1132,7 @@ Partial Class frmMain
         Me.txtDatf1.Location = New System.Drawing.Point(112, 88)
         Me.txtDatf1.Name = "txtDatf1"
         Me.txtDatf1.Size = New System.Drawing.Size(56, 22)
-        Me.txtDatf1.TabIndex = MAX_QS
+        Me.txtDatf1.TabIndex = 11
         Me.txtDatf1.Text = "Datf1"
         Me.txtDatf1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1215,7 +1215,7 @@ Partial Class frmMain
         Me.lblDatf3.Location = New System.Drawing.Point(44, 148)
         Me.lblDatf3.Name = "lblDatf3"
         Me.lblDatf3.Size = New System.Drawing.Size(23, 14)
-        Me.lblDatf3.TabIndex = A_LBL_RESF
+        Me.lblDatf3.TabIndex = 15
         Me.lblDatf3.Text = "ME"
         '
         'Label26

@@ -2014,7 +2014,7 @@ Partial Class frmMain
         Me.txtDatf11.Location = New System.Drawing.Point(48, 252)
         Me.txtDatf11.Name = "txtDatf11"
         Me.txtDatf11.Size = New System.Drawing.Size(48, 22)
-        Me.txtDatf11.TabIndex = A_LBL_RESF
+        Me.txtDatf11.TabIndex = 38
         Me.txtDatf11.Text = "Datf11"
         Me.txtDatf11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '

@@ -468,7 +468,7 @@ Partial Class frmMain
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnOpen, Me.btnSave, Me.btnPrint, Me.btnPreview, Me.btnDuplicate, Me.ToolStripSeparator3, Me.lblThisData, Me.cboTitle, Me.lblDataNum, Me.btnBefore, Me.btnNext, Me.btnNewData, Me.btnPutData, Me.btnCalc})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(732, A_LBL_RESF)
+        Me.ToolStrip1.Size = New System.Drawing.Size(732, 27)
         Me.ToolStrip1.TabIndex = 5
         Me.ToolStrip1.Text = "ToolStrip1"
         '
@@ -525,7 +525,7 @@ Partial Class frmMain
         'ToolStripSeparator3
         '
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
-        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, A_LBL_RESF)
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 27)
         '
         'lblThisData
         '
@@ -542,7 +542,7 @@ Partial Class frmMain
         Me.cboTitle.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.cboTitle.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboTitle.Name = "cboTitle"
-        Me.cboTitle.Size = New System.Drawing.Size(220, A_LBL_RESF)
+        Me.cboTitle.Size = New System.Drawing.Size(220, 27)
         Me.cboTitle.ToolTipText = "現在表示しているデータ"
         '
         'lblDataNum
@@ -1993,7 +1993,7 @@ Partial Class frmMain
         Me.txtDatf24.Location = New System.Drawing.Point(64, 150)
         Me.txtDatf24.Name = "txtDatf24"
         Me.txtDatf24.Size = New System.Drawing.Size(48, 22)
-        Me.txtDatf24.TabIndex = A_LBL_RESF
+        Me.txtDatf24.TabIndex = 27
         Me.txtDatf24.Text = "Datf24"
         Me.txtDatf24.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '

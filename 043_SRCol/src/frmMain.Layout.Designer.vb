@@ -544,7 +544,7 @@ Partial Public Class frmMain
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnOpen, Me.btnSave, Me.btnPrint, Me.btnPreview, Me.btnDuplicate, Me.ToolStripSeparator3, Me.lblThisData, Me.cboTitle, Me.lblDataNum, Me.btnBefore, Me.btnNext, Me.btnNewData, Me.btnPutData, Me.btnCalc})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(732, A_LBL_RESF)
+        Me.ToolStrip1.Size = New System.Drawing.Size(732, 27)
         Me.ToolStrip1.TabIndex = 5
         Me.ToolStrip1.Text = "ToolStrip1"
         '
@@ -601,7 +601,7 @@ Partial Public Class frmMain
         'ToolStripSeparator3
         '
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
-        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, A_LBL_RESF)
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 27)
         '
         'lblThisData
         '
@@ -618,7 +618,7 @@ Partial Public Class frmMain
         Me.cboTitle.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.cboTitle.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboTitle.Name = "cboTitle"
-        Me.cboTitle.Size = New System.Drawing.Size(220, A_LBL_RESF)
+        Me.cboTitle.Size = New System.Drawing.Size(220, 27)
         Me.cboTitle.ToolTipText = "現在表示しているデータ"
         '
         'lblDataNum
@@ -805,7 +805,7 @@ Partial Public Class frmMain
         Me.LabelMSR2.ForeColor = System.Drawing.SystemColors.ControlText
         Me.LabelMSR2.Location = New System.Drawing.Point(68, 158)
         Me.LabelMSR2.Name = "LabelMSR2"
-        Me.LabelMSR2.Size = New System.Drawing.Size(A_LBL_RESF, 14)
+        Me.LabelMSR2.Size = New System.Drawing.Size(27, 14)
         Me.LabelMSR2.TabIndex = 220
         Me.LabelMSR2.Text = "MS-"
         '
@@ -877,7 +877,7 @@ Partial Public Class frmMain
         Me.LabelQS.ForeColor = System.Drawing.SystemColors.ControlText
         Me.LabelQS.Location = New System.Drawing.Point(68, 88)
         Me.LabelQS.Name = "LabelQS"
-        Me.LabelQS.Size = New System.Drawing.Size(A_LBL_RESF, 14)
+        Me.LabelQS.Size = New System.Drawing.Size(27, 14)
         Me.LabelQS.TabIndex = 214
         Me.LabelQS.Text = "rQS"
         '
@@ -1620,7 +1620,7 @@ Partial Public Class frmMain
         Me.chkHoko1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkHoko1.Location = New System.Drawing.Point(408, 80)
         Me.chkHoko1.Name = "chkHoko1"
-        Me.chkHoko1.Size = New System.Drawing.Size(32, MAX_DATF)
+        Me.chkHoko1.Size = New System.Drawing.Size(32, 17)
         Me.chkHoko1.TabIndex = 45
         Me.chkHoko1.Text = "Y"
         '
@@ -1639,7 +1639,7 @@ Partial Public Class frmMain
         Me.chkHoko0.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkHoko0.Location = New System.Drawing.Point(368, 80)
         Me.chkHoko0.Name = "chkHoko0"
-        Me.chkHoko0.Size = New System.Drawing.Size(32, MAX_DATF)
+        Me.chkHoko0.Size = New System.Drawing.Size(32, 17)
         Me.chkHoko0.TabIndex = 44
         Me.chkHoko0.Text = "X"
         '
@@ -2128,7 +2128,7 @@ Partial Public Class frmMain
         Me.lblDatf1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblDatf1.Location = New System.Drawing.Point(52, 90)
         Me.lblDatf1.Name = "lblDatf1"
-        Me.lblDatf1.Size = New System.Drawing.Size(MAX_DATI, 14)
+        Me.lblDatf1.Size = New System.Drawing.Size(15, 14)
         Me.lblDatf1.TabIndex = 7
         Me.lblDatf1.Text = "D"
         '
@@ -2303,7 +2303,7 @@ Partial Public Class frmMain
         Me.Label7.Location = New System.Drawing.Point(76, 148)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(19, 12)
-        Me.Label7.TabIndex = MAX_DATI
+        Me.Label7.TabIndex = 15
         Me.Label7.Text = "kN"
         '
         'lblDatf7
@@ -2399,7 +2399,7 @@ Partial Public Class frmMain
         Me.Label22.Location = New System.Drawing.Point(76, 260)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(19, 12)
-        Me.Label22.TabIndex = A_LBL_RESF
+        Me.Label22.TabIndex = 27
         Me.Label22.Text = "kN"
         '
         'lblDatf2
@@ -2409,7 +2409,7 @@ Partial Public Class frmMain
         Me.lblDatf2.Location = New System.Drawing.Point(52, 174)
         Me.lblDatf2.Name = "lblDatf2"
         Me.lblDatf2.Size = New System.Drawing.Size(22, 14)
-        Me.lblDatf2.TabIndex = MAX_DATF
+        Me.lblDatf2.TabIndex = 17
         Me.lblDatf2.Text = "ML"
         '
         'Label9
@@ -2941,7 +2941,7 @@ Partial Public Class frmMain
         Me.Label64.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label64.Location = New System.Drawing.Point(148, 320)
         Me.Label64.Name = "Label64"
-        Me.Label64.Size = New System.Drawing.Size(MAX_DATI, 14)
+        Me.Label64.Size = New System.Drawing.Size(15, 14)
         Me.Label64.TabIndex = 44
         Me.Label64.Text = "D"
         '
@@ -3089,7 +3089,7 @@ Partial Public Class frmMain
         Me.cboMemb1.Location = New System.Drawing.Point(220, 180)
         Me.cboMemb1.Name = "cboMemb1"
         Me.cboMemb1.Size = New System.Drawing.Size(176, 22)
-        Me.cboMemb1.TabIndex = MAX_DATF
+        Me.cboMemb1.TabIndex = 17
         Me.cboMemb1.Tag = "1"
         '
         'LabelMM1
@@ -3198,7 +3198,7 @@ Partial Public Class frmMain
         Me.LabelShape1.Location = New System.Drawing.Point(100, 180)
         Me.LabelShape1.Name = "LabelShape1"
         Me.LabelShape1.Size = New System.Drawing.Size(40, 20)
-        Me.LabelShape1.TabIndex = MAX_DATI
+        Me.LabelShape1.TabIndex = 15
         Me.LabelShape1.Text = "Y方向"
         Me.LabelShape1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -3328,7 +3328,7 @@ Partial Public Class frmMain
         Me.chkWeb.Location = New System.Drawing.Point(108, 244)
         Me.chkWeb.Name = "chkWeb"
         Me.chkWeb.Size = New System.Drawing.Size(157, 16)
-        Me.chkWeb.TabIndex = A_LBL_RESF
+        Me.chkWeb.TabIndex = 27
         Me.chkWeb.Text = "ウェブの曲げ耐力を考慮する"
         '
         'txtSvf1

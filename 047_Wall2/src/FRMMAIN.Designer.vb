@@ -336,7 +336,7 @@ Partial Class frmMain
         '
         Me.mnuNew.Name = "mnuNew"
         Me.mnuNew.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.mnuNew.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuNew.Size = New System.Drawing.Size(219, 26)
         Me.mnuNew.Text = "新規作成(&N)"
         '
         'mnuOpen
@@ -345,14 +345,14 @@ Partial Class frmMain
         Me.mnuOpen.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuOpen.Name = "mnuOpen"
         Me.mnuOpen.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
-        Me.mnuOpen.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuOpen.Size = New System.Drawing.Size(219, 26)
         Me.mnuOpen.Text = "開く(&O)..."
         '
         'mnuName
         '
         Me.mnuName.Name = "mnuName"
         Me.mnuName.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
-        Me.mnuName.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuName.Size = New System.Drawing.Size(219, 26)
         Me.mnuName.Text = "名前をつけて保存(&A)..."
         '
         'mnuSave
@@ -361,13 +361,13 @@ Partial Class frmMain
         Me.mnuSave.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuSave.Name = "mnuSave"
         Me.mnuSave.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.mnuSave.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuSave.Size = New System.Drawing.Size(219, 26)
         Me.mnuSave.Text = "上書き保存(&S)"
         '
         'mnuNameOld
         '
         Me.mnuNameOld.Name = "mnuNameOld"
-        Me.mnuNameOld.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuNameOld.Size = New System.Drawing.Size(219, 26)
         Me.mnuNameOld.Text = "旧版の形式で保存(&L)..."
         '
         'ToolStripSeparator4
@@ -378,7 +378,7 @@ Partial Class frmMain
         'mnuPrnStyle
         '
         Me.mnuPrnStyle.Name = "mnuPrnStyle"
-        Me.mnuPrnStyle.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrnStyle.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrnStyle.Text = "印刷書式の設定(&U)..."
         '
         'mnuPrint
@@ -387,7 +387,7 @@ Partial Class frmMain
         Me.mnuPrint.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPrint.Name = "mnuPrint"
         Me.mnuPrint.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
-        Me.mnuPrint.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrint.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrint.Tag = "0"
         Me.mnuPrint.Text = "印刷(&P)..."
         '
@@ -396,13 +396,13 @@ Partial Class frmMain
         Me.mnuPreview.Image = CType(resources.GetObject("mnuPreview.Image"), System.Drawing.Image)
         Me.mnuPreview.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPreview.Name = "mnuPreview"
-        Me.mnuPreview.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPreview.Size = New System.Drawing.Size(219, 26)
         Me.mnuPreview.Text = "印刷プレビュー(&V)..."
         '
         'mnuPrintData
         '
         Me.mnuPrintData.Name = "mnuPrintData"
-        Me.mnuPrintData.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuPrintData.Size = New System.Drawing.Size(219, 26)
         Me.mnuPrintData.Tag = "1"
         Me.mnuPrintData.Text = "データを選択して印刷(&D)..."
         '
@@ -414,7 +414,7 @@ Partial Class frmMain
         'mnuExit
         '
         Me.mnuExit.Name = "mnuExit"
-        Me.mnuExit.Size = New System.Drawing.Size(219, A_LBL_RESF)
+        Me.mnuExit.Size = New System.Drawing.Size(219, 26)
         Me.mnuExit.Text = "終了(&X)"
         '
         'mnuEdit
@@ -430,7 +430,7 @@ Partial Class frmMain
         Me.mnuBeforeData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuBeforeData.Name = "mnuBeforeData"
         Me.mnuBeforeData.ShortcutKeys = System.Windows.Forms.Keys.F8
-        Me.mnuBeforeData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuBeforeData.Size = New System.Drawing.Size(212, 26)
         Me.mnuBeforeData.Text = "前のデータを編集(&B)"
         '
         'mnuNextData
@@ -439,7 +439,7 @@ Partial Class frmMain
         Me.mnuNextData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuNextData.Name = "mnuNextData"
         Me.mnuNextData.ShortcutKeys = System.Windows.Forms.Keys.F9
-        Me.mnuNextData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuNextData.Size = New System.Drawing.Size(212, 26)
         Me.mnuNextData.Text = "次のデータを編集(&N)"
         '
         'mnuNewData
@@ -448,7 +448,7 @@ Partial Class frmMain
         Me.mnuNewData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuNewData.Name = "mnuNewData"
         Me.mnuNewData.ShortcutKeys = System.Windows.Forms.Keys.F10
-        Me.mnuNewData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuNewData.Size = New System.Drawing.Size(212, 26)
         Me.mnuNewData.Text = "新しいデータを編集(&A)"
         '
         'ToolStripSeparator2
@@ -460,25 +460,25 @@ Partial Class frmMain
         '
         Me.mnuDuplicate.Name = "mnuDuplicate"
         Me.mnuDuplicate.ShortcutKeys = System.Windows.Forms.Keys.F12
-        Me.mnuDuplicate.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuDuplicate.Size = New System.Drawing.Size(212, 26)
         Me.mnuDuplicate.Text = "直前のデータをコピー(&R)"
         '
         'mnuCopyData
         '
         Me.mnuCopyData.Name = "mnuCopyData"
-        Me.mnuCopyData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuCopyData.Size = New System.Drawing.Size(212, 26)
         Me.mnuCopyData.Text = "データを選択してコピー(&C)..."
         '
         'mnuDeleteData
         '
         Me.mnuDeleteData.Name = "mnuDeleteData"
-        Me.mnuDeleteData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuDeleteData.Size = New System.Drawing.Size(212, 26)
         Me.mnuDeleteData.Text = "データを選択して削除(&D)..."
         '
         'mnuSortData
         '
         Me.mnuSortData.Name = "mnuSortData"
-        Me.mnuSortData.Size = New System.Drawing.Size(212, A_LBL_RESF)
+        Me.mnuSortData.Size = New System.Drawing.Size(212, 26)
         Me.mnuSortData.Text = "データの並べ替え(&S)..."
         '
         'mnuRun
@@ -494,7 +494,7 @@ Partial Class frmMain
         Me.mnuCalc.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuCalc.Name = "mnuCalc"
         Me.mnuCalc.ShortcutKeys = System.Windows.Forms.Keys.F5
-        Me.mnuCalc.Size = New System.Drawing.Size(132, A_LBL_RESF)
+        Me.mnuCalc.Size = New System.Drawing.Size(132, 26)
         Me.mnuCalc.Text = "計算(&C)"
         '
         'mnuPutData
@@ -503,7 +503,7 @@ Partial Class frmMain
         Me.mnuPutData.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.mnuPutData.Name = "mnuPutData"
         Me.mnuPutData.ShortcutKeys = System.Windows.Forms.Keys.F7
-        Me.mnuPutData.Size = New System.Drawing.Size(132, A_LBL_RESF)
+        Me.mnuPutData.Size = New System.Drawing.Size(132, 26)
         Me.mnuPutData.Text = "確定(&P)"
         '
         'ToolStrip1
@@ -1105,7 +1105,7 @@ Partial Class frmMain
         '
         Me.lblResf2.BackColor = System.Drawing.Color.Transparent
         Me.lblResf2.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblResf2.Location = New System.Drawing.Point(104, A_LBL_RESF)
+        Me.lblResf2.Location = New System.Drawing.Point(104, 26)
         Me.lblResf2.Name = "lblResf2"
         Me.lblResf2.Size = New System.Drawing.Size(44, 18)
         Me.lblResf2.TabIndex = 47
@@ -1857,7 +1857,7 @@ Partial Class frmMain
         Me.txtDatf14.Location = New System.Drawing.Point(276, 116)
         Me.txtDatf14.Name = "txtDatf14"
         Me.txtDatf14.Size = New System.Drawing.Size(44, 22)
-        Me.txtDatf14.TabIndex = A_LBL_RESF
+        Me.txtDatf14.TabIndex = 26
         Me.txtDatf14.Text = "Datf14"
         Me.txtDatf14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -2825,7 +2825,7 @@ Partial Class frmMain
         Me.lblDati46.Location = New System.Drawing.Point(200, 176)
         Me.lblDati46.Name = "lblDati46"
         Me.lblDati46.Size = New System.Drawing.Size(121, 12)
-        Me.lblDati46.TabIndex = A_LBL_RESF
+        Me.lblDati46.TabIndex = 26
         Me.lblDati46.Text = "鉛直方向の開口の総数"
         '
         'txtDati45
@@ -3103,7 +3103,7 @@ Partial Class frmMain
         '
         Me.lblResf20.BackColor = System.Drawing.Color.Transparent
         Me.lblResf20.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblResf20.Location = New System.Drawing.Point(224, A_LBL_RESF)
+        Me.lblResf20.Location = New System.Drawing.Point(224, 26)
         Me.lblResf20.Name = "lblResf20"
         Me.lblResf20.Size = New System.Drawing.Size(40, 16)
         Me.lblResf20.TabIndex = 42
@@ -3113,7 +3113,7 @@ Partial Class frmMain
         '
         Me.lblResf19.BackColor = System.Drawing.Color.Transparent
         Me.lblResf19.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblResf19.Location = New System.Drawing.Point(140, A_LBL_RESF)
+        Me.lblResf19.Location = New System.Drawing.Point(140, 26)
         Me.lblResf19.Name = "lblResf19"
         Me.lblResf19.Size = New System.Drawing.Size(40, 16)
         Me.lblResf19.TabIndex = 41
