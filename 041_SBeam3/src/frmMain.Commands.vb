@@ -257,7 +257,7 @@ Partial Public Class frmMain
         Next
         If pf.ShowDialog = Windows.Forms.DialogResult.OK AndAlso ShowConfirm(3) = 1 Then
             ' The kept cases go through a temporary file.
-            Dim tmpName As String = GetTempFile(2, 5)
+            Dim tmpName As String = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, tmpName, OpenMode.Binary, OpenAccess.Write)
             j = 0
             For i = 0 To Counter - 1
@@ -284,7 +284,7 @@ Partial Public Class frmMain
         Next
         If pf.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' m_Sort(1..Counter) holds the 1-based cases in their new order.
-            Dim tmpName As String = GetTempFile(2, 5)
+            Dim tmpName As String = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, tmpName, OpenMode.Binary, OpenAccess.Write)
             For i = 1 To Counter
                 FilePut(1, Data(pf.m_Sort(i) - 1))

@@ -102,8 +102,8 @@ Partial Public Class frmMain
         '初期設定
         '-----------------------------------------------------
         'ファイルのフィルター設定
-        OpenFileDialog1.Filter = GetFilter(XML_ROOT, 2, 5)
-        SaveFileDialog1.Filter = GetFilter(XML_ROOT, 2, 5)
+        OpenFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         '計算書作成クラス
         pr_caption = XML_ROOT
         PanelResult.BackColor = GetBackColor()

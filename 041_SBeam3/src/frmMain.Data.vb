@@ -163,7 +163,7 @@ Partial Public Class frmMain
             ' UBound(Data) equals Counter because Data keeps one spare element past the last
             ' record. FileToData relies on this count to size Data before reading. More than 32767
             ' records overflow the Int16.
-            Dim n As Int16 = UBound(Data), t As Int16 = GetDataID(2, 5)
+            Dim n As Int16 = UBound(Data), t As Int16 = GetDataID(JOB_ID1, JOB_ID2)
 
             FilePut(1, n)
             FilePut(1, t)
@@ -203,7 +203,7 @@ Partial Public Class frmMain
             FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
             FileGet(1, n)
             FileGet(1, t)
-            If t = GetDataID(2, 5) Then
+            If t = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, t)
                 FileGet(1, t)
                 Counter = n

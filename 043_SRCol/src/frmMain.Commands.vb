@@ -414,7 +414,7 @@ Partial Public Class frmMain
     Next
 
     If form.ShowDialog() = DialogResult.OK AndAlso ShowConfirm(3) = 1 Then
-      Dim tmpPath As String = GetTempFile(3, 2)
+      Dim tmpPath As String = GetTempFile(JOB_ID1, JOB_ID2)
       ' File number 1 must not be in use elsewhere while this runs.
       FileOpen(1, tmpPath, OpenMode.Binary, OpenAccess.Write)
 
@@ -484,7 +484,7 @@ Partial Public Class frmMain
     Next
 
     If form.ShowDialog() = DialogResult.OK Then
-      Dim tmpPath As String = GetTempFile(3, 2)
+      Dim tmpPath As String = GetTempFile(JOB_ID1, JOB_ID2)
       FileOpen(1, tmpPath, OpenMode.Binary, OpenAccess.Write)
       ' m_Sort is 1-based and holds 1-based original positions, so m_Sort(1) = 3 puts the old
       ' Data(2) first.

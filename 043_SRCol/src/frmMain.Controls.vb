@@ -128,8 +128,8 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(lblDatf8, "地震時の軸力")
 
         '読み込みなどのためのダイアログの設定
-        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 3, 2)
-        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 3, 2)
+        OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
         RCS8.pr_caption = XML_ROOT
 
         '背景色

@@ -223,7 +223,7 @@ Partial Public Class frmMain
             '       ファイル構成       Number,Sort,dummy,dummy,Data          <COL8>
             i = UBound(Data)
             FilePut(1, i)
-            i = GetDataID(3, 2)
+            i = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, i)
             i = 0
             FilePut(1, i)
@@ -278,7 +278,7 @@ Partial Public Class frmMain
             FileGet(1, cnt)         ' 総データ数の取得
             FileGet(1, d_id)        ' 1AMP(2)'97(7)
             '----- データの読込 -----
-            If d_id = GetDataID(3, 2) Then
+            If d_id = GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, d_id)    'dummy
                 FileGet(1, d_id)    'dummy
                 Counter = cnt

@@ -37,7 +37,7 @@ Partial Public Class frmMain
         Next
         If obj.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If ShowConfirm(3) = vbOK Then
-                strTempFile = GetTempFile(1, 2)
+                strTempFile = GetTempFile(JOB_ID1, JOB_ID2)
                 FileOpen(1, strTempFile, OpenMode.Binary, OpenAccess.Write)
                 Dim roc As Integer = 0
                 For i = 0 To Counter - 1
@@ -98,7 +98,7 @@ Partial Public Class frmMain
             obj.m_Title(i) = Data(i).title
         Next
         If obj.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            strTempFile = GetTempFile(1, 2)
+            strTempFile = GetTempFile(JOB_ID1, JOB_ID2)
             FileOpen(1, strTempFile, OpenMode.Binary, OpenAccess.Write)
             ' m_Sort runs from 1 to Counter and holds 1-based positions, so m_Sort(1) = 3 puts
             ' Data(2) first.

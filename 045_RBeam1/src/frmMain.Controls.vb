@@ -800,7 +800,7 @@ Partial Public Class frmMain
             ' データ数を記録
             nCount = UBound(Data)
             FilePut(1, nCount)
-            nDataType = RCS8.GetDataID(1, 2)
+            nDataType = RCS8.GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, nDataType)
             ' 将来用のためバージョン記録のスペースを確保するが0を書く
             nCount = 0
@@ -893,7 +893,7 @@ Partial Public Class frmMain
             FileGet(1, datatype)
             ' Only the current type ID is read here. The older IDs are closed first and the path
             ' is handed to OldFileToData.
-            If datatype = RCS8.GetDataID(1, 2) Then
+            If datatype = RCS8.GetDataID(JOB_ID1, JOB_ID2) Then
                 FileGet(1, datatype)
                 FileGet(1, datatype)
                 Counter = recCount

@@ -140,9 +140,9 @@ Partial Public Class frmMain
         cboBar2.Items.Add("高強度")
 
         'ファイルダイアログのFilter設定
-        OpenFileDialog1.Filter = RCS8.GetFilter("大梁の設計", 1, 2)
+        OpenFileDialog1.Filter = RCS8.GetFilter("大梁の設計", JOB_ID1, JOB_ID2)
         ' Open and save dialogs get the same filter.
-        SaveFileDialog1.Filter = RCS8.GetFilter("大梁の設計", 1, 2)
+        SaveFileDialog1.Filter = RCS8.GetFilter("大梁の設計", JOB_ID1, JOB_ID2)
         pr_caption = "大梁の設計"
         PanelResult.BackColor = RCS8.GetBackColor()
         ''初期鉄筋及び構造材料選択

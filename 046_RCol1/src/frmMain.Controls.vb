@@ -66,8 +66,8 @@ Partial Public Class frmMain
         cboBar2.Items.Add("高強度")
 
         'RC計算書クラス関連
-        Me.OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 1, 3)
-        Me.SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, 1, 3)
+        Me.OpenFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
+        Me.SaveFileDialog1.Filter = RCS8.GetFilter(XML_ROOT, JOB_ID1, JOB_ID2)
 
         RCS8.pr_caption = XML_ROOT
         Me.PanelResult.BackColor = RCS8.GetBackColor()
