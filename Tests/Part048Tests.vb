@@ -256,4 +256,27 @@ Public Class Part048Tests
         Next
     End Sub
 
+    ' A binary file that breaks off in its first case fails to read and leaves the cases held before.
+    <Fact>
+    Public Sub AFailedBinaryOpenKeepsTheCasesHeld()
+        Dim d(2) As Rec
+        For i As Integer = 0 To 2
+            d(i).title = If(i = 2, "", "壁W" & (i + 3))
+            ReDim d(i).datf(11), d(i).dati(15), d(i).resf(21), d(i).bar_pla(14), d(i).kei_mat(10)
+        Next
+        d(0).datf(0) = 2.8 : d(1).datf(0) = 3.5
+        Dim good As String = Path.Combine(Dir, "good048.R09"), bad As String = Path.Combine(Dir, "bad048.R09")
+        Dim n As Integer = FreeFile()
+        FileOpen(n, good, OpenMode.Binary, OpenAccess.Write)
+        FilePut(n, 2S) : FilePut(n, 5009S) : FilePut(n, 0S) : FilePut(n, 0S) : FilePut(n, d)
+        FileClose(n)
+        File.WriteAllBytes(bad, {3, 0, &H91, &H13, 0, 0, 0, 0, &HFF, &H7F, 65})
+        Dim f As frmMain = Start()
+        f.OpenFile(good)
+        f.OpenFile(bad)
+        f.cboTitle.SelectedIndex = 1
+        Assert.Equal({"壁W3", "壁W4", "新しいデータ"}, Titles(f))
+        Assert.Equal("3.5", f.txtDatw0.Text)
+    End Sub
+
 End Class

@@ -274,6 +274,7 @@ Partial Public Class frmMain
         Dim dum, cat As Short
         Dim n As Integer
         Dim oldCounter As Integer = Counter
+        Dim oldData() As OneData = Data
 
         DataChanged = 0
         If IsXml(aPath) Then Return XmlToData(aPath)
@@ -300,6 +301,7 @@ Partial Public Class frmMain
         Catch
             FileClose(1)
             Counter = oldCounter
+            Data = oldData
             ShowError(1)
             Return 0
         End Try
