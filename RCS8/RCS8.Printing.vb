@@ -241,12 +241,11 @@ Partial Module RCS8
         top_mgn = 10 '--- 10 mm from the upper left
 
         left_mgn = 20 '--- 20 mm from the upper right
-        fnt1 = New System.Drawing.Font(pr_font_name, 9)
 
         If pr_page_print = 0 Then
-            fnt1.Dispose()
             Return
         Else
+            fnt1 = New System.Drawing.Font(pr_font_name, 9)
             ' pr_page_num is the first printed number; pr_page_num = 5 with page_num = 1 prints
             ' "(5)".
             mes = "(" & CStr(pr_page_num + page_num - 1) & ")"
