@@ -193,6 +193,19 @@ Public Class Part053Tests
         Next
     End Sub
 
+    ' An XML file broken inside its last record is refused; the cases held and their unsaved edits stay.
+    <Fact>
+    Public Sub AFailedXmlOpenKeepsTheEditsUnsaved()
+        Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p053bad")).FullName, "b.xml")
+        Dim f = StartMain() : Put(f, "A", "BB") : FileDialog(f.SaveFileDialog1, xml, f.mnuName)
+        Dim x = File.ReadAllText(xml)
+        File.WriteAllText(xml, x.Substring(0, x.LastIndexOf("<Record")) & "</Record>")
+        Put(f, "CCC") : MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, xml, f.mnuOpen)
+        MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
+        Assert.Equal("A,BB,CCC,新しいデータ|データの保存を行わずに終了してもよろしいですか？|True", Titles(f) & "|" & Messages.Last() & "|" & f.Visible)
+    End Sub
+
     <Fact>
     Public Sub XmlKeepsTheColumnMy()
         Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p053my")).FullName, "my.xml")
