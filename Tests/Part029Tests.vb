@@ -236,12 +236,13 @@ Public Class Part029Tests
         Dim xml As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p029")).FullName, "open.xml")
         File.Delete(xml) : Dim f = StartMain() : Fill(f, "O")
         f.txtDatf14.Text = "1.2" : f.txtDatf15.Text = "2" : f.chkOpen.Checked = True
-        f.txtDati1.Value = 3 : f.cboBar20.SelectedIndex = 2 : f.txtDati2.Value = 4 : f.cboBar21.SelectedIndex = 3 : f.txtDati5.Value = 0
-        ' No diagonal bars: the format carries none.
+        f.txtDati1.Value = 3 : f.cboBar20.SelectedIndex = 2 : f.txtDati2.Value = 4 : f.cboBar21.SelectedIndex = 3 : f.txtDati5.Value = 2 : f.cboBar24.SelectedIndex = 1
+        f.chkR3.Checked = True : f.txtDatf114.Text = "2" : f.txtDatf115.Text = "3.5" : f.txtDatf116.Text = "0.8"
         f.btnCalc.PerformClick() : Dim before As String = R(f) : f.btnPutData.PerformClick()
         FileDialog(f.SaveFileDialog1, xml, f.mnuName)
         Dim g = StartMain() : FileDialog(g.OpenFileDialog1, xml, g.mnuOpen) : g.btnCalc.PerformClick()
-        Assert.Equal("True|3|D16|4|D19|" & before, String.Join("|", g.chkOpen.Checked, g.txtDati1.Value, g.cboBar20.Text, g.txtDati2.Value, g.cboBar21.Text, R(g)))
+        Assert.Equal("True|3|D16|4|D19|2|D13|True|2|3.5|0.8|" & before, String.Join("|", g.chkOpen.Checked, g.txtDati1.Value, g.cboBar20.Text, g.txtDati2.Value, g.cboBar21.Text,
+                     g.txtDati5.Value, g.cboBar24.Text, g.chkR3.Checked, g.txtDatf114.Text, g.txtDatf115.Text, g.txtDatf116.Text, R(g)))
         Assert.NotEqual("", g.lblResf17.Text)
     End Sub
 

@@ -724,6 +724,10 @@ Module modMain
                 XmlMod.PutElement(sw, "鉄筋", "", num, 2, 0)
                 XmlMod.PutTagClose(sw, name, 1)
             Next
+            XmlMod.PutTagOpen(sw, "開口補強筋-斜め", "", 1)
+            bar(dati(31)) = 1
+            XmlMod.PutElement(sw, "鉄筋", "", dati(30) & "-" & bar_d_c(dati(31)), 2, 0)
+            XmlMod.PutTagClose(sw, "開口補強筋-斜め", 1)
         End If
 
         If dati(20) = 0 Then
@@ -743,6 +747,9 @@ Module modMain
             str = str & XmlMod.MakeStrProp("r2", resf(1).ToString("##0.00"))
             If dati(22) = 1 Then
                 str = str & XmlMod.MakeStrProp("r3", resf(2).ToString("##0.00"))
+                XmlMod.PutElement(sw, "Σh0", "", datf(39).ToString("##0.00"), 1, 0)
+                XmlMod.PutElement(sw, "Σh", "", datf(40).ToString("##0.00"), 1, 0)
+                XmlMod.PutElement(sw, "λ", "", datf(41).ToString("##0.00"), 1, 0)
             End If
             XmlMod.PutElement(sw, "r", str, resf(3).ToString("##0.00"), 1, 0)
         End If
@@ -798,6 +805,9 @@ Module modMain
                         Case "開口補強筋-横"
                             jssm = 3
                             dati(29) = 1
+                        Case "開口補強筋-斜め"
+                            jssm = 4
+                            dati(29) = 1
                         Case "材料"
                             If jssm <> -1 Then
                                 dati(24) = XmlMod.GetIntAttr(reader, "ID")
@@ -833,6 +843,13 @@ Module modMain
                             datf(5) = RCS8.StrToFloat(buf)
                         Case "割増率"
                             datf(11) = RCS8.StrToFloat(buf)
+                        Case "Σh0"
+                            datf(39) = RCS8.StrToFloat(buf)
+                            dati(22) = 1
+                        Case "Σh"
+                            datf(40) = RCS8.StrToFloat(buf)
+                        Case "λ"
+                            datf(41) = RCS8.StrToFloat(buf)
                         Case "QE"
                             datf(10) = RCS8.StrToFloat(buf)
                         Case "壁筋"
@@ -889,6 +906,9 @@ Module modMain
                             ElseIf jssm = 3 Then
                                 XmlMod.SetBarData1(buf, bar_d_c, 10, _
                                         dati(4), inum, dati(5))
+                            ElseIf jssm = 4 Then
+                                XmlMod.SetBarData1(buf, bar_d_c, 10, _
+                                        dati(30), inum, dati(31))
                             End If
                     End Select
                 ElseIf reader.NodeType = XmlNodeType.EndElement Then
@@ -896,7 +916,7 @@ Module modMain
                     Select Case str
                         Case "左の柱", "右の柱", "上の梁", "下の梁", _
                              "内蔵ブレース", "内蔵鉄板", _
-                             "開口補強筋-縦", "開口補強筋-横"
+                             "開口補強筋-縦", "開口補強筋-横", "開口補強筋-斜め"
                             mem = -1
                             mk = -1
                             jssm = -1
