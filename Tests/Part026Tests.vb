@@ -270,6 +270,9 @@ Public Class Part026Tests
             FileDialog(g.OpenFileDialog1, p, g.btnOpen)
             If p = nb Then
                 Assert.Equal("新形式,新しいデータ P 10 kN", Titles(g) & " " & g.lblInp10_0.Text & " " & g.lblInp20_0.Text)
+                ' The load read by its list position has its type too, so it can be deleted.
+                Click(g.LinkDelete0) : Assert.Equal("", g.lblInp10_0.Text)
+                Messages.Clear()
             Else
                 Assert.Equal("甲,乙,新しいデータ 甲 6 A 3 m", String.Join(" ", Titles(g), g.txtTitle.Text, g.txtDatf10.Text, g.lblInp10_0.Text, g.lblInp20_0.Text))
             End If

@@ -327,8 +327,10 @@ Partial Public Class frmMain
                 Next
 
                 For j As Integer = 0 To 4
-                    ' Only the list positions dati1(5..9) are stored in this layout.
+                    ' Only the list positions dati1(5..9) are stored in this layout; the load types
+                    ' dati1(0..4) are taken from them, as EditLoad pairs them.
                     dati1(5 + j) = br.ReadInt32
+                    dati1(j) = cybebex_list(dati1(5 + j))
                 Next
                 For j As Integer = 0 To 2
                     dati2(j) = br.ReadInt32
