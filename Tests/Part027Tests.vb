@@ -255,6 +255,10 @@ Public Class Part027Tests
     <Fact>
     Public Sub ExitAsksWhenDataChanged()
         Dim f = StartMain() : CastInPlace(f) : f.btnCalc.PerformClick()
+        ' An XML file broken partway fails to open (the discard question answered Yes); the edits stay unsaved.
+        Dim cut As String = Path.Combine(dir, "cut.xml")
+        File.WriteAllText(cut, "<?xml version=""1.0"" encoding=""utf-8""?><杭の許容支持力><Result><d>1000</d></Result><Res")
+        MessageAnswer = DialogResult.Yes : FileDialog(f.OpenFileDialog1, cut, f.mnuOpen)
         Messages.Clear()
         MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
         Assert.False(f.IsDisposed)

@@ -21,7 +21,7 @@ Partial Public Class MainForm
         ' XML is checked first, so the binary header reads below only ever see non-XML files.
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
             Exit Function
         End If
 
