@@ -192,6 +192,13 @@ Public Class Part030Tests
         ' Save writes the current format over the file last named.
         f.btnSave.PerformClick()
         Assert.Equal(5007, id(old))
+        ' An XML file broken partway fails to open (the discard question answered Yes); the edits stay
+        ' unsaved, so the next open asks again.
+        File.WriteAllText(xml, "<?xml version=""1.0"" encoding=""utf-8""?><杭の地震時応力><設計外力>")
+        f.txtDatq0.Text = "2000" : f.btnCalc.PerformClick()
+        MessageAnswer = DialogResult.Yes : FileDialog(f.OpenFileDialog1, xml, f.mnuOpen)
+        MessageAnswer = DialogResult.No : FileDialog(f.OpenFileDialog1, xml, f.mnuOpen)
+        Assert.Equal({"現在のデータを破棄してもよろしいですか？"}, Messages)
     End Sub
 
     <Fact>

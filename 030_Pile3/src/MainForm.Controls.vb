@@ -484,8 +484,7 @@ Partial Public Class MainForm
         If IsXml(aPath) = True Then
             'xmlファイルで保存
             res = XmlToData(aPath)
-            ' Cleared whatever XmlToData returns.
-            DataChanged = 0
+            If res > 0 Then DataChanged = 0
             Return res
         End If
 
