@@ -395,6 +395,9 @@ Public Class Part032Tests
             g.cboTitle.SelectedIndex = 0
             Assert.Equal("A|100", g.txtTitle.Text & "|" & g.txtDatf110.Text)
         Next
+        ' The edits are still unsaved: closing asks.
+        MessageAnswer = DialogResult.Cancel : g.mnuExit.PerformClick()
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？|True", Messages.Last() & "|" & g.Visible)
     End Sub
 
     ' The edit of a stored case still on screen goes into an old-format file too.
