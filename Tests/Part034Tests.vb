@@ -228,6 +228,10 @@ Public Class Part034Tests
         For Each p In {bin, old, xml}
             FileDialog(f.OpenFileDialog1, p, f.btnOpen)
             Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            ' The edits are still unsaved: closing asks.
+            MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
+            Assert.Equal("データの保存を行わずに終了してもよろしいですか？ True", Messages.Last() & " " & f.Visible)
+            MessageAnswer = DialogResult.Yes
             f.cboTitle.SelectedIndex = 2
             Assert.Equal("A,B,C,新しいデータ C", Titles() & " " & f.txtTitle.Text)
             f.cboTitle.SelectedIndex = 0

@@ -232,7 +232,7 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
             If FileToData = 0 Then Data = oldData : Counter = oldCounter
-            DataChanged = False
+            If FileToData > 0 Then DataChanged = False
             Exit Function
         End If
         Try
