@@ -252,6 +252,9 @@ Public Class Part038Tests
             g.cboTitle.SelectedIndex = 0
             Assert.Equal("A", g.txtTitle.Text)
         Next
+        ' The edits are still unsaved: opening again asks first.
+        MessageAnswer = DialogResult.No : FileDialog(g.OpenFileDialog1, xml, g.mnuOpen)
+        Assert.Equal("現在のデータを破棄してもよろしいですか？", Messages.Last())
     End Sub
 
     <Fact>
