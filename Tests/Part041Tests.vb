@@ -268,6 +268,10 @@ Public Class Part041Tests
         For Each p In {bin, old, xml, txt}
             FileDialog(If(p = txt, g.OpenFileDialog2, g.OpenFileDialog1), p, If(p = txt, g.mnuImportText, g.btnOpen))
             Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
+            ' The edits are still unsaved: New asks.
+            MessageAnswer = DialogResult.No : g.mnuNew.PerformClick()
+            Assert.Equal("現在のデータを破棄してもよろしいですか？|A,BB,CCC,新しいデータ", Messages.Last() & "|" & Titles(g))
+            MessageAnswer = DialogResult.Yes
             g.cboTitle.SelectedIndex = 2
             Assert.Equal("A,BB,CCC,新しいデータ|CCC|300", Titles(g) & "|" & g.txtTitle.Text & "|" & g.txtDatf16.Text)
             g.cboTitle.SelectedIndex = 0
