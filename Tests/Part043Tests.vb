@@ -389,6 +389,9 @@ Public Class Part043Tests
         Assert.Equal("ファイルの読み込み時にエラーが発生しました", Messages.Last())
         f.cboTitle.SelectedIndex = 1
         Assert.Equal("A,BB,新しいデータ|BB|200", Titles(f) & "|" & f.txtTitle.Text & "|" & f.txtDatf18.Text)
+        ' The edits are still unsaved: closing asks.
+        MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？|True", Messages.Last() & "|" & f.Visible)
     End Sub
 
     <Fact>

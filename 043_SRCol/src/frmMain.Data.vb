@@ -270,7 +270,7 @@ Partial Public Class frmMain
             ' XmlToData returns the record count, so success here is any positive value, not only
             ' 1.
             ret = XmlToData(aPath)
-            DataChanged = 0        '変更フラグをクリア
+            If ret > 0 Then DataChanged = 0        '変更フラグをクリア
             Return ret
         End If
         Try
