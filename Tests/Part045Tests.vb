@@ -377,6 +377,10 @@ Public Class Part045Tests
         FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
         f.cboTitle.SelectedIndex = 1
         Assert.Equal("ファイルの読み込み時にエラーが発生しました C1,C2,新しいデータ 250", String.Join(" ", Messages.Last(), Titles(f), f.txtDatf6.Text))
+        ' The edits are still unsaved: closing asks.
+        MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？ True", Messages.Last() & " " & f.Visible)
+        MessageAnswer = DialogResult.Yes
         FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
         Assert.Equal("新しいデータ 1 / 0", Titles(f) & " " & f.lblDataNum.Text)
     End Sub

@@ -883,7 +883,7 @@ Partial Public Class frmMain
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
             ' The XML path sets DataChanged here because XmlToData returns directly.
-            DataChanged = 0   ' ここで初期化
+            If FileToData > 0 Then DataChanged = 0   ' ここで初期化
             Exit Function
         End If
         Try
