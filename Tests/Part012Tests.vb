@@ -185,6 +185,16 @@ Public Class Part012Tests
         MessageAnswer = DialogResult.No
         h.mnuExit.PerformClick()
         Assert.Equal(5024, BitConverter.ToInt16(File.ReadAllBytes(old), 2))
+        ' A case put and not saved is still unsaved after an XML file broken partway fails to open.
+        Dim bad As String = Path.Combine(dir, "bad.xml"), t As String = File.ReadAllText(xml)
+        File.WriteAllText(bad, t.Substring(0, t.IndexOf("</Record>") + 9) & "<<")
+        Dim k = StartMain()
+        Fill(k, "W1", "1000") : k.btnPutData.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(k.OpenFileDialog1, bad, k.mnuOpen)
+        MessageAnswer = DialogResult.Cancel
+        k.mnuExit.PerformClick()
+        Assert.Equal({"データの保存を行わずに終了してもよろしいですか？", "True", "W1,新しいデータ"}, {Messages.Last(), k.Visible.ToString(), Titles(k)})
     End Sub
 
     <Fact>

@@ -181,7 +181,7 @@ Partial Public Class frmMain
 
         If IsXml(aPath) = True Then
             bRet = XmlToData(aPath)
-            DataChanged = 0
+            If bRet > 0 Then DataChanged = 0
             Return bRet
         End If
 
