@@ -207,6 +207,11 @@ Public Class Part013Tests
         Assert.Equal({"C3", "300", "3 / 3"}, {f.txtTitle.Text, f.txtDatf2.Text, f.lblDataNum.Text})
         f.cboTitle.SelectedIndex = 0
         Assert.Equal("C1", f.txtTitle.Text)
+        ' An edit made since the save is still unsaved after another failed open.
+        f.txtTitle.Text = "C1x" : f.btnNext.PerformClick()
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
+        Assert.Equal({"データの保存を行わずに終了してもよろしいですか？", "True"}, {Messages.Last(), f.Visible.ToString()})
     End Sub
 
     <Fact>

@@ -545,7 +545,7 @@ Partial Public Class frmMain
             '新バージョン対応(xml)
             'XMLファイルの読込み
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
 
         Else
             Dim num As Short
