@@ -190,6 +190,12 @@ Public Class Part015Tests
         FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
         f.cboTitle.SelectedIndex = 2
         Assert.Equal({"C3", "3000"}, {f.txtTitle.Text, f.txtDatf0.Text})
+        ' An edit made since the save is still unsaved after another failed open.
+        f.txtTitle.Text = "C3x" : f.btnBefore.PerformClick()
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.Cancel
+        f.mnuExit.PerformClick()
+        Assert.Equal({"データの保存を行わずに終了してもよろしいですか？", "True"}, {Messages.Last(), f.Visible.ToString()})
     End Sub
 
     <Fact>

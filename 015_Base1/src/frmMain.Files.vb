@@ -195,7 +195,7 @@ Partial Public Class frmMain
 		If IsXml(aPath) = True Then
 			FileToData = XmlToData(aPath)
 			If FileToData = 0 Then Counter = oldCount : Data = oldData
-			DataChanged = 0 '変更フラグOFF
+			If FileToData > 0 Then DataChanged = 0 '変更フラグOFF
 			Exit Function
 		End If
 
