@@ -176,6 +176,14 @@ Public Class Part016Tests
         f.OpenFile(bad)
         f.cboTitle.SelectedIndex = 2
         Assert.Equal("B3", f.txtTitle.Text)
+        ' An edit made since the save is still unsaved after a failed open, so the next open asks.
+        f.txtTitle.Text = "B3x" : f.btnBefore.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.No
+        FileDialog(f.OpenFileDialog1, p, f.mnuOpen)
+        MessageAnswer = DialogResult.OK
+        Assert.Equal({"現在のデータを破棄してもよろしいですか？", "B1,B2,B3x,新しいデータ"}, {String.Join("|", Messages), String.Join(",", f.cboTitle.Items.Cast(Of String))})
     End Sub
 
     <Fact>
