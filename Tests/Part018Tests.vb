@@ -256,6 +256,12 @@ Public Class Part018Tests
         FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
         f.cboTitle.SelectedIndex = 2
         Assert.Equal("丙丙丙|300", f.txtTitle.Text & "|" & f.txtDatf110.Text)
+        ' An edit made since the save is still unsaved after another failed open, so New asks.
+        f.txtTitle.Text = "丙x" : f.btnBefore.PerformClick()
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.No
+        f.mnuNew.PerformClick()
+        Assert.Equal("現在のデータを破棄してもよろしいですか？|甲,乙乙,丙x,新しいデータ", Messages.Last() & "|" & Titles(f))
     End Sub
 
     <Fact>

@@ -69,7 +69,7 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
             If FileToData = 0 Then Counter = oldCount : Data = oldData
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
             Exit Function
         End If
 
