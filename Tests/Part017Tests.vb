@@ -244,6 +244,14 @@ Public Class Part017Tests
         MessageAnswer = DialogResult.OK
         f.cboTitle.SelectedIndex = 2
         Assert.Equal({"S3", "3000"}, {f.txtTitle.Text, f.txtDatf0.Text})
+        ' An edit made since the save is still unsaved after another failed open.
+        f.txtTitle.Text = "S3x" : f.btnBefore.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.Cancel
+        f.mnuExit.PerformClick()
+        MessageAnswer = DialogResult.OK
+        Assert.Equal({"データの保存を行わずに終了してもよろしいですか？", "True"}, {Messages.Last(), f.Visible.ToString()})
     End Sub
 
     <Fact>

@@ -836,8 +836,7 @@ Partial Public Class frmMain
         If IsXml(aPath) = True Then
             ret = XmlToData(aPath)
             If ret = 0 Then Counter = oldCount : Data = oldData
-            ' DataChanged is reset even when XmlToData returns 0.
-            DataChanged = 0
+            If ret > 0 Then DataChanged = 0
             Return ret
         End If
 
