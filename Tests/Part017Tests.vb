@@ -300,6 +300,16 @@ Public Class Part017Tests
     End Sub
 
     <Fact>
+    Public Sub XmlStatesTheCantileverLandingOfTheSimpleCalculation()
+        Dim p = Path.Combine(Path.GetTempPath(), "p017s.xml")
+        File.Delete(p)
+        Dim f = StartMain()
+        Fill(f, "S1", "2400") : f.chkSimple.Checked = True : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, p, f.mnuName)
+        Assert.Contains("<踊場の計算 ID=""3"">片持ち版</踊場の計算>", File.ReadAllText(p))
+    End Sub
+
+    <Fact>
     Public Sub PreviewShowsTheReportAndPrintingIsRefused()
         Dim f = StartMain()
         Fill(f, "S1", "2400") : f.btnPutData.PerformClick()

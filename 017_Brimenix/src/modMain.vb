@@ -734,8 +734,10 @@ l3:         we += w5 / wa
             i = 0 : s = "三辺固定"
         ElseIf dati(2) <= 2 Then
             i = 1 : s = "四辺固定"
-        Else
+        ElseIf dati(2) <= 4 Then
             i = 2 : s = "一方向版"
+        Else
+            i = 3 : s = "片持ち版"
         End If
         tmp = MakeStrProp("ID", CStr(i))
         PutElement(sw, "踊場の計算", tmp, s, 1, 0)
