@@ -244,6 +244,14 @@ Public Class Part017Tests
         MessageAnswer = DialogResult.OK
         f.cboTitle.SelectedIndex = 2
         Assert.Equal({"S3", "3000"}, {f.txtTitle.Text, f.txtDatf0.Text})
+        ' An edit made since the save is still unsaved after another failed open.
+        f.txtTitle.Text = "S3x" : f.btnBefore.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.Cancel
+        f.mnuExit.PerformClick()
+        MessageAnswer = DialogResult.OK
+        Assert.Equal({"データの保存を行わずに終了してもよろしいですか？", "True"}, {Messages.Last(), f.Visible.ToString()})
     End Sub
 
     <Fact>
@@ -289,6 +297,16 @@ Public Class Part017Tests
         ' SD345 comes back too: the results are those of the case saved.
         f.btnCalc.PerformClick()
         Assert.Equal(shown, R(f))
+    End Sub
+
+    <Fact>
+    Public Sub XmlStatesTheCantileverLandingOfTheSimpleCalculation()
+        Dim p = Path.Combine(Path.GetTempPath(), "p017s.xml")
+        File.Delete(p)
+        Dim f = StartMain()
+        Fill(f, "S1", "2400") : f.chkSimple.Checked = True : f.btnPutData.PerformClick()
+        FileDialog(f.SaveFileDialog1, p, f.mnuName)
+        Assert.Contains("<踊場の計算 ID=""3"">片持ち版</踊場の計算>", File.ReadAllText(p))
     End Sub
 
     <Fact>
