@@ -318,6 +318,11 @@ Public Class Part004Tests
         f.mnuNew.PerformClick()
         Assert.Equal("新しいデータ|1 / 0|無題 - 柱の構造区分", Titles(f) & "|" & f.lblDataNum.Text & "|" & f.Text)
         Put(f, "A")
+        ' An XML file broken partway keeps the cases, and they stay unsaved.
+        Dim bad As String = Path.Combine(Path.GetTempPath(), "p004bad.xml")
+        File.WriteAllText(bad, "<柱の構造区分><Record><Name>X</Name></Record><Rec")
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        Assert.Equal("ファイルの読み込み時にエラーが発生しました|A,新しいデータ", Messages.Last() & "|" & Titles(f))
         MessageAnswer = DialogResult.Cancel
         f.mnuExit.PerformClick()
         Assert.Equal("データの保存を行わずに終了してもよろしいですか？|True", Messages.Last() & "|" & f.Visible)

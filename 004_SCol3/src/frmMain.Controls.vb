@@ -997,8 +997,8 @@ Partial Public Class frmMain
         ' XML形式
         If IsXml(aPath) Then
             nXmlRet = XmlToData(aPath)
-            ' DataChanged is cleared after an XML load whatever XmlToData returns.
-            DataChanged = 0
+            ' DataChanged is cleared only after an XML load that read cases.
+            If nXmlRet > 0 Then DataChanged = 0
             Return nXmlRet
         End If
 
