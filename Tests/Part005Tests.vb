@@ -203,6 +203,16 @@ Public Class Part005Tests
         f.OpenFile(p)
         Assert.Equal({"このデータは互換性がありません"}, Messages)
         Assert.Equal({"新しいデータ"}, f.cboTitle.Items.Cast(Of String))
+        ' An XML file broken partway keeps the case put, still unsaved: the next open asks first.
+        Dim bad = Path.Combine(Path.GetTempPath(), "p005bad.xml")
+        File.WriteAllText(bad, "<埋込み柱脚の設計><Record><Name>X</Name></Record><Rec")
+        Fill(f, "C1", "600") : f.btnPutData.PerformClick()
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.No
+        FileDialog(f.OpenFileDialog1, bad, f.btnOpen)
+        MessageAnswer = DialogResult.OK
+        Assert.Equal("現在のデータを破棄してもよろしいですか？|C1,新しいデータ", Messages.Last() & "|" & String.Join(",", f.cboTitle.Items.Cast(Of String)))
     End Sub
 
     <Fact>

@@ -544,7 +544,7 @@ Partial Public Class frmMain
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
             Exit Function
         End If
         Try
