@@ -204,6 +204,10 @@ Public Class Part006Tests
         f.cboTitle.SelectedIndex = 1
         Assert.Equal({"A", "B", "新しいデータ"}, Titles(f))
         Assert.Equal({"B", "5"}, {f.txtTitle.Text, f.txtDatf0.Text})
+        ' The cases are still unsaved: closing asks first.
+        MessageAnswer = DialogResult.Cancel
+        f.mnuExit.PerformClick()
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？|False", Messages.Last() & "|" & f.IsDisposed)
         Finish(f)
     End Sub
 

@@ -634,7 +634,7 @@ Partial Public Class frmMain
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
         Else
             Try
                 FileOpen(1, aPath, OpenMode.Binary, OpenAccess.Read)
