@@ -263,6 +263,12 @@ Public Class Part008Tests
         Assert.Equal("新しいデータ|1 / 0|無題 - 合成梁の設計", Titles(f) & "|" & f.lblDataNum.Text & "|" & f.Text)
         Put(f, "A") : MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
         Assert.Equal("データの保存を行わずに終了してもよろしいですか？|True", Messages.Last() & "|" & f.Visible)
+        ' An XML file broken partway keeps the case, still unsaved: closing asks again.
+        Dim bad As String = Path.Combine(Path.GetTempPath(), "p008bad.xml")
+        File.WriteAllText(bad, "<合成梁の設計><Record><Name>X</Name></Record><Rec")
+        MessageAnswer = DialogResult.Yes : FileDialog(Dlg(f, "OpenFileDialog1"), bad, f.mnuOpen)
+        MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？|True|A,新しいデータ", Messages.Last() & "|" & f.Visible & "|" & Titles(f))
         ' No: saved first (through the save-as dialog), then closed; Yes: closed as it is.
         MessageAnswer = DialogResult.No
         FileDialog(Dlg(f, "SaveFileDialog1"), p, f.mnuExit)
