@@ -351,9 +351,13 @@ Public Class Part009Tests
                                     d.btnCancel.PerformClick()
                                 End Sub)
         Click(f.LinkEdit1)
+        ' An XML file broken partway keeps the case, still unsaved.
+        Dim bad As String = Path.Combine(Path.GetTempPath(), "p009bad.xml")
+        File.WriteAllText(bad, "<間柱の設計><Record><Name>X</Name></Record><Rec")
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
         MessageAnswer = DialogResult.Cancel
         f.mnuExit.PerformClick()
-        Assert.Equal("データの保存を行わずに終了してもよろしいですか？ True", Messages.Last() & " " & f.Visible)
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？ True A,新しいデータ", Messages.Last() & " " & f.Visible & " " & Titles(f))
         MessageAnswer = DialogResult.Yes
         f.mnuExit.PerformClick()
         Assert.True(f.IsDisposed)

@@ -154,7 +154,7 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
             If FileToData = 0 Then Data = oldData : Counter = oldCounter
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
             Exit Function
         End If
 
