@@ -273,6 +273,14 @@ Public Class Part009Tests
             Assert.Equal(If(p = nb, "甲,新しいデータ", "甲,乙,新しいデータ") & " 甲 4 A 3 m w 1 kN/m2" & If(p = old, " 6.0", ""), String.Join(" ", Titles(g), g.txtTitle.Text, g.txtDatf10.Text, g.lblInp10_0.Text, g.lblInp20_0.Text, g.lblInp10_1.Text, g.lblInp20_1.Text) & If(p = old, " " & g.lblResf0.Text, ""))
             Assert.Empty(Messages)
         Next
+        ' The .NET file's load (position 5, type 21) is kept by a save in the old format.
+        Dim no As String = Path.Combine(dir, "no.s02") : File.Delete(no)
+        Dim h = StartMain()
+        FileDialog(h.OpenFileDialog1, nb, h.btnOpen)
+        FileDialog(h.SaveFileDialog1, no, h.mnuNameOld)
+        h = StartMain()
+        FileDialog(h.OpenFileDialog1, no, h.btnOpen)
+        Assert.Equal("甲,新しいデータ A 3 m w 1 kN/m2", String.Join(" ", Titles(h), h.lblInp10_0.Text, h.lblInp20_0.Text, h.lblInp10_1.Text, h.lblInp20_1.Text))
     End Sub
 
     <Fact>

@@ -401,10 +401,10 @@ Partial Public Class frmMain
                     resf(j) = r.ReadDouble()
                 Next
 
-                ' Each value fills both dati1(j) and dati1(5+j).
+                ' dati1(5+j) takes each value, a position in cybebex_list; dati1(j) the type there.
                 For j As Integer = 0 To 4
                     dati1(5 + j) = r.ReadInt32()
-                    dati1(j) = dati1(5 + j)
+                    dati1(j) = cybebex_list(dati1(5 + j))
                 Next
 
                 For j As Integer = 0 To 2
