@@ -268,8 +268,12 @@ Public Class Part011Tests
                                     d.btnCancel.PerformClick()
                                 End Sub)
         ClickLink(f.LinkEdit1)
+        ' An XML file broken partway keeps the case, still unsaved.
+        Dim bad As String = Path.Combine(Path.GetTempPath(), "p011bad.xml")
+        File.WriteAllText(bad, "<荷重項の計算><Record><Name>X</Name></Record><Rec")
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
         MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick()
-        Assert.Equal("データの保存を行わずに終了してもよろしいですか？ True", Messages.Last() & " " & f.Visible)
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？ True A,新しいデータ", Messages.Last() & " " & f.Visible & " " & Titles(f))
         MessageAnswer = DialogResult.Yes : f.mnuExit.PerformClick()
         Assert.True(f.IsDisposed)
         Using key = Registry.CurrentUser.CreateSubKey(KEY_STARTUP)

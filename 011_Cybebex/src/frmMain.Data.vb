@@ -620,7 +620,7 @@ Partial Public Class frmMain
         If RCS8.IsXml(aPath) = True Then  'XMLである場合
             result = XmlToData(aPath)
             If result = 0 Then Data = oldData : Counter = oldCounter
-            DataChanged = 0
+            If result > 0 Then DataChanged = 0
             Return result
         End If
 
