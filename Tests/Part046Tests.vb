@@ -275,6 +275,10 @@ Public Class Part046Tests
         FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
         f.cboTitle.SelectedIndex = 1
         Assert.Equal("ファイルの読み込み時にエラーが発生しました C1,C2,新しいデータ 2500", String.Join(" ", Messages.Last(), Titles(f), f.txtDatf4.Text))
+        ' The cases put are still unsaved: New asks before discarding them.
+        MessageAnswer = DialogResult.No : f.mnuNew.PerformClick()
+        Assert.Equal("現在のデータを破棄してもよろしいですか？ C1,C2,新しいデータ", Messages.Last() & " " & Titles(f))
+        MessageAnswer = DialogResult.Yes
         FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
         Assert.Equal("新しいデータ 1 / 0", Titles(f) & " " & f.lblDataNum.Text)
     End Sub

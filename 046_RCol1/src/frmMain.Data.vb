@@ -492,7 +492,7 @@ Partial Public Class frmMain
 
         If RCS8.IsXml(aPath) Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
             Exit Function
         End If
         Try
