@@ -147,6 +147,11 @@ Public Class Part046Tests
         Assert.Equal("UHY785 13 785", modMain.hi_bar_name & " " & modMain.hi_bar(0) & " " & modMain.hi_bar(3))
         f.btnCalc.PerformClick()
         Assert.Equal(" " & RESULT.Replace("0.82|0.64|0.24|0.24", "0.47|0.37|0.42|0.42"), f.lblWarning.Text & " " & R(f))
+        ' An ordinary hoop chosen in the bar table gives the strengths of that hoop, not of UHY785.
+        Dim q As String = ""
+        WhenShown(Of frmShowBar)(Sub(d) Run(Sub() d.radSection1.Checked = True, Sub() d.cboBar2.Text = "D10", AddressOf d.btnShow.PerformClick, Sub() q = Texts(d, "lblResq", 4), AddressOf d.btnClose.PerformClick))
+        ClickLink(f.LinkShowBar)
+        Assert.Equal("310,359,408,457", q)
     End Sub
 
     <Fact>

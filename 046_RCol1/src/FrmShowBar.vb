@@ -227,7 +227,7 @@ Public Class frmShowBar
         Ft(0) = ConcreteFs(datf(28), dati(14))
         ' Only the 1.5 times value is passed to GetQa.
         Ft(1) = 1.5 * Ft(0)
-        If (dati(20) > 0) Then
+        If (dati(13) > 10) Then
             Fh = hi_bar(3)
         Else
             Fh = bar_si(8)
@@ -240,7 +240,7 @@ Public Class frmShowBar
 
         Dim jud As Integer
         Dim pw, Qr, ps As Double
-        If (dati(20) > 0) Then
+        If (dati(13) > 10) Then
             ps = 100.0# * hi_bar(1)
             sps = ""
         Else
