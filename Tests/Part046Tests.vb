@@ -225,6 +225,13 @@ Public Class Part046Tests
         h.mnuNew.PerformClick()
         Assert.Equal("無題 - 柱の設計 新しいデータ", h.Text & " " & Titles(h))
         h.mnuExit.PerformClick() : Assert.True(h.IsDisposed)
+        ' X's direct QS (method 0) and Y's n (method 2, with 3 hoops) come back from the XML file.
+        Dim k = StartMain() : Fill(k, "Q", "1500")
+        k.cboXqs.SelectedIndex = 0 : k.txtDatf14.Text = "400" : k.txtDati4.Value = 3 : k.txtQs11.Text = "2"
+        k.btnCalc.PerformClick() : Dim r0 = R(k)
+        k.btnPutData.PerformClick() : FileDialog(k.SaveFileDialog1, xml, k.mnuName)
+        Dim m = StartMain() : FileDialog(m.OpenFileDialog1, xml, m.mnuOpen) : m.btnCalc.PerformClick()
+        Assert.Equal("400 2 1 " & r0, String.Join(" ", m.txtDatf14.Text, m.txtQs11.Text, m.txtQs8.Text, R(m)))
     End Sub
 
     <Fact>

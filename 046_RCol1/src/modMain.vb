@@ -1637,12 +1637,12 @@ term:
                         Call XmlMod.PutElement(sw, "hd", "", (datf(i * 14 + 11)).ToString("#0.00"), 3, 0)
                         Call XmlMod.PutElement(sw, "n", "", (datf(i * 14 + 12)).ToString("#0.00"), 3, 0)
                         Call XmlMod.PutElement(sw, "軸力割増し", "", (datf(i * 14 + 13)).ToString("#0.00"), 3, 0)
-                    ElseIf dati(i * 6 + 1) = 2 Then
+                    ElseIf dati(i * 6 + 3) = 2 Then
                         Call XmlMod.PutElement(sw, "n", "", (datf(36 + i)).ToString("#0.00"), 3, 0)
                     End If
                     Call XmlMod.PutTagClose(sw, "短期設計せん断力", 2)
                 Else
-                    Call XmlMod.PutElement(sw, "短期設計せん断力", s0, "", 2, 0)
+                    Call XmlMod.PutElement(sw, "短期設計せん断力", s0, (datf(i * 14 + 8)).ToString("#####0"), 2, 0)
                 End If
                 Call XmlMod.PutElement(sw, "QS", "", (datf(44 + i)).ToString("#####0"), 2, 0)
             End If
@@ -1778,13 +1778,19 @@ term:
                                 datf(j * 14 + 11) = RCS8.StrToFloat(ss1)
                             End If
                         Case "n"
-                            If j <> -1 Then
+                            If j <> -1 AndAlso dati(j * 6 + 3) = 2 Then
+                                datf(36 + j) = RCS8.StrToFloat(ss1)
+                            ElseIf j <> -1 Then
                                 datf(j * 14 + 12) = RCS8.StrToFloat(ss1)
                             End If
 
                         Case "軸力割増し"
                             If j <> -1 Then
                                 datf(j * 14 + 13) = RCS8.StrToFloat(ss1)
+                            End If
+                        Case "短期設計せん断力"
+                            If j <> -1 Then
+                                datf(j * 14 + 8) = RCS8.StrToFloat(ss1)
                             End If
                         Case "QS"
                             If j <> -1 Then
