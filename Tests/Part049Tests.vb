@@ -305,9 +305,14 @@ Public Class Part049Tests
         Dim f = StartMain()
         Fill(f, "C1", "2000") : f.btnPutData.PerformClick()
         Fill(f, "C2", "3000") : f.btnPutData.PerformClick()
-        f.OpenFile(bad)
+        MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
         f.cboTitle.SelectedIndex = 1
         Assert.Equal({"ファイルの読み込み時にエラーが発生しました", "C1,C2,新しいデータ", "3000"}, {Messages.Last(), String.Join(",", f.cboTitle.Items.Cast(Of String)), f.txtDatf1.Text})
+        ' The cases put are still unsaved: New asks before discarding them.
+        MessageAnswer = DialogResult.No : f.mnuNew.PerformClick()
+        MessageAnswer = DialogResult.OK
+        Assert.Equal("現在のデータを破棄してもよろしいですか？ C1,C2,新しいデータ", Messages.Last() & " " & String.Join(",", f.cboTitle.Items.Cast(Of String)))
     End Sub
 
 End Class

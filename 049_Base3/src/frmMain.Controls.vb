@@ -574,7 +574,7 @@ Partial Public Class frmMain
 
         If IsXml(aPath) = True Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0 '変更フラグOFF
+            If FileToData > 0 Then DataChanged = 0 '変更フラグOFF
             Exit Function
         End If
 
