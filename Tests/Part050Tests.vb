@@ -92,6 +92,12 @@ Public Class Part050Tests
         Assert.Equal("A,B,新しいデータ B 4 2 / 2", String.Join(" ", Titles(), f.txtTitle.Text, f.txtDatf10.Text, f.lblDataNum.Text))
         f.mnuBeforeData.PerformClick()
         Assert.Equal("A 5 1.31", String.Join(" ", f.txtTitle.Text, f.txtDatf10.Text, f.lblResf1.Text))
+        ' A broken XML file keeps the cases, still unsaved: the next open asks before discarding them.
+        Dim bad As String = Path.Combine(Path.GetTempPath(), "p050bad.xml")
+        File.WriteAllText(bad, "<?xml version=""1.0""?><胴縁の設計><Record><Name>Z</Name></Record><X a=1/></胴縁の設計>")
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.No : FileDialog(f.OpenFileDialog1, bad, f.btnOpen) : MessageAnswer = DialogResult.Yes
+        Assert.Equal("現在のデータを破棄してもよろしいですか？ A,B,新しいデータ", Messages.Last() & " " & Titles())
         FileDialog(f.SaveFileDialog1, xml, f.mnuName)
         Assert.Contains("<Name>B</Name>", File.ReadAllText(xml))
         FileDialog(f.SaveFileDialog1, bin, f.mnuName)

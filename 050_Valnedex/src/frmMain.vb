@@ -567,7 +567,7 @@ Partial Public Class frmMain
 
         If IsXml(aPath) Then
             FileToData = XmlToData(aPath)
-            DataChanged = 0
+            If FileToData > 0 Then DataChanged = 0
             Exit Function
         End If
         Try
