@@ -203,13 +203,18 @@ Public Class Part051Tests
     End Sub
 
     ' A text file whose last case lacks its second line: the import fails and leaves an empty
-    ' list, not the old titles over no cases.
+    ' list, not the old titles over no cases. A broken XML file before it keeps the cases unsaved.
     <Fact>
     Public Sub FailedTextImportLeavesNoStaleCases()
         Dim txt = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p051bad")).FullName, "b.txt")
         File.WriteAllLines(txt, {"T1", "1 2 3 4 5 6 7 8", "9 10 11 12 13 14 15 16", "T2", "1 1 1 1 1 1 1 1"}, Text.Encoding.GetEncoding(932))
+        Dim bad = Path.Combine(Path.GetDirectoryName(txt), "b.xml")
+        File.WriteAllText(bad, "<?xml version=""1.0""?><柱の設計><Record><Name>Z</Name></Record><X a=1/></柱の設計>")
         Dim f = StartMain() : Put(f, "A", "BB")
         MessageAnswer = DialogResult.Yes
+        FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
+        MessageAnswer = DialogResult.Cancel : f.mnuExit.PerformClick() : MessageAnswer = DialogResult.Yes
+        Assert.Equal("データの保存を行わずに終了してもよろしいですか？|A,BB,新しいデータ|True", Messages.Last() & "|" & Titles(f) & "|" & f.Visible)
         FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
         Assert.Equal("ファイルの読み込み時にエラーが発生しました|新しいデータ|1 / 0", Messages.Last() & "|" & Titles(f) & "|" & f.lblDataNum.Text)
     End Sub

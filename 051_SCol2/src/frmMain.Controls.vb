@@ -715,7 +715,7 @@ Partial Public Class frmMain
         If IsXml(aPath) Then
             Dim buf As Integer
             buf = XmlToData(aPath)
-            DataChanged = 0
+            If buf > 0 Then DataChanged = 0
             Return buf
         End If
 
