@@ -147,6 +147,11 @@ Public Class Part046Tests
         Assert.Equal("UHY785 13 785", modMain.hi_bar_name & " " & modMain.hi_bar(0) & " " & modMain.hi_bar(3))
         f.btnCalc.PerformClick()
         Assert.Equal(" " & RESULT.Replace("0.82|0.64|0.24|0.24", "0.47|0.37|0.42|0.42"), f.lblWarning.Text & " " & R(f))
+        ' An ordinary hoop chosen in the bar table gives the strengths of that hoop, not of UHY785.
+        Dim q As String = ""
+        WhenShown(Of frmShowBar)(Sub(d) Run(Sub() d.radSection1.Checked = True, Sub() d.cboBar2.Text = "D10", AddressOf d.btnShow.PerformClick, Sub() q = Texts(d, "lblResq", 4), AddressOf d.btnClose.PerformClick))
+        ClickLink(f.LinkShowBar)
+        Assert.Equal("310,359,408,457", q)
     End Sub
 
     <Fact>
@@ -220,6 +225,13 @@ Public Class Part046Tests
         h.mnuNew.PerformClick()
         Assert.Equal("無題 - 柱の設計 新しいデータ", h.Text & " " & Titles(h))
         h.mnuExit.PerformClick() : Assert.True(h.IsDisposed)
+        ' X's direct QS (method 0) and Y's n (method 2, with 3 hoops) come back from the XML file.
+        Dim k = StartMain() : Fill(k, "Q", "1500")
+        k.cboXqs.SelectedIndex = 0 : k.txtDatf14.Text = "400" : k.txtDati4.Value = 3 : k.txtQs11.Text = "2"
+        k.btnCalc.PerformClick() : Dim r0 = R(k)
+        k.btnPutData.PerformClick() : FileDialog(k.SaveFileDialog1, xml, k.mnuName)
+        Dim m = StartMain() : FileDialog(m.OpenFileDialog1, xml, m.mnuOpen) : m.btnCalc.PerformClick()
+        Assert.Equal("400 2 1 " & r0, String.Join(" ", m.txtDatf14.Text, m.txtQs11.Text, m.txtQs8.Text, R(m)))
     End Sub
 
     <Fact>
@@ -275,6 +287,10 @@ Public Class Part046Tests
         FileDialog(f.OpenFileDialog1, bad, f.mnuOpen)
         f.cboTitle.SelectedIndex = 1
         Assert.Equal("ファイルの読み込み時にエラーが発生しました C1,C2,新しいデータ 2500", String.Join(" ", Messages.Last(), Titles(f), f.txtDatf4.Text))
+        ' The cases put are still unsaved: New asks before discarding them.
+        MessageAnswer = DialogResult.No : f.mnuNew.PerformClick()
+        Assert.Equal("現在のデータを破棄してもよろしいですか？ C1,C2,新しいデータ", Messages.Last() & " " & Titles(f))
+        MessageAnswer = DialogResult.Yes
         FileDialog(f.OpenFileDialog2, txt, f.mnuImportText)
         Assert.Equal("新しいデータ 1 / 0", Titles(f) & " " & f.lblDataNum.Text)
     End Sub
