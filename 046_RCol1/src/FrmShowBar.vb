@@ -227,7 +227,7 @@ Public Class frmShowBar
         Ft(0) = ConcreteFs(datf(28), dati(14))
         ' Only the 1.5 times value is passed to GetQa.
         Ft(1) = 1.5 * Ft(0)
-        If (dati(13) > 10) Then
+        If (dati(20) > 0) Then
             Fh = hi_bar(3)
         Else
             Fh = bar_si(8)
@@ -240,7 +240,7 @@ Public Class frmShowBar
 
         Dim jud As Integer
         Dim pw, Qr, ps As Double
-        If (dati(13) > 10) Then
+        If (dati(20) > 0) Then
             ps = 100.0# * hi_bar(1)
             sps = ""
         Else
@@ -894,9 +894,11 @@ Public Class frmShowBar
         End If
         pitch = CInt(txtPitch.Value)
         ' Writes the chosen bar sizes back into the shared dati before ShowM and ShowQ run,
-        ' because both read the sizes from there.
+        ' because both read the sizes from there, with the high-strength flag that DoCalc derives
+        ' from dati(13).
         dati(12) = cboBar1.SelectedIndex
         dati(13) = cboBar2.SelectedIndex
+        If dati(13) > 10 Then dati(20) = 1 Else dati(20) = 0
         ShowM()
         ShowQ()
         Dim g As Graphics = picGraph.CreateGraphics
