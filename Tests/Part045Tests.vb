@@ -191,6 +191,12 @@ Public Class Part045Tests
         f.btnCalc.PerformClick()
         ' Its short-term ft 785 takes the ends' QS ratio down from 0.74.
         Assert.Equal(" 0.39", f.lblWarning.Text & " " & f.lblResf18.Text)
+        ' An ordinary stirrup chosen in the bar table gives the capacities of that stirrup, not of UHY785
+        ' (1 kN above the plain D13 case, as the calculation's dt took UHY785's 13 mm, 1 mm less).
+        Dim q As String = ""
+        WhenShown(Of frmShowBar)(Sub(d) Run(Sub() d.cboBar2.Text = "D13", AddressOf d.btnShow.PerformClick, Sub() q = Texts(d, "lblResq", 4), AddressOf d.btnClose.PerformClick))
+        ClickLink(f.LinkShowBar)
+        Assert.Equal("376,480,561,561", q)
         Registry.CurrentUser.DeleteSubKeyTree(KEY_HIBAR, False)
     End Sub
 

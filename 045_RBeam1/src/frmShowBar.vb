@@ -509,9 +509,10 @@ Public Class frmShowBar
         End If
 
         ' ShowM and ShowQ read bar sizes from dati(18) and dati(19), so the selections are stored
-        ' there before they run.
+        ' there before they run, with the high-strength flag that DoCalc derives from dati(19).
         dati(18) = cboBar1.SelectedIndex
         dati(19) = cboBar2.SelectedIndex
+        If dati(19) > 10 Then dati(29) = 1 Else dati(29) = 0
 
         ShowM()
         ShowQ()
