@@ -328,11 +328,7 @@ Public Class Part004Tests
         Assert.Equal("データの保存を行わずに終了してもよろしいですか？|True", Messages.Last() & "|" & f.Visible)
         ' No, then the save-as dialog cancelled: the window stays open with the cases.
         MessageAnswer = DialogResult.No
-        WhenShown(Of Form)(Sub(x)
-                               GetType(UiTestHelper).GetMethod("WaitForFolderListing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {f.SaveFileDialog1})
-                               x.DialogResult = DialogResult.Cancel
-                           End Sub)
-        f.mnuExit.PerformClick()
+        CancelFileDialog(f.SaveFileDialog1, f.mnuExit)
         Assert.Equal("False|A,新しいデータ", f.IsDisposed & "|" & Titles(f))
         ' No: saved first (through the save-as dialog), then closed.
         MessageAnswer = DialogResult.No

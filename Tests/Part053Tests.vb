@@ -255,11 +255,7 @@ Public Class Part053Tests
     Public Sub ClosingStaysOpenWhenTheSaveIsCancelled()
         Dim f = StartMain() : Put(f, "A")
         MessageAnswer = DialogResult.No
-        WhenShown(Of Form)(Sub(x)
-                               GetType(UiTestHelper).GetMethod("WaitForFolderListing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {f.SaveFileDialog1})
-                               x.DialogResult = DialogResult.Cancel
-                           End Sub)
-        f.mnuExit.PerformClick()
+        CancelFileDialog(f.SaveFileDialog1, f.mnuExit)
         Assert.Equal("False|A,新しいデータ", f.IsDisposed & "|" & Titles(f))
     End Sub
 

@@ -38,6 +38,15 @@ Public Module UiTestHelper
         command.PerformClick()
     End Sub
 
+    ' Cancels the file dialog that command opens, once the dialog has listed its folder.
+    Public Sub CancelFileDialog(ByVal d As FileDialog, ByVal command As ToolStripItem)
+        WhenShown(Of Form)(Sub(x)
+                               WaitForFolderListing(d)
+                               x.DialogResult = DialogResult.Cancel
+                           End Sub)
+        command.PerformClick()
+    End Sub
+
     ' Mono lists the dialog's folder on a worker thread; acting on the dialog before it ends can
     ' crash the runtime.
     Private Sub WaitForFolderListing(ByVal d As FileDialog)
